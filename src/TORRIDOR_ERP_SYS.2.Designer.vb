@@ -1,0 +1,54 @@
+Partial Class TORRIDOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 機台成本_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 服務項目成本_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Bom表管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 零組件零件BOM表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 機構件零組件BOM表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 機構組件機構件BOM表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 機台機構組件BOM表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 匯率管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 系統開發點檢控制表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 系統開發功能點檢表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 會計科目管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GCM財務支付申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GCM財務支付審核_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GCM財務支付單一覽表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+    Friend WithEvents GCM財務對帳表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GCM財務決算表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 簽名檔管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 計算機_bt As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents GCM財務彙總表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 人事系統管理新_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 排班資料_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 休假申請審核_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 休假申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 休假核准_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 歷史休假紀錄_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 國定假日設定_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 加班申請審核_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 考勤管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 人事系統設定_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 加班申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 加班核准_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 加班申請資料_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 最後關班時間_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 考勤明細表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 到離職管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 到離職核准_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 人事系統變數設定_tsm As System.Windows.Forms.ToolStripMenuItem
+End Class

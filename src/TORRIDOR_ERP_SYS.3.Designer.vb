@@ -1,0 +1,51 @@
+Partial Class TORRIDOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ID卡配置設定_tsm As ToolStripMenuItem
+    Friend WithEvents 人員資料表_tsm As ToolStripMenuItem
+    Friend WithEvents 系統使用者權限設定_tsm As ToolStripMenuItem
+    Friend WithEvents ID卡系統配置設定_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents 人系統管理舊_tsm As ToolStripMenuItem
+    Friend WithEvents 人員入職資料表_tsm As ToolStripMenuItem
+    Friend WithEvents 人事請假申請1_tsm As ToolStripMenuItem
+    Friend WithEvents 人事請假核准1_tsm As ToolStripMenuItem
+    Friend WithEvents 人員考勤明細表1_tsm As ToolStripMenuItem
+    Friend WithEvents 考勤打卡資料補登1_tsm As ToolStripMenuItem
+    Friend WithEvents 國定假日設定1_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+    Friend WithEvents 合計_TSSL As ToolStripStatusLabel
+    Friend WithEvents ICS財務支付申請_tsm As ToolStripMenuItem
+    Friend WithEvents ICS財務支付審核_tsm As ToolStripMenuItem
+    Friend WithEvents ICS財務支付單一覽表_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+    Friend WithEvents ICS財務對帳表_tsm As ToolStripMenuItem
+    Friend WithEvents ISC財務決算表_tsm As ToolStripMenuItem
+    Friend WithEvents ISC財務彙總表_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As ToolStripSeparator
+    Friend WithEvents 倉儲系統管理ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 物料資料庫_tsm As ToolStripMenuItem
+    Friend WithEvents 字體_NUD As NumericUpDown
+    Friend WithEvents 採購系統管理_tsm As ToolStripMenuItem
+    Friend WithEvents 請購單申請_tsm As ToolStripMenuItem
+    Friend WithEvents 請購單核準_tsm As ToolStripMenuItem
+    Friend WithEvents 單次授權功能_tsm As ToolStripMenuItem
+    Friend WithEvents 請購一覽表_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As ToolStripSeparator
+    Friend WithEvents 採購單詢價_tsm As ToolStripMenuItem
+    Friend WithEvents 採購單編輯_tsm As ToolStripMenuItem
+    Friend WithEvents 採購單一級核准_tsm As ToolStripMenuItem
+    Friend WithEvents 物料供應商管理_tsm As ToolStripMenuItem
+    Friend WithEvents 採購單二級核准_tsm As ToolStripMenuItem
+    Friend WithEvents 採購單一覽表_tsm As ToolStripMenuItem
+    Friend WithEvents 入庫驗收單_tsm As ToolStripMenuItem
+    Friend WithEvents 合約執行進度_tsm As ToolStripMenuItem
+    Friend WithEvents 合約利潤預估表_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As ToolStripSeparator
+    Friend WithEvents 合約報價單_tsm As ToolStripMenuItem
+    Friend WithEvents 合約報價單審核ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 附錄合約_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As ToolStripSeparator
+    Friend WithEvents 合約請款單_tsm As ToolStripMenuItem
+    Friend WithEvents 合約請款控制表_tsm As ToolStripMenuItem
+End Class

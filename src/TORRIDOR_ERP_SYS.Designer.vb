@@ -1,0 +1,53 @@
+Partial Class TORRIDOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ArrangeIconsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CloseAllToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewWindowToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WindowsMenu As ToolStripMenuItem
+    Friend WithEvents CascadeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TileVerticalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TileHorizontalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolTip As ToolTip
+    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FileMenu As ToolStripMenuItem
+    Friend WithEvents MenuStrip As MenuStrip
+    Friend WithEvents 系統管理_tsm As ToolStripMenuItem
+    Friend WithEvents 個人財務_tsm As ToolStripMenuItem
+    Friend WithEvents 財務管理_tsm As ToolStripMenuItem
+    Friend WithEvents 帳務系統_tsm As ToolStripMenuItem
+    Friend WithEvents 業務管理_tsm As ToolStripMenuItem
+    Friend WithEvents 業務專案建檔_tsm As ToolStripMenuItem
+    Friend WithEvents ComboBox3 As ComboBox
+    Friend WithEvents 決策系統管理_tsm As ToolStripMenuItem
+    Friend WithEvents 卜卦簡易_tsm As ToolStripMenuItem
+    Friend WithEvents 卜卦進階_tsm As ToolStripMenuItem
+    Friend WithEvents 個人帳號管理_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents FTP資料夾管理_tsm As ToolStripMenuItem
+    Friend WithEvents 系統執行檔版本管理_tsm As ToolStripMenuItem
+    Friend WithEvents 軟件開發系統管理_tsm As ToolStripMenuItem
+    Friend WithEvents 原代碼存放區_tsm As ToolStripMenuItem
+    Friend WithEvents 系統使用者管理_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents 共享文件_tsm As ToolStripMenuItem
+    Friend WithEvents 系統編碼原則_tsm As ToolStripMenuItem
+    Friend WithEvents 工作日志_tsm As ToolStripMenuItem
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents Timer2 As Timer
+    Friend WithEvents 系統通用變數管理_tsm As ToolStripMenuItem
+    Friend WithEvents 系統對應電腦註冊_tsm As ToolStripMenuItem
+    Friend WithEvents 設備開發系統_tsm As ToolStripMenuItem
+    Friend WithEvents 倉儲系統管理_tsm As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents 進貨管理_tsm As ToolStripMenuItem
+    Friend WithEvents 領物管理_tsm As ToolStripMenuItem
+    Friend WithEvents 庫存查詢_tsm As ToolStripMenuItem
+    Friend WithEvents 出庫紀錄_tsm As ToolStripMenuItem
+    Friend WithEvents 成本系統管理_tsm As ToolStripMenuItem
+    Friend WithEvents 零件成本_tsm As ToolStripMenuItem
+    Friend WithEvents 零組件成本_tsm As ToolStripMenuItem
+    Friend WithEvents 機構件成本_tsm As ToolStripMenuItem
+    Friend WithEvents 機構組件成本_tsm As ToolStripMenuItem
+End Class
