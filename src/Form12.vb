@@ -46,7 +46,7 @@ Partial Public Class 物料資料庫
     Private Sub SAVE_bt_Click(sender As Object, e As EventArgs) Handles SAVE_bt.Click
         For i As Integer = 0 To 物料明細5_dgv.Rows.Count - 1
             資料數 = 物料明細5_dgv.Rows.Count
-            SQL_Module.MyModule1.進度條()
+            MyMoule.進度條()
             ' Every flag cell must hold a value, because ToString on an empty cell throws. That
             ' stops the loop and leaves the earlier rows already saved.
             PA1 = 物料明細5_dgv.Item(16, i).Value.ToString

@@ -5,11 +5,11 @@ Module SQL_連線字串
     End Sub
     ''考勤-連線字串
     Friend Sub SQL_連線字串_考勤()
-        ConString1 = "Data Source=203.0.113.10,5264;Initial Catalog=TORRIDOR_AM_SYS;Persist Security Info=True;User ID=db_user;Password=YOUR_PASSWORD;Max pool size = 200;Connection Timeout=0"
+        ConString1 = "Data Source=" & My.Settings.外網IP & ";Initial Catalog=TORRIDOR_AM_SYS;Persist Security Info=True;User ID=db_user;Password=YOUR_PASSWORD;Max pool size = 200;Connection Timeout=0"
     End Sub
     ''倉儲系統-連線字串
     Friend Sub SQL_連線字串_倉儲系統()
-        ConString2 = "Data Source=203.0.113.10,5264;Initial Catalog=TORRIDOR-ERP-SYS;Persist Security Info=True;User ID=db_user;Password=YOUR_PASSWORD;Max pool size = 200;Connection Timeout=0"
+        ConString2 = "Data Source=" & My.Settings.外網IP & ";Initial Catalog=TORRIDOR-ERP-SYS;Persist Security Info=True;User ID=db_user;Password=YOUR_PASSWORD;Max pool size = 200;Connection Timeout=0"
     End Sub
     ''本機-連線字串
     Friend Sub SQL_連線字串_本機()

@@ -176,7 +176,7 @@ Partial Public Class TORRIDOR_ERP_SYS
     ''' <summary>
     ''' 系統分區控制 is set before Show so it is already True when 合約驗收單 loads.
     ''' </summary>
-    Private Sub 合約驗收單_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 合約驗收單_tsm_Click(sender As Object, e As EventArgs) Handles 合約驗收單_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -190,7 +190,7 @@ Partial Public Class TORRIDOR_ERP_SYS
     ''' <summary>
     ''' Set before Show so 合約驗收控制表 sees True when it loads.
     ''' </summary>
-    Private Sub 合約驗收控制表_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 合約驗收控制表_tsm_Click(sender As Object, e As EventArgs) Handles 合約驗收控制表_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -204,7 +204,7 @@ Partial Public Class TORRIDOR_ERP_SYS
     ''' <summary>
     ''' Modal, so the menu waits until 合約保固書 closes.
     ''' </summary>
-    Private Sub 合約保固書_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 合約保固書_tsm_Click(sender As Object, e As EventArgs) Handles 合約保固書_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -214,7 +214,7 @@ Partial Public Class TORRIDOR_ERP_SYS
         合約保固書.BringToFront()
     End Sub
 
-    Private Sub 合約文件簽回存檔_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 合約文件簽回存檔_tsm_Click(sender As Object, e As EventArgs) Handles 合約文件簽回存檔_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -224,7 +224,7 @@ Partial Public Class TORRIDOR_ERP_SYS
         合約文件簽回存檔.BringToFront()
     End Sub
 
-    Private Sub 合約文件簽核控制表_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 合約文件簽核控制表_tsm_Click(sender As Object, e As EventArgs) Handles 合約文件簽核控制表_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -234,7 +234,7 @@ Partial Public Class TORRIDOR_ERP_SYS
         合約文件簽核控制表.BringToFront()
     End Sub
 
-    Private Sub 合約結案控制表_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 合約結案控制表_tsm_Click(sender As Object, e As EventArgs) Handles 合約結案控制表_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -244,7 +244,7 @@ Partial Public Class TORRIDOR_ERP_SYS
         合約結案控制表.BringToFront()
     End Sub
 
-    Private Sub 工程項目BOM表_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 工程項目BOM表_tsm_Click(sender As Object, e As EventArgs) Handles 工程項目BOM表_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -257,7 +257,7 @@ Partial Public Class TORRIDOR_ERP_SYS
     ''' <summary>
     ''' Opens 倉儲分區控制表, not a form named after this menu item.
     ''' </summary>
-    Private Sub 工程分區控制表_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 工程分區控制表_tsm_Click(sender As Object, e As EventArgs) Handles 工程分區控制表_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -266,7 +266,7 @@ Partial Public Class TORRIDOR_ERP_SYS
         倉儲分區控制表.Show()
         倉儲分區控制表.BringToFront()
     End Sub
-    Private Sub 客戶資料表_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 客戶資料表_tsm_Click(sender As Object, e As EventArgs) Handles 客戶資料表_tsm.Click
         For Each frm As Form In Me.MdiChildren
             frm.Close()
         Next
@@ -283,7 +283,7 @@ Partial Public Class TORRIDOR_ERP_SYS
         Dim address As String = e.Address
     End Sub
 
-    Private Sub 回首頁_tb_Click(sender As Object, e As EventArgs)
+    Private Sub 回首頁_tb_Click(sender As Object, e As EventArgs) Handles 回首頁_tb.Click
         Browser.Load("https://erp-portal.example/2023/05/20/erp-set1/")
     End Sub
 

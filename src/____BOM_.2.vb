@@ -458,7 +458,7 @@ Partial Public Class 工程項目BOM表
             ' Right takes the last 8 characters of the latest serial, and Double.Parse then CInt
             ' turns them into a number. For example, "BOM00000123" gives "00000123", which is 123,
             ' and the next serial becomes 124.
-            EDR = CInt(Double.Parse(Right(dr("流水號").ToString, 8)))
+            EDR = CInt(Double.Parse(Strings.Right(dr("流水號").ToString, 8)))
         Else
             ' When no row comes back, the counter starts from 0, so the first serial is
             ' "BOM00000001".
@@ -494,7 +494,7 @@ Partial Public Class 工程項目BOM表
     Private Sub 明細流水()
         SQL_BOM表明細流水號查詢1()
         If dr.Read() Then
-            EDR = CInt(Double.Parse(Right(dr("明細流水").ToString, 8)))
+            EDR = CInt(Double.Parse(Strings.Right(dr("明細流水").ToString, 8)))
         Else
             ' When no row comes back, the first detail serial is "BOW00000001".
             EDR = 0

@@ -31,7 +31,7 @@ Partial Public Class 工程項目BOM表
                     ' 新建主項 runs first, with PA1 already set to the chosen item. If it sets 不再動作1,
                     ' no detail lines are inserted and no completion message appears.
                     If 不再動作1 = False Then
-                        For ER = 0 To 報價明細表_dgv.Rows.Count - 1 Step 1
+                        For ER As Integer = 0 To 報價明細表_dgv.Rows.Count - 1 Step 1
                             If 報價明細表_dgv.Rows(ER).Cells("選擇").Value = True Then
                                 PA2 = 報價明細表_dgv.Rows(ER).Cells("DESCRIPTION").Value.ToString
                                 PA3 = 報價明細表_dgv.Rows(ER).Cells("料號").Value.ToString
@@ -204,7 +204,7 @@ Partial Public Class 工程項目BOM表
                 ' IsNumeric accepts decimals and CInt rounds them half to even, so "2.5" adds 2
                 ' lines and "3.5" adds 4. With 0 or a negative number no line is added, but the
                 ' renumbering and save below still run.
-                For ER = 1 To CInt(PA20)
+                For ER As Integer = 1 To CInt(PA20)
                     PA = 項目流水_tb.Text
                     PA2 = ""
                     PA3 = ""

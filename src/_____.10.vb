@@ -246,7 +246,7 @@ Partial Public Class 採購單編輯
         ' on each pass for the progress bar.
         For i = 0 To 明細_dgv.Rows.Count - 1 '最後顯示100%就結束
             資料數 = 明細_dgv.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             PA6 = 明細_dgv.Rows(i).Cells(表頭(14)).Value '單位
             PA7 = 明細_dgv.Rows(i).Cells(表頭(26)).Value '單價
             PA8 = 明細_dgv.Rows(i).Cells(表頭(15)).Value '數量
@@ -292,7 +292,7 @@ Partial Public Class 採購單編輯
         conn.Close()
         For i = 0 To 明細_dgv.Rows.Count - 1 '最後顯示100%就結束
             資料數 = 明細_dgv.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             ' Only rows ticked in column 表頭(28) become order lines. The select-all and clear-all
             ' buttons set this same column.
             If 明細_dgv.Rows(i).Cells(表頭(28)).Value = True Then

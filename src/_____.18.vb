@@ -305,7 +305,7 @@ Partial Public Class 採購單詢價
         Call SQL_採購單控制表_新增() : conn.Close()
 
         For n1 As Integer = 0 To 請購_dgv.Rows.Count - 1
-            資料數 = 請購_dgv.Rows.Count : Call MyModule1.進度條()
+            資料數 = 請購_dgv.Rows.Count : Call MyMoule.進度條()
             ' Each checked row is marked on the requisition side and inserted as a purchase line,
             ' with the connection closed after each pair.
             If 請購_dgv.Rows(n1).Cells(表頭(44)).Value = True Then

@@ -31,7 +31,7 @@ Partial Public Class 採購單詢價
                         資料數 = 請購_dgv.Rows.Count
                         ' 資料數 is set to the grid's row count before each progress step, so the bar
                         ' scales to all rows and not only the ticked ones.
-                        SQL_Module.MyModule1.進度條()
+                        MyMoule.進度條()
                         If 請購_dgv.Rows(i).Cells(表頭(44)).Value = True Then
                             PA9 = 請購_dgv.Rows(i).Cells(表頭(44)).Value
                             PA2 = 請購_dgv.Rows(i).Cells(表頭(88)).Value
@@ -121,7 +121,7 @@ Partial Public Class 採購單詢價
         PA5 = 採購單號_tb.Text
         For i = 0 To 明細_dgv.Rows.Count - 1
             資料數 = 明細_dgv.Rows.Count
-            SQL_Module.MyModule1.進度條()
+            MyMoule.進度條()
             PA6 = 明細_dgv.Rows(i).Cells(表頭(14)).Value
             PA7 = 明細_dgv.Rows(i).Cells(表頭(26)).Value
             PA8 = 明細_dgv.Rows(i).Cells(表頭(15)).Value
@@ -155,7 +155,7 @@ Partial Public Class 採購單詢價
     Private Sub 刪除()
         For i = 0 To 明細_dgv.Rows.Count - 1
             資料數 = 明細_dgv.Rows.Count
-            SQL_Module.MyModule1.進度條()
+            MyMoule.進度條()
             PA2 = 明細_dgv.Rows(i).Cells(表頭(88)).Value
             PA3 = 明細_dgv.Rows(i).Cells("項次").Value
             PA9 = "0"

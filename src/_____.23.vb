@@ -374,7 +374,7 @@ Partial Public Class 採購單驗收
         ' the list is still reloaded and the progress bar is still reset.
         For i = 0 To 未入庫_dgv.Rows.Count - 1
             資料數 = 未入庫_dgv.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             PA6 = 未入庫_dgv.Rows(i).Cells(表頭(14)).Value
             PA5 = 未入庫_dgv.Rows(i).Cells(表頭(18)).Value
             PA4 = 未入庫_dgv.Rows(i).Cells("請購單號").Value

@@ -332,7 +332,7 @@ Partial Public Class 採購單驗收
         ' Writes each row's note back, matched by 資料流水號.
         For I = 0 To 入庫明細_dgv.Rows.Count - 1
             資料數 = 入庫明細_dgv.Rows.Count
-            Call SQL_Module.MyModule1.進度條()
+            Call MyMoule.進度條()
 
             ' If(表頭(14), "") falls back to an empty column name when the header entry is Nothing.
             PA10 = 入庫明細_dgv.Rows(I).Cells(If(表頭(14), "")).Value  '入庫備註
@@ -354,7 +354,7 @@ Partial Public Class 採購單驗收
         Set_日期格式轉換()
         For I = 0 To 未入庫_dgv.Rows.Count - 1
             資料數 = 未入庫_dgv.Rows.Count
-            Call SQL_Module.MyModule1.進度條()
+            Call MyMoule.進度條()
 
             ' Only rows checked in the 表頭(44) column are added.
             If 未入庫_dgv.Rows(I).Cells(If(表頭(44), "")).Value = True Then
@@ -445,7 +445,7 @@ Partial Public Class 採購單驗收
             For I = 0 To 明細_dgv.Rows.Count - 1
 
                 資料數 = 明細_dgv.Rows.Count
-                Call SQL_Module.MyModule1.進度條()
+                Call MyMoule.進度條()
 
                 BL1 = 明細_dgv.Rows(I).Cells(If(表頭(25), "")).Value
                 PA1 = 明細_dgv.Rows(I).Cells("請購單號").Value

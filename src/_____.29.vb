@@ -12,7 +12,7 @@ Partial Public Class 請購單核准
         For r As Integer = 0 To 請購明細_dgv.Rows.Count - 1
 
             資料數 = 請購明細_dgv.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             PA1 = 請購明細_dgv.Rows(r).Cells(表頭(14)).Value
             NU1 = 請購明細_dgv.Rows(r).Cells(表頭(15)).Value

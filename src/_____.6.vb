@@ -19,7 +19,7 @@ Partial Public Class 物料資料庫
 
         For K = 0 To 物料明細2_dgv.Rows.Count - 1
             資料數 = 物料明細2_dgv.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             ' Only rows ticked in column 15 are copied.
             If 物料明細2_dgv(15, K).Value = True Then
                 ' The suffix lookup runs inside the loop, after the previous ticked row has been
@@ -190,7 +190,7 @@ Partial Public Class 物料資料庫
         PA2 = 料號原則5_tb.Text
         SQL_物料資料庫_複製圖檔()
 
-        式共用2()
+        SET_新增按鈕程式共用2()
 
         PA6 = 物料品名2_tb.Text
         PA7 = 群組碼6_tb.Text
@@ -212,7 +212,7 @@ Partial Public Class 物料資料庫
         ' Unlike the first copy, every row of 物料明細4 is copied, with no tick test.
         For K = 0 To 物料明細4_dgv.Rows.Count - 1
             資料數 = 物料明細4_dgv.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             SQL_物料規格表_後四碼()
 
             If dr.Read Then

@@ -80,7 +80,7 @@ Public Class 人事請假核准
         '載入進度條設定
         For i = 0 To 明細_DGV.Rows.Count - 1
             資料數 = 明細_DGV.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             Dim 工時 As Integer = 0
             Dim 整時 As Integer
             Dim 整分 As Integer

@@ -135,7 +135,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         For i = 0 To 月1_dgv.Rows.Count - 1
             ' The progress bar advances for skipped zero rows too, so the count stays in step with
             ' 資料數.
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             ' This is a text comparison. Only a value whose text is exactly "0" is skipped, so
             ' "0.00" is saved, and so is a DBNull cell, whose text is empty.
@@ -158,7 +158,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月2_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月2_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -175,7 +175,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月3_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月3_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -192,7 +192,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月4_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月4_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -209,7 +209,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月5_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月5_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -226,7 +226,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月6_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月6_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -243,7 +243,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月7_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月7_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -260,7 +260,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月8_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月8_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -277,7 +277,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月9_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月9_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -294,7 +294,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月10_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月10_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -311,7 +311,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月11_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月11_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else
@@ -328,7 +328,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         Next
 
         For i = 0 To 月12_dgv.Rows.Count - 1
-            MyModule1.進度條()
+            MyMoule.進度條()
 
             If 月12_dgv.Rows(i).Cells("細項金額").Value.ToString = "0" Then
             Else

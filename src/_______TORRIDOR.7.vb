@@ -128,7 +128,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         ' Each of the twelve loops is the same except for its grid and month number. A change to
         ' one must be copied to all twelve, or the months will be saved differently.
         For i As Integer = 0 To 月1_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             ' The test compares text, not numbers, so a row is skipped only when its cell reads
             ' exactly "0".
             If 月1_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
@@ -149,7 +149,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月2_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月2_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "02"
                 PA1 = 月2_dgv.Rows(i).Cells("主項").Value.ToString
@@ -163,7 +163,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月3_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月3_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "03"
                 PA1 = 月3_dgv.Rows(i).Cells("主項").Value.ToString
@@ -177,7 +177,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月4_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月4_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "04"
                 PA1 = 月4_dgv.Rows(i).Cells("主項").Value.ToString
@@ -191,7 +191,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月5_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月5_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "05"
                 PA1 = 月5_dgv.Rows(i).Cells("主項").Value.ToString
@@ -205,7 +205,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月6_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月6_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "06"
                 PA1 = 月6_dgv.Rows(i).Cells("主項").Value.ToString
@@ -219,7 +219,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月7_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月7_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "07"
                 PA1 = 月7_dgv.Rows(i).Cells("主項").Value.ToString
@@ -232,7 +232,7 @@ Partial Public Class 財務_決算表_TORRIDOR
             End If
         Next
         For i As Integer = 0 To 月8_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月8_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "08"
                 PA1 = 月8_dgv.Rows(i).Cells("主項").Value.ToString
@@ -246,7 +246,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月9_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月9_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "09"
                 PA1 = 月9_dgv.Rows(i).Cells("主項").Value.ToString
@@ -260,7 +260,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月10_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月10_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "10"
                 PA1 = 月10_dgv.Rows(i).Cells("主項").Value.ToString
@@ -274,7 +274,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月11_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月11_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "11"
                 PA1 = 月11_dgv.Rows(i).Cells("主項").Value.ToString
@@ -288,7 +288,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         Next
 
         For i As Integer = 0 To 月12_dgv.Rows.Count - 1   ' 跑回圈        
-            MyModule1.進度條()
+            MyMoule.進度條()
             If 月12_dgv.Rows(i).Cells("細項金額").Value.ToString <> "0" Then
                 PA = 年份_cb.Text & "/" & "12"
                 PA1 = 月12_dgv.Rows(i).Cells("主項").Value.ToString

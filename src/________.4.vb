@@ -52,7 +52,7 @@ Public Class 國定假日設定_舊
         Dim 下午 As Integer = 0
         For j = 0 To 明細_DGV.Rows.Count - 1
             資料數 = 明細_DGV.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             Dim 當日累積 As Integer = 0
 
             If 明細_DGV.Rows(j).Cells("上午上班").Value.ToString <> "" Then

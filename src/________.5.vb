@@ -69,7 +69,7 @@ Public Class 考勤打卡資料補登
         Dim 下午總秒數 As Integer = 0
         For i As Integer = 0 To 明細_DGV.Rows.Count - 1 Step 1
             資料數 = 明細_DGV.Rows.Count
-            MyModule1.進度條()
+            MyMoule.進度條()
             Dim 分 As Integer
             Dim 天 As Integer
             Dim 時 As Integer

@@ -64,6 +64,59 @@ Namespace My
                 Return CType(Me("資料庫2"),String)
             End Get
         End Property
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1,14330")>  _
+        Public ReadOnly Property 內網IP() As String
+            Get
+                Return CType(Me("內網IP"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1,14330")>  _
+        Public ReadOnly Property 外網IP() As String
+            Get
+                Return CType(Me("外網IP"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://127.0.0.1:2121/")>  _
+        Public ReadOnly Property FTP位置() As String
+            Get
+                Return CType(Me("FTP位置"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("seldavik")>  _
+        Public ReadOnly Property FTP帳號() As String
+            Get
+                Return CType(Me("FTP帳號"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("seldavik")>  _
+        Public ReadOnly Property FTP密碼() As String
+            Get
+                Return CType(Me("FTP密碼"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property FTP物理位置() As String
+            Get
+                Return CType(Me("FTP物理位置"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,33 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class 進度條視窗
+    Inherits System.Windows.Forms.Form
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents Label1 As Label
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Size = New System.Drawing.Size(200, 20)
+        Me.ProgressBar1.Location = New System.Drawing.Point(12, 12)
+        Me.Controls.Add(Me.ProgressBar1)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Label1"
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(220, 12)
+        Me.Controls.Add(Me.Label1)
+        Me.AutoScroll = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(780, 55)
+        Me.Name = "進度條視窗"
+        Me.Text = "進度條視窗"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+End Class
