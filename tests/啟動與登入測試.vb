@@ -7,4 +7,27 @@ Public Class 啟動與登入測試
             Assert.NotEqual("", 程式.等待視窗("登入"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub 正確密碼登入並載入使用者與系統設定()
+        Using 攔截 As New 訊息攔截()
+            Assert.Equal(DialogResult.OK, 登入())
+            Assert.Equal("", 攔截.全部)
+        End Using
+        Assert.Equal("系統管理員", gUserName)
+        Assert.Equal("A0001", 員工編號)
+        Assert.True(CC(1))
+        Assert.Equal(1800, timeExit)
+        Assert.Equal("繁體中文", 系統語言)
+    End Sub
+
+    <Fact>
+    Public Sub 錯誤密碼與空帳號被拒()
+        Using 攔截 As New 訊息攔截()
+            Assert.NotEqual(DialogResult.OK, 登入("admin", "wrong"))
+            Assert.Contains("帳號或密碼錯誤", 攔截.全部)
+            Assert.NotEqual(DialogResult.OK, 登入("", "admin123"))
+            Assert.Contains("請輸入帳號", 攔截.全部)
+        End Using
+    End Sub
 End Class
