@@ -467,35 +467,33 @@ Partial Class TORRIDOR_ERP_SYS
         Me.MyBrowser.Dock = System.Windows.Forms.DockStyle.Fill
         Me.回首頁_tb.Name = "回首頁_tb"
         Me.回首頁_tb.Text = "回首頁"
-        Me.回首頁_tb.Size = New System.Drawing.Size(80, 25)
-        Me.回首頁_tb.Location = New System.Drawing.Point(860, 0)
-        Me.回首頁_tb.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.回首頁_tb.Size = New System.Drawing.Size(80, 30)
+        Me.回首頁_tb.Location = New System.Drawing.Point(1200, 0)
         Me.計算機_bt.Name = "計算機_bt"
         Me.計算機_bt.Text = "計算機"
-        Me.計算機_bt.Size = New System.Drawing.Size(80, 25)
-        Me.計算機_bt.Location = New System.Drawing.Point(945, 0)
-        Me.計算機_bt.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.計算機_bt.Size = New System.Drawing.Size(80, 30)
+        Me.計算機_bt.Location = New System.Drawing.Point(1285, 0)
         Me.字體_NUD.Name = "字體_NUD"
         Me.字體_NUD.Minimum = 6
         Me.字體_NUD.Maximum = 30
         Me.字體_NUD.Value = 10
         Me.字體_NUD.Size = New System.Drawing.Size(50, 23)
-        Me.字體_NUD.Location = New System.Drawing.Point(1030, 1)
+        Me.字體_NUD.Location = New System.Drawing.Point(1370, 1)
         Me.字體_NUD.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(100, 23)
-        Me.ComboBox3.Location = New System.Drawing.Point(1085, 1)
+        Me.ComboBox3.Location = New System.Drawing.Point(1425, 1)
         Me.ComboBox3.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
         Me.Timer1.Interval = 1000
         Me.Timer2.Interval = 1000
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1200, 760)
-        Me.Controls.Add(Me.MyBrowser)
+        Me.ClientSize = New System.Drawing.Size(1580, 940)
         Me.Controls.Add(Me.回首頁_tb)
         Me.Controls.Add(Me.計算機_bt)
         Me.Controls.Add(Me.字體_NUD)
         Me.Controls.Add(Me.ComboBox3)
+        Me.Controls.Add(Me.MyBrowser)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.MenuStrip)
         Me.IsMdiContainer = True

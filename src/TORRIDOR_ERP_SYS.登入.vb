@@ -1,16 +1,11 @@
 Partial Public Class TORRIDOR_ERP_SYS
 
-    '開啟時先選網段，再登入；取消登入即結束程式
+    '啟動時已在 MyApplication_Startup 登入
     Private Sub TORRIDOR_ERP_SYS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        網段.ShowDialog()
-        系統登入()
+        登入完成()
     End Sub
 
-    Private Sub 系統登入()
-        If Login.ShowDialog() <> DialogResult.OK Then
-            Close()
-            Return
-        End If
+    Private Sub 登入完成()
         ToolStripStatusLabel1.Text = gUserName
         系統登出計時重至_MouseMove()
         Timer1.Enabled = True
@@ -53,6 +48,12 @@ Partial Public Class TORRIDOR_ERP_SYS
         gUserName = ""
         ToolStripStatusLabel1.Text = ""
         ToolStripStatusLabel2.Text = ""
-        系統登入()
+        If Login.ShowDialog() = DialogResult.OK Then 登入完成() Else Close()
+    End Sub
+
+    Private Sub 計算機_bt_Click(sender As Object, e As EventArgs) Handles 計算機_bt.Click
+        系統登出計時重至_MouseMove()
+        計算機.Show()
+        計算機.BringToFront()
     End Sub
 End Class

@@ -30,4 +30,32 @@ Public Class 啟動與登入測試
             Assert.Contains("請輸入帳號", 攔截.全部)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub 閒置逾時後登出並回到登入畫面()
+        Assert.Equal(DialogResult.OK, 登入())
+        timeExit = 1
+        timeExit2 = 2
+        Dim 主畫面 = 畫面.TORRIDOR_ERP_SYS
+        Dim 再登入 As Boolean = False
+        Dim 監看 As New Timer With {.Interval = 100}
+        AddHandler 監看.Tick, Sub()
+                                If 畫面.Login.Visible Then
+                                    再登入 = True
+                                    畫面.Login.Cancel.PerformClick()
+                                End If
+                            End Sub
+        監看.Start()
+        主畫面.Show()
+        Assert.Equal("系統管理員", 主畫面.ToolStripStatusLabel1.Text)
+        Dim 期限 = DateTime.Now.AddSeconds(10)
+        Do While Not 再登入 And DateTime.Now < 期限
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        監看.Stop()
+        Assert.True(再登入)
+        Assert.Equal("", gUserName)
+        Assert.True(主畫面.IsDisposed)
+    End Sub
 End Class
