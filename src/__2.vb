@@ -402,4 +402,74 @@ Partial Public Class 卜卦2
         End If
     End Sub
 
+    Private Sub 卜卦2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Set_格式設定()
+    End Sub
+    ''' <summary>
+    ''' 取卦 reads the six line ComboBoxes into both hexagrams and their trigram numbers.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Set_取卦()
+    End Sub
+    ''' <summary>
+    ''' 排卦 hides the marks of the last reading, takes the lines again, reads the date's pillars
+    ''' from 萬年曆 and then every reading in the order the Set_ methods depend on each other.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Set_格式設定()
+        Set_取卦()
+        Set_萬年曆()
+        Set_萬年曆五行()
+        Set_相氣休囚()
+        Set_六獸()
+        Set_日長生()
+        Set_排卦()
+        Set_掛名()
+        Set_掛地支五行()
+        Set_世應伏身()
+        Set_伏掛五行()
+        Set_月建月破()
+        Set_旬空()
+        Set_日建日沖()
+        Set_伏卦月建月破()
+        Set_伏卦旬空()
+        Set_伏卦日建日沖()
+    End Sub
+    ''' <summary>
+    ''' 金絕于寅, 木絕于申, 火絕于亥 and 水絕于巳 fill the 用 column (TextBox157 to TextBox168) with that
+    ''' element's twelve stages, from its 長生 branch on, as Set_日長生 does for the day.
+    ''' </summary>
+    Private Sub Label80_Click(sender As Object, e As EventArgs) Handles Label80.Click, Label81.Click, Label82.Click, Label84.Click
+        Dim 地支 As String = "子丑寅卯辰巳午未申酉戌亥"
+        Dim 起 As Integer = 地支.IndexOf(If(sender Is Label80, "巳", If(sender Is Label81, "亥", If(sender Is Label82, "寅", "申"))))
+        Dim 用() As TextBox = {TextBox157, TextBox158, TextBox159, TextBox160, TextBox161, TextBox162,
+                               TextBox163, TextBox164, TextBox165, TextBox166, TextBox167, TextBox168}
+        For i As Integer = 0 To 11
+            用(i).Text = 地支.Chars((起 + i) Mod 12)
+        Next
+    End Sub
+    ''' <summary>
+    ''' 三合成局 lists in TextBox200 each 三合 set whose three branches all stand among the six line
+    ''' branches (Label27 to Label32).
+    ''' </summary>
+    Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
+        Dim 卦支 As String = Label27.Text & Label28.Text & Label29.Text & Label30.Text & Label31.Text & Label32.Text
+        TextBox200.Text = ""
+        For Each 局 As String In {"申子辰水局", "亥卯未木局", "寅午戌火局", "巳酉丑金局"}
+            If 卦支.Contains(局(0)) And 卦支.Contains(局(1)) And 卦支.Contains(局(2)) Then TextBox200.Text &= 局 & " "
+        Next
+    End Sub
+    ''' <summary>
+    ''' 貴人歌訣 puts the 貴人 branches of the day stem (first character of TextBox4) in TextBox199.
+    ''' </summary>
+    Private Sub Button32_Click(sender As Object, e As EventArgs) Handles Button32.Click
+        Select Case Microsoft.VisualBasic.Left(TextBox4.Text, 1)
+            Case "甲", "戊", "庚" : TextBox199.Text = "丑 未"
+            Case "乙", "己" : TextBox199.Text = "子 申"
+            Case "丙", "丁" : TextBox199.Text = "亥 酉"
+            Case "壬", "癸" : TextBox199.Text = "卯 巳"
+            Case "辛" : TextBox199.Text = "午 寅"
+        End Select
+    End Sub
+
 End Class

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class 卜卦2
     Inherits System.Windows.Forms.Form
 
