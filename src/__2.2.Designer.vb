@@ -1263,9 +1263,9 @@ Partial Class 卜卦2
         '
         'Label32
         '
-        Me.Label32.AutoSize = True
+        Me.Label32.AutoSize = False
         Me.Label32.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label32.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label32.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label32.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label32.Location = New System.Drawing.Point(719, 48)
         Me.Label32.Name = "Label32"
@@ -1276,9 +1276,9 @@ Partial Class 卜卦2
         '
         'Label31
         '
-        Me.Label31.AutoSize = True
+        Me.Label31.AutoSize = False
         Me.Label31.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label31.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label31.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label31.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label31.Location = New System.Drawing.Point(719, 211)
         Me.Label31.Name = "Label31"
@@ -1289,9 +1289,9 @@ Partial Class 卜卦2
         '
         'Label30
         '
-        Me.Label30.AutoSize = True
+        Me.Label30.AutoSize = False
         Me.Label30.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label30.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label30.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label30.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label30.Location = New System.Drawing.Point(721, 373)
         Me.Label30.Name = "Label30"
@@ -1302,9 +1302,9 @@ Partial Class 卜卦2
         '
         'Label29
         '
-        Me.Label29.AutoSize = True
+        Me.Label29.AutoSize = False
         Me.Label29.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label29.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label29.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label29.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label29.Location = New System.Drawing.Point(721, 537)
         Me.Label29.Name = "Label29"
@@ -1315,9 +1315,9 @@ Partial Class 卜卦2
         '
         'Label28
         '
-        Me.Label28.AutoSize = True
+        Me.Label28.AutoSize = False
         Me.Label28.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label28.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label28.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label28.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label28.Location = New System.Drawing.Point(721, 697)
         Me.Label28.Name = "Label28"
@@ -1328,9 +1328,9 @@ Partial Class 卜卦2
         '
         'Label27
         '
-        Me.Label27.AutoSize = True
+        Me.Label27.AutoSize = False
         Me.Label27.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label27.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label27.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label27.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label27.Location = New System.Drawing.Point(722, 862)
         Me.Label27.Name = "Label27"
@@ -1341,9 +1341,9 @@ Partial Class 卜卦2
         '
         'Label26
         '
-        Me.Label26.AutoSize = True
+        Me.Label26.AutoSize = False
         Me.Label26.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label26.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label26.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label26.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label26.Location = New System.Drawing.Point(719, 21)
         Me.Label26.Name = "Label26"
@@ -1354,9 +1354,9 @@ Partial Class 卜卦2
         '
         'Label25
         '
-        Me.Label25.AutoSize = True
+        Me.Label25.AutoSize = False
         Me.Label25.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label25.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label25.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label25.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label25.Location = New System.Drawing.Point(719, 184)
         Me.Label25.Name = "Label25"
@@ -1367,9 +1367,9 @@ Partial Class 卜卦2
         '
         'Label24
         '
-        Me.Label24.AutoSize = True
+        Me.Label24.AutoSize = False
         Me.Label24.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label24.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label24.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label24.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label24.Location = New System.Drawing.Point(721, 346)
         Me.Label24.Name = "Label24"
@@ -1380,9 +1380,9 @@ Partial Class 卜卦2
         '
         'Label23
         '
-        Me.Label23.AutoSize = True
+        Me.Label23.AutoSize = False
         Me.Label23.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label23.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label23.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label23.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label23.Location = New System.Drawing.Point(721, 508)
         Me.Label23.Name = "Label23"
@@ -1393,9 +1393,9 @@ Partial Class 卜卦2
         '
         'Label22
         '
-        Me.Label22.AutoSize = True
+        Me.Label22.AutoSize = False
         Me.Label22.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label22.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label22.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label22.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label22.Location = New System.Drawing.Point(721, 670)
         Me.Label22.Name = "Label22"

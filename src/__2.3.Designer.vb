@@ -13,9 +13,9 @@ Partial Class 卜卦2
         '
         'Label21
         '
-        Me.Label21.AutoSize = True
+        Me.Label21.AutoSize = False
         Me.Label21.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label21.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.Label21.FlatStyle = System.Windows.Forms.FlatStyle.Standard
         Me.Label21.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Label21.Location = New System.Drawing.Point(722, 835)
         Me.Label21.Name = "Label21"

@@ -70,33 +70,34 @@ Partial Public Class 卜卦2
                 SQL1 = "SELECT 月破 FROM 日月衝破 WHERE " & STR6
             End If
 
-            ' Executes whatever SQL1 holds at this point.
+            ' When the line is the month branch, SQL1 still holds the previous query, which runs
+            ' anyway; the repeated comparisons below keep its result out of the 月建 mark.
             CmdSet_For_dr()
             ' Only the first returned row is used. If no row matches the key, the line's label
             ' keeps its earlier text and visibility.
             If dr.Read Then
                 '關於月建
-                If NUM1 = 1 Then
+                If NUM1 = 1 And TextBox43.Text <> Strings.Right(TextBox2.Text, 1) Then
                     TextBox64.Text = dr("月破").ToString
                     TextBox64.Visible = True
                 End If
-                If NUM1 = 2 Then
+                If NUM1 = 2 And TextBox44.Text <> Strings.Right(TextBox2.Text, 1) Then
                     TextBox70.Text = dr("月破").ToString
                     TextBox70.Visible = True
                 End If
-                If NUM1 = 3 Then
+                If NUM1 = 3 And TextBox45.Text <> Strings.Right(TextBox2.Text, 1) Then
                     TextBox76.Text = dr("月破").ToString
                     TextBox76.Visible = True
                 End If
-                If NUM1 = 4 Then
+                If NUM1 = 4 And TextBox46.Text <> Strings.Right(TextBox2.Text, 1) Then
                     TextBox82.Text = dr("月破").ToString
                     TextBox82.Visible = True
                 End If
-                If NUM1 = 5 Then
+                If NUM1 = 5 And TextBox47.Text <> Strings.Right(TextBox2.Text, 1) Then
                     TextBox88.Text = dr("月破").ToString
                     TextBox88.Visible = True
                 End If
-                If NUM1 = 6 Then
+                If NUM1 = 6 And TextBox48.Text <> Strings.Right(TextBox2.Text, 1) Then
                     TextBox94.Text = dr("月破").ToString
                     TextBox94.Visible = True
                 End If
@@ -223,31 +224,32 @@ Partial Public Class 卜卦2
             End If
 
             ' Only the first row is read. If nothing matches, the line's day label keeps its
-            ' earlier text.
+            ' earlier text. When the line is the day branch, SQL1 still holds the previous query;
+            ' the repeated comparisons below keep its result out of the 日建 mark.
             CmdSet_For_dr()
             If dr.Read Then
                 '關於日建
-                If NUM1 = 1 Then
+                If NUM1 = 1 And TextBox43.Text <> Strings.Right(TextBox4.Text, 1) Then
                     TextBox66.Text = dr("日衝").ToString
                     TextBox66.Visible = True
                 End If
-                If NUM1 = 2 Then
+                If NUM1 = 2 And TextBox44.Text <> Strings.Right(TextBox4.Text, 1) Then
                     TextBox72.Text = dr("日衝").ToString
                     TextBox72.Visible = True
                 End If
-                If NUM1 = 3 Then
+                If NUM1 = 3 And TextBox45.Text <> Strings.Right(TextBox4.Text, 1) Then
                     TextBox78.Text = dr("日衝").ToString
                     TextBox78.Visible = True
                 End If
-                If NUM1 = 4 Then
+                If NUM1 = 4 And TextBox46.Text <> Strings.Right(TextBox4.Text, 1) Then
                     TextBox84.Text = dr("日衝").ToString
                     TextBox84.Visible = True
                 End If
-                If NUM1 = 5 Then
+                If NUM1 = 5 And TextBox47.Text <> Strings.Right(TextBox4.Text, 1) Then
                     TextBox90.Text = dr("日衝").ToString
                     TextBox90.Visible = True
                 End If
-                If NUM1 = 6 Then
+                If NUM1 = 6 And TextBox48.Text <> Strings.Right(TextBox4.Text, 1) Then
                     TextBox96.Text = dr("日衝").ToString
                     TextBox96.Visible = True
                 End If

@@ -71,4 +71,18 @@ Public Class 卜卦測試
         卦.Button32.PerformClick()
         Assert.Equal("卯 巳", 卦.TextBox199.Text)
     End Sub
+    <Fact>
+    Public Sub 伏神逢月建時不取前一次查詢()
+        seldavik.ConnOpen_AM()
+        seldavik.SQL1 = "DELETE FROM 萬年曆 WHERE 西元 = '2025/03/31'"
+        seldavik.CmdSet_For_dr()
+        seldavik.SQL1 = "INSERT INTO 萬年曆 (日期, 西元, 年, 月, 旬, 日, 旬空1, 旬空2) VALUES ('2025/03/31', '2025/03/31', '乙巳', '己卯', '甲午', '己亥', '辰', '巳')"
+        seldavik.CmdSet_For_dr()
+        seldavik.conn.Close()
+        Dim 卦 = 開啟()
+        排卦(卦, #3/31/2025#, "- -", "一", "一", "一", "- -", "一")
+        Assert.Equal("火風鼎", 卦.TextBox24.Text)
+        Assert.Equal("日沖", 卦.TextBox93.Text)
+        Assert.Equal("卯月建", 卦.TextBox43.Text & 卦.TextBox64.Text)
+    End Sub
 End Class
