@@ -159,7 +159,7 @@ Partial Public Class 請購單申請
 
         群組碼_cb_語轉_下拉表單資料載入()
         群組編碼_cb_下拉表單資料載入()
-        新群組1_cb.SelectedIndex = 0
+        If 新群組1_cb.Items.Count > 0 Then 新群組1_cb.SelectedIndex = 0
         物料原則一_cb_下拉表單資料載入()
         指定倉庫_cb_下拉表單資料載入()
 

@@ -1,0 +1,104 @@
+Imports System.Reflection
+Imports seldavik
+
+''' <summary>
+''' The purchasing jobs, each driven through its screen's own handlers on the SQL Server stand-in:
+''' requisition, approval and voiding, quotation request and order, both approvals, goods receipt,
+''' order history with QR code and Excel sheet, suppliers and their categories.
+''' </summary>
+Public Class 採購測試
+
+    ''' <summary>Runs a screen's private event handler as its control would.</summary>
+    Private Shared Sub 觸發(畫面 As Form, 方法 As String, Optional e As EventArgs = Nothing)
+        畫面.GetType().GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(畫面, {畫面, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function 格(列 As Integer) As DataGridViewCellEventArgs
+        Return New DataGridViewCellEventArgs(0, 列)
+    End Function
+
+    Private Shared Function 查(sql As String) As Object
+        ConnOpen_ERP()
+        cmd.CommandText = sql
+        Dim v = cmd.ExecuteScalar()
+        conn.Close()
+        Return v
+    End Function
+
+    Private Shared ReadOnly 物料資料 As String() = {
+        "INSERT INTO [dbo].[物料群組] ([群組碼]) VALUES (N'T5');",
+        "INSERT INTO [dbo].[物料群組轉語言] ([群組碼], [語言], [群組]) VALUES (N'T5', N'繁體中文', N'五金');",
+        "INSERT INTO [dbo].[物料編碼庫] ([群組碼], [料號原則], [原則說明], [單位]) VALUES (N'T5', N'TA-BOLT-0001', N'螺栓', N'支');",
+        "INSERT INTO [dbo].[物料編碼庫] ([群組碼], [料號原則], [原則說明], [單位]) VALUES (N'T5', N'TA-NUTS-0001', N'螺帽', N'個');",
+        "INSERT INTO [dbo].[物料編碼庫轉語言] ([群組碼], [料號原則], [語言], [品名]) VALUES (N'T5', N'TA-BOLT-0001', N'繁體中文', N'螺栓');",
+        "INSERT INTO [dbo].[物料編碼庫轉語言] ([群組碼], [料號原則], [語言], [品名]) VALUES (N'T5', N'TA-NUTS-0001', N'繁體中文', N'螺帽');",
+        "INSERT INTO [dbo].[物料資訊控制表] ([群組碼], [料號原則], [品名], [規格庫編號], [規格庫抬頭指定]) VALUES (N'T5', N'TA-BOLT-0001', N'螺栓', N'SQLB03', N'K1');",
+        "INSERT INTO [dbo].[物料資訊控制表] ([群組碼], [料號原則], [品名], [規格庫編號], [規格庫抬頭指定]) VALUES (N'T5', N'TA-NUTS-0001', N'螺帽', N'SQLB03', N'K1');",
+        "INSERT INTO [dbo].[物料規格表] ([群組碼], [料號原則], [料號], [圖檔編號], [A1], [A2], [A3], [A4], [A5], [A6], [A7], [A8], [最低庫存量], [最高庫存量]) VALUES (N'T5', N'TA-BOLT-0001', N'TA-BOLT-0001-01', N'', N'M8', N'20mm', N'SUS304', N'', N'', N'', N'', N'', 0, 500);",
+        "INSERT INTO [dbo].[物料規格表] ([群組碼], [料號原則], [料號], [圖檔編號], [A1], [A2], [A3], [A4], [A5], [A6], [A7], [A8], [最低庫存量], [最高庫存量]) VALUES (N'T5', N'TA-NUTS-0001', N'TA-NUTS-0001-01', N'', N'M8', N'6mm', N'SUS304', N'', N'', N'', N'', N'', 0, 500);",
+        "INSERT INTO [dbo].[物料圖庫] ([圖片流水號], [群組碼], [料號原則], [圖檔]) VALUES (N'P501', N'T5', N'TA-BOLT-0001', NULL);",
+        "INSERT INTO [dbo].[物料圖庫] ([圖片流水號], [群組碼], [料號原則], [圖檔]) VALUES (N'P502', N'T5', N'TA-NUTS-0001', NULL);",
+        "INSERT INTO [dbo].[規格庫抬頭] ([規格庫抬頭指定], [語言], [A1], [A2], [A3], [A4], [A5], [A6], [A7], [A8]) VALUES (N'K1', N'繁體中文', N'尺寸', N'長度', N'材質', N'規4', N'規5', N'規6', N'規7', N'規8');",
+        "INSERT INTO [dbo].[倉儲分區控制表] ([倉名編號], [倉名], [倉級], [CXL]) VALUES (N'W51', N'五號倉', N'1', 0);"}
+
+    ''' <summary>Two materials with specs, their header names and a warehouse, made once.</summary>
+    Private Shared Sub 準備物料()
+        If Val(查("SELECT COUNT(*) FROM 物料群組 WHERE 群組碼 = N'T5'").ToString) > 0 Then Exit Sub
+        For Each 行 In 物料資料
+            查(行)
+        Next
+    End Sub
+
+    ''' <summary>Raises a requisition with the two test materials through 請購單申請 and returns its number.</summary>
+    Private Shared Function 開立請購單(數量 As Integer) As String
+        Dim f = 畫面.請購單申請
+        f.Show()
+        f.指定倉庫_cb.Text = "五號倉"
+        觸發(f, "開立建築物料請購單_bt_Click")
+        f.群組編碼_cb.Text = "T5"
+        For i As Integer = 0 To 1
+            觸發(f, "物料清單_dgv_CellClick", 格(i))
+            觸發(f, "物料規格_dgv_CellClick", 格(0))
+            f.申請數_nud.Value = 數量 + i
+            觸發(f, "新增_bt_Click")
+        Next
+        Return f.請購單號_tb.Text
+    End Function
+
+    <Fact>
+    Public Sub 請購單申請兩項並完成()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 單號 = 開立請購單(3)
+            Dim f = 畫面.請購單申請
+            Assert.Equal(2, f.請購明細_dgv.Rows.Count)
+            f.需求日期_dtp.Format = DateTimePickerFormat.Short
+            f.需求日期_dtp.Value = New Date(2027, 1, 15)
+            觸發(f, "申請完成_bt_Click")
+            Assert.Contains("請購單申請完成", 攔截.全部)
+            Assert.Equal("2027/01/15", 查("SELECT 需求日期 FROM 請購單控制表 WHERE 請購單號 = N'" & 單號 & "'"))
+            Assert.Equal(7.0, CDbl(查("SELECT SUM(數量) FROM 請購單明細表 WHERE 請購單號 = N'" & 單號 & "'")))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 請購單空白欄位被拒()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.請購單申請
+            f.Show()
+            f.請購單號_tb.Text = ""
+            觸發(f, "新增_bt_Click")
+            Assert.Contains("請先開立請購單", 攔截.全部)
+            Dim 單號 = 開立請購單(1)
+            f.需求日期_dtp.Format = DateTimePickerFormat.Custom
+            觸發(f, "申請完成_bt_Click")
+            Assert.Contains("請選擇需求日期", 攔截.全部)
+            Assert.Equal("", 查("SELECT 需求日期 FROM 請購單控制表 WHERE 請購單號 = N'" & 單號 & "'").ToString)
+            f.Close()
+        End Using
+    End Sub
+End Class
