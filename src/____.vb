@@ -54,9 +54,8 @@ Partial Public Class 請購單核准
             ' row above. Consecutive rows with the same value reuse the labels, so sorting by
             ' that column keeps the number of reads down.
             If i = 0 Then '建立表頭
-                ' The lookup is keyed on column 21 by position, plus the selected system
-                ' language. The change test uses the 規格庫抬頭指定 column by name.
-                PA3 = 請購明細1_dgv.Rows(i).Cells(21).Value
+                ' The lookup is keyed on 規格庫抬頭指定, plus the selected system language.
+                PA3 = 請購明細1_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                 PA20 = 系統語言_cb.Text
                 SQL_跨介面共用.SQL_規格庫抬頭讀取_列印用()
                 ' If no header row comes back, AAA1 to AAA8 keep the labels from the previous
@@ -75,7 +74,7 @@ Partial Public Class 請購單核准
             Else
                 '先判斷不同抬頭
                 If 請購明細1_dgv.Rows(i).Cells("規格庫抬頭指定").Value.ToString <> 請購明細1_dgv.Rows(i - 1).Cells("規格庫抬頭指定").Value.ToString Then
-                    PA3 = 請購明細1_dgv.Rows(i).Cells(21).Value
+                    PA3 = 請購明細1_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                     PA20 = 系統語言_cb.Text
                     SQL_跨介面共用.SQL_規格庫抬頭讀取_列印用()
                     If dr.Read Then

@@ -101,4 +101,35 @@ Public Class 採購測試
             f.Close()
         End Using
     End Sub
+
+    Private Shared Function 列號(清單 As DataGridView, 單號 As String) As Integer
+        For i As Integer = 0 To 清單.Rows.Count - 1
+            If 清單.Item(0, i).Value.ToString = 單號 Then Return i
+        Next
+        Return -1
+    End Function
+
+    <Fact>
+    Public Sub 請購單核准與作廢()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 甲 = 開立請購單(2)
+            Dim 乙 = 開立請購單(4)
+            畫面.請購單申請.Close()
+            Dim f = 畫面.請購單核准
+            f.Show()
+            觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 甲)))
+            Assert.Equal(甲, f.請購單號_tb.Text)
+            Assert.Equal(2, f.請購明細_dgv.Rows.Count)
+            觸發(f, "請購單核准_bt_Click")
+            觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 乙)))
+            觸發(f, "請購單作廢_bt_Click")
+            Assert.Equal("系統管理員", 查("SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'" & 甲 & "'"))
+            Assert.Equal("作廢-系統管理員", 查("SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'" & 乙 & "'"))
+            Assert.Equal(-1, 列號(f.未核准_dgv, 甲))
+            Assert.NotEqual(-1, 列號(f.作廢清單_dgv, 乙))
+            f.Close()
+        End Using
+    End Sub
 End Class
