@@ -34,9 +34,9 @@ Partial Public Class 採購單詢價
         If e.RowIndex = -1 Then
         Else
             採購單號_tb.Text = 採購單_dgv.Item(0, e.RowIndex).Value.ToString
-            If Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VELVANOR" Then
+            If Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VELVANOR" Then
                 選擇公司_cb.Text = "PT MIVENO INDUSTRIAL"
-            ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VALMELOR" Then
+            ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VALMELOR" Then
                 選擇公司_cb.Text = "PT ZALRILOR"
             End If
             詢價員_tb.Text = 採購單_dgv.Item("詢價員", e.RowIndex).Value.ToString

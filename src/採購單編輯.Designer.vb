@@ -297,6 +297,7 @@ Partial Class 採購單編輯
         Me.選擇公司_lb.Location = New System.Drawing.Point(878, 1196)
         Me.Controls.Add(Me.選擇公司_lb)
         Me.選擇公司_cb.Name = "選擇公司_cb"
+        Me.選擇公司_cb.Items.AddRange(New Object() {"NORTHWIND MANUFACTURING", "CONTOSO BUILDERS"})
         Me.選擇公司_cb.Size = New System.Drawing.Size(140, 23)
         Me.選擇公司_cb.Location = New System.Drawing.Point(966, 1196)
         Me.Controls.Add(Me.選擇公司_cb)

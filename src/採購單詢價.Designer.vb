@@ -167,6 +167,7 @@ Partial Class 採購單詢價
         Me.生成採購單_bt.Location = New System.Drawing.Point(258, 272)
         Me.Controls.Add(Me.生成採購單_bt)
         Me.選擇公司_cb.Name = "選擇公司_cb"
+        Me.選擇公司_cb.Items.AddRange(New Object() {"PT MIVENO INDUSTRIAL", "PT ZALRILOR"})
         Me.選擇公司_cb.Size = New System.Drawing.Size(140, 23)
         Me.選擇公司_cb.Location = New System.Drawing.Point(376, 272)
         Me.Controls.Add(Me.選擇公司_cb)

@@ -132,4 +132,45 @@ Public Class 採購測試
             f.Close()
         End Using
     End Sub
+
+    ''' <summary>Raises and approves a requisition of two items, as the two screens do.</summary>
+    Private Shared Function 已核准請購單(數量 As Integer) As String
+        Dim 單號 = 開立請購單(數量)
+        畫面.請購單申請.Close()
+        Dim f = 畫面.請購單核准
+        f.Show()
+        觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 單號)))
+        觸發(f, "請購單核准_bt_Click")
+        f.Close()
+        Return 單號
+    End Function
+
+    ''' <summary>Turns the ticked lines of an approved requisition into a new purchase order in 採購單詢價.</summary>
+    Private Shared Function 詢價成採購單(請購單號 As String) As String
+        Dim f = 畫面.採購單詢價
+        f.Show()
+        f.選擇公司_cb.Text = "PT MIVENO INDUSTRIAL"
+        f.指定倉庫_cb.Text = "五號倉"
+        f.採購單號_tb.Text = ""
+        For Each 列 As DataGridViewRow In f.請購_dgv.Rows
+            If 列.Cells(表頭(88)).Value.ToString = 請購單號 Then 列.Cells(表頭(44)).Value = True
+        Next
+        觸發(f, "生成採購單_bt_Click")
+        Dim 單號 = f.採購單號_tb.Text
+        f.Close()
+        Return 單號
+    End Function
+
+    <Fact>
+    Public Sub 請購單詢價轉成採購單()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 請購 = 已核准請購單(5)
+            Dim 採購 = 詢價成採購單(請購)
+            Assert.StartsWith("VELVANOR-C-", 採購)
+            Assert.Equal(2, CInt(查("SELECT COUNT(*) FROM 採購單明細表 WHERE 採購單號 = N'" & 採購 & "' AND 請購單號 = N'" & 請購 & "'")))
+            Assert.Equal("五號倉", 查("SELECT 使用地點 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
+        End Using
+    End Sub
 End Class
