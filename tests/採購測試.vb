@@ -13,6 +13,20 @@ Public Class 採購測試
         畫面.GetType().GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(畫面, {畫面, If(e, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>
+    ''' Closes a screen and lets Mono deliver the closed MDI child's leftover paint messages now (they
+    ''' fail on the disposed window), so they cannot cut short the next MsgBox's message loop.
+    ''' </summary>
+    Private Shared Sub 關閉(f As Form)
+        f.Close()
+        For i As Integer = 1 To 5
+            Try
+                Application.DoEvents()
+            Catch ex As ObjectDisposedException
+            End Try
+        Next
+    End Sub
+
     Private Shared Function 格(列 As Integer) As DataGridViewCellEventArgs
         Return New DataGridViewCellEventArgs(0, 列)
     End Function
@@ -79,7 +93,7 @@ Public Class 採購測試
             Assert.Contains("請購單申請完成", 攔截.全部)
             Assert.Equal("2027/01/15", 查("SELECT 需求日期 FROM 請購單控制表 WHERE 請購單號 = N'" & 單號 & "'"))
             Assert.Equal(7.0, CDbl(查("SELECT SUM(數量) FROM 請購單明細表 WHERE 請購單號 = N'" & 單號 & "'")))
-            f.Close()
+            關閉(f)
         End Using
     End Sub
 
@@ -98,7 +112,7 @@ Public Class 採購測試
             觸發(f, "申請完成_bt_Click")
             Assert.Contains("請選擇需求日期", 攔截.全部)
             Assert.Equal("", 查("SELECT 需求日期 FROM 請購單控制表 WHERE 請購單號 = N'" & 單號 & "'").ToString)
-            f.Close()
+            關閉(f)
         End Using
     End Sub
 
@@ -116,7 +130,7 @@ Public Class 採購測試
         Using 攔截 As New 訊息攔截()
             Dim 甲 = 開立請購單(2)
             Dim 乙 = 開立請購單(4)
-            畫面.請購單申請.Close()
+            關閉(畫面.請購單申請)
             Dim f = 畫面.請購單核准
             f.Show()
             觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 甲)))
@@ -129,19 +143,19 @@ Public Class 採購測試
             Assert.Equal("作廢-系統管理員", 查("SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'" & 乙 & "'"))
             Assert.Equal(-1, 列號(f.未核准_dgv, 甲))
             Assert.NotEqual(-1, 列號(f.作廢清單_dgv, 乙))
-            f.Close()
+            關閉(f)
         End Using
     End Sub
 
     ''' <summary>Raises and approves a requisition of two items, as the two screens do.</summary>
     Private Shared Function 已核准請購單(數量 As Integer) As String
         Dim 單號 = 開立請購單(數量)
-        畫面.請購單申請.Close()
+        關閉(畫面.請購單申請)
         Dim f = 畫面.請購單核准
         f.Show()
         觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 單號)))
         觸發(f, "請購單核准_bt_Click")
-        f.Close()
+        關閉(f)
         Return 單號
     End Function
 
@@ -157,7 +171,7 @@ Public Class 採購測試
         Next
         觸發(f, "生成採購單_bt_Click")
         Dim 單號 = f.採購單號_tb.Text
-        f.Close()
+        關閉(f)
         Return 單號
     End Function
 
@@ -171,6 +185,62 @@ Public Class 採購測試
             Assert.StartsWith("VELVANOR-C-", 採購)
             Assert.Equal(2, CInt(查("SELECT COUNT(*) FROM 採購單明細表 WHERE 採購單號 = N'" & 採購 & "' AND 請購單號 = N'" & 請購 & "'")))
             Assert.Equal("五號倉", 查("SELECT 使用地點 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 供應商類別新增與修改()
+        登入()
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.供應商類別管理
+            f.Show()
+            f.類別1_tb.Text = "測試五金行" : f.類別2_tb.Text = "Hardware5" : f.類別3_tb.Text = "Toko5"
+            觸發(f, "新增_bt_Click")
+            Dim 編碼 = f.類別編號_tb.Text
+            Assert.Equal("測試五金行", 查("SELECT 類別 FROM 供應商類別 WHERE 編碼 = N'" & 編碼 & "' AND 語言 = N'繁體中文'"))
+            f.類別1_tb.Text = "測試五金商"
+            觸發(f, "修改_bt_Click")
+            Assert.Equal("測試五金商", 查("SELECT 類別 FROM 供應商類別 WHERE 編碼 = N'" & 編碼 & "' AND 語言 = N'繁體中文'"))
+            f.類別編號_tb.Text = ""
+            觸發(f, "修改_bt_Click")
+            Assert.Contains("No Data Selected", 攔截.全部)
+            關閉(f)
+        End Using
+    End Sub
+
+    ''' <summary>Adds a supplier in a category through 供應商管理 and returns its 流水碼.</summary>
+    Private Shared Function 新增供應商(公司名 As String) As String
+        Dim 類 = 畫面.供應商類別管理
+        類.Show()
+        類.類別1_tb.Text = "類別" & 公司名 : 類.類別2_tb.Text = "C" : 類.類別3_tb.Text = "K"
+        觸發(類, "新增_bt_Click")
+        關閉(類)
+        Dim f = 畫面.供應商管理
+        f.Show()
+        f.類別_cb.Text = "類別" & 公司名
+        觸發(f, "類別_cb_SelectedIndexChanged")
+        f.公司名_tb.Text = 公司名
+        f.地址_tb.Text = "一號路"
+        f.電話1_tb.Text = "02-1234"
+        觸發(f, "新增_bt_Click")
+        Return f.供應商編號_tb.Text
+    End Function
+
+    <Fact>
+    Public Sub 供應商新增與修改()
+        登入()
+        Using 攔截 As New 訊息攔截()
+            Dim 編號 = 新增供應商("甲五金公司")
+            Dim f = 畫面.供應商管理
+            Dim 列 = f.清單_dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = 編號).Index
+            f.公司名_tb.Text = ""
+            觸發(f, "清單_dgv_CellClick", 格(列))
+            Assert.Equal("甲五金公司", f.公司名_tb.Text)
+            Assert.Equal("類別甲五金公司", f.清單_dgv.Rows(列).Cells(1).Value)
+            f.地址_tb.Text = "二號路"
+            觸發(f, "修改_bt_Click")
+            Assert.Equal("二號路", 查("SELECT 公司地址 FROM 我的資料庫.dbo.供應商資料表 WHERE 流水碼 = N'" & 編號 & "'"))
+            關閉(f)
         End Using
     End Sub
 End Class
