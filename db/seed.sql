@@ -101,7 +101,7 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'刪除_bt', N'English', N'Delete');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'存檔_bt', N'繁體中文', N'存檔');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'存檔_bt', N'English', N'Save');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'請購明細_dgv_項次', N'繁體中文', N'項次');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'請購明細_dgv_項次', N'繁體中文', N'No.');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'請購明細_dgv_項次', N'English', N'Seq');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'請購明細_dgv_品名', N'繁體中文', N'品名');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'請購明細_dgv_品名', N'English', N'Name');
@@ -417,7 +417,7 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'驗證碼_lb', N'English', N'Check code');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'清單_dgv_單號', N'繁體中文', N'單號');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'清單_dgv_單號', N'English', N'Doc No');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'清單_dgv_項次', N'繁體中文', N'項次');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'清單_dgv_項次', N'繁體中文', N'No.');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'清單_dgv_項次', N'English', N'Seq');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'清單_dgv_品名', N'繁體中文', N'品名');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H209', N'清單_dgv_品名', N'English', N'Name');
@@ -623,7 +623,7 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'全部選擇_tsm', N'English', N'Select all');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'全部取消_tsm', N'繁體中文', N'全部取消');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'全部取消_tsm', N'English', N'Clear all');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'清單_dgv_項次', N'繁體中文', N'項次');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'清單_dgv_項次', N'繁體中文', N'No.');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'清單_dgv_項次', N'English', N'Seq');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'清單_dgv_品名', N'繁體中文', N'品名');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H205', N'清單_dgv_品名', N'English', N'Name');
@@ -713,7 +713,7 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'一級簽核_lb', N'English', N'Level 1 approval');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'二級簽核_lb', N'繁體中文', N'二級簽核');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'二級簽核_lb', N'English', N'Level 2 approval');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'清單_dgv_項次', N'繁體中文', N'項次');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'清單_dgv_項次', N'繁體中文', N'No.');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'清單_dgv_項次', N'English', N'Seq');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'清單_dgv_品名', N'繁體中文', N'品名');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H208', N'清單_dgv_品名', N'English', N'Name');

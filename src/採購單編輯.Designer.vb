@@ -216,28 +216,33 @@ Partial Class 採購單編輯
         Me.Panel1.Size = New System.Drawing.Size(200, 60)
         Me.Panel1.Location = New System.Drawing.Point(298, 724)
         Me.Controls.Add(Me.Panel1)
-        Me.料號_dgv.Name = "料號_dgv"
-        Me.料號_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.料號_dgv.Location = New System.Drawing.Point(506, 724)
-        Me.Controls.Add(Me.料號_dgv)
         Me.歷史單價_P.Name = "歷史單價_P"
-        Me.歷史單價_P.Size = New System.Drawing.Size(200, 60)
-        Me.歷史單價_P.Location = New System.Drawing.Point(1074, 724)
+        Me.歷史單價_P.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.歷史單價_P.Size = New System.Drawing.Size(1100, 300)
+        Me.歷史單價_P.Location = New System.Drawing.Point(298, 724)
         Me.Controls.Add(Me.歷史單價_P)
+        Me.料號_dgv.Name = "料號_dgv"
+        Me.料號_dgv.Size = New System.Drawing.Size(440, 260)
+        Me.料號_dgv.Location = New System.Drawing.Point(8, 32)
+        Me.歷史單價_P.Controls.Add(Me.料號_dgv)
         Me.長條圖_ch.Name = "長條圖_ch"
         Me.長條圖_ch.Text = "長條圖"
+        Me.長條圖_ch.Checked = True
         Me.長條圖_ch.AutoSize = True
-        Me.長條圖_ch.Location = New System.Drawing.Point(12, 950)
-        Me.Controls.Add(Me.長條圖_ch)
+        Me.長條圖_ch.Location = New System.Drawing.Point(8, 6)
+        Me.歷史單價_P.Controls.Add(Me.長條圖_ch)
         Me.折線圖_ch.Name = "折線圖_ch"
         Me.折線圖_ch.Text = "折線圖"
+        Me.折線圖_ch.Checked = True
         Me.折線圖_ch.AutoSize = True
-        Me.折線圖_ch.Location = New System.Drawing.Point(86, 950)
-        Me.Controls.Add(Me.折線圖_ch)
+        Me.折線圖_ch.Location = New System.Drawing.Point(100, 6)
+        Me.歷史單價_P.Controls.Add(Me.折線圖_ch)
         Me.Chart1.Name = "Chart1"
-        Me.Chart1.Size = New System.Drawing.Size(480, 240)
-        Me.Chart1.Location = New System.Drawing.Point(160, 950)
-        Me.Controls.Add(Me.Chart1)
+        Me.Chart1.ChartAreas.Add(New System.Windows.Forms.DataVisualization.Charting.ChartArea() With {.Name = "ChartArea1"})
+        Me.Chart1.Legends.Add(New System.Windows.Forms.DataVisualization.Charting.Legend() With {.Name = "Legend1"})
+        Me.Chart1.Size = New System.Drawing.Size(630, 284)
+        Me.Chart1.Location = New System.Drawing.Point(460, 8)
+        Me.歷史單價_P.Controls.Add(Me.Chart1)
         Me.生成採購單_bt.Name = "生成採購單_bt"
         Me.生成採購單_bt.Text = "生成採購單"
         Me.生成採購單_bt.Size = New System.Drawing.Size(110, 28)

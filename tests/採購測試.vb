@@ -50,8 +50,8 @@ Public Class 採購測試
         "INSERT INTO [dbo].[物料資訊控制表] ([群組碼], [料號原則], [品名], [規格庫編號], [規格庫抬頭指定]) VALUES (N'T5', N'TA-NUTS-0001', N'螺帽', N'SQLB03', N'K1');",
         "INSERT INTO [dbo].[物料規格表] ([群組碼], [料號原則], [料號], [圖檔編號], [A1], [A2], [A3], [A4], [A5], [A6], [A7], [A8], [最低庫存量], [最高庫存量]) VALUES (N'T5', N'TA-BOLT-0001', N'TA-BOLT-0001-01', N'', N'M8', N'20mm', N'SUS304', N'', N'', N'', N'', N'', 0, 500);",
         "INSERT INTO [dbo].[物料規格表] ([群組碼], [料號原則], [料號], [圖檔編號], [A1], [A2], [A3], [A4], [A5], [A6], [A7], [A8], [最低庫存量], [最高庫存量]) VALUES (N'T5', N'TA-NUTS-0001', N'TA-NUTS-0001-01', N'', N'M8', N'6mm', N'SUS304', N'', N'', N'', N'', N'', 0, 500);",
-        "INSERT INTO [dbo].[物料圖庫] ([圖片流水號], [群組碼], [料號原則], [圖檔]) VALUES (N'P501', N'T5', N'TA-BOLT-0001', NULL);",
-        "INSERT INTO [dbo].[物料圖庫] ([圖片流水號], [群組碼], [料號原則], [圖檔]) VALUES (N'P502', N'T5', N'TA-NUTS-0001', NULL);",
+        "INSERT INTO [dbo].[物料圖庫] ([圖片流水號], [群組碼], [料號原則], [圖檔]) VALUES (N'P501', N'T5', N'TA-BOLT-0001', 0x89504E470D0A1A0A0000000D4948445200000002000000020802000000FDD49A730000001049444154789C633851A101440C100A0029EE05A18C09CE880000000049454E44AE426082);",
+        "INSERT INTO [dbo].[物料圖庫] ([圖片流水號], [群組碼], [料號原則], [圖檔]) VALUES (N'P502', N'T5', N'TA-NUTS-0001', 0x89504E470D0A1A0A0000000D4948445200000002000000020802000000FDD49A730000001049444154789C633851A101440C100A0029EE05A18C09CE880000000049454E44AE426082);",
         "INSERT INTO [dbo].[規格庫抬頭] ([規格庫抬頭指定], [語言], [A1], [A2], [A3], [A4], [A5], [A6], [A7], [A8]) VALUES (N'K1', N'繁體中文', N'尺寸', N'長度', N'材質', N'規4', N'規5', N'規6', N'規7', N'規8');",
         "INSERT INTO [dbo].[倉儲分區控制表] ([倉名編號], [倉名], [倉級], [CXL]) VALUES (N'W51', N'五號倉', N'1', 0);"}
 
@@ -230,16 +230,53 @@ Public Class 採購測試
     Public Sub 供應商新增與修改()
         登入()
         Using 攔截 As New 訊息攔截()
-            Dim 編號 = 新增供應商("甲五金公司")
+            Dim 名稱 = "甲五金" & Now.Ticks Mod 1000000
+            Dim 編號 = 新增供應商(名稱)
             Dim f = 畫面.供應商管理
             Dim 列 = f.清單_dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = 編號).Index
             f.公司名_tb.Text = ""
             觸發(f, "清單_dgv_CellClick", 格(列))
-            Assert.Equal("甲五金公司", f.公司名_tb.Text)
-            Assert.Equal("類別甲五金公司", f.清單_dgv.Rows(列).Cells(1).Value)
+            Assert.Equal(名稱, f.公司名_tb.Text)
+            Assert.Equal("類別" & 名稱, f.清單_dgv.Rows(列).Cells(1).Value)
             f.地址_tb.Text = "二號路"
             觸發(f, "修改_bt_Click")
             Assert.Equal("二號路", 查("SELECT 公司地址 FROM 我的資料庫.dbo.供應商資料表 WHERE 流水碼 = N'" & 編號 & "'"))
+            關閉(f)
+        End Using
+    End Sub
+
+    ''' <summary>Gives an order its supplier and unit prices in 採購單編輯 and saves it.</summary>
+    Private Shared Sub 編輯採購單(採購單號 As String, 公司名 As String, 單價 As Decimal)
+        Dim f = 畫面.採購單編輯
+        f.Show()
+        觸發(f, "採購單_dgv_CellContentClick", 格(列號(f.採購單_dgv, 採購單號)))
+        f.類別管理_cb.Text = "類別" & 公司名
+        觸發(f, "類別管理_cb_SelectedIndexChanged")
+        f.廠商_cb.Text = 公司名
+        觸發(f, "廠商_cb_SelectedIndexChanged")
+        For Each 列 As DataGridViewRow In f.明細_dgv.Rows
+            列.Cells(表頭(26)).Value = 單價
+        Next
+        觸發(f, "生成採購單_bt_Click")
+    End Sub
+
+    <Fact>
+    Public Sub 採購單編輯供應商單價與價格圖()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 名稱 = "乙五金" & Now.Ticks Mod 1000000
+            Dim 供應商 = 新增供應商(名稱)
+            關閉(畫面.供應商管理)
+            Dim 採購 = 詢價成採購單(已核准請購單(2))
+            編輯採購單(採購, 名稱, 12.5D)
+            Assert.Equal(供應商, 查("SELECT 供應商編號 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
+            Assert.Equal(12.5 * (2 + 3), CDbl(查("SELECT SUM(數量 * 單價) FROM 採購單明細表 WHERE 採購單號 = N'" & 採購 & "'")))
+            Dim f = 畫面.採購單編輯
+            觸發(f, "明細_dgv_CellClick", 格(0))
+            觸發(f, "料號_bt_Click")
+            Assert.True(f.Chart1.Series.Count > 0)
+            Assert.True(f.Chart1.Series(0).Points.Count >= 1)
             關閉(f)
         End Using
     End Sub
