@@ -9,8 +9,8 @@ Imports seldavik
 Public Class 採購測試
 
     ''' <summary>Runs a screen's private event handler as its control would.</summary>
-    Private Shared Sub 觸發(畫面 As Form, 方法 As String, Optional e As EventArgs = Nothing)
-        畫面.GetType().GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(畫面, {畫面, If(e, EventArgs.Empty)})
+    Private Shared Sub 觸發(畫面 As Form, 方法 As String, Optional e As EventArgs = Nothing, Optional 來源 As Object = Nothing)
+        畫面.GetType().GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(畫面, {If(來源, 畫面), If(e, EventArgs.Empty)})
     End Sub
 
     ''' <summary>
@@ -278,6 +278,49 @@ Public Class 採購測試
             Assert.True(f.Chart1.Series.Count > 0)
             Assert.True(f.Chart1.Series(0).Points.Count >= 1)
             關閉(f)
+        End Using
+    End Sub
+
+    ''' <summary>A priced order with a supplier, ready for approval.</summary>
+    Private Shared Function 待核准採購單() As String
+        Dim 名稱 = "丙五金" & Now.Ticks Mod 1000000
+        新增供應商(名稱)
+        關閉(畫面.供應商管理)
+        Dim 採購 = 詢價成採購單(已核准請購單(1))
+        編輯採購單(採購, 名稱, 20D)
+        關閉(畫面.採購單編輯)
+        Return 採購
+    End Function
+
+    ''' <summary>First approval sends the order on, second approval approves it with a verification code.</summary>
+    Private Shared Sub 兩級核准(採購 As String)
+        Dim 一 = 畫面.採購單一級核准
+        一.Show()
+        觸發(一, "清單_dgv_CellClick", 格(列號(一.清單_dgv, 採購)))
+        觸發(一, "核准_bt_Click", , 一.送二級_bt)
+        關閉(一)
+        Dim 二 = 畫面.採購單二級核准
+        二.Show()
+        觸發(二, "清單_dgv_CellClick", 格(列號(二.清單_dgv, 採購)))
+        觸發(二, "核准_bt_Click")
+        關閉(二)
+    End Sub
+
+    <Fact>
+    Public Sub 採購單一級與二級核准()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 採購 = 待核准採購單()
+            Dim 一 = 畫面.採購單一級核准
+            一.Show()
+            觸發(一, "核准_bt_Click", , 一.核准_bt)
+            Assert.Contains("採購單號 ?", 攔截.全部)
+            關閉(一)
+            兩級核准(採購)
+            Assert.Equal("系統管理員", 查("SELECT 一級核准 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
+            Assert.Equal("系統管理員", 查("SELECT 核准 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
+            Assert.Equal(8, 查("SELECT 驗證碼 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'").ToString.Length)
         End Using
     End Sub
 End Class
