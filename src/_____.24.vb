@@ -179,7 +179,7 @@ Partial Public Class 採購單驗收
         End If
     End Sub
 
-    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs) Handles 語轉扭_bt.Click
         介面 = "H209"
         語言轉換讀取()
 
@@ -206,7 +206,7 @@ Partial Public Class 採購單驗收
         TORRIDOR_ERP_SYS.Timer1.Enabled = True
     End Sub
 
-    Private Sub 已核准_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 已核准_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 已核准_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub '按下表頭回覆-1避免報錯
         採購單號_tb.Text = 已核准_dgv.Item(0, e.RowIndex).Value.ToString '採購單號
         核對員_tb.Text = 已核准_dgv.Item(4, e.RowIndex).Value.ToString
@@ -245,7 +245,7 @@ Partial Public Class 採購單驗收
 
     End Sub
 
-    Private Sub 入庫申請_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 入庫申請_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 入庫申請_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub '按下表頭回覆-1避免報錯
         ' The same number goes into both storage order fields before the list is loaded.
         Me.指定入庫單號1_tb.Text = 入庫申請_dgv.Rows(e.RowIndex).Cells(表頭(47)).Value
@@ -253,7 +253,7 @@ Partial Public Class 採購單驗收
         Call Set_清單()
     End Sub
 
-    Private Sub 明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub '按下表頭回覆-1避免報錯
         ' The group code and part rule together select the picture to load.
         PA1 = 明細_dgv.Rows(e.RowIndex).Cells("群組碼").Value
@@ -290,7 +290,7 @@ Partial Public Class 採購單驗收
 
     End Sub
 
-    Private Sub 未入庫_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 未入庫_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 未入庫_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub '按下表頭回覆-1避免報錯
         倉名_cb.Text = Me.未入庫_dgv.Rows(e.RowIndex).Cells(表頭(136)).Value.ToString '地點
         採購單號1_tb.Text = Me.未入庫_dgv.Rows(e.RowIndex).Cells(表頭(18)).Value.ToString '合約號
@@ -309,7 +309,7 @@ Partial Public Class 採購單驗收
 
     End Sub
 
-    Private Sub 入庫明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 入庫明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 入庫明細_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub '按下表頭回覆-1避免報錯
         PA1 = 入庫明細_dgv.Rows(e.RowIndex).Cells("群組碼").Value
         PA2 = 入庫明細_dgv.Rows(e.RowIndex).Cells("料號原則").Value
@@ -325,7 +325,7 @@ Partial Public Class 採購單驗收
     End Sub
 
 
-    Private Sub 未入庫_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 未入庫_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 未入庫_dgv.RowPostPaint
 
         Dim myPen As New Pen(Color.Blue, 2)
 
@@ -358,7 +358,7 @@ Partial Public Class 採購單驗收
 
     End Sub
 
-    Private Sub 無料明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 無料明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 無料明細_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub '按下表頭回覆-1避免報錯
         群組編碼_cb.Text = Me.無料明細_dgv.Rows(e.RowIndex).Cells(7).Value
     End Sub

@@ -11,7 +11,7 @@ Imports System.IO
 Partial Public Class 採購單驗收
     Inherits Form
 
-    Private Sub 物料清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 物料清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 物料清單_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         End If
@@ -198,7 +198,7 @@ Partial Public Class 採購單驗收
 
 
 
-    Private Sub 物料規格_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 物料規格_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 物料規格_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         End If
@@ -210,7 +210,7 @@ Partial Public Class 採購單驗收
     ''' PA6 carries the chosen warehouse name into the lookup. When nothing matches, the level and
     ''' number boxes keep their old text.
     ''' </summary>
-    Private Sub 倉名_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 倉名_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 倉名_cb.SelectedIndexChanged
         PA6 = 倉名_cb.Text  ''【指定入庫單】指定倉儲下拉
 
         SQL_跨介面共用.SQL_指定倉儲_資料讀取()
@@ -224,11 +224,11 @@ Partial Public Class 採購單驗收
     ''' <summary>
     ''' When no supplier matches, the supplier detail boxes keep their old text.
     ''' </summary>
-    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 廠商_cb.SelectedIndexChanged
         PA1 = 廠商_cb.Text
         SQL_跨介面共用.SQL_建築物料採購單生成_供應商資料二()
         If dr.Read Then
-            供應商編碼_tb.Text = dr("供應商編碼")
+            供應商編碼_tb.Text = dr("流水碼")
             地址_tb.Text = dr("公司地址")
             電話_tb.Text = dr("公司電話1")
             郵件_tb.Text = dr("聯繫人1郵箱")
@@ -237,7 +237,7 @@ Partial Public Class 採購單驗收
         conn.Close()
     End Sub
 
-    Private Sub 圖片編碼_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 圖片編碼_tb_TextChanged(sender As Object, e As EventArgs) Handles 圖片編碼_tb.TextChanged
         PA1 = 圖片編碼_tb.Text
         SQL_跨介面共用.SQL_主管簽名檔管理_圖片流水號()
         簽名檔_pb.Image = Nothing
@@ -262,7 +262,7 @@ Partial Public Class 採購單驗收
         '日期格式 年月日
         DTP1 = Format(Today(), "yyyyMMdd")
     End Sub
-    Private Sub 開立指定入庫單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 開立指定入庫單_bt_Click(sender As Object, e As EventArgs) Handles 開立指定入庫單_bt.Click
         ' No entry number is issued without a warehouse name.
         If 倉名_cb.Text = "" Then
             MsgBox(對話框(0))
@@ -318,7 +318,7 @@ Partial Public Class 採購單驗收
     ''' <summary>
     ''' Reverses the lock set when the entry number was issued, so a new number can be issued.
     ''' </summary>
-    Private Sub 指定入庫申請單建立完成_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 指定入庫申請單建立完成_bt_Click(sender As Object, e As EventArgs) Handles 指定入庫申請單建立完成_bt.Click
         倉名_cb_下拉表單資料載入()
         倉名_cb.Enabled = True
         入庫申請_dgv.Enabled = True
@@ -348,7 +348,7 @@ Partial Public Class 採購單驗收
         入庫明細_dgv.DataSource = Nothing
     End Sub
 
-    Private Sub 選定內容加入指定入庫申請單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 選定內容加入指定入庫申請單_bt_Click(sender As Object, e As EventArgs) Handles 選定內容加入指定入庫申請單_bt.Click
         存檔備註()
 
         Set_日期格式轉換()
@@ -429,7 +429,7 @@ Partial Public Class 採購單驗收
         最終數 = 0
     End Sub
 
-    Private Sub 確定收貨_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 確定收貨_bt_Click(sender As Object, e As EventArgs) Handles 確定收貨_bt.Click
         Dim PK As Boolean
         '確認有沒有勾選
         For I = 0 To 明細_dgv.Rows.Count - 1
@@ -488,7 +488,7 @@ Partial Public Class 採購單驗收
     ''' Keeps exactly one of the three spacing boxes checked, saves the choice, and then reloads the
     ''' three lists with it.
     ''' </summary>
-    Private Sub 小間距_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 小間距_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 小間距_ch.Click
         小間距_ch.Checked = True   '1-----------------------------------------------------------
         中間距_ch.Checked = False  '2-----------------------------------------------------------
         大間距_ch.Checked = False  '3-----------------------------------------------------------
@@ -499,7 +499,7 @@ Partial Public Class 採購單驗收
         Set_清單()
     End Sub
 
-    Private Sub 中間距_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 中間距_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 中間距_ch.Click
         小間距_ch.Checked = False  '1-----------------------------------------------------------
         中間距_ch.Checked = True   '2-----------------------------------------------------------
         大間距_ch.Checked = False  '3-----------------------------------------------------------
@@ -510,7 +510,7 @@ Partial Public Class 採購單驗收
         Set_清單()
     End Sub
 
-    Private Sub 大間距_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 大間距_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 大間距_ch.Click
         小間距_ch.Checked = False  '1-----------------------------------------------------------
         中間距_ch.Checked = False  '2-----------------------------------------------------------
         大間距_ch.Checked = True   '3-----------------------------------------------------------
@@ -520,11 +520,11 @@ Partial Public Class 採購單驗收
         Set_準備指定入庫清單()
         Set_清單()
     End Sub
-    Private Sub 群組編碼_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 群組編碼_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 群組編碼_cb.SelectedIndexChanged
         Set_清單5()
     End Sub
 
-    Private Sub 物料圖檔_pb_Click(sender As Object, e As EventArgs)
+    Private Sub 物料圖檔_pb_Click(sender As Object, e As EventArgs) Handles 物料圖檔_pb.Click
         ' The zoom window opens only when an image is loaded. 圖片傳遞 hands the image over.
         If IsNothing(物料圖檔_pb.Image) = False Then
 
@@ -532,7 +532,7 @@ Partial Public Class 採購單驗收
             圖片放大視窗.ShowDialog()
         End If
     End Sub
-    Private Sub 物料圖檔1_pb_Click(sender As Object, e As EventArgs)
+    Private Sub 物料圖檔1_pb_Click(sender As Object, e As EventArgs) Handles 物料圖檔1_pb.Click
         If IsNothing(物料圖檔1_pb.Image) = False Then
 
             圖片傳遞 = 物料圖檔1_pb.Image
@@ -540,39 +540,39 @@ Partial Public Class 採購單驗收
         End If
     End Sub
 
-    Private Sub AAAToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AAAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 料來料驗收_tsm.Click
         TabControl1.SelectedTab = 建築物料來料驗收單_tp
     End Sub
 
-    Private Sub AAAToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub AAAToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 料來料驗收1_tsm.Click
         TabControl1.SelectedTab = 建築物料來料驗收單_tp
     End Sub
 
 
-    Private Sub BBBToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BBBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 指定入庫申請_tsm.Click
         TabControl1.SelectedTab = 物料驗收後指定入庫申請_tp
     End Sub
 
-    Private Sub BBBToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub BBBToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 指定入庫申請1_tsm.Click
         TabControl1.SelectedTab = 物料驗收後指定入庫申請_tp
     End Sub
-    Private Sub DDDSegarkanToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DDDSegarkanToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
         Set_核准採購清單()
         Set_準備指定入庫清單()
     End Sub
 
-    Private Sub DDDToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub DDDToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 重新整理1_tsm.Click
         Set_核准採購清單()
         Set_準備指定入庫清單()
     End Sub
 
-    Private Sub 全部選擇PilihSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 全部選擇PilihSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全部選擇_tsm.Click
         For I = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(I).Cells(If(表頭(25), "")).Value = True
         Next
     End Sub
 
-    Private Sub 全部取消BatalkanSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 全部取消BatalkanSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全部取消_tsm.Click
         For I = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(I).Cells(If(表頭(25), "")).Value = False
         Next
@@ -581,7 +581,7 @@ Partial Public Class 採購單驗收
     ''' <summary>
     ''' Reuses the button handler, so the menu and the button share the same checks.
     ''' </summary>
-    Private Sub 確定收貨BertekadUntukMenerimaBarangToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 確定收貨BertekadUntukMenerimaBarangToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 確定收貨_tsm.Click
         確定收貨_bt.PerformClick()
     End Sub
 

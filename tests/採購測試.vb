@@ -323,4 +323,43 @@ Public Class 採購測試
             Assert.Equal(8, 查("SELECT 驗證碼 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'").ToString.Length)
         End Using
     End Sub
+
+    ''' <summary>Receives every line of an approved order in 採購單驗收 and files them into 五號倉.</summary>
+    Private Shared Function 驗收入庫(採購 As String) As String
+        Dim f = 畫面.採購單驗收
+        f.Show()
+        觸發(f, "已核准_dgv_CellContentClick", 格(列號(f.已核准_dgv, 採購)))
+        For i As Integer = 0 To f.明細_dgv.Rows.Count - 1
+            觸發(f, "明細_dgv_CellClick", 格(i))
+        Next
+        觸發(f, "確定收貨_bt_Click")
+        f.倉名_cb.Text = "五號倉"
+        觸發(f, "倉名_cb_SelectedIndexChanged")
+        觸發(f, "開立指定入庫單_bt_Click")
+        For Each 列 As DataGridViewRow In f.未入庫_dgv.Rows
+            列.Cells(表頭(44)).Value = (列.Cells(表頭(18)).Value.ToString = 採購)
+        Next
+        觸發(f, "選定內容加入指定入庫申請單_bt_Click")
+        觸發(f, "指定入庫申請單建立完成_bt_Click")
+        Return f.指定入庫單號1_tb.Text
+    End Function
+
+    <Fact>
+    Public Sub 採購單驗收收貨並指定入庫()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 採購 = 待核准採購單()
+            兩級核准(採購)
+            Dim f = 畫面.採購單驗收
+            f.Show()
+            觸發(f, "確定收貨_bt_Click")
+            Assert.Contains("請勾選", 攔截.全部)
+            Dim 入庫單 = 驗收入庫(採購)
+            Assert.Equal(2, CInt(查("SELECT COUNT(*) FROM 採購單明細表 WHERE 採購單號 = N'" & 採購 & "' AND 已收貨 = 1 AND 已申請入庫 = 1")))
+            Assert.StartsWith("WH-", 入庫單)
+            Assert.Equal(3.0, CDbl(查("SELECT SUM(入庫) FROM 倉儲明細表 WHERE 採購單號 = N'" & 採購 & "' AND 執行單號 = N'" & 入庫單 & "' AND 倉名編號 = N'W51'")))
+            關閉(f)
+        End Using
+    End Sub
 End Class
