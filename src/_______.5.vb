@@ -13,6 +13,11 @@ Partial Public Class 採購單歷史檔案
     ''' <summary>
     ''' Reloads the interface text for "H208" and rebuilds all three lists with it.
     ''' </summary>
+    Private Sub 重新整理_tsm_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
+        Set_清單1()
+        Set_清單2()
+    End Sub
+
     Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs) Handles 語轉扭_bt.Click
         介面 = "H208"
         語言轉換讀取()
@@ -244,7 +249,7 @@ Partial Public Class 採購單歷史檔案
         PA1 = 廠商_cb.Text
         SQL_建築物料採購單生成_供應商資料二()
         If dr.Read = True Then
-            供應商編碼_tb.Text = dr("供應商編碼")
+            供應商編碼_tb.Text = dr("流水碼")
             地址_tb.Text = dr("公司地址")
             電話_tb.Text = dr("公司電話1")
             郵件_tb.Text = dr("聯繫人1郵箱")

@@ -362,4 +362,33 @@ Public Class 採購測試
             關閉(f)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub 採購單歷史檔案顯示QR碼並列印()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 採購 = 待核准採購單()
+            兩級核准(採購)
+            Dim 驗證碼 = 查("SELECT 驗證碼 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'").ToString
+            Dim 輸出 = Environment.GetEnvironmentVariable("SELDAVIK_EXCEL_OUT")
+            Dim 開始 = Now.AddSeconds(-1)
+            Dim f = 畫面.採購單歷史檔案
+            f.Show()
+            觸發(f, "重新整理_tsm_Click")
+            觸發(f, "已核准_dgv_CellContentClick", 格(列號(f.已核准_dgv, 採購)))
+            Assert.Equal(驗證碼, f.驗證碼1_tb.Text)
+            Assert.NotNull(f.QRCode_pb.Image)
+            Dim 圖 = CType(f.QRCode_pb.Image, Bitmap)
+            Assert.True(Enumerable.Range(0, 圖.Width).Any(Function(x) 圖.GetPixel(x, 圖.Height \ 2).GetBrightness() < 0.5))
+            Assert.Equal(2, f.明細1_dgv.Rows.Count)
+            觸發(f, "確認列印_bt_Click_1")
+            Assert.Equal("系統管理員", 查("SELECT 採購員 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
+            Dim 內容 = String.Join(vbLf, From p In IO.Directory.GetFiles(輸出) Where IO.File.GetLastWriteTime(p) >= 開始 Select IO.File.ReadAllText(p))
+            Assert.Contains(採購, 內容)
+            Assert.Contains("PURCHASE ORDER", 內容)
+            Assert.Contains("螺栓", 內容)
+            關閉(f)
+        End Using
+    End Sub
 End Class
