@@ -391,4 +391,24 @@ Public Class 採購測試
             關閉(f)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub 請購單歷史檔案顯示請購與採購()
+        登入()
+        準備物料()
+        Using 攔截 As New 訊息攔截()
+            Dim 請購 = 已核准請購單(6)
+            Dim 採購 = 詢價成採購單(請購)
+            Dim f = 畫面.請購單歷史檔案
+            f.Show()
+            觸發(f, "重新整理_bt_Click")
+            Dim 列 = 列號(f.清單_dgv, 請購)
+            Assert.Equal("系統管理員", f.清單_dgv.Item(3, 列).Value)
+            觸發(f, "清單_dgv_CellClick", 格(列))
+            Assert.Equal(採購, f.採購單號_tb.Text)
+            Assert.Equal(2, f.明細_dgv.Rows.Count)
+            Assert.All(f.明細_dgv.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal(採購, r.Cells(表頭(24)).Value))
+            關閉(f)
+        End Using
+    End Sub
 End Class
