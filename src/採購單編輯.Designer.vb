@@ -11,12 +11,12 @@ Partial Class 採購單編輯
         Me.日期_rb = New System.Windows.Forms.RadioButton()
         Me.單價_rb = New System.Windows.Forms.RadioButton()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.最新單價_dgv = New System.Windows.Forms.DataGridView()
+        Me.最新單價_dgv = New 影像表格()
         Me.品名_tb = New System.Windows.Forms.TextBox()
-        Me.語言_dgv = New System.Windows.Forms.DataGridView()
-        Me.請購單_dgv = New System.Windows.Forms.DataGridView()
+        Me.語言_dgv = New 影像表格()
+        Me.請購單_dgv = New 影像表格()
         Me.料號1_tb = New System.Windows.Forms.TextBox()
-        Me.價錢_dgv = New System.Windows.Forms.DataGridView()
+        Me.價錢_dgv = New 影像表格()
         Me.物料圖2_pb = New System.Windows.Forms.PictureBox()
         Me.供應商編碼_tb = New System.Windows.Forms.TextBox()
         Me.核對員_tb = New System.Windows.Forms.TextBox()
@@ -37,7 +37,7 @@ Partial Class 採購單編輯
         Me.重新整理_tsm = New System.Windows.Forms.ToolStripMenuItem()
         Me.物料圖1_pb = New System.Windows.Forms.PictureBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.料號_dgv = New System.Windows.Forms.DataGridView()
+        Me.料號_dgv = New 影像表格()
         Me.歷史單價_P = New System.Windows.Forms.Panel()
         Me.長條圖_ch = New System.Windows.Forms.CheckBox()
         Me.折線圖_ch = New System.Windows.Forms.CheckBox()
@@ -69,8 +69,8 @@ Partial Class 採購單編輯
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.採購單_dgv = New System.Windows.Forms.DataGridView()
-        Me.明細_dgv = New System.Windows.Forms.DataGridView()
+        Me.採購單_dgv = New 影像表格()
+        Me.明細_dgv = New 影像表格()
         Me.已生未核准的採購單_lb = New System.Windows.Forms.Label()
         Me.核准請購未生成_lb = New System.Windows.Forms.Label()
         Me.詳細資料2_ch = New System.Windows.Forms.CheckBox()
@@ -216,28 +216,33 @@ Partial Class 採購單編輯
         Me.Panel1.Size = New System.Drawing.Size(200, 60)
         Me.Panel1.Location = New System.Drawing.Point(298, 724)
         Me.Controls.Add(Me.Panel1)
-        Me.料號_dgv.Name = "料號_dgv"
-        Me.料號_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.料號_dgv.Location = New System.Drawing.Point(506, 724)
-        Me.Controls.Add(Me.料號_dgv)
         Me.歷史單價_P.Name = "歷史單價_P"
-        Me.歷史單價_P.Size = New System.Drawing.Size(200, 60)
-        Me.歷史單價_P.Location = New System.Drawing.Point(1074, 724)
+        Me.歷史單價_P.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.歷史單價_P.Size = New System.Drawing.Size(1100, 300)
+        Me.歷史單價_P.Location = New System.Drawing.Point(298, 724)
         Me.Controls.Add(Me.歷史單價_P)
+        Me.料號_dgv.Name = "料號_dgv"
+        Me.料號_dgv.Size = New System.Drawing.Size(440, 260)
+        Me.料號_dgv.Location = New System.Drawing.Point(8, 32)
+        Me.歷史單價_P.Controls.Add(Me.料號_dgv)
         Me.長條圖_ch.Name = "長條圖_ch"
         Me.長條圖_ch.Text = "長條圖"
+        Me.長條圖_ch.Checked = True
         Me.長條圖_ch.AutoSize = True
-        Me.長條圖_ch.Location = New System.Drawing.Point(12, 950)
-        Me.Controls.Add(Me.長條圖_ch)
+        Me.長條圖_ch.Location = New System.Drawing.Point(8, 6)
+        Me.歷史單價_P.Controls.Add(Me.長條圖_ch)
         Me.折線圖_ch.Name = "折線圖_ch"
         Me.折線圖_ch.Text = "折線圖"
+        Me.折線圖_ch.Checked = True
         Me.折線圖_ch.AutoSize = True
-        Me.折線圖_ch.Location = New System.Drawing.Point(86, 950)
-        Me.Controls.Add(Me.折線圖_ch)
+        Me.折線圖_ch.Location = New System.Drawing.Point(100, 6)
+        Me.歷史單價_P.Controls.Add(Me.折線圖_ch)
         Me.Chart1.Name = "Chart1"
-        Me.Chart1.Size = New System.Drawing.Size(480, 240)
-        Me.Chart1.Location = New System.Drawing.Point(160, 950)
-        Me.Controls.Add(Me.Chart1)
+        Me.Chart1.ChartAreas.Add(New System.Windows.Forms.DataVisualization.Charting.ChartArea() With {.Name = "ChartArea1"})
+        Me.Chart1.Legends.Add(New System.Windows.Forms.DataVisualization.Charting.Legend() With {.Name = "Legend1"})
+        Me.Chart1.Size = New System.Drawing.Size(630, 284)
+        Me.Chart1.Location = New System.Drawing.Point(460, 8)
+        Me.歷史單價_P.Controls.Add(Me.Chart1)
         Me.生成採購單_bt.Name = "生成採購單_bt"
         Me.生成採購單_bt.Text = "生成採購單"
         Me.生成採購單_bt.Size = New System.Drawing.Size(110, 28)
@@ -297,6 +302,7 @@ Partial Class 採購單編輯
         Me.選擇公司_lb.Location = New System.Drawing.Point(878, 1196)
         Me.Controls.Add(Me.選擇公司_lb)
         Me.選擇公司_cb.Name = "選擇公司_cb"
+        Me.選擇公司_cb.Items.AddRange(New Object() {"NORTHWIND MANUFACTURING", "CONTOSO BUILDERS"})
         Me.選擇公司_cb.Size = New System.Drawing.Size(140, 23)
         Me.選擇公司_cb.Location = New System.Drawing.Point(966, 1196)
         Me.Controls.Add(Me.選擇公司_cb)
