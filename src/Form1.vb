@@ -32,11 +32,10 @@ Partial Public Class 物料資料庫
     Friend WithEvents 語轉扭_bt As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' ReadOnly lets this field be assigned only in its declaration or in a constructor. It has no
-    ''' initializer here, so it stays Nothing unless a constructor sets it. The tables and rows
-    ''' inside the DataSet can still be added, changed or cleared at any time.
+    ''' ReadOnly fixes only which DataSet this field refers to. The tables and rows inside it can
+    ''' still be added, changed or cleared at any time.
     ''' </summary>
-    Private ReadOnly ds12 As DataSet
+    Private ReadOnly ds12 As New DataSet
     ''' <summary>
     ''' This starts at 0 until it is assigned.
     ''' </summary>
@@ -48,16 +47,13 @@ Partial Public Class 物料資料庫
     ''' </summary>
     Private ESTR, KKK1, KKK2, KKK3, KKK4 As String
     ''' <summary>
-    ''' ReadOnly fixes only which array this field refers to. Its elements can still be overwritten.
-    ''' With no initializer, it is Nothing unless a constructor assigns it.
+    ''' 語言轉換讀取 fills 對話框(0) to 對話框(22) from "對話框1" to "對話框23".
     ''' </summary>
-    Private ReadOnly 對話框 As String()
+    Private ReadOnly 對話框(22) As String
     ''' <summary>
-    ''' The array is Nothing until it is assigned or sized with ReDim. Indexing it or reading
-    ''' .Length before that throws NullReferenceException. ReDim without Preserve discards any codes
-    ''' already stored.
+    ''' The group picked on each of the five copy/compare tabs, 群組碼(0) to 群組碼(4).
     ''' </summary>
-    Private 群組碼() As String
+    Private 群組碼(4) As String
     ''' <summary>
     ''' This starts as Nothing, so compare it with = or String.IsNullOrEmpty rather than calling
     ''' members on it directly.

@@ -1,0 +1,114 @@
+Imports System.Reflection
+Imports seldavik
+
+''' <summary>
+''' The materials, warehouse, cost and BOM jobs, each driven through its screen's own handlers on the
+''' SQL Server stand-in.
+''' </summary>
+Public Class 倉儲測試
+
+    ''' <summary>Runs a screen's private event handler as its control would.</summary>
+    Private Shared Sub 觸發(畫面 As Form, 方法 As String, Optional e As EventArgs = Nothing)
+        畫面.GetType().GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(畫面, {畫面, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function 查(sql As String) As Object
+        ConnOpen_ERP()
+        cmd.Parameters.Clear()
+        cmd.CommandText = sql
+        Dim v = cmd.ExecuteScalar()
+        conn.Close()
+        Return v
+    End Function
+
+    Private Shared Sub 等(條件 As Func(Of Boolean))
+        Dim t = Now.AddSeconds(10)
+        Do Until 條件() OrElse Now > t
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    Private Shared Function 列(g As DataGridView, 欄 As Object, 值 As String) As Integer
+        For i = 0 To g.Rows.Count - 1
+            If g(欄, i).Value.ToString = 值 Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' A group, two rules with names translated into three languages, their spec header, two part
+    ''' numbers with specs, a picture from the FTP folder; then edits and deletes.
+    ''' </summary>
+    <Fact>
+    Public Sub 物料資料庫_群組料號規格圖片()
+        登入()
+        FTP物理位置 = IO.Path.GetTempPath()
+        IO.File.WriteAllBytes(IO.Path.Combine(FTP物理位置, "w6圖.png"), {137, 80, 78, 71, 1, 2, 3})
+        Using 攔截 As New 訊息攔截()
+            攔截.回答 = DialogResult.OK
+            Dim f = 畫面.物料資料庫
+            f.Show()
+            ' group: an empty code is refused, then W6 with three language names
+            f.群組碼_tb.Text = ""
+            觸發(f, "群組新增_bt_Click")
+            Assert.Contains("請輸入新的群組碼", 攔截.全部)
+            f.群組碼_tb.Text = "W6" : f.類別1_tb.Text = "六號五金" : f.類別2_tb.Text = "Hw6" : f.類別3_tb.Text = "Pk6"
+            觸發(f, "群組新增_bt_Click")
+            Assert.Equal(3, CInt(查("SELECT COUNT(*) FROM 物料群組轉語言 WHERE 群組碼 = N'W6'")))
+            觸發(f, "物料群組_語言_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料群組_dgv, 0, "W6")))
+            Assert.Equal("W6", f.群組碼1_tb.Text)
+            ' two rules, names translated
+            For Each 原則 In {"W6B", "W6N"}
+                f.物料原則_tb.Text = 原則 : f.物料品名_tb.Text = 原則 & "螺" : f.品名2_tb.Text = ""
+                觸發(f, "翻譯_bt_Click")
+                等(Function() f.品名2_tb.Text = 原則 & "螺")
+                Assert.Equal(原則 & "螺", f.品名3_tb.Text)
+                觸發(f, "物料原則新增_tb_Click")
+            Next
+            Assert.Equal(6, CInt(查("SELECT COUNT(*) FROM 物料編碼庫轉語言 WHERE 群組碼 = N'W6'")))
+            Assert.Equal(2, f.物料編碼_dgv.Rows.Count)
+            ' a picture for each rule from the FTP folder (rules without one stay out of the spec list)
+            For Each 原則 In {"W6B", "W6N"}
+                f.物料原則_tb.Text = 原則 : f.檔案名稱_tb.Text = "w6圖.png"
+                觸發(f, "圖檔入系統_bt_Click")
+            Next
+            Assert.Equal(7, CType(查("SELECT 圖檔 FROM 物料圖庫 WHERE 料號原則 = N'W6B'"), Byte()).Length)
+            ' edit the name of W6N
+            觸發(f, "物料編碼_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料編碼_dgv, 1, "W6N")))
+            f.物料品名_tb.Text = "W6N螺帽" : f.品名2_tb.Text = "Nut6"
+            觸發(f, "修改品名後存檔_bt_Click")
+            Assert.Equal("W6N螺帽", 查("SELECT 原則說明 FROM 物料編碼庫 WHERE 料號原則 = N'W6N'"))
+            Assert.Equal("Nut6", 查("SELECT 品名 FROM 物料編碼庫轉語言 WHERE 料號原則 = N'W6N' AND 語言 = N'English'"))
+            ' spec header K6 and each rule given it, then part numbers with specs
+            f.規格庫抬頭指定_tb.Text = "K6" : f.系統語言_cb.Text = "繁體中文" : f.A1_tb.Text = "尺寸" : f.A2_tb.Text = "材質"
+            觸發(f, "規格表頭新增_tb_Click")
+            For Each 原則 In {"W6B", "W6N"}
+                觸發(f, "未指定表頭_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.未指定表頭_dgv, 1, 原則)))
+                f.規格庫抬頭指定_cb.Text = "K6" : f.規格庫編號_cb.Text = "SQLB03"
+                觸發(f, "新增物料資訊_bt_Click")
+                觸發(f, "物料資訊_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料資訊_dgv, 1, 原則)))
+                f.AA1_tb.Text = "M6" : f.AA2_tb.Text = "SUS"
+                觸發(f, "新增物料料號_bt_Click")
+                Assert.Equal(原則 & "-0001", String.Join(",", f.物料明細1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Nomor_Bagian").Value)))
+            Next
+            Assert.Equal("M6", 查("SELECT A1 FROM 物料規格表 WHERE 料號 = N'W6N-0001'"))
+            ' edit a spec, then delete the part number, the picture, the rule and the group
+            f.物料明細1_dgv.CurrentCell = f.物料明細1_dgv(2, 0)
+            觸發(f, "物料明細1_dgv_CellClick", New DataGridViewCellEventArgs(0, 0))
+            f.AA1_tb.Text = "M8"
+            觸發(f, "修改物料規格_存量存檔_bt_Click")
+            Assert.Equal("M8", 查("SELECT A1 FROM 物料規格表 WHERE 料號 = N'W6N-0001'"))
+            觸發(f, "刪除料號_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料規格表 WHERE 料號 = N'W6N-0001'")))
+            觸發(f, "物料編碼_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料編碼_dgv, 1, "W6B")))
+            觸發(f, "刪除圖檔_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料圖庫 WHERE 料號原則 = N'W6B'")))
+            觸發(f, "物料原則刪除_tb_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料編碼庫 WHERE 料號原則 = N'W6B'")))
+            觸發(f, "群組刪除_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料群組 WHERE 群組碼 = N'W6'")))
+            f.Close()
+        End Using
+    End Sub
+End Class
