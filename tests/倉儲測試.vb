@@ -111,4 +111,30 @@ Public Class 倉儲測試
             f.Close()
         End Using
     End Sub
+
+    ''' <summary>Two parts in stock are listed with their totals, then printed through 列印清單.</summary>
+    <Fact>
+    Public Sub 庫存管理_庫存顯示與列印()
+        登入()
+        查("INSERT INTO 零件成本紀錄表 (流水碼, 品牌, 供應商, 品名, 型號及備註, 進貨單價, 安全庫存) VALUES (N'W6P1', N'六牌', N'六商', N'六號軸承', N'6201', 12.5, 1), (N'W6P2', N'六牌', N'六商', N'六號齒輪', N'G6', 40, 1)")
+        查("INSERT INTO 零件進銷存報表 (零件編號, 進貨日期, 進貨數量, 出貨數量, 匯率, 進貨確認) VALUES (N'W6P1', N'2026/12/01', 10, 4, 30, 1), (N'W6P2', N'2026/12/02', 3, 0, 1, 1)")
+        Dim 出處 = IO.Path.Combine(IO.Path.GetTempPath(), "w6庫存" & Now.Ticks)
+        IO.Directory.CreateDirectory(出處)
+        Environment.SetEnvironmentVariable("SELDAVIK_EXCEL_OUT", 出處)
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.庫存管理
+            f.Show()
+            Assert.Equal(6.0, CDbl(f.DataGridView2("庫存數量", 列(f.DataGridView2, 0, "W6P1")).Value))
+            Assert.Equal(3.0, CDbl(f.DataGridView2("庫存數量", 列(f.DataGridView2, 0, "W6P2")).Value))
+            觸發(f, "Button1_Click")
+            Dim p = 畫面.列印清單
+            Assert.Equal(f.DataGridView2.Rows.Count, p.清單_dgv.Rows.Count)
+            觸發(p, "列印_bt_Click")
+            Dim 表 = String.Join("", IO.Directory.GetFiles(出處).Select(Function(x) IO.File.ReadAllText(x)))
+            Assert.Contains("六號軸承", 表)
+            Assert.Contains("六號齒輪", 表)
+            p.Close()
+            f.Close()
+        End Using
+    End Sub
 End Class
