@@ -137,4 +137,25 @@ Public Class 倉儲測試
             f.Close()
         End Using
     End Sub
+
+    ''' <summary>A zone without a name is refused; two zones get numbers after the last one.</summary>
+    <Fact>
+    Public Sub 倉儲分區控制表_新增倉區()
+        登入()
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.倉儲分區控制表
+            f.Show()
+            f.倉級_tb.Text = "6" : f.倉名_tb.Text = "" : f.倉名編號_tb.Text = ""
+            觸發(f, "新增_bt_Click")
+            Assert.Contains("倉級及倉名不可空白", 攔截.全部)
+            查("INSERT INTO 倉儲分區控制表 (倉名編號, 倉名, 倉級, CXL) VALUES (N'Z6007', N'六號舊倉', N'6', 0)")
+            For Each 名 In {"六號甲倉", "六號乙倉"}
+                f.倉名編號_tb.Text = "" : f.倉名_tb.Text = 名
+                觸發(f, "新增_bt_Click")
+            Next
+            Assert.Equal("六號乙倉", 查("SELECT 倉名 FROM 倉儲分區控制表 WHERE 倉名編號 = N'Z6009'"))
+            Assert.Equal(f.清單_dgv.Rows.Count, CInt(查("SELECT COUNT(*) FROM 倉儲分區控制表")))
+            f.Close()
+        End Using
+    End Sub
 End Class
