@@ -3,6 +3,7 @@ USE [我的資料庫];
 INSERT INTO [dbo].[版本號管理] ([系統認證版本號]) VALUES (N'2023052202');
 INSERT INTO [dbo].[系統預設值] ([密碼重設天數], [行政採購二級], [建築採購二級], [比例1], [比例2], [比例3], [圖片伺服器上限]) VALUES (30, 10000000, 10000000, 5, 10, 20, 10240);
 INSERT INTO [dbo].[系統閒置時間設定] ([timeExit], [timeExit2]) VALUES (1800, 60);
+INSERT INTO [dbo].[匯率表] ([對應], [匯率]) VALUES (N'人民幣兌台幣', 4.4);
 INSERT INTO [dbo].[FTP資料夾管理] ([指定], [資料夾名稱], [指定頁面], [備註]) VALUES (0, N'public', N'共用', N'共用檔案');
 INSERT INTO [dbo].[FTP資料夾管理] ([指定], [資料夾名稱], [指定頁面], [備註]) VALUES (1, N'images', N'物料資料庫, 合約文件簽回存檔', N'物料圖片與合約簽回檔');
 INSERT INTO [dbo].[FTP資料夾管理] ([指定], [資料夾名稱], [指定頁面], [備註]) VALUES (2, N'documents', N'合約文件圖庫管理', N'合約文件');

@@ -158,4 +158,49 @@ Public Class 倉儲測試
             f.Close()
         End Using
     End Sub
+
+    ''' <summary>Adds an entry through a list form opened by the cost screen's button.</summary>
+    Private Shared Sub 清單新增(成本 As Form, 按鈕 As String, 清單 As Form, ParamArray 值 As String())
+        觸發(成本, 按鈕)
+        Dim 欄 = 清單.Controls.OfType(Of Control).Where(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox).ToList()
+        For i = 0 To 值.Length - 1
+            欄(i).Text = 值(i)
+        Next
+        觸發(清單, "新增_bt_Click")
+        清單.Close()
+    End Sub
+
+    ''' <summary>Enters one cost on a cost screen with a supplier, brand and type added through the list forms.</summary>
+    Private Shared Sub 建立成本(f As Form, 表 As String, 品名 As String, 攔截 As 訊息攔截)
+        f.Show()
+        Dim 值 = Function(n As String) f.Controls.Find(n, True)(0)
+        清單新增(f, "Button8_Click", 畫面.供應商資料, 品名 & "商")
+        清單新增(f, "Button4_Click", 畫面.品牌清單, 品名 & "牌")
+        清單新增(f, "Button6_Click", 畫面.機構科目清單, "D-週邊設備", 品名 & "類")
+        值("ComboBox3").Text = "D-週邊設備"
+        觸發(f, "Button5_Click")
+        ' an empty brand is refused
+        CType(值("CheckBox2"), CheckBox).Checked = True
+        值("TextBox2").Text = 品名 : 值("TextBox4").Text = "10" : 值("TextBox5").Text = "12"
+        CType(值("ComboBox5"), ComboBox).SelectedIndex = 0
+        值("ComboBox1").Text = ""
+        觸發(f, "Button1_Click")
+        Assert.Contains("科目或類型欄位不可空白", 攔截.全部)
+        For Each 組 In {({"ComboBox1", 品名 & "牌"}), ({"ComboBox2", 品名 & "商"}), ({"ComboBox4", 品名 & "類"})}
+            Dim 清單 = CType(值(組(0)), ComboBox)
+            清單.SelectedIndex = 清單.Items.IndexOf(組(1))
+        Next
+        CType(值("CheckBox2"), CheckBox).Checked = True
+        觸發(f, "Button1_Click")
+        Assert.Equal(品名 & "商", 查("SELECT 供應商 FROM " & 表 & " WHERE 品名 = N'" & 品名 & "' AND 品牌 = N'" & 品名 & "牌' AND 類型 = N'" & 品名 & "類'"))
+    End Sub
+
+    <Fact>
+    Public Sub 成本建檔_機台與機構件零件成本()
+        登入()
+        Using 攔截 As New 訊息攔截()
+            建立成本(畫面.機台零件成本建檔, "機台成本紀錄表", "六號機台", 攔截)
+            建立成本(畫面.機構件零件成本建檔, "機構件成本紀錄表", "六號夾爪", 攔截)
+        End Using
+    End Sub
 End Class
