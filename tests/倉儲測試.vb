@@ -1,0 +1,206 @@
+Imports System.Reflection
+Imports seldavik
+
+''' <summary>
+''' The materials, warehouse, cost and BOM jobs, each driven through its screen's own handlers on the
+''' SQL Server stand-in.
+''' </summary>
+Public Class 倉儲測試
+
+    ''' <summary>Runs a screen's private event handler as its control would.</summary>
+    Private Shared Sub 觸發(畫面 As Form, 方法 As String, Optional e As EventArgs = Nothing)
+        畫面.GetType().GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(畫面, {畫面, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function 查(sql As String) As Object
+        ConnOpen_ERP()
+        cmd.Parameters.Clear()
+        cmd.CommandText = sql
+        Dim v = cmd.ExecuteScalar()
+        conn.Close()
+        Return v
+    End Function
+
+    Private Shared Sub 等(條件 As Func(Of Boolean))
+        Dim t = Now.AddSeconds(10)
+        Do Until 條件() OrElse Now > t
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    Private Shared Function 列(g As DataGridView, 欄 As Object, 值 As String) As Integer
+        For i = 0 To g.Rows.Count - 1
+            If g(欄, i).Value.ToString = 值 Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' A group, two rules with names translated into three languages, their spec header, two part
+    ''' numbers with specs, a picture from the FTP folder; then edits and deletes.
+    ''' </summary>
+    <Fact>
+    Public Sub 物料資料庫_群組料號規格圖片()
+        登入()
+        FTP物理位置 = IO.Path.GetTempPath()
+        IO.File.WriteAllBytes(IO.Path.Combine(FTP物理位置, "w6圖.png"), {137, 80, 78, 71, 1, 2, 3})
+        Using 攔截 As New 訊息攔截()
+            攔截.回答 = DialogResult.OK
+            Dim f = 畫面.物料資料庫
+            f.Show()
+            ' group: an empty code is refused, then W6 with three language names
+            f.群組碼_tb.Text = ""
+            觸發(f, "群組新增_bt_Click")
+            Assert.Contains("請輸入新的群組碼", 攔截.全部)
+            f.群組碼_tb.Text = "W6" : f.類別1_tb.Text = "六號五金" : f.類別2_tb.Text = "Hw6" : f.類別3_tb.Text = "Pk6"
+            觸發(f, "群組新增_bt_Click")
+            Assert.Equal(3, CInt(查("SELECT COUNT(*) FROM 物料群組轉語言 WHERE 群組碼 = N'W6'")))
+            觸發(f, "物料群組_語言_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料群組_dgv, 0, "W6")))
+            Assert.Equal("W6", f.群組碼1_tb.Text)
+            ' two rules, names translated
+            For Each 原則 In {"W6B", "W6N"}
+                f.物料原則_tb.Text = 原則 : f.物料品名_tb.Text = 原則 & "螺" : f.品名2_tb.Text = ""
+                觸發(f, "翻譯_bt_Click")
+                等(Function() f.品名2_tb.Text = 原則 & "螺")
+                Assert.Equal(原則 & "螺", f.品名3_tb.Text)
+                觸發(f, "物料原則新增_tb_Click")
+            Next
+            Assert.Equal(6, CInt(查("SELECT COUNT(*) FROM 物料編碼庫轉語言 WHERE 群組碼 = N'W6'")))
+            Assert.Equal(2, f.物料編碼_dgv.Rows.Count)
+            ' a picture for each rule from the FTP folder (rules without one stay out of the spec list)
+            For Each 原則 In {"W6B", "W6N"}
+                f.物料原則_tb.Text = 原則 : f.檔案名稱_tb.Text = "w6圖.png"
+                觸發(f, "圖檔入系統_bt_Click")
+            Next
+            Assert.Equal(7, CType(查("SELECT 圖檔 FROM 物料圖庫 WHERE 料號原則 = N'W6B'"), Byte()).Length)
+            ' edit the name of W6N
+            觸發(f, "物料編碼_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料編碼_dgv, 1, "W6N")))
+            f.物料品名_tb.Text = "W6N螺帽" : f.品名2_tb.Text = "Nut6"
+            觸發(f, "修改品名後存檔_bt_Click")
+            Assert.Equal("W6N螺帽", 查("SELECT 原則說明 FROM 物料編碼庫 WHERE 料號原則 = N'W6N'"))
+            Assert.Equal("Nut6", 查("SELECT 品名 FROM 物料編碼庫轉語言 WHERE 料號原則 = N'W6N' AND 語言 = N'English'"))
+            ' spec header K6 and each rule given it, then part numbers with specs
+            f.規格庫抬頭指定_tb.Text = "K6" : f.系統語言_cb.Text = "繁體中文" : f.A1_tb.Text = "尺寸" : f.A2_tb.Text = "材質"
+            觸發(f, "規格表頭新增_tb_Click")
+            For Each 原則 In {"W6B", "W6N"}
+                觸發(f, "未指定表頭_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.未指定表頭_dgv, 1, 原則)))
+                f.規格庫抬頭指定_cb.Text = "K6" : f.規格庫編號_cb.Text = "SQLB03"
+                觸發(f, "新增物料資訊_bt_Click")
+                觸發(f, "物料資訊_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料資訊_dgv, 1, 原則)))
+                f.AA1_tb.Text = "M6" : f.AA2_tb.Text = "SUS"
+                觸發(f, "新增物料料號_bt_Click")
+                Assert.Equal(原則 & "-0001", String.Join(",", f.物料明細1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Nomor_Bagian").Value)))
+            Next
+            Assert.Equal("M6", 查("SELECT A1 FROM 物料規格表 WHERE 料號 = N'W6N-0001'"))
+            ' edit a spec, then delete the part number, the picture, the rule and the group
+            f.物料明細1_dgv.CurrentCell = f.物料明細1_dgv(2, 0)
+            觸發(f, "物料明細1_dgv_CellClick", New DataGridViewCellEventArgs(0, 0))
+            f.AA1_tb.Text = "M8"
+            觸發(f, "修改物料規格_存量存檔_bt_Click")
+            Assert.Equal("M8", 查("SELECT A1 FROM 物料規格表 WHERE 料號 = N'W6N-0001'"))
+            觸發(f, "刪除料號_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料規格表 WHERE 料號 = N'W6N-0001'")))
+            觸發(f, "物料編碼_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料編碼_dgv, 1, "W6B")))
+            觸發(f, "刪除圖檔_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料圖庫 WHERE 料號原則 = N'W6B'")))
+            觸發(f, "物料原則刪除_tb_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料編碼庫 WHERE 料號原則 = N'W6B'")))
+            觸發(f, "群組刪除_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料群組 WHERE 群組碼 = N'W6'")))
+            f.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Two parts in stock are listed with their totals, then printed through 列印清單.</summary>
+    <Fact>
+    Public Sub 庫存管理_庫存顯示與列印()
+        登入()
+        查("INSERT INTO 零件成本紀錄表 (流水碼, 品牌, 供應商, 品名, 型號及備註, 進貨單價, 安全庫存) VALUES (N'W6P1', N'六牌', N'六商', N'六號軸承', N'6201', 12.5, 1), (N'W6P2', N'六牌', N'六商', N'六號齒輪', N'G6', 40, 1)")
+        查("INSERT INTO 零件進銷存報表 (零件編號, 進貨日期, 進貨數量, 出貨數量, 匯率, 進貨確認) VALUES (N'W6P1', N'2026/12/01', 10, 4, 30, 1), (N'W6P2', N'2026/12/02', 3, 0, 1, 1)")
+        Dim 出處 = IO.Path.Combine(IO.Path.GetTempPath(), "w6庫存" & Now.Ticks)
+        IO.Directory.CreateDirectory(出處)
+        Environment.SetEnvironmentVariable("SELDAVIK_EXCEL_OUT", 出處)
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.庫存管理
+            f.Show()
+            Assert.Equal(6.0, CDbl(f.DataGridView2("庫存數量", 列(f.DataGridView2, 0, "W6P1")).Value))
+            Assert.Equal(3.0, CDbl(f.DataGridView2("庫存數量", 列(f.DataGridView2, 0, "W6P2")).Value))
+            觸發(f, "Button1_Click")
+            Dim p = 畫面.列印清單
+            Assert.Equal(f.DataGridView2.Rows.Count, p.清單_dgv.Rows.Count)
+            觸發(p, "列印_bt_Click")
+            Dim 表 = String.Join("", IO.Directory.GetFiles(出處).Select(Function(x) IO.File.ReadAllText(x)))
+            Assert.Contains("六號軸承", 表)
+            Assert.Contains("六號齒輪", 表)
+            p.Close()
+            f.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A zone without a name is refused; two zones get numbers after the last one.</summary>
+    <Fact>
+    Public Sub 倉儲分區控制表_新增倉區()
+        登入()
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.倉儲分區控制表
+            f.Show()
+            f.倉級_tb.Text = "6" : f.倉名_tb.Text = "" : f.倉名編號_tb.Text = ""
+            觸發(f, "新增_bt_Click")
+            Assert.Contains("倉級及倉名不可空白", 攔截.全部)
+            查("INSERT INTO 倉儲分區控制表 (倉名編號, 倉名, 倉級, CXL) VALUES (N'Z6007', N'六號舊倉', N'6', 0)")
+            For Each 名 In {"六號甲倉", "六號乙倉"}
+                f.倉名編號_tb.Text = "" : f.倉名_tb.Text = 名
+                觸發(f, "新增_bt_Click")
+            Next
+            Assert.Equal("六號乙倉", 查("SELECT 倉名 FROM 倉儲分區控制表 WHERE 倉名編號 = N'Z6009'"))
+            Assert.Equal(f.清單_dgv.Rows.Count, CInt(查("SELECT COUNT(*) FROM 倉儲分區控制表")))
+            f.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Adds an entry through a list form opened by the cost screen's button.</summary>
+    Private Shared Sub 清單新增(成本 As Form, 按鈕 As String, 清單 As Form, ParamArray 值 As String())
+        觸發(成本, 按鈕)
+        Dim 欄 = 清單.Controls.OfType(Of Control).Where(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox).ToList()
+        For i = 0 To 值.Length - 1
+            欄(i).Text = 值(i)
+        Next
+        觸發(清單, "新增_bt_Click")
+        清單.Close()
+    End Sub
+
+    ''' <summary>Enters one cost on a cost screen with a supplier, brand and type added through the list forms.</summary>
+    Private Shared Sub 建立成本(f As Form, 表 As String, 品名 As String, 攔截 As 訊息攔截)
+        f.Show()
+        Dim 值 = Function(n As String) f.Controls.Find(n, True)(0)
+        清單新增(f, "Button8_Click", 畫面.供應商資料, 品名 & "商")
+        清單新增(f, "Button4_Click", 畫面.品牌清單, 品名 & "牌")
+        清單新增(f, "Button6_Click", 畫面.機構科目清單, "D-週邊設備", 品名 & "類")
+        值("ComboBox3").Text = "D-週邊設備"
+        觸發(f, "Button5_Click")
+        ' an empty brand is refused
+        CType(值("CheckBox2"), CheckBox).Checked = True
+        值("TextBox2").Text = 品名 : 值("TextBox4").Text = "10" : 值("TextBox5").Text = "12"
+        CType(值("ComboBox5"), ComboBox).SelectedIndex = 0
+        值("ComboBox1").Text = ""
+        觸發(f, "Button1_Click")
+        Assert.Contains("科目或類型欄位不可空白", 攔截.全部)
+        For Each 組 In {({"ComboBox1", 品名 & "牌"}), ({"ComboBox2", 品名 & "商"}), ({"ComboBox4", 品名 & "類"})}
+            Dim 清單 = CType(值(組(0)), ComboBox)
+            清單.SelectedIndex = 清單.Items.IndexOf(組(1))
+        Next
+        CType(值("CheckBox2"), CheckBox).Checked = True
+        觸發(f, "Button1_Click")
+        Assert.Equal(品名 & "商", 查("SELECT 供應商 FROM " & 表 & " WHERE 品名 = N'" & 品名 & "' AND 品牌 = N'" & 品名 & "牌' AND 類型 = N'" & 品名 & "類'"))
+    End Sub
+
+    <Fact>
+    Public Sub 成本建檔_機台與機構件零件成本()
+        登入()
+        Using 攔截 As New 訊息攔截()
+            建立成本(畫面.機台零件成本建檔, "機台成本紀錄表", "六號機台", 攔截)
+            建立成本(畫面.機構件零件成本建檔, "機構件成本紀錄表", "六號夾爪", 攔截)
+        End Using
+    End Sub
+End Class
