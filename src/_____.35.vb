@@ -400,6 +400,9 @@ Partial Public Class 合約報價單
             End If
 
             報價明細表_dgv.DataSource = Nothing
+            ' The 係數 drop-down of the last load is bound to 材料係數; left in place it would stop the
+            ' grid from generating the 材料係數 column again.
+            If 報價明細表_dgv.Columns.Contains("係數") Then 報價明細表_dgv.Columns.Remove("係數")
             ds16.Clear()
             '標題 物件高度設定
             報價明細表_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing

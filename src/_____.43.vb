@@ -76,7 +76,7 @@ Partial Public Class 合約報價單
                 Else
                     MS1 = "The subdivision of the contract duration payment cannot be more than 10!!!"
                 End If
-                If TabControl1.SelectedIndex = 0 Then
+                If TabControl2.SelectedIndex = 0 Then
                     ' Each period holds at most 10 detail rows. A new row gets the next 細項 number,
                     ' so a period with 3 rows gets item 4.
                     If 第1期_dgv.Rows.Count = 10 Then
@@ -86,7 +86,7 @@ Partial Public Class 合約報價單
                         PA2 = 第1期_dgv.Rows.Count + 1
                         SQL_合約明細新增()
                     End If
-                ElseIf TabControl1.SelectedIndex = 1 Then
+                ElseIf TabControl2.SelectedIndex = 1 Then
                     If 第2期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
                     Else
@@ -94,7 +94,7 @@ Partial Public Class 合約報價單
                         PA2 = 第2期_dgv.Rows.Count + 1
                         SQL_合約明細新增()
                     End If
-                ElseIf TabControl1.SelectedIndex = 2 Then
+                ElseIf TabControl2.SelectedIndex = 2 Then
                     If 第3期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
                     Else
@@ -102,7 +102,7 @@ Partial Public Class 合約報價單
                         PA2 = 第3期_dgv.Rows.Count + 1
                         SQL_合約明細新增()
                     End If
-                ElseIf TabControl1.SelectedIndex = 3 Then
+                ElseIf TabControl2.SelectedIndex = 3 Then
                     If 第4期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
                     Else
@@ -110,7 +110,7 @@ Partial Public Class 合約報價單
                         PA2 = 第4期_dgv.Rows.Count + 1
                         SQL_合約明細新增()
                     End If
-                ElseIf TabControl1.SelectedIndex = 4 Then
+                ElseIf TabControl2.SelectedIndex = 4 Then
                     If 第5期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
                     Else
@@ -159,23 +159,23 @@ Partial Public Class 合約報價單
                 ' This is the contract key used for both the delete and the reload below.
                 PA = 合約編號_cb.Text + "-" + 合約編號1_tb.Text + " " + 合約編號2_tb.Text + "-" + 合約編號3_tb.Text
                 合約明細存檔()
-                If TabControl1.SelectedIndex = 0 Then
+                If TabControl2.SelectedIndex = 0 Then
                     PA1 = "1"
                     PA2 = 明細選項_bt.Text
                     SQL_合約明細刪除()
-                ElseIf TabControl1.SelectedIndex = 1 Then
+                ElseIf TabControl2.SelectedIndex = 1 Then
                     PA1 = "2"
                     PA2 = 明細選項_bt.Text
                     SQL_合約明細刪除()
-                ElseIf TabControl1.SelectedIndex = 2 Then
+                ElseIf TabControl2.SelectedIndex = 2 Then
                     PA1 = "3"
                     PA2 = 明細選項_bt.Text
                     SQL_合約明細刪除()
-                ElseIf TabControl1.SelectedIndex = 3 Then
+                ElseIf TabControl2.SelectedIndex = 3 Then
                     PA1 = "4"
                     PA2 = 明細選項_bt.Text
                     SQL_合約明細刪除()
-                ElseIf TabControl1.SelectedIndex = 4 Then
+                ElseIf TabControl2.SelectedIndex = 4 Then
                     PA1 = "5"
                     PA2 = 明細選項_bt.Text
                     SQL_合約明細刪除()

@@ -465,6 +465,16 @@ Partial Class 合約報價單
         Me.人民幣_ch = New System.Windows.Forms.CheckBox()
         Me.美金_ch = New System.Windows.Forms.CheckBox()
         Me.台幣_ch = New System.Windows.Forms.CheckBox()
+        Me.建立合約資料_tc = New System.Windows.Forms.TabPage()
+        Me.工程合約報價明細_tc = New System.Windows.Forms.TabPage()
+        Me.工程合約試算表_tc = New System.Windows.Forms.TabPage()
+        Me.TabPage5 = New System.Windows.Forms.TabPage()
+        Me.TabPage6 = New System.Windows.Forms.TabPage()
+        Me.TabPage7 = New System.Windows.Forms.TabPage()
+        Me.TabPage8 = New System.Windows.Forms.TabPage()
+        Me.TabPage9 = New System.Windows.Forms.TabPage()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.SuspendLayout()
         Me.合約_ch.Name = "合約_ch"
         Me.合約_ch.Text = "合約"
@@ -1497,23 +1507,28 @@ Partial Class 合約報價單
         Me.第1期_dgv.Name = "第1期_dgv"
         Me.第1期_dgv.Size = New System.Drawing.Size(560, 220)
         Me.第1期_dgv.Location = New System.Drawing.Point(580, 1581)
-        Me.Controls.Add(Me.第1期_dgv)
+        Me.第1期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabPage5.Controls.Add(Me.第1期_dgv)
         Me.第2期_dgv.Name = "第2期_dgv"
         Me.第2期_dgv.Size = New System.Drawing.Size(560, 220)
         Me.第2期_dgv.Location = New System.Drawing.Point(12, 1847)
-        Me.Controls.Add(Me.第2期_dgv)
+        Me.第2期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabPage6.Controls.Add(Me.第2期_dgv)
         Me.第3期_dgv.Name = "第3期_dgv"
         Me.第3期_dgv.Size = New System.Drawing.Size(560, 220)
         Me.第3期_dgv.Location = New System.Drawing.Point(580, 1847)
-        Me.Controls.Add(Me.第3期_dgv)
+        Me.第3期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabPage7.Controls.Add(Me.第3期_dgv)
         Me.第4期_dgv.Name = "第4期_dgv"
         Me.第4期_dgv.Size = New System.Drawing.Size(560, 220)
         Me.第4期_dgv.Location = New System.Drawing.Point(12, 2073)
-        Me.Controls.Add(Me.第4期_dgv)
+        Me.第4期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabPage8.Controls.Add(Me.第4期_dgv)
         Me.第5期_dgv.Name = "第5期_dgv"
         Me.第5期_dgv.Size = New System.Drawing.Size(560, 220)
         Me.第5期_dgv.Location = New System.Drawing.Point(580, 2073)
-        Me.Controls.Add(Me.第5期_dgv)
+        Me.第5期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabPage9.Controls.Add(Me.第5期_dgv)
         Me.Label388.Name = "Label388"
         Me.Label388.Text = "Label388"
         Me.Label388.AutoSize = True
@@ -2577,6 +2592,134 @@ Partial Class 合約報價單
         Me.台幣_ch.AutoSize = True
         Me.台幣_ch.Location = New System.Drawing.Point(732, 6368)
         Me.Controls.Add(Me.台幣_ch)
+        Me.建立合約資料_tc.Name = "建立合約資料_tc"
+        Me.建立合約資料_tc.Text = "建立合約資料"
+        Me.TabControl1.Controls.Add(Me.建立合約資料_tc)
+        Me.工程合約報價明細_tc.Name = "工程合約報價明細_tc"
+        Me.工程合約報價明細_tc.Text = "工程合約報價明細"
+        Me.TabControl1.Controls.Add(Me.工程合約報價明細_tc)
+        Me.工程合約試算表_tc.Name = "工程合約試算表_tc"
+        Me.工程合約試算表_tc.Text = "工程合約試算表"
+        Me.TabControl1.Controls.Add(Me.工程合約試算表_tc)
+        Me.TabPage5.Name = "TabPage5"
+        Me.TabPage5.Text = "第1期"
+        Me.TabControl2.Controls.Add(Me.TabPage5)
+        Me.TabPage6.Name = "TabPage6"
+        Me.TabPage6.Text = "第2期"
+        Me.TabControl2.Controls.Add(Me.TabPage6)
+        Me.TabPage7.Name = "TabPage7"
+        Me.TabPage7.Text = "第3期"
+        Me.TabControl2.Controls.Add(Me.TabPage7)
+        Me.TabPage8.Name = "TabPage8"
+        Me.TabPage8.Text = "第4期"
+        Me.TabControl2.Controls.Add(Me.TabPage8)
+        Me.TabPage9.Name = "TabPage9"
+        Me.TabPage9.Text = "第5期"
+        Me.TabControl2.Controls.Add(Me.TabPage9)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Text = "折價"
+        Me.TabControl3.Controls.Add(Me.TabPage1)
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.Text = "幣別"
+        Me.TabControl3.Controls.Add(Me.TabPage2)
+        Me.NUD_03.Maximum = New Decimal(999999999999)
+        Me.NUD_03.Minimum = New Decimal(-999999999999)
+        Me.NUD_03.DecimalPlaces = 2
+        Me.NUD_03.ThousandsSeparator = True
+        Me.NUD_01.Maximum = New Decimal(999999999999)
+        Me.NUD_01.Minimum = New Decimal(-999999999999)
+        Me.NUD_01.DecimalPlaces = 2
+        Me.NUD_01.ThousandsSeparator = True
+        Me.NUD_02.Maximum = New Decimal(999999999999)
+        Me.NUD_02.Minimum = New Decimal(-999999999999)
+        Me.NUD_02.DecimalPlaces = 2
+        Me.NUD_02.ThousandsSeparator = True
+        Me.金額6_und.Maximum = New Decimal(999999999999)
+        Me.金額6_und.Minimum = New Decimal(-999999999999)
+        Me.金額6_und.DecimalPlaces = 2
+        Me.金額6_und.ThousandsSeparator = True
+        Me.工程款6_nud.Maximum = New Decimal(1000)
+        Me.NUD2.Maximum = New Decimal(999999999999)
+        Me.NUD2.Minimum = New Decimal(-999999999999)
+        Me.NUD2.DecimalPlaces = 2
+        Me.NUD2.ThousandsSeparator = True
+        Me.NUD1.Maximum = New Decimal(999999999999)
+        Me.NUD1.Minimum = New Decimal(-999999999999)
+        Me.NUD1.DecimalPlaces = 2
+        Me.NUD1.ThousandsSeparator = True
+        Me.NUD3.Maximum = New Decimal(999999999999)
+        Me.NUD3.Minimum = New Decimal(-999999999999)
+        Me.NUD3.DecimalPlaces = 2
+        Me.NUD3.ThousandsSeparator = True
+        Me.金額5_und.Maximum = New Decimal(999999999999)
+        Me.金額5_und.Minimum = New Decimal(-999999999999)
+        Me.金額5_und.DecimalPlaces = 2
+        Me.金額5_und.ThousandsSeparator = True
+        Me.金額4_und.Maximum = New Decimal(999999999999)
+        Me.金額4_und.Minimum = New Decimal(-999999999999)
+        Me.金額4_und.DecimalPlaces = 2
+        Me.金額4_und.ThousandsSeparator = True
+        Me.工期_nud.Maximum = New Decimal(999999999999)
+        Me.工期_nud.Minimum = New Decimal(-999999999999)
+        Me.工期_nud.DecimalPlaces = 2
+        Me.工期_nud.ThousandsSeparator = True
+        Me.金額3_und.Maximum = New Decimal(999999999999)
+        Me.金額3_und.Minimum = New Decimal(-999999999999)
+        Me.金額3_und.DecimalPlaces = 2
+        Me.金額3_und.ThousandsSeparator = True
+        Me.金額2_und.Maximum = New Decimal(999999999999)
+        Me.金額2_und.Minimum = New Decimal(-999999999999)
+        Me.金額2_und.DecimalPlaces = 2
+        Me.金額2_und.ThousandsSeparator = True
+        Me.金額1_und.Maximum = New Decimal(999999999999)
+        Me.金額1_und.Minimum = New Decimal(-999999999999)
+        Me.金額1_und.DecimalPlaces = 2
+        Me.金額1_und.ThousandsSeparator = True
+        Me.工程款5_nud.Maximum = New Decimal(1000)
+        Me.工程款4_nud.Maximum = New Decimal(1000)
+        Me.工程款3_nud.Maximum = New Decimal(1000)
+        Me.工程款1_nud.Maximum = New Decimal(1000)
+        Me.工程款2_nud.Maximum = New Decimal(1000)
+        Me.NUD_06.Maximum = New Decimal(999999999999)
+        Me.NUD_06.Minimum = New Decimal(-999999999999)
+        Me.NUD_06.DecimalPlaces = 2
+        Me.NUD_06.ThousandsSeparator = True
+        Me.NUD_04.Maximum = New Decimal(999999999999)
+        Me.NUD_04.Minimum = New Decimal(-999999999999)
+        Me.NUD_04.DecimalPlaces = 2
+        Me.NUD_04.ThousandsSeparator = True
+        Me.NUD_05.Maximum = New Decimal(999999999999)
+        Me.NUD_05.Minimum = New Decimal(-999999999999)
+        Me.NUD_05.DecimalPlaces = 2
+        Me.NUD_05.ThousandsSeparator = True
+        Me.係數_nup.Maximum = New Decimal(999999999999)
+        Me.係數_nup.Minimum = New Decimal(-999999999999)
+        Me.係數_nup.DecimalPlaces = 2
+        Me.係數_nup.ThousandsSeparator = True
+        Me.申請數_nud.Maximum = New Decimal(999999999999)
+        Me.申請數_nud.Minimum = New Decimal(-999999999999)
+        Me.申請數_nud.DecimalPlaces = 2
+        Me.申請數_nud.ThousandsSeparator = True
+        Me.係數_nud.Maximum = New Decimal(999999999999)
+        Me.係數_nud.Minimum = New Decimal(-999999999999)
+        Me.係數_nud.DecimalPlaces = 2
+        Me.係數_nud.ThousandsSeparator = True
+        Me.DGV位置2.Maximum = New Decimal(999999999999)
+        Me.DGV位置2.Minimum = New Decimal(-999999999999)
+        Me.DGV位置2.DecimalPlaces = 2
+        Me.DGV位置2.ThousandsSeparator = True
+        Me.DGV位置1.Maximum = New Decimal(999999999999)
+        Me.DGV位置1.Minimum = New Decimal(-999999999999)
+        Me.DGV位置1.DecimalPlaces = 2
+        Me.DGV位置1.ThousandsSeparator = True
+        Me.歸零位數_nud.Maximum = New Decimal(999999999999)
+        Me.歸零位數_nud.Minimum = New Decimal(-999999999999)
+        Me.歸零位數_nud.DecimalPlaces = 2
+        Me.歸零位數_nud.ThousandsSeparator = True
+        Me.折讓比例_nud.Maximum = New Decimal(999999999999)
+        Me.折讓比例_nud.Minimum = New Decimal(-999999999999)
+        Me.折讓比例_nud.DecimalPlaces = 2
+        Me.折讓比例_nud.ThousandsSeparator = True
         Me.AutoScroll = True
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
