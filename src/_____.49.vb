@@ -236,7 +236,8 @@ Partial Public Class 合約報價單
                     Call SQL_業務系統管理.SQL_工程系統改合約號()
                     '圖片改合約號
                     For X = 0 To 圖庫清單_dgv.Rows.Count - 1
-                        圖片庫 = 圖庫清單_dgv.Rows(X).Cells("資料庫").Value.ToString
+                        ' Column 0 is 工程文件資料庫; the list query gives no column named 資料庫.
+                        圖片庫 = 圖庫清單_dgv.Rows(X).Cells(0).Value.ToString
                         Call SQL_業務系統管理.SQL_圖庫系統改合約號()
                     Next
 

@@ -1,10 +1,57 @@
 ''' <summary>Contracts part one: quotation (合約報價單), addendum (附錄合約) and billing (合約請款單).</summary>
 Public Class 業務合約測試
 
+    ' My.Forms keeps one set of default forms per thread and the main window may be made once a
+    ' process (Cef.Initialize), so every test here runs on this one thread.
+    Private Shared ReadOnly 工作 As New Concurrent.BlockingCollection(Of Action)
+    Private Shared ReadOnly 畫面執行緒 As Threading.Thread = 啟動畫面執行緒()
+
+    Private Shared Function 啟動畫面執行緒() As Threading.Thread
+        Dim t As New Threading.Thread(Sub()
+                                          ' An error inside a window event would otherwise end the application (and its main window).
+                                          ' Messages still queued for a screen the menu has just closed are not counted.
+                                          AddHandler Application.ThreadException, Sub(o, e)
+                                                                                      If Not TypeOf e.Exception Is ObjectDisposedException Then 事件錯誤 = e.Exception
+                                                                                  End Sub
+                                          For Each a In 工作.GetConsumingEnumerable()
+                                              a()
+                                          Next
+                                      End Sub) With {.IsBackground = True}
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared 事件錯誤 As Exception
+
+    Private Shared Sub 執行(動作 As Action(Of 訊息攔截))
+        Dim 錯 As Exception = Nothing
+        Using 完成 As New Threading.ManualResetEventSlim()
+            工作.Add(Sub()
+                       Try
+                           Using 攔截 As New 訊息攔截()
+                               事件錯誤 = Nothing
+                               動作(攔截)
+                               If 事件錯誤 IsNot Nothing Then Throw New Exception("事件錯誤 " & 事件錯誤.ToString().Replace("  at ", "@@ "), 事件錯誤)
+                           End Using
+                       Catch ex As Exception
+                           錯 = ex
+                       Finally
+                           完成.Set()
+                       End Try
+                   End Sub)
+            完成.Wait()
+        End Using
+        If 錯 IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(錯).Throw()
+    End Sub
+
     ' Shows the main window (網段 and Login on the way in) and clicks one of its menu items.
+    Private Shared 已登入 As Boolean
+
     Friend Shared Sub 開選單(項目 As Func(Of TORRIDOR_ERP_SYS, ToolStripMenuItem))
         Dim 主 = 畫面.TORRIDOR_ERP_SYS
-        If Not 主.Visible Then
+        If Not 已登入 Then
+            已登入 = True
             Dim 監看 As New Timer With {.Interval = 100}
             AddHandler 監看.Tick, Sub()
                                     If 畫面.Login.Visible Then
@@ -36,6 +83,10 @@ Public Class 業務合約測試
         f.NUD3.Value = 100000
     End Sub
 
+    Private Shared Function 控件(f As Form, 名稱 As String) As Control
+        Return f.Controls.Find(名稱, True)(0)
+    End Function
+
     Private Shared Function 讀(sql As String) As DataTable
         ConnOpen_ERP()
         SQL1 = sql
@@ -46,23 +97,88 @@ Public Class 業務合約測試
         Return t
     End Function
 
+    ' Saves a contract, adds the coefficient 材料A (125 %) and prices two detail lines with it.
+    Private Shared Sub 建立報價(甲方 As String, 序號 As String)
+        開報價單(甲方, 序號)
+        Dim f = 畫面.合約報價單
+        f.存檔_tb.PerformClick()
+        控件(f, "係數項目_cb").Text = "材料A"
+        f.係數_nup.Value = 125
+        f.係數單位_cb.Text = "%"
+        f.係數項目新增_bt.PerformClick()
+        For i = 0 To 1
+            Dim r = f.報價明細表_dgv.Rows(i)
+            r.Cells("ITEM").Value = CStr(i + 1)
+            r.Cells("DESCRIPTION").Value = "項目" & (i + 1)
+            r.Cells("實際數量").Value = i + 2
+            r.Cells("材料成本單價").Value = 100
+            r.Cells("材料係數").Value = "材料A"
+        Next
+        f.報價明細表_dgv.Rows(2).Cells("ITEM").Value = "*"   ' the subtotal line
+        ' Leaving an edited cell recalculates the grid (CellEndEdit), as typing in it does.
+        f.TabControl1.SelectedIndex = 1
+        f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(0).Cells("ITEM")
+        f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(1).Cells("ITEM")
+        f.報價明細表存檔_bt.PerformClick()
+        Application.DoEvents()
+    End Sub
+
     <Fact>
-    Public Sub 報價單存檔新增客戶與報價明細()
-        Using 攔截 As New 訊息攔截()
-            開報價單("QTA", "71")
+    Public Sub 報價單新增客戶與兩筆明細及係數後讀回合計()
+        執行(Sub(攔截)
+            建立報價("QTA", "71")
             Dim f = 畫面.合約報價單
-            Try
-                f.存檔_tb.PerformClick()
-            Catch ex As Exception
-                Console.WriteLine(String.Join(",", f.報價明細表_dgv.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Index & ":" & c.Name & "/" & c.DataPropertyName)))
-                Console.WriteLine(f.報價明細表_dgv.Rows(0).Cells.Count)
-                Throw
-            End Try
-            Application.DoEvents()
             Console.WriteLine(攔截.全部)
             Assert.Equal("T-QTA 261215-71", f.合約編號_tb.Text)
-            Assert.Equal(1, 讀("SELECT * FROM 客戶資料表 WHERE 簡稱 = N'QTA'").Rows.Count)
-            Assert.Equal(3, f.報價明細表_dgv.Rows.Count)
-        End Using
+            Assert.Equal(1, 讀("SELECT * FROM 客戶資料表 WHERE 簡稱 = N'QTA' AND 客戶名稱 = N'客戶QTA'").Rows.Count)
+            Assert.Equal(1, 讀("SELECT * FROM 合約報價係數 WHERE 合約編號 = N'T-QTA 261215-71' AND 項目 = N'材料A'").Rows.Count)
+            Dim 明細 = 讀("SELECT 數量, 單價, 合價 FROM 合約報價明細表 WHERE 合約編號 = N'T-QTA 261215-71' AND 項目 <> N'' ORDER BY 排序")
+            Assert.Equal(2, 明細.Rows.Count)
+            Assert.Equal(125.0, CDbl(明細.Rows(0)("單價")))
+            Assert.Equal(250.0 + 375.0, CDbl(明細.Compute("SUM(合價)", "")))
+            Assert.Equal("625", f.預估材料總報價_tb.Text.Replace(",", ""))
+             End Sub)
+    End Sub
+    ' 合約改版_bt opens the copy panel; 改版_ch or 新建_ch picks the case, 複製轉移_bt copies to a new serial.
+    Private Shared Sub 複製(攔截 As 訊息攔截, f As 合約報價單, 勾選 As CheckBox, 新序號 As String)
+        攔截.回答 = DialogResult.OK
+        f.合約改版_bt.PerformClick()
+        勾選.Checked = True
+        f.合約編號3_n_tb.Text = 新序號
+        f.複製轉移_bt.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub 報價單改版與複製帶出係數與明細()
+        執行(Sub(攔截)
+            建立報價("QTB", "72")
+            Dim f = 畫面.合約報價單
+            複製(攔截, f, f.改版_ch, "73")
+            Console.WriteLine(攔截.全部)
+            Assert.Equal("T-QTB 261215-73", f.合約編號_tb.Text)
+            Assert.Equal(1, 讀("SELECT * FROM 合約控制表 WHERE 合約編號 = N'T-QTB 261215-72' AND 合約停止 = 1").Rows.Count)
+            複製(攔截, f, f.新建_ch, "74")
+            For Each 號 In {"73", "74"}
+                Dim 約 = "T-QTB 261215-" & 號
+                Assert.Equal(1, 讀("SELECT * FROM 合約報價係數 WHERE 項目 = N'材料A' AND 合約編號 = N'" & 約 & "'").Rows.Count)
+                Dim 明細 = 讀("SELECT 合價 FROM 合約報價明細表 WHERE 項目 <> N'' AND 合約編號 = N'" & 約 & "'")
+                Assert.Equal(2, 明細.Rows.Count)
+                Assert.Equal(625.0, CDbl(明細.Compute("SUM(合價)", "")))
+            Next
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 報價單列印成Excel()
+        執行(Sub(攔截)
+            建立報價("QTC", "75")
+            Dim 輸出 = Environment.GetEnvironmentVariable("SELDAVIK_EXCEL_OUT")
+            Dim 開始 = DateTime.Now.AddSeconds(-1)
+            畫面.合約報價單.列印成EXCEL_bt.PerformClick()
+            Dim 內容 = String.Join(vbLf, IO.Directory.GetFiles(輸出).Where(Function(x) IO.File.GetLastWriteTime(x) >= 開始).Select(Function(x) IO.File.ReadAllText(x)))
+            Assert.Contains("NO : T-QTC 261215-75", 內容)
+            Assert.Contains("項目2", 內容)
+             End Sub)
     End Sub
 End Class
