@@ -181,4 +181,67 @@ Public Class 業務合約測試
             Assert.Contains("項目2", 內容)
              End Sub)
     End Sub
+    ' Runs 步驟 once the modal screen the menu opens is up, then closes it; its failure is raised here.
+    Private Shared Sub 開對話選單(項目 As Func(Of TORRIDOR_ERP_SYS, ToolStripMenuItem), 畫面表單 As Func(Of Form), 步驟 As Action)
+        Dim 錯 As Exception = Nothing
+        Dim 一次 As New Timer With {.Interval = 300}
+        AddHandler 一次.Tick, Sub()
+                                一次.Stop()
+                                Try
+                                    步驟()
+                                Catch ex As Exception
+                                    錯 = ex
+                                End Try
+                                畫面表單().Close()
+                            End Sub
+        一次.Start()
+        開選單(項目)
+        If 錯 IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(錯).Throw()
+    End Sub
+
+    Private Shared Sub 點選(f As Form, 方法 As String, 表 As DataGridView, 欄 As String, 值 As String)
+        Dim 列 = 表.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(欄).Value.ToString() = 值).Index
+        f.GetType().GetMethod(方法, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {表, New DataGridViewCellEventArgs(0, 列)})
+    End Sub
+
+    Private Shared Function 新檔內容(開始 As DateTime) As String
+        Dim 輸出 = Environment.GetEnvironmentVariable("SELDAVIK_EXCEL_OUT")
+        Return String.Join(vbLf, IO.Directory.GetFiles(輸出).Where(Function(x) IO.File.GetLastWriteTime(x) >= 開始).Select(Function(x) IO.File.ReadAllText(x)))
+    End Function
+
+    <Fact>
+    Public Sub 附錄合約新增修改列印刪除()
+        執行(Sub(攔截)
+                 開報價單("QTD", "76")
+                 畫面.合約報價單.存檔_tb.PerformClick()
+                 Const 約 = "T-QTD 261215-76"
+                 Dim 附錄號 = ""
+                 Dim 開始 = DateTime.Now.AddSeconds(-1)
+                 開對話選單(Function(m) m.附錄合約_tsm, Function() 畫面.附錄合約,
+                           Sub()
+                               Dim f = 畫面.附錄合約
+                               f.關鍵字搜尋_tb.Text = "QTD"
+                               f.查詢_bt.PerformClick()
+                               點選(f, "合約_dgv_CellClick", f.合約_dgv, 表頭(134), 約)
+                               Assert.Equal(100000D, f.NUD3.Value)
+                               f.新增資料_bt.PerformClick()
+                               附錄號 = f.附錄編號_tb.Text
+                               f.NUD2.Value = 5000
+                               f.其他內容_tb.Text = "追加照明"
+                               f.存檔_bt.PerformClick()
+                               Assert.Equal(105000.0, CDbl(讀("SELECT 總金額 FROM 附錄合約 WHERE 附錄編號 = N'" & 附錄號 & "'").Rows(0)(0)))
+                               f.NUD2.Value = -2000
+                               f.存檔_bt.PerformClick()
+                               Dim 列 = 讀("SELECT 追加減, 總金額 FROM 附錄合約 WHERE 合約編號 = N'" & 約 & "'")
+                               Assert.Equal(1, 列.Rows.Count)
+                               Assert.Equal(98000.0, CDbl(列.Rows(0)("總金額")))
+                               Assert.Equal(1, f.合約附錄_dgv.Rows.Count)
+                               f.列印_bt.PerformClick()
+                               Assert.Contains("追加照明", 新檔內容(開始))
+                               f.刪除_bt.PerformClick()
+                               Assert.Equal(0, 讀("SELECT * FROM 附錄合約 WHERE 合約編號 = N'" & 約 & "'").Rows.Count)
+                           End Sub)
+                 Assert.StartsWith("HP", 附錄號)
+             End Sub)
+    End Sub
 End Class
