@@ -2574,6 +2574,7 @@ Partial Class 合約報價單
         Me.Controls.Add(Me.歸零數_tb)
         Me.印尼盾_ch.Name = "印尼盾_ch"
         Me.印尼盾_ch.Text = "印尼盾"
+        Me.印尼盾_ch.Checked = True
         Me.印尼盾_ch.AutoSize = True
         Me.印尼盾_ch.Location = New System.Drawing.Point(516, 6368)
         Me.Controls.Add(Me.印尼盾_ch)

@@ -120,6 +120,16 @@ Public Class 業務合約測試
         f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(0).Cells("ITEM")
         f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(1).Cells("ITEM")
         f.報價明細表存檔_bt.PerformClick()
+        ' The first summary line takes its price from the detail subtotal line (明細連動).
+        f.TabControl1.SelectedIndex = 0
+        Dim 總 = f.報價總表_dgv.Rows(0)
+        總.Cells("ITEM").Value = "1"
+        總.Cells("DESCRIPTION").Value = "工程" & 甲方
+        總.Cells("QTY").Value = 1
+        總.Cells("明細連動").Value = f.報價明細表_dgv.Rows(2).Cells("流水號").Value
+        f.報價總表_dgv.CurrentCell = 總.Cells("ITEM")
+        f.報價總表_dgv.CurrentCell = f.報價總表_dgv.Rows(1).Cells("ITEM")
+        f.報價總表存檔_bt.PerformClick()
         Application.DoEvents()
     End Sub
 
@@ -137,6 +147,7 @@ Public Class 業務合約測試
             Assert.Equal(125.0, CDbl(明細.Rows(0)("單價")))
             Assert.Equal(250.0 + 375.0, CDbl(明細.Compute("SUM(合價)", "")))
             Assert.Equal("625", f.預估材料總報價_tb.Text.Replace(",", ""))
+            Assert.Equal(742.0, CDbl(讀("SELECT 合價 FROM 合約報價總表 WHERE 項目 = N'總計 Grand Total' AND 合約編號 = N'T-QTA 261215-71'").Rows(0)(0)))
              End Sub)
     End Sub
     ' 合約改版_bt opens the copy panel; 改版_ch or 新建_ch picks the case, 複製轉移_bt copies to a new serial.
@@ -242,6 +253,32 @@ Public Class 業務合約測試
                                Assert.Equal(0, 讀("SELECT * FROM 附錄合約 WHERE 合約編號 = N'" & 約 & "'").Rows.Count)
                            End Sub)
                  Assert.StartsWith("HP", 附錄號)
+             End Sub)
+    End Sub
+    <Fact>
+    Public Sub 請款單第一期新增存檔列印()
+        執行(Sub(攔截)
+                 建立報價("QTE", "77")
+                 Const 約 = "T-QTE 261215-77"
+                 開選單(Function(m) m.合約請款單_tsm)
+                 Dim f = 畫面.合約請款單
+                 f.關鍵字搜尋_tb.Text = "QTE"
+                 f.查詢_bt.PerformClick()
+                 點選(f, "合約_dgv_CellClick", f.合約_dgv, "合約編號", 約)
+                 f.開新的請款單_bt.PerformClick()
+                 Dim 單號 = f.請款單號_tb.Text
+                 f.請款期數_cb.Text = "一"
+                 f.付款期限_cb.Text = "7 DAY (天)"
+                 f.存檔_bt.PerformClick()
+                 Dim 列 = 讀("SELECT 期數, 比例, 請款金額 FROM 請款單 WHERE 請款編號 = N'" & 單號 & "' AND 合約編號 = N'" & 約 & "'")
+                 Assert.Equal(1, 列.Rows.Count)
+                 Assert.Equal(30.0, CDbl(列.Rows(0)("比例")))
+                 ' 30 % of the grand total 742 (625 + 7 % fee + 11 % tax) before its tax.
+                 Assert.Equal(742D, f.NUD3.Value)
+                 Assert.Equal(742 * 100 / 111 * 0.3, CDbl(列.Rows(0)("請款金額")), 2)
+                 Dim 開始 = DateTime.Now.AddSeconds(-1)
+                 f.列印_bt.PerformClick()
+                 Assert.Contains(約, 新檔內容(開始))
              End Sub)
     End Sub
 End Class
