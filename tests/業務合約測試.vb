@@ -281,4 +281,19 @@ Public Class 業務合約測試
                  Assert.Contains(約, 新檔內容(開始))
              End Sub)
     End Sub
+    <Fact>
+    Public Sub 必填欄位空白或格式不符時拒絕存檔()
+        執行(Sub(攔截)
+                 開報價單("", "78")
+                 畫面.合約報價單.存檔_tb.PerformClick()
+                 Assert.Contains("沒有甲方公司英文縮寫", 攔截.全部)
+                 開報價單("甲方", "78")
+                 畫面.合約報價單.存檔_tb.PerformClick()
+                 Assert.Contains("甲方公司簡稱需要英文或是數字", 攔截.全部)
+                 Assert.Equal(0, 讀("SELECT * FROM 合約控制表 WHERE 約號尾序 = N'78'").Rows.Count)
+                 開選單(Function(m) m.合約請款單_tsm)
+                 畫面.合約請款單.存檔_bt.PerformClick()
+                 Assert.Contains("請先選擇合約", 攔截.全部)
+             End Sub)
+    End Sub
 End Class
