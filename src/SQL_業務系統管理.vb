@@ -29,7 +29,7 @@ Module SQL_業務系統管理
     End Function
     '數值欄位：去掉千分位逗號，空白當 0
     Private Function 數值(ByVal 值 As Object) As String
-        Dim S As String = Replace(文字(值), ",", "").Trim()
+        Dim S As String = 文字(值).Replace(",", "").Trim()
         If S = "" Then Return "0"
         Return S
     End Function

@@ -74,7 +74,7 @@ Public Class 合約執行進度
 
         SQL_業務系統管理.SQL_合約清單查詢()
         da.Fill(ds7)
-        合約清單_dgv.DataSource = ds7.Tables(0)
+        圖片清單綁定(合約清單_dgv, ds7.Tables(0))
         conn.Close()
 
         合約清單_dgv.Columns("驗收完成日期").Visible = False

@@ -1,0 +1,34 @@
+''' <summary>
+''' Mono's DataGridView makes no column for a Byte() field (it skips every ICollection property) and
+''' only text columns for others, so the picture columns of a list (HX空白圖片.圖片, 合約簽回圖庫.圖片)
+''' would be missing. This binds 表 to 格 with each Byte() column turned into an Image column of the
+''' same name and place, shown through a DataGridViewImageColumn bound to it, as .NET shows it.
+''' </summary>
+Module 合約控制共用
+    Friend Sub 圖片清單綁定(ByVal 格 As DataGridView, ByVal 表 As DataTable)
+        Dim 圖名 As New List(Of String)
+        For Each 欄 As DataColumn In 表.Columns.Cast(Of DataColumn).ToList()
+            If 欄.DataType Is GetType(Byte()) Then
+                Dim 圖欄 As DataColumn = 表.Columns.Add(欄.ColumnName & "_圖", GetType(Image))
+                For Each 列 As DataRow In 表.Rows
+                    If Not IsDBNull(列(欄)) Then 列(圖欄) = Image.FromStream(New IO.MemoryStream(CType(列(欄), Byte())))
+                Next
+                Dim 位置 As Integer = 欄.Ordinal
+                表.Columns.Remove(欄)
+                圖欄.ColumnName = 欄.ColumnName
+                圖欄.SetOrdinal(位置)
+                圖名.Add(欄.ColumnName)
+            End If
+        Next
+        表.AcceptChanges()
+        格.DataSource = 表
+        For Each 名 As String In 圖名
+            Do While 格.Columns.Contains(名)
+                格.Columns.Remove(名)
+            Loop
+        Next
+        For Each 名 As String In 圖名
+            格.Columns.Insert(Math.Min(表.Columns(名).Ordinal, 格.Columns.Count), New DataGridViewImageColumn With {.Name = 名, .HeaderText = 名, .DataPropertyName = 名})
+        Next
+    End Sub
+End Module

@@ -1,0 +1,92 @@
+Imports System.Reflection
+
+''' <summary>Contracts, part two: progress, acceptance, close-out, signed documents and the menu screens.</summary>
+Public Class 合約控制測試
+
+    ''' <summary>Makes a contract through SQL_合約新增 as the quotation screen does, and releases it when asked.</summary>
+    Private Shared Sub 建合約(甲方 As String, 日期 As String, 序號 As String, Optional 放行 As Boolean = True)
+        PA = "PGS-" & 甲方 & " " & 日期 & "-" & 序號
+        SQL_業務系統管理.SQL_合約刪除()
+        PA36 = "客戶" & 甲方 : PA35 = "" : PA34 = "" : PA33 = "" : PA32 = "工程" & 甲方 & 序號 : PA31 = "Project " & 序號
+        PA30 = "PGS" : PA29 = "" : PA28 = "" : PA27 = "1,000,000"
+        PA26 = "0.3" : PA25 = "0.3" : PA24 = "0.2" : PA23 = "0.1" : PA22 = "0.1" : PA21 = "90"
+        PA20 = "" : PA19 = "" : PA18 = "" : PA17 = "" : PA16 = "" : PA15 = "" : PA14 = "" : PA12 = "工程合約" : PA13 = "20" & Left(日期, 2) & "/" & Mid(日期, 3, 2) & "/" & Right(日期, 2)
+        PA44 = 日期 : PA45 = 序號 : PA46 = 甲方 : PA47 = "" : BL1 = False : PA10 = "" : PA9 = "" : BL2 = False : BL3 = False : PA11 = "NTD" : PA48 = "1"
+        SQL_業務系統管理.SQL_合約新增()
+        Dim 編號 = PA
+        If 放行 Then
+            BL1 = True
+            SQL_業務系統管理.SQL_合約報價放行()
+        End If
+        conn.Close()
+        PA = "" : PA46 = "" : PA47 = ""
+    End Sub
+
+    ''' <summary>Runs 動作 on the form of type T as soon as it is shown (for screens opened with ShowDialog).</summary>
+    Private Shared Function 出現時(Of T As Form)(動作 As Action(Of T)) As Timer
+        Dim 計時 As New Timer With {.Interval = 300}
+        AddHandler 計時.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                If f IsNot Nothing Then
+                                    計時.Stop()
+                                    動作(f)
+                                End If
+                            End Sub
+        計時.Start()
+        Return 計時
+    End Function
+
+    Private Shared Sub 呼叫(表單 As Object, 名稱 As String, ParamArray 參數() As Object)
+        表單.GetType().GetMethod(名稱, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(表單, 參數)
+    End Sub
+
+    ''' <summary>The main window is not shown in tests, so MDI children stay hidden and PerformClick does nothing: the handler is called.</summary>
+    Private Shared Sub 按(表單 As Form, 按鈕 As Control)
+        呼叫(表單, 按鈕.Name & "_Click", 按鈕, EventArgs.Empty)
+    End Sub
+
+    Private Shared Function 列(格 As DataGridView, 欄 As String, 值 As String) As Integer
+        For i = 0 To 格.Rows.Count - 1
+            If 格(欄, i).Value.ToString = 值 Then Return i
+        Next
+        Return -1
+    End Function
+
+    Private Shared Function 讀欄(編號 As String, 欄 As String) As String
+        PA = 編號
+        SQL_業務系統管理.SQL_合約控制表讀取()
+        Dim 值 = If(dr.Read(), dr(欄).ToString, Nothing)
+        conn.Close()
+        PA = ""
+        Return 值
+    End Function
+
+    <Fact>
+    Public Sub 執行進度列出合約並修改合約編號()
+        登入()
+        PA = "PGS-PGA 261201-5" : SQL_業務系統管理.SQL_合約刪除()
+        建合約("PGA", "261201", "1")
+        建合約("PGA", "261202", "2")
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.合約執行進度
+            f.Show()
+            Application.DoEvents()
+            f.甲方_cb.SelectedItem = "PGA"
+            Assert.Equal(2, f.合約清單_dgv.Rows.Count)
+            Dim i = 列(f.合約清單_dgv, 表頭(134), "PGS-PGA 261201-1")
+            Assert.True(i >= 0)
+            呼叫(f, "合約清單_dgv_CellClick", f.合約清單_dgv, New DataGridViewCellEventArgs(0, i))
+            Using 出現時(Of 合約編號修改器)(Sub(d)
+                                           d.序號_tb.Text = "5"
+                                           d.確定_bt.PerformClick()
+                                       End Sub)
+                按(f, f.修改合約編號_bt)
+            End Using
+            Assert.Contains("合約編號修改完成", 攔截.全部)
+            Assert.True(列(f.合約清單_dgv, 表頭(134), "PGS-PGA 261201-5") >= 0)
+            Assert.Equal(-1, 列(f.合約清單_dgv, 表頭(134), "PGS-PGA 261201-1"))
+            f.Close()
+        End Using
+    End Sub
+
+End Class
