@@ -62,7 +62,7 @@ Public Class 合約結案控制表
         End If
         SQL_合約清單_結案用()
         da.Fill(dst)
-        合約控制表_dgv.DataSource = dst.Tables(0)
+        圖片清單綁定(合約控制表_dgv, dst.Tables(0))
         conn.Close()
         合約控制表_dgv.Columns(0).FillWeight = 120
         合約控制表_dgv.Columns(1).FillWeight = 250

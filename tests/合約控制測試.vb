@@ -89,4 +89,73 @@ Public Class 合約控制測試
         End Using
     End Sub
 
+    <Fact>
+    Public Sub 驗收控制表完成驗收並存備註()
+        登入()
+        For Each 序 In {"1", "2"}
+            建合約("PGB", "261101", 序)
+            PA = "PGS-PGB 261101-" & 序 : PA1 = "2026/12/01" : PA3 = ""
+            SQL_業務系統管理.SQL_控制表_驗收開始()
+            conn.Close()
+        Next
+        PA = ""
+        Using 攔截 As New 訊息攔截() With {.回答 = DialogResult.OK}
+            系統分區控制 = True
+            Dim f = 畫面.合約驗收控制表
+            f.Show()
+            f.合約編號1_cb.SelectedItem = "PGB"
+            Assert.Equal(2, f.驗收單_dgv.Rows.Count)
+            按(f, f.驗收完成_bt)
+            Assert.Contains("請先選擇要完成驗收的合約", 攔截.全部)
+            For Each 序 In {"1", "2"}
+                呼叫(f, "驗收單_dgv_CellClick", f.驗收單_dgv, New DataGridViewCellEventArgs(0, 列(f.驗收單_dgv, "合約編號", "PGS-PGB 261101-" & 序)))
+                f.保固_cb.Text = "12"
+                f.驗收完成_dtp.Value = New Date(2026, 12, 10)
+                f.備註_tb.Text = "驗收備註" & 序
+                按(f, f.驗收完成_bt)
+            Next
+            Assert.Contains("驗收回報完成", 攔截.全部)
+            f.Close()
+        End Using
+        Assert.Equal("True", 讀欄("PGS-PGB 261101-2", "驗收結果"))
+        Assert.Equal("2026/12/10", 讀欄("PGS-PGB 261101-1", "驗收完成日期"))
+        Assert.Equal("驗收備註2", 讀欄("PGS-PGB 261101-2", "驗收備註"))
+    End Sub
+
+    <Fact>
+    Public Sub 結案控制表存備註並列印完工結案單()
+        登入()
+        建合約("PGC", "261001", "1")
+        建合約("PGC", "261002", "2")
+        PA = "PGS-PGC 261001-1" : PA1 = "2026/10/20" : PA2 = "1" : PA3 = "" : PA4 = "12" : PA5 = "90"
+        SQL_業務系統管理.SQL_控制表_驗收修改2()
+        conn.Close()
+        PA = ""
+        Dim 輸出 = IO.Path.Combine(IO.Path.GetTempPath(), "w8結案" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("SELDAVIK_EXCEL_OUT", 輸出)
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.合約結案控制表
+            f.Show()
+            f.合約編號1_cb.SelectedItem = "PGC"
+            Assert.Equal(2, f.合約控制表_dgv.Rows.Count)
+            Dim i = 列(f.合約控制表_dgv, "合約編號", "PGS-PGC 261001-1")
+            Assert.Equal("2027/10/20", f.合約控制表_dgv("保固到期日", i).Value.ToString)
+            呼叫(f, "合約控制表_dgv_CellClick", f.合約控制表_dgv, New DataGridViewCellEventArgs(0, i))
+            f.備註_tb.Text = "保固款已請"
+            按(f, f.備註存檔_bt)
+            Assert.Contains("備註存檔完成", 攔截.全部)
+            呼叫(f, "合約控制表_dgv_CellClick", f.合約控制表_dgv, New DataGridViewCellEventArgs(0, 列(f.合約控制表_dgv, "合約編號", "PGS-PGC 261002-2")))
+            按(f, f.完工結案單_bt)
+            Assert.Contains("無法列印完工結案單", 攔截.全部)
+            呼叫(f, "合約控制表_dgv_CellClick", f.合約控制表_dgv, New DataGridViewCellEventArgs(0, 列(f.合約控制表_dgv, "合約編號", "PGS-PGC 261001-1")))
+            按(f, f.完工結案單_bt)
+            Assert.Contains("列印完成", 攔截.全部)
+            f.Close()
+        End Using
+        Assert.Equal("保固款已請", 讀欄("PGS-PGC 261001-1", "結案備註"))
+        Dim 表 = IO.File.ReadAllText(IO.Directory.GetFiles(輸出).Single(Function(x) x.Contains("完工結案單")))
+        Assert.Contains("PGS-PGC 261001-1", 表)
+        Assert.Contains("以於 2027/10/20 完成 12 個月保固", 表)
+    End Sub
+
 End Class
