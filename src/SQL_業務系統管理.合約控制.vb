@@ -68,4 +68,13 @@ Partial Module SQL_業務系統管理
         cmd.Parameters.Clear()
     End Sub
 
+    '合約文件簽回存檔：刪除一張簽回圖片 (PA1 合約，PA2 階段，PA3 文件號)
+    Friend Sub SQL_合約清單_簽回存檔_圖片刪除()
+        Call ConnOpen_工程SQL()
+        SQL1 = "DELETE FROM 合約簽回圖庫 WHERE 合約編號 = @PA1 AND 文件類別 = @PA2 AND 文件號 = @PA3"
+        參數組("@PA1", PA1, "@PA2", PA2, "@PA3", PA3)
+        Call CmdSet_For_dr()
+        cmd.Parameters.Clear()
+    End Sub
+
 End Module

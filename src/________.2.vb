@@ -96,7 +96,7 @@ Partial Public Class 合約文件簽回存檔
         SQL_連線字串.SQL_連線字串_圖片資料庫()
         SQL_業務系統管理.SQL_合約清單_簽回存檔_圖片清單()
         da.Fill(mySet)
-        圖片清單1_dgv.DataSource = mySet.Tables(0)
+        圖片清單綁定(圖片清單1_dgv, mySet.Tables(0))
         conn.Close()
         圖片清單1_dgv.Columns(0).ReadOnly = True
 
@@ -162,7 +162,7 @@ Partial Public Class 合約文件簽回存檔
         SQL_連線字串.SQL_連線字串_圖片資料庫()
         SQL_業務系統管理.SQL_合約清單_簽回存檔_圖片清單()
         da.Fill(mySet)
-        圖片清單2_dgv.DataSource = mySet.Tables(0)
+        圖片清單綁定(圖片清單2_dgv, mySet.Tables(0))
         conn.Close()
         圖片清單2_dgv.Columns(0).ReadOnly = True
 

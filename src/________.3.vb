@@ -85,7 +85,7 @@ Partial Public Class 合約文件簽回存檔
         SQL_合約清單_簽回存檔_圖片清單()
         da.Fill(d)
 
-        圖片清單3_dgv.DataSource = d.Tables(0)
+        圖片清單綁定(圖片清單3_dgv, d.Tables(0))
         '關閉連線
         conn.Close()
         '設定不能改變欄位內容
@@ -168,7 +168,7 @@ Partial Public Class 合約文件簽回存檔
         SQL_合約清單_簽回存檔_圖片清單()
         da.Fill(d)
 
-        圖片清單4_dgv.DataSource = d.Tables(0)
+        圖片清單綁定(圖片清單4_dgv, d.Tables(0))
         '關閉連線
         conn.Close()
         '設定不能改變欄位內容
@@ -249,7 +249,7 @@ Partial Public Class 合約文件簽回存檔
         SQL_合約清單_簽回存檔_圖片清單()
         da.Fill(d)
 
-        圖片清單5_dgv.DataSource = d.Tables(0)
+        圖片清單綁定(圖片清單5_dgv, d.Tables(0))
         '關閉連線
         conn.Close()
         '設定不能改變欄位內容
@@ -330,7 +330,7 @@ Partial Public Class 合約文件簽回存檔
         SQL_合約清單_簽回存檔_圖片清單()
         da.Fill(d)
 
-        圖片清單6_dgv.DataSource = d.Tables(0)
+        圖片清單綁定(圖片清單6_dgv, d.Tables(0))
         '關閉連線
         conn.Close()
         '設定不能改變欄位內容
@@ -435,6 +435,7 @@ Partial Public Class 合約文件簽回存檔
         本機_wb.Navigate(My.Computer.FileSystem.SpecialDirectories.Desktop)              '設定為「桌面」
         ' Target1 is the FTP folder on which the upload check and the delete both build their file
         ' URLs. The trailing slash lets the file name be appended directly.
+        FTP資料夾讀取()
         Target1 = Target & AA(1) & "/"
         伺服器_wb.Url = New Uri(Target1)
 

@@ -1,511 +1,147 @@
 Partial Class 合約文件簽回存檔
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Left: the contract list. Right: the contract fields and two tabs holding the six stage lists
+    ''' (報價, 合約, 請款 on the first tab; 驗收, 保固, 其他 on the second), each with its rotate and flip
+    ''' buttons and picture. 視窗2_pl is the floating upload window (local and FTP folders, stage choice,
+    ''' file name) that 總表編輯_bt opens.
+    ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.驗收簽回_ch = New System.Windows.Forms.CheckBox()
-        Me.請款簽回_ch = New System.Windows.Forms.CheckBox()
-        Me.合約簽回_ch = New System.Windows.Forms.CheckBox()
-        Me.報價簽回_ch = New System.Windows.Forms.CheckBox()
-        Me.圖檔入系統_bt = New System.Windows.Forms.Button()
-        Me.伺服器FTP文件夾_lb = New System.Windows.Forms.Label()
-        Me.檔案路徑_tb = New System.Windows.Forms.TextBox()
-        Me.副檔名_tb = New System.Windows.Forms.TextBox()
-        Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.檔案名稱_tb = New System.Windows.Forms.TextBox()
-        Me.伺服器_wb = New System.Windows.Forms.WebBrowser()
-        Me.電腦_lb = New System.Windows.Forms.Label()
-        Me.本機_wb = New System.Windows.Forms.WebBrowser()
-        Me.讀取資料夾路徑_bt = New System.Windows.Forms.Button()
-        Me.其他文件_ch = New System.Windows.Forms.CheckBox()
-        Me.保固簽回_ch = New System.Windows.Forms.CheckBox()
-        Me.圖庫清單_dgv = New System.Windows.Forms.DataGridView()
-        Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.合約_dgv = New System.Windows.Forms.DataGridView()
-        Me.簽回檔圖庫_tb = New System.Windows.Forms.TextBox()
-        Me.刪除圖片_bt = New System.Windows.Forms.Button()
-        Me.文件號_tb = New System.Windows.Forms.TextBox()
-        Me.導成圖片_bt = New System.Windows.Forms.Button()
-        Me.總表編輯_bt = New System.Windows.Forms.Button()
-        Me.客戶名稱_tb = New System.Windows.Forms.ComboBox()
-        Me.Label7 = New System.Windows.Forms.Label()
-        Me.Label375 = New System.Windows.Forms.Label()
-        Me.工程名稱_中_tb = New System.Windows.Forms.TextBox()
-        Me.工程名稱_英_tb = New System.Windows.Forms.TextBox()
-        Me.Label378 = New System.Windows.Forms.Label()
-        Me.關鍵字搜尋_tb = New System.Windows.Forms.TextBox()
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.查詢_bt = New System.Windows.Forms.Button()
-        Me.合約編號_tb = New System.Windows.Forms.TextBox()
-        Me.合約編號1_cb = New System.Windows.Forms.ComboBox()
-        Me.Label372 = New System.Windows.Forms.Label()
-        Me.Label11 = New System.Windows.Forms.Label()
-        Me.縮放2_bt = New System.Windows.Forms.Button()
-        Me.Label9 = New System.Windows.Forms.Label()
-        Me.Label8 = New System.Windows.Forms.Label()
-        Me.階段_tb = New System.Windows.Forms.TextBox()
-        Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.視窗2_pl = New System.Windows.Forms.Panel()
-        Me.日報表編輯_lb = New System.Windows.Forms.Label()
-        Me.CanceL2_bt = New System.Windows.Forms.Button()
-        Me.TabControl1 = New System.Windows.Forms.TabControl()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.逆時鐘90度旋轉3_bt = New System.Windows.Forms.Button()
-        Me.水平翻轉3_bt = New System.Windows.Forms.Button()
-        Me.順時鐘90度旋轉3_bt = New System.Windows.Forms.Button()
-        Me.垂直翻轉3_bt = New System.Windows.Forms.Button()
-        Me.圖片清單3_dgv = New System.Windows.Forms.DataGridView()
-        Me.圖片3_pb = New System.Windows.Forms.PictureBox()
-        Me.垂直翻轉2_bt = New System.Windows.Forms.Button()
-        Me.水平翻轉2_bt = New System.Windows.Forms.Button()
-        Me.逆時鐘90度旋轉2_bt = New System.Windows.Forms.Button()
-        Me.順時鐘90度旋轉2_bt = New System.Windows.Forms.Button()
-        Me.圖片清單2_dgv = New System.Windows.Forms.DataGridView()
-        Me.圖片2_pb = New System.Windows.Forms.PictureBox()
-        Me.垂直翻轉1_bt = New System.Windows.Forms.Button()
-        Me.水平翻轉1_bt = New System.Windows.Forms.Button()
-        Me.逆時鐘90度旋轉1_bt = New System.Windows.Forms.Button()
-        Me.順時鐘90度旋轉1_bt = New System.Windows.Forms.Button()
-        Me.圖片清單1_dgv = New System.Windows.Forms.DataGridView()
-        Me.圖片1_pb = New System.Windows.Forms.PictureBox()
-        Me.Label10 = New System.Windows.Forms.Label()
-        Me.圖片6_pb = New System.Windows.Forms.PictureBox()
-        Me.圖片清單6_dgv = New System.Windows.Forms.DataGridView()
-        Me.順時鐘90度旋轉6_bt = New System.Windows.Forms.Button()
-        Me.逆時鐘90度旋轉6_bt = New System.Windows.Forms.Button()
-        Me.水平翻轉6_bt = New System.Windows.Forms.Button()
-        Me.垂直翻轉6_bt = New System.Windows.Forms.Button()
-        Me.Label4 = New System.Windows.Forms.Label()
-        Me.Label5 = New System.Windows.Forms.Label()
-        Me.圖片4_pb = New System.Windows.Forms.PictureBox()
-        Me.圖片清單4_dgv = New System.Windows.Forms.DataGridView()
-        Me.順時鐘90度旋轉4_bt = New System.Windows.Forms.Button()
-        Me.逆時鐘90度旋轉4_bt = New System.Windows.Forms.Button()
-        Me.水平翻轉4_bt = New System.Windows.Forms.Button()
-        Me.垂直翻轉4_bt = New System.Windows.Forms.Button()
-        Me.圖片5_pb = New System.Windows.Forms.PictureBox()
-        Me.圖片清單5_dgv = New System.Windows.Forms.DataGridView()
-        Me.順時鐘90度旋轉5_bt = New System.Windows.Forms.Button()
-        Me.逆時鐘90度旋轉5_bt = New System.Windows.Forms.Button()
-        Me.水平翻轉5_bt = New System.Windows.Forms.Button()
-        Me.垂直翻轉5_bt = New System.Windows.Forms.Button()
-        Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
-        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.驗收簽回_ch = New CheckBox() : Me.請款簽回_ch = New CheckBox() : Me.合約簽回_ch = New CheckBox()
+        Me.報價簽回_ch = New CheckBox() : Me.保固簽回_ch = New CheckBox() : Me.其他文件_ch = New CheckBox()
+        Me.圖檔入系統_bt = New Button() : Me.伺服器FTP文件夾_lb = New Label() : Me.檔案路徑_tb = New TextBox()
+        Me.副檔名_tb = New TextBox() : Me.Panel3 = New Panel() : Me.檔案名稱_tb = New TextBox()
+        Me.伺服器_wb = New WebBrowser() : Me.電腦_lb = New Label() : Me.本機_wb = New WebBrowser()
+        Me.讀取資料夾路徑_bt = New Button() : Me.圖庫清單_dgv = New DataGridView() : Me.Panel1 = New Panel()
+        Me.合約_dgv = New DataGridView() : Me.簽回檔圖庫_tb = New TextBox() : Me.刪除圖片_bt = New Button()
+        Me.文件號_tb = New TextBox() : Me.導成圖片_bt = New Button() : Me.總表編輯_bt = New Button()
+        Me.客戶名稱_tb = New ComboBox() : Me.Label7 = New Label() : Me.Label375 = New Label()
+        Me.工程名稱_中_tb = New TextBox() : Me.工程名稱_英_tb = New TextBox() : Me.Label378 = New Label()
+        Me.關鍵字搜尋_tb = New TextBox() : Me.Label6 = New Label() : Me.查詢_bt = New Button()
+        Me.合約編號_tb = New TextBox() : Me.合約編號1_cb = New ComboBox() : Me.Label372 = New Label()
+        Me.Label11 = New Label() : Me.縮放2_bt = New Button() : Me.Label9 = New Label() : Me.Label8 = New Label()
+        Me.階段_tb = New TextBox() : Me.Panel2 = New Panel() : Me.視窗2_pl = New Panel()
+        Me.日報表編輯_lb = New Label() : Me.CanceL2_bt = New Button() : Me.TabControl1 = New TabControl()
+        Me.TabPage1 = New TabPage() : Me.TabPage2 = New TabPage()
+        Me.Label1 = New Label() : Me.Label2 = New Label() : Me.Label3 = New Label()
+        Me.Label4 = New Label() : Me.Label5 = New Label() : Me.Label10 = New Label()
+        Me.圖片1_pb = New PictureBox() : Me.圖片2_pb = New PictureBox() : Me.圖片3_pb = New PictureBox()
+        Me.圖片4_pb = New PictureBox() : Me.圖片5_pb = New PictureBox() : Me.圖片6_pb = New PictureBox()
+        Me.圖片清單1_dgv = New DataGridView() : Me.圖片清單2_dgv = New DataGridView() : Me.圖片清單3_dgv = New DataGridView()
+        Me.圖片清單4_dgv = New DataGridView() : Me.圖片清單5_dgv = New DataGridView() : Me.圖片清單6_dgv = New DataGridView()
+        Me.順時鐘90度旋轉1_bt = New Button() : Me.逆時鐘90度旋轉1_bt = New Button() : Me.水平翻轉1_bt = New Button() : Me.垂直翻轉1_bt = New Button()
+        Me.順時鐘90度旋轉2_bt = New Button() : Me.逆時鐘90度旋轉2_bt = New Button() : Me.水平翻轉2_bt = New Button() : Me.垂直翻轉2_bt = New Button()
+        Me.順時鐘90度旋轉3_bt = New Button() : Me.逆時鐘90度旋轉3_bt = New Button() : Me.水平翻轉3_bt = New Button() : Me.垂直翻轉3_bt = New Button()
+        Me.順時鐘90度旋轉4_bt = New Button() : Me.逆時鐘90度旋轉4_bt = New Button() : Me.水平翻轉4_bt = New Button() : Me.垂直翻轉4_bt = New Button()
+        Me.順時鐘90度旋轉5_bt = New Button() : Me.逆時鐘90度旋轉5_bt = New Button() : Me.水平翻轉5_bt = New Button() : Me.垂直翻轉5_bt = New Button()
+        Me.順時鐘90度旋轉6_bt = New Button() : Me.逆時鐘90度旋轉6_bt = New Button() : Me.水平翻轉6_bt = New Button() : Me.垂直翻轉6_bt = New Button()
+        Me.FolderBrowserDialog1 = New FolderBrowserDialog()
+        Me.SaveFileDialog1 = New SaveFileDialog()
         Me.SuspendLayout()
-        Me.驗收簽回_ch.Name = "驗收簽回_ch"
-        Me.驗收簽回_ch.Text = "驗收簽回"
-        Me.驗收簽回_ch.AutoSize = True
-        Me.驗收簽回_ch.Location = New System.Drawing.Point(12, 12)
-        Me.Controls.Add(Me.驗收簽回_ch)
-        Me.請款簽回_ch.Name = "請款簽回_ch"
-        Me.請款簽回_ch.Text = "請款簽回"
-        Me.請款簽回_ch.AutoSize = True
-        Me.請款簽回_ch.Location = New System.Drawing.Point(100, 12)
-        Me.Controls.Add(Me.請款簽回_ch)
-        Me.合約簽回_ch.Name = "合約簽回_ch"
-        Me.合約簽回_ch.Text = "合約簽回"
-        Me.合約簽回_ch.AutoSize = True
-        Me.合約簽回_ch.Location = New System.Drawing.Point(188, 12)
-        Me.Controls.Add(Me.合約簽回_ch)
-        Me.報價簽回_ch.Name = "報價簽回_ch"
-        Me.報價簽回_ch.Text = "報價簽回"
-        Me.報價簽回_ch.AutoSize = True
-        Me.報價簽回_ch.Location = New System.Drawing.Point(276, 12)
-        Me.Controls.Add(Me.報價簽回_ch)
-        Me.圖檔入系統_bt.Name = "圖檔入系統_bt"
-        Me.圖檔入系統_bt.Text = "圖檔入系統"
-        Me.圖檔入系統_bt.Size = New System.Drawing.Size(110, 28)
-        Me.圖檔入系統_bt.Location = New System.Drawing.Point(364, 12)
-        Me.Controls.Add(Me.圖檔入系統_bt)
-        Me.伺服器FTP文件夾_lb.Name = "伺服器FTP文件夾_lb"
-        Me.伺服器FTP文件夾_lb.Text = "伺服器FTP文件夾"
-        Me.伺服器FTP文件夾_lb.AutoSize = True
-        Me.伺服器FTP文件夾_lb.Location = New System.Drawing.Point(482, 12)
-        Me.Controls.Add(Me.伺服器FTP文件夾_lb)
-        Me.檔案路徑_tb.Name = "檔案路徑_tb"
-        Me.檔案路徑_tb.Size = New System.Drawing.Size(120, 23)
-        Me.檔案路徑_tb.Location = New System.Drawing.Point(640, 12)
-        Me.Controls.Add(Me.檔案路徑_tb)
-        Me.副檔名_tb.Name = "副檔名_tb"
-        Me.副檔名_tb.Size = New System.Drawing.Size(120, 23)
-        Me.副檔名_tb.Location = New System.Drawing.Point(768, 12)
-        Me.Controls.Add(Me.副檔名_tb)
-        Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(200, 60)
-        Me.Panel3.Location = New System.Drawing.Point(896, 12)
-        Me.Controls.Add(Me.Panel3)
-        Me.檔案名稱_tb.Name = "檔案名稱_tb"
-        Me.檔案名稱_tb.Size = New System.Drawing.Size(120, 23)
-        Me.檔案名稱_tb.Location = New System.Drawing.Point(1104, 12)
-        Me.Controls.Add(Me.檔案名稱_tb)
-        Me.伺服器_wb.Name = "伺服器_wb"
-        Me.伺服器_wb.Size = New System.Drawing.Size(300, 200)
-        Me.伺服器_wb.Location = New System.Drawing.Point(12, 78)
-        Me.Controls.Add(Me.伺服器_wb)
-        Me.電腦_lb.Name = "電腦_lb"
-        Me.電腦_lb.Text = "電腦"
-        Me.電腦_lb.AutoSize = True
-        Me.電腦_lb.Location = New System.Drawing.Point(320, 78)
-        Me.Controls.Add(Me.電腦_lb)
-        Me.本機_wb.Name = "本機_wb"
-        Me.本機_wb.Size = New System.Drawing.Size(300, 200)
-        Me.本機_wb.Location = New System.Drawing.Point(388, 78)
-        Me.Controls.Add(Me.本機_wb)
-        Me.讀取資料夾路徑_bt.Name = "讀取資料夾路徑_bt"
-        Me.讀取資料夾路徑_bt.Text = "讀取資料夾路徑"
-        Me.讀取資料夾路徑_bt.Size = New System.Drawing.Size(110, 28)
-        Me.讀取資料夾路徑_bt.Location = New System.Drawing.Point(696, 78)
-        Me.Controls.Add(Me.讀取資料夾路徑_bt)
-        Me.其他文件_ch.Name = "其他文件_ch"
-        Me.其他文件_ch.Text = "其他文件"
-        Me.其他文件_ch.AutoSize = True
-        Me.其他文件_ch.Location = New System.Drawing.Point(814, 78)
-        Me.Controls.Add(Me.其他文件_ch)
-        Me.保固簽回_ch.Name = "保固簽回_ch"
-        Me.保固簽回_ch.Text = "保固簽回"
-        Me.保固簽回_ch.AutoSize = True
-        Me.保固簽回_ch.Location = New System.Drawing.Point(902, 78)
-        Me.Controls.Add(Me.保固簽回_ch)
-        Me.圖庫清單_dgv.Name = "圖庫清單_dgv"
-        Me.圖庫清單_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.圖庫清單_dgv.Location = New System.Drawing.Point(12, 284)
-        Me.Controls.Add(Me.圖庫清單_dgv)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(200, 60)
-        Me.Panel1.Location = New System.Drawing.Point(580, 284)
-        Me.Controls.Add(Me.Panel1)
-        Me.合約_dgv.Name = "合約_dgv"
-        Me.合約_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.合約_dgv.Location = New System.Drawing.Point(12, 510)
-        Me.Controls.Add(Me.合約_dgv)
-        Me.簽回檔圖庫_tb.Name = "簽回檔圖庫_tb"
-        Me.簽回檔圖庫_tb.Size = New System.Drawing.Size(120, 23)
-        Me.簽回檔圖庫_tb.Location = New System.Drawing.Point(580, 510)
-        Me.Controls.Add(Me.簽回檔圖庫_tb)
-        Me.刪除圖片_bt.Name = "刪除圖片_bt"
-        Me.刪除圖片_bt.Text = "刪除圖片"
-        Me.刪除圖片_bt.Size = New System.Drawing.Size(110, 28)
-        Me.刪除圖片_bt.Location = New System.Drawing.Point(708, 510)
-        Me.Controls.Add(Me.刪除圖片_bt)
-        Me.文件號_tb.Name = "文件號_tb"
-        Me.文件號_tb.Size = New System.Drawing.Size(120, 23)
-        Me.文件號_tb.Location = New System.Drawing.Point(826, 510)
-        Me.Controls.Add(Me.文件號_tb)
-        Me.導成圖片_bt.Name = "導成圖片_bt"
-        Me.導成圖片_bt.Text = "導成圖片"
-        Me.導成圖片_bt.Size = New System.Drawing.Size(110, 28)
-        Me.導成圖片_bt.Location = New System.Drawing.Point(954, 510)
-        Me.Controls.Add(Me.導成圖片_bt)
-        Me.總表編輯_bt.Name = "總表編輯_bt"
-        Me.總表編輯_bt.Text = "總表編輯"
-        Me.總表編輯_bt.Size = New System.Drawing.Size(110, 28)
-        Me.總表編輯_bt.Location = New System.Drawing.Point(1072, 510)
-        Me.Controls.Add(Me.總表編輯_bt)
-        Me.客戶名稱_tb.Name = "客戶名稱_tb"
-        Me.客戶名稱_tb.Size = New System.Drawing.Size(140, 23)
-        Me.客戶名稱_tb.Location = New System.Drawing.Point(12, 736)
-        Me.Controls.Add(Me.客戶名稱_tb)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Text = "Label7"
-        Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(160, 736)
-        Me.Controls.Add(Me.Label7)
-        Me.Label375.Name = "Label375"
-        Me.Label375.Text = "Label375"
-        Me.Label375.AutoSize = True
-        Me.Label375.Location = New System.Drawing.Point(276, 736)
-        Me.Controls.Add(Me.Label375)
-        Me.工程名稱_中_tb.Name = "工程名稱_中_tb"
-        Me.工程名稱_中_tb.Size = New System.Drawing.Size(120, 23)
-        Me.工程名稱_中_tb.Location = New System.Drawing.Point(420, 736)
-        Me.Controls.Add(Me.工程名稱_中_tb)
-        Me.工程名稱_英_tb.Name = "工程名稱_英_tb"
-        Me.工程名稱_英_tb.Size = New System.Drawing.Size(120, 23)
-        Me.工程名稱_英_tb.Location = New System.Drawing.Point(548, 736)
-        Me.Controls.Add(Me.工程名稱_英_tb)
-        Me.Label378.Name = "Label378"
-        Me.Label378.Text = "Label378"
-        Me.Label378.AutoSize = True
-        Me.Label378.Location = New System.Drawing.Point(676, 736)
-        Me.Controls.Add(Me.Label378)
-        Me.關鍵字搜尋_tb.Name = "關鍵字搜尋_tb"
-        Me.關鍵字搜尋_tb.Size = New System.Drawing.Size(120, 23)
-        Me.關鍵字搜尋_tb.Location = New System.Drawing.Point(820, 736)
-        Me.Controls.Add(Me.關鍵字搜尋_tb)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Text = "Label6"
-        Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(948, 736)
-        Me.Controls.Add(Me.Label6)
-        Me.查詢_bt.Name = "查詢_bt"
-        Me.查詢_bt.Text = "查詢"
-        Me.查詢_bt.Size = New System.Drawing.Size(110, 28)
-        Me.查詢_bt.Location = New System.Drawing.Point(1064, 736)
-        Me.Controls.Add(Me.查詢_bt)
-        Me.合約編號_tb.Name = "合約編號_tb"
-        Me.合約編號_tb.Size = New System.Drawing.Size(120, 23)
-        Me.合約編號_tb.Location = New System.Drawing.Point(12, 770)
-        Me.Controls.Add(Me.合約編號_tb)
-        Me.合約編號1_cb.Name = "合約編號1_cb"
-        Me.合約編號1_cb.Size = New System.Drawing.Size(140, 23)
-        Me.合約編號1_cb.Location = New System.Drawing.Point(140, 770)
-        Me.Controls.Add(Me.合約編號1_cb)
-        Me.Label372.Name = "Label372"
-        Me.Label372.Text = "Label372"
-        Me.Label372.AutoSize = True
-        Me.Label372.Location = New System.Drawing.Point(288, 770)
-        Me.Controls.Add(Me.Label372)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Text = "Label11"
-        Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(432, 770)
-        Me.Controls.Add(Me.Label11)
-        Me.縮放2_bt.Name = "縮放2_bt"
-        Me.縮放2_bt.Text = "縮放2"
-        Me.縮放2_bt.Size = New System.Drawing.Size(110, 28)
-        Me.縮放2_bt.Location = New System.Drawing.Point(562, 770)
-        Me.Controls.Add(Me.縮放2_bt)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Text = "Label9"
-        Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(680, 770)
-        Me.Controls.Add(Me.Label9)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Text = "Label8"
-        Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(796, 770)
-        Me.Controls.Add(Me.Label8)
-        Me.階段_tb.Name = "階段_tb"
-        Me.階段_tb.Size = New System.Drawing.Size(120, 23)
-        Me.階段_tb.Location = New System.Drawing.Point(912, 770)
-        Me.Controls.Add(Me.階段_tb)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(200, 60)
-        Me.Panel2.Location = New System.Drawing.Point(1040, 770)
-        Me.Controls.Add(Me.Panel2)
-        Me.視窗2_pl.Name = "視窗2_pl"
-        Me.視窗2_pl.Size = New System.Drawing.Size(200, 60)
-        Me.視窗2_pl.Location = New System.Drawing.Point(12, 836)
-        Me.Controls.Add(Me.視窗2_pl)
-        Me.日報表編輯_lb.Name = "日報表編輯_lb"
-        Me.日報表編輯_lb.Text = "日報表編輯"
-        Me.日報表編輯_lb.AutoSize = True
-        Me.日報表編輯_lb.Location = New System.Drawing.Point(220, 836)
-        Me.Controls.Add(Me.日報表編輯_lb)
-        Me.CanceL2_bt.Name = "CanceL2_bt"
-        Me.CanceL2_bt.Text = "CanceL2"
-        Me.CanceL2_bt.Size = New System.Drawing.Size(110, 28)
-        Me.CanceL2_bt.Location = New System.Drawing.Point(322, 836)
-        Me.Controls.Add(Me.CanceL2_bt)
-        Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.Size = New System.Drawing.Size(560, 260)
-        Me.TabControl1.Location = New System.Drawing.Point(440, 836)
-        Me.Controls.Add(Me.TabControl1)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Label1"
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(1008, 836)
-        Me.Controls.Add(Me.Label1)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Text = "Label2"
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(1124, 836)
-        Me.Controls.Add(Me.Label2)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Label3"
-        Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(12, 1102)
-        Me.Controls.Add(Me.Label3)
-        Me.逆時鐘90度旋轉3_bt.Name = "逆時鐘90度旋轉3_bt"
-        Me.逆時鐘90度旋轉3_bt.Text = "逆時鐘90度旋轉3"
-        Me.逆時鐘90度旋轉3_bt.Size = New System.Drawing.Size(110, 28)
-        Me.逆時鐘90度旋轉3_bt.Location = New System.Drawing.Point(128, 1102)
-        Me.Controls.Add(Me.逆時鐘90度旋轉3_bt)
-        Me.水平翻轉3_bt.Name = "水平翻轉3_bt"
-        Me.水平翻轉3_bt.Text = "水平翻轉3"
-        Me.水平翻轉3_bt.Size = New System.Drawing.Size(110, 28)
-        Me.水平翻轉3_bt.Location = New System.Drawing.Point(246, 1102)
-        Me.Controls.Add(Me.水平翻轉3_bt)
-        Me.順時鐘90度旋轉3_bt.Name = "順時鐘90度旋轉3_bt"
-        Me.順時鐘90度旋轉3_bt.Text = "順時鐘90度旋轉3"
-        Me.順時鐘90度旋轉3_bt.Size = New System.Drawing.Size(110, 28)
-        Me.順時鐘90度旋轉3_bt.Location = New System.Drawing.Point(364, 1102)
-        Me.Controls.Add(Me.順時鐘90度旋轉3_bt)
-        Me.垂直翻轉3_bt.Name = "垂直翻轉3_bt"
-        Me.垂直翻轉3_bt.Text = "垂直翻轉3"
-        Me.垂直翻轉3_bt.Size = New System.Drawing.Size(110, 28)
-        Me.垂直翻轉3_bt.Location = New System.Drawing.Point(482, 1102)
-        Me.Controls.Add(Me.垂直翻轉3_bt)
-        Me.圖片清單3_dgv.Name = "圖片清單3_dgv"
-        Me.圖片清單3_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.圖片清單3_dgv.Location = New System.Drawing.Point(600, 1102)
-        Me.Controls.Add(Me.圖片清單3_dgv)
-        Me.圖片3_pb.Name = "圖片3_pb"
-        Me.圖片3_pb.Size = New System.Drawing.Size(160, 120)
-        Me.圖片3_pb.Location = New System.Drawing.Point(12, 1328)
-        Me.Controls.Add(Me.圖片3_pb)
-        Me.垂直翻轉2_bt.Name = "垂直翻轉2_bt"
-        Me.垂直翻轉2_bt.Text = "垂直翻轉2"
-        Me.垂直翻轉2_bt.Size = New System.Drawing.Size(110, 28)
-        Me.垂直翻轉2_bt.Location = New System.Drawing.Point(180, 1328)
-        Me.Controls.Add(Me.垂直翻轉2_bt)
-        Me.水平翻轉2_bt.Name = "水平翻轉2_bt"
-        Me.水平翻轉2_bt.Text = "水平翻轉2"
-        Me.水平翻轉2_bt.Size = New System.Drawing.Size(110, 28)
-        Me.水平翻轉2_bt.Location = New System.Drawing.Point(298, 1328)
-        Me.Controls.Add(Me.水平翻轉2_bt)
-        Me.逆時鐘90度旋轉2_bt.Name = "逆時鐘90度旋轉2_bt"
-        Me.逆時鐘90度旋轉2_bt.Text = "逆時鐘90度旋轉2"
-        Me.逆時鐘90度旋轉2_bt.Size = New System.Drawing.Size(110, 28)
-        Me.逆時鐘90度旋轉2_bt.Location = New System.Drawing.Point(416, 1328)
-        Me.Controls.Add(Me.逆時鐘90度旋轉2_bt)
-        Me.順時鐘90度旋轉2_bt.Name = "順時鐘90度旋轉2_bt"
-        Me.順時鐘90度旋轉2_bt.Text = "順時鐘90度旋轉2"
-        Me.順時鐘90度旋轉2_bt.Size = New System.Drawing.Size(110, 28)
-        Me.順時鐘90度旋轉2_bt.Location = New System.Drawing.Point(534, 1328)
-        Me.Controls.Add(Me.順時鐘90度旋轉2_bt)
-        Me.圖片清單2_dgv.Name = "圖片清單2_dgv"
-        Me.圖片清單2_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.圖片清單2_dgv.Location = New System.Drawing.Point(652, 1328)
-        Me.Controls.Add(Me.圖片清單2_dgv)
-        Me.圖片2_pb.Name = "圖片2_pb"
-        Me.圖片2_pb.Size = New System.Drawing.Size(160, 120)
-        Me.圖片2_pb.Location = New System.Drawing.Point(12, 1554)
-        Me.Controls.Add(Me.圖片2_pb)
-        Me.垂直翻轉1_bt.Name = "垂直翻轉1_bt"
-        Me.垂直翻轉1_bt.Text = "垂直翻轉1"
-        Me.垂直翻轉1_bt.Size = New System.Drawing.Size(110, 28)
-        Me.垂直翻轉1_bt.Location = New System.Drawing.Point(180, 1554)
-        Me.Controls.Add(Me.垂直翻轉1_bt)
-        Me.水平翻轉1_bt.Name = "水平翻轉1_bt"
-        Me.水平翻轉1_bt.Text = "水平翻轉1"
-        Me.水平翻轉1_bt.Size = New System.Drawing.Size(110, 28)
-        Me.水平翻轉1_bt.Location = New System.Drawing.Point(298, 1554)
-        Me.Controls.Add(Me.水平翻轉1_bt)
-        Me.逆時鐘90度旋轉1_bt.Name = "逆時鐘90度旋轉1_bt"
-        Me.逆時鐘90度旋轉1_bt.Text = "逆時鐘90度旋轉1"
-        Me.逆時鐘90度旋轉1_bt.Size = New System.Drawing.Size(110, 28)
-        Me.逆時鐘90度旋轉1_bt.Location = New System.Drawing.Point(416, 1554)
-        Me.Controls.Add(Me.逆時鐘90度旋轉1_bt)
-        Me.順時鐘90度旋轉1_bt.Name = "順時鐘90度旋轉1_bt"
-        Me.順時鐘90度旋轉1_bt.Text = "順時鐘90度旋轉1"
-        Me.順時鐘90度旋轉1_bt.Size = New System.Drawing.Size(110, 28)
-        Me.順時鐘90度旋轉1_bt.Location = New System.Drawing.Point(534, 1554)
-        Me.Controls.Add(Me.順時鐘90度旋轉1_bt)
-        Me.圖片清單1_dgv.Name = "圖片清單1_dgv"
-        Me.圖片清單1_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.圖片清單1_dgv.Location = New System.Drawing.Point(652, 1554)
-        Me.Controls.Add(Me.圖片清單1_dgv)
-        Me.圖片1_pb.Name = "圖片1_pb"
-        Me.圖片1_pb.Size = New System.Drawing.Size(160, 120)
-        Me.圖片1_pb.Location = New System.Drawing.Point(12, 1780)
-        Me.Controls.Add(Me.圖片1_pb)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Text = "Label10"
-        Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(180, 1780)
-        Me.Controls.Add(Me.Label10)
-        Me.圖片6_pb.Name = "圖片6_pb"
-        Me.圖片6_pb.Size = New System.Drawing.Size(160, 120)
-        Me.圖片6_pb.Location = New System.Drawing.Point(310, 1780)
-        Me.Controls.Add(Me.圖片6_pb)
-        Me.圖片清單6_dgv.Name = "圖片清單6_dgv"
-        Me.圖片清單6_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.圖片清單6_dgv.Location = New System.Drawing.Point(478, 1780)
-        Me.Controls.Add(Me.圖片清單6_dgv)
-        Me.順時鐘90度旋轉6_bt.Name = "順時鐘90度旋轉6_bt"
-        Me.順時鐘90度旋轉6_bt.Text = "順時鐘90度旋轉6"
-        Me.順時鐘90度旋轉6_bt.Size = New System.Drawing.Size(110, 28)
-        Me.順時鐘90度旋轉6_bt.Location = New System.Drawing.Point(1046, 1780)
-        Me.Controls.Add(Me.順時鐘90度旋轉6_bt)
-        Me.逆時鐘90度旋轉6_bt.Name = "逆時鐘90度旋轉6_bt"
-        Me.逆時鐘90度旋轉6_bt.Text = "逆時鐘90度旋轉6"
-        Me.逆時鐘90度旋轉6_bt.Size = New System.Drawing.Size(110, 28)
-        Me.逆時鐘90度旋轉6_bt.Location = New System.Drawing.Point(1164, 1780)
-        Me.Controls.Add(Me.逆時鐘90度旋轉6_bt)
-        Me.水平翻轉6_bt.Name = "水平翻轉6_bt"
-        Me.水平翻轉6_bt.Text = "水平翻轉6"
-        Me.水平翻轉6_bt.Size = New System.Drawing.Size(110, 28)
-        Me.水平翻轉6_bt.Location = New System.Drawing.Point(12, 2006)
-        Me.Controls.Add(Me.水平翻轉6_bt)
-        Me.垂直翻轉6_bt.Name = "垂直翻轉6_bt"
-        Me.垂直翻轉6_bt.Text = "垂直翻轉6"
-        Me.垂直翻轉6_bt.Size = New System.Drawing.Size(110, 28)
-        Me.垂直翻轉6_bt.Location = New System.Drawing.Point(130, 2006)
-        Me.Controls.Add(Me.垂直翻轉6_bt)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Text = "Label4"
-        Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(248, 2006)
-        Me.Controls.Add(Me.Label4)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Text = "Label5"
-        Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(364, 2006)
-        Me.Controls.Add(Me.Label5)
-        Me.圖片4_pb.Name = "圖片4_pb"
-        Me.圖片4_pb.Size = New System.Drawing.Size(160, 120)
-        Me.圖片4_pb.Location = New System.Drawing.Point(480, 2006)
-        Me.Controls.Add(Me.圖片4_pb)
-        Me.圖片清單4_dgv.Name = "圖片清單4_dgv"
-        Me.圖片清單4_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.圖片清單4_dgv.Location = New System.Drawing.Point(648, 2006)
-        Me.Controls.Add(Me.圖片清單4_dgv)
-        Me.順時鐘90度旋轉4_bt.Name = "順時鐘90度旋轉4_bt"
-        Me.順時鐘90度旋轉4_bt.Text = "順時鐘90度旋轉4"
-        Me.順時鐘90度旋轉4_bt.Size = New System.Drawing.Size(110, 28)
-        Me.順時鐘90度旋轉4_bt.Location = New System.Drawing.Point(12, 2232)
-        Me.Controls.Add(Me.順時鐘90度旋轉4_bt)
-        Me.逆時鐘90度旋轉4_bt.Name = "逆時鐘90度旋轉4_bt"
-        Me.逆時鐘90度旋轉4_bt.Text = "逆時鐘90度旋轉4"
-        Me.逆時鐘90度旋轉4_bt.Size = New System.Drawing.Size(110, 28)
-        Me.逆時鐘90度旋轉4_bt.Location = New System.Drawing.Point(130, 2232)
-        Me.Controls.Add(Me.逆時鐘90度旋轉4_bt)
-        Me.水平翻轉4_bt.Name = "水平翻轉4_bt"
-        Me.水平翻轉4_bt.Text = "水平翻轉4"
-        Me.水平翻轉4_bt.Size = New System.Drawing.Size(110, 28)
-        Me.水平翻轉4_bt.Location = New System.Drawing.Point(248, 2232)
-        Me.Controls.Add(Me.水平翻轉4_bt)
-        Me.垂直翻轉4_bt.Name = "垂直翻轉4_bt"
-        Me.垂直翻轉4_bt.Text = "垂直翻轉4"
-        Me.垂直翻轉4_bt.Size = New System.Drawing.Size(110, 28)
-        Me.垂直翻轉4_bt.Location = New System.Drawing.Point(366, 2232)
-        Me.Controls.Add(Me.垂直翻轉4_bt)
-        Me.圖片5_pb.Name = "圖片5_pb"
-        Me.圖片5_pb.Size = New System.Drawing.Size(160, 120)
-        Me.圖片5_pb.Location = New System.Drawing.Point(484, 2232)
-        Me.Controls.Add(Me.圖片5_pb)
-        Me.圖片清單5_dgv.Name = "圖片清單5_dgv"
-        Me.圖片清單5_dgv.Size = New System.Drawing.Size(560, 220)
-        Me.圖片清單5_dgv.Location = New System.Drawing.Point(652, 2232)
-        Me.Controls.Add(Me.圖片清單5_dgv)
-        Me.順時鐘90度旋轉5_bt.Name = "順時鐘90度旋轉5_bt"
-        Me.順時鐘90度旋轉5_bt.Text = "順時鐘90度旋轉5"
-        Me.順時鐘90度旋轉5_bt.Size = New System.Drawing.Size(110, 28)
-        Me.順時鐘90度旋轉5_bt.Location = New System.Drawing.Point(12, 2458)
-        Me.Controls.Add(Me.順時鐘90度旋轉5_bt)
-        Me.逆時鐘90度旋轉5_bt.Name = "逆時鐘90度旋轉5_bt"
-        Me.逆時鐘90度旋轉5_bt.Text = "逆時鐘90度旋轉5"
-        Me.逆時鐘90度旋轉5_bt.Size = New System.Drawing.Size(110, 28)
-        Me.逆時鐘90度旋轉5_bt.Location = New System.Drawing.Point(130, 2458)
-        Me.Controls.Add(Me.逆時鐘90度旋轉5_bt)
-        Me.水平翻轉5_bt.Name = "水平翻轉5_bt"
-        Me.水平翻轉5_bt.Text = "水平翻轉5"
-        Me.水平翻轉5_bt.Size = New System.Drawing.Size(110, 28)
-        Me.水平翻轉5_bt.Location = New System.Drawing.Point(248, 2458)
-        Me.Controls.Add(Me.水平翻轉5_bt)
-        Me.垂直翻轉5_bt.Name = "垂直翻轉5_bt"
-        Me.垂直翻轉5_bt.Text = "垂直翻轉5"
-        Me.垂直翻轉5_bt.Size = New System.Drawing.Size(110, 28)
-        Me.垂直翻轉5_bt.Location = New System.Drawing.Point(366, 2458)
-        Me.Controls.Add(Me.垂直翻轉5_bt)
-        Me.AutoScroll = True
+
+        '上方：甲方、關鍵字、查詢、上傳視窗、放大
+        Me.Panel2.SetBounds(0, 0, 1600, 36)
+        Me.Label372.Text = "甲方" : Me.Label372.AutoSize = True : Me.Label372.Location = New Point(8, 10)
+        Me.合約編號1_cb.Name = "合約編號1_cb" : Me.合約編號1_cb.SetBounds(45, 6, 110, 23)
+        Me.Label6.Text = "關鍵字" : Me.Label6.AutoSize = True : Me.Label6.Location = New Point(165, 10)
+        Me.關鍵字搜尋_tb.Name = "關鍵字搜尋_tb" : Me.關鍵字搜尋_tb.SetBounds(215, 6, 160, 23)
+        Me.查詢_bt.Name = "查詢_bt" : Me.查詢_bt.Text = "查詢" : Me.查詢_bt.SetBounds(380, 4, 60, 27)
+        Me.縮放2_bt.Name = "縮放2_bt" : Me.縮放2_bt.Text = "放大/縮小" : Me.縮放2_bt.SetBounds(445, 4, 90, 27)
+        Me.總表編輯_bt.Name = "總表編輯_bt" : Me.總表編輯_bt.Text = "簽回文件上傳" : Me.總表編輯_bt.SetBounds(540, 4, 120, 27)
+        Me.Panel2.Controls.AddRange(New Control() {Me.Label372, Me.合約編號1_cb, Me.Label6, Me.關鍵字搜尋_tb, Me.查詢_bt, Me.縮放2_bt, Me.總表編輯_bt})
+
+        '左：合約清單
+        Me.合約_dgv.Name = "合約_dgv" : Me.合約_dgv.SetBounds(5, 40, 400, 880)
+        Me.合約_dgv.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left
+        Me.合約_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+        Me.合約_dgv.BackgroundColor = Color.White : Me.合約_dgv.RowHeadersWidth = 5
+
+        '右上：所選合約與圖片
+        Dim 欄位 As Object()() = {
+            New Object() {Me.Label7, "合約編號", Me.合約編號_tb, 415, 42, 200}, New Object() {Me.Label375, "客戶", Me.客戶名稱_tb, 690, 42, 220},
+            New Object() {Me.Label378, "工程", Me.工程名稱_中_tb, 960, 42, 300}, New Object() {Me.Label11, "圖庫", Me.簽回檔圖庫_tb, 1310, 42, 120},
+            New Object() {Me.Label8, "階段", Me.階段_tb, 415, 72, 80}, New Object() {Me.Label9, "文件號", Me.文件號_tb, 560, 72, 80}}
+        For Each f As Object() In 欄位
+            Dim 標 As Label = f(0), 框 As Control = f(2)
+            標.Text = f(1) : 標.AutoSize = True : 標.Location = New Point(f(3), f(4) + 4)
+            框.SetBounds(f(3) + 55, f(4), f(5), 23)
+            Me.Controls.Add(標) : Me.Controls.Add(框)
+        Next
+        Me.合約編號_tb.Name = "合約編號_tb" : Me.合約編號_tb.ReadOnly = True
+        Me.客戶名稱_tb.Name = "客戶名稱_tb" : Me.工程名稱_中_tb.Name = "工程名稱_中_tb" : Me.工程名稱_中_tb.ReadOnly = True
+        Me.工程名稱_英_tb.Name = "工程名稱_英_tb" : Me.工程名稱_英_tb.ReadOnly = True : Me.工程名稱_英_tb.SetBounds(1015, 72, 300, 23)
+        Me.簽回檔圖庫_tb.Name = "簽回檔圖庫_tb" : Me.簽回檔圖庫_tb.ReadOnly = True
+        Me.階段_tb.Name = "階段_tb" : Me.階段_tb.ReadOnly = True : Me.文件號_tb.Name = "文件號_tb" : Me.文件號_tb.ReadOnly = True
+        Me.刪除圖片_bt.Name = "刪除圖片_bt" : Me.刪除圖片_bt.Text = "刪除圖片" : Me.刪除圖片_bt.SetBounds(705, 70, 90, 27)
+        Me.導成圖片_bt.Name = "導成圖片_bt" : Me.導成圖片_bt.Text = "導成圖片" : Me.導成圖片_bt.SetBounds(800, 70, 90, 27)
+
+        '兩頁各三個階段：標籤、旋轉翻轉鈕、圖片清單、圖片
+        Me.TabControl1.SetBounds(410, 105, 1180, 815)
+        Me.TabControl1.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left
+        Me.TabPage1.Text = "報價 / 合約 / 請款" : Me.TabPage2.Text = "驗收 / 保固 / 其他"
+        Me.TabControl1.TabPages.AddRange(New TabPage() {Me.TabPage1, Me.TabPage2})
+        Dim 階段 As Object()() = {
+            New Object() {Me.TabPage1, 0, Me.Label1, "報價簽回", Me.順時鐘90度旋轉1_bt, Me.逆時鐘90度旋轉1_bt, Me.水平翻轉1_bt, Me.垂直翻轉1_bt, Me.圖片清單1_dgv, Me.圖片1_pb},
+            New Object() {Me.TabPage1, 1, Me.Label2, "合約簽回", Me.順時鐘90度旋轉2_bt, Me.逆時鐘90度旋轉2_bt, Me.水平翻轉2_bt, Me.垂直翻轉2_bt, Me.圖片清單2_dgv, Me.圖片2_pb},
+            New Object() {Me.TabPage1, 2, Me.Label3, "請款簽回", Me.順時鐘90度旋轉3_bt, Me.逆時鐘90度旋轉3_bt, Me.水平翻轉3_bt, Me.垂直翻轉3_bt, Me.圖片清單3_dgv, Me.圖片3_pb},
+            New Object() {Me.TabPage2, 0, Me.Label4, "驗收簽回", Me.順時鐘90度旋轉4_bt, Me.逆時鐘90度旋轉4_bt, Me.水平翻轉4_bt, Me.垂直翻轉4_bt, Me.圖片清單4_dgv, Me.圖片4_pb},
+            New Object() {Me.TabPage2, 1, Me.Label5, "保固簽回", Me.順時鐘90度旋轉5_bt, Me.逆時鐘90度旋轉5_bt, Me.水平翻轉5_bt, Me.垂直翻轉5_bt, Me.圖片清單5_dgv, Me.圖片5_pb},
+            New Object() {Me.TabPage2, 2, Me.Label10, "其他文件", Me.順時鐘90度旋轉6_bt, Me.逆時鐘90度旋轉6_bt, Me.水平翻轉6_bt, Me.垂直翻轉6_bt, Me.圖片清單6_dgv, Me.圖片6_pb}}
+        Dim 圖示 As Image() = {My.Resources.L90, My.Resources.R90, My.Resources.R180, My.Resources.L180}
+        For Each s As Object() In 階段
+            Dim 頁 As TabPage = s(0), x As Integer = 5 + s(1) * 390
+            Dim 標 As Label = s(2)
+            標.Text = s(3) : 標.AutoSize = True : 標.Location = New Point(x, 8)
+            頁.Controls.Add(標)
+            For k As Integer = 0 To 3
+                Dim 鈕 As Button = s(4 + k)
+                鈕.Image = 圖示(k) : 鈕.SetBounds(x + 80 + k * 38, 2, 36, 32)
+                頁.Controls.Add(鈕)
+            Next
+            Dim 清單 As DataGridView = s(8), 圖 As PictureBox = s(9)
+            清單.SetBounds(x, 38, 130, 740) : 清單.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+            清單.BackgroundColor = Color.White : 清單.RowHeadersWidth = 5
+            圖.SetBounds(x + 133, 38, 250, 740) : 圖.BorderStyle = BorderStyle.FixedSingle : 圖.SizeMode = PictureBoxSizeMode.Zoom
+            頁.Controls.Add(清單) : 頁.Controls.Add(圖)
+        Next
+
+        '上傳視窗：本機與 FTP 資料夾、簽回階段、檔名 (可拖放)、圖檔入系統
+        Me.視窗2_pl.SetBounds(420, 110, 1120, 620) : Me.視窗2_pl.BorderStyle = BorderStyle.FixedSingle
+        Me.視窗2_pl.BackColor = Color.FromArgb(230, 240, 255) : Me.視窗2_pl.Visible = False
+        Me.日報表編輯_lb.Text = "簽回文件上傳" : Me.日報表編輯_lb.AutoSize = True : Me.日報表編輯_lb.Location = New Point(8, 8)
+        Me.CanceL2_bt.Name = "CanceL2_bt" : Me.CanceL2_bt.Text = "X" : Me.CanceL2_bt.SetBounds(1080, 3, 32, 27)
+        Me.電腦_lb.Text = "電腦" : Me.電腦_lb.AutoSize = True : Me.電腦_lb.Location = New Point(8, 40)
+        Me.讀取資料夾路徑_bt.Name = "讀取資料夾路徑_bt" : Me.讀取資料夾路徑_bt.Text = "讀取資料夾路徑" : Me.讀取資料夾路徑_bt.SetBounds(60, 35, 130, 27)
+        Me.本機_wb.SetBounds(8, 68, 540, 440)
+        Me.伺服器FTP文件夾_lb.Text = "伺服器FTP文件夾" : Me.伺服器FTP文件夾_lb.AutoSize = True : Me.伺服器FTP文件夾_lb.Location = New Point(560, 40)
+        Me.伺服器_wb.SetBounds(560, 68, 550, 440)
+        Me.Panel3.SetBounds(8, 515, 1100, 95)
+        Dim 勾選 As CheckBox() = {Me.報價簽回_ch, Me.合約簽回_ch, Me.請款簽回_ch, Me.驗收簽回_ch, Me.保固簽回_ch, Me.其他文件_ch}
+        Dim 勾名 As String() = {"報價簽回", "合約簽回", "請款簽回", "驗收簽回", "保固簽回", "其他文件"}
+        For k As Integer = 0 To 5
+            勾選(k).Name = 勾名(k) & "_ch" : 勾選(k).Text = 勾名(k) : 勾選(k).AutoSize = True
+            勾選(k).Location = New Point(5 + k * 100, 5)
+        Next
+        Me.檔案名稱_tb.Name = "檔案名稱_tb" : Me.檔案名稱_tb.AllowDrop = True : Me.檔案名稱_tb.SetBounds(5, 40, 330, 23)
+        Me.副檔名_tb.Name = "副檔名_tb" : Me.副檔名_tb.SetBounds(340, 40, 70, 23)
+        Me.檔案路徑_tb.Name = "檔案路徑_tb" : Me.檔案路徑_tb.SetBounds(415, 40, 400, 23) : Me.檔案路徑_tb.ReadOnly = True
+        Me.圖檔入系統_bt.Name = "圖檔入系統_bt" : Me.圖檔入系統_bt.Text = "圖檔入系統" : Me.圖檔入系統_bt.SetBounds(825, 37, 120, 28)
+        Me.Panel3.Controls.AddRange(勾選)
+        Me.Panel3.Controls.AddRange(New Control() {Me.檔案名稱_tb, Me.副檔名_tb, Me.檔案路徑_tb, Me.圖檔入系統_bt})
+        Me.視窗2_pl.Controls.AddRange(New Control() {Me.日報表編輯_lb, Me.CanceL2_bt, Me.電腦_lb, Me.讀取資料夾路徑_bt, Me.本機_wb, Me.伺服器FTP文件夾_lb, Me.伺服器_wb, Me.Panel3})
+
+        '文件資料庫狀態 (隱藏)
+        Me.Panel1.SetBounds(1300, 70, 280, 30) : Me.Panel1.Visible = False
+        Me.圖庫清單_dgv.Dock = DockStyle.Fill : Me.Panel1.Controls.Add(Me.圖庫清單_dgv)
+
+        Me.Controls.AddRange(New Control() {Me.視窗2_pl, Me.Panel2, Me.合約_dgv, Me.刪除圖片_bt, Me.導成圖片_bt, Me.工程名稱_英_tb, Me.TabControl1, Me.Panel1})
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1320, 900)
+        Me.ClientSize = New System.Drawing.Size(1595, 925)
+        Me.Font = New Font("微軟正黑體", 9.0!)
         Me.Name = "合約文件簽回存檔"
         Me.Text = "合約文件簽回存檔"
         Me.ResumeLayout(False)

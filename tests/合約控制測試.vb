@@ -158,4 +158,58 @@ Public Class 合約控制測試
         Assert.Contains("以於 2027/10/20 完成 12 個月保固", 表)
     End Sub
 
+    ''' <summary>The FTP server the program lists and deletes through (the values sign-in reads from the program's app.config).</summary>
+    Private Shared Function 啟動FTP() As Process
+        Target = "ftp://127.0.0.1:2121/" : FTP帳號 = "seldavik" : FTP密碼 = "seldavik" : FTP物理位置 = "/tmp/seldavik-ftp/"
+        IO.Directory.CreateDirectory("/tmp/seldavik-ftp/images")
+        Dim p = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p 2121 -u seldavik -P seldavik -d /tmp/seldavik-ftp -w") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Threading.Thread.Sleep(1500)
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub 簽回報價圖片入庫顯示旋轉翻轉並刪除()
+        登入()
+        建合約("PGD", "260901", "1")
+        建合約("PGD", "260902", "2")
+        Dim ftp = 啟動FTP()
+        Try
+            Dim 檔名 = "w8簽回" & Guid.NewGuid().ToString("N").Substring(0, 8)
+            Using 圖 As New Bitmap(40, 20), g = Graphics.FromImage(圖)
+                g.Clear(Color.Red)
+                g.FillRectangle(Brushes.Blue, 20, 0, 20, 20)
+                圖.Save("/tmp/seldavik-ftp/images/" & 檔名 & ".png", Imaging.ImageFormat.Png)
+            End Using
+            Using 攔截 As New 訊息攔截() With {.回答 = DialogResult.OK}
+                Dim f = 畫面.合約文件簽回存檔
+                f.Show()
+                f.合約編號1_cb.SelectedItem = "PGD"
+                Assert.Equal(2, f.合約_dgv.Rows.Count)
+                呼叫(f, "合約_dgv_CellClick", f.合約_dgv, New DataGridViewCellEventArgs(0, 列(f.合約_dgv, "合約編號", "PGS-PGD 260901-1")))
+                f.檔案名稱_tb.Text = 檔名 : f.副檔名_tb.Text = ".png"
+                按(f, f.圖檔入系統_bt)
+                Assert.Contains("請選擇簽回文件是哪個階段", 攔截.全部)
+                呼叫(f, "簽回階段_ch_Click", f.報價簽回_ch, EventArgs.Empty)
+                按(f, f.圖檔入系統_bt)
+                Assert.Contains("上傳完畢", 攔截.全部)
+                Assert.False(IO.File.Exists("/tmp/seldavik-ftp/images/" & 檔名 & ".png"))
+                Assert.Equal("True", 讀欄("PGS-PGD 260901-1", "報價簽回"))
+                Assert.Equal(1, f.圖片清單1_dgv.Rows.Count)
+                Assert.Equal(New Size(40, 20), f.圖片1_pb.Image.Size)
+                呼叫(f, "旋轉翻轉_bt_Click", f.順時鐘90度旋轉1_bt, EventArgs.Empty)
+                Assert.Equal(New Size(20, 40), f.圖片1_pb.Image.Size)
+                呼叫(f, "旋轉翻轉_bt_Click", f.逆時鐘90度旋轉1_bt, EventArgs.Empty)
+                呼叫(f, "旋轉翻轉_bt_Click", f.水平翻轉1_bt, EventArgs.Empty)
+                Assert.Equal(Color.Blue.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(0, 0).ToArgb())
+                呼叫(f, "圖片清單1_dgv_CellClick", f.圖片清單1_dgv, New DataGridViewCellEventArgs(0, 0))
+                按(f, f.刪除圖片_bt)
+                Assert.Equal(0, f.圖片清單1_dgv.Rows.Count)
+                Assert.Equal("False", 讀欄("PGS-PGD 260901-1", "報價簽回"))
+                f.Close()
+            End Using
+        Finally
+            If Not ftp.HasExited Then ftp.Kill()
+        End Try
+    End Sub
+
 End Class
