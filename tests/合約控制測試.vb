@@ -212,4 +212,61 @@ Public Class 合約控制測試
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 選單合約畫面列出合約並存檔()
+        登入()
+        建合約("PGE", "260801", "1", False)
+        建合約("PGE", "260802", "2", False)
+        Using 攔截 As New 訊息攔截()
+            Dim 審核 = 畫面.合約報價單審核
+            審核.Show()
+            審核.關鍵字搜尋_tb.Text = "PGE"
+            按(審核, 審核.查詢_bt)
+            Assert.Equal(2, 審核.審核_dgv.Rows.Count)
+            呼叫(審核, "審核_bt_Click", 審核.審核通過_bt, EventArgs.Empty)
+            Assert.Contains("請先選擇合約", 攔截.全部)
+            For i = 1 To 2
+                呼叫(審核, "審核_dgv_CellClick", 審核.審核_dgv, New DataGridViewCellEventArgs(0, 0))
+                呼叫(審核, "審核_bt_Click", 審核.審核通過_bt, EventArgs.Empty)
+            Next
+            Assert.Equal(0, 審核.審核_dgv.Rows.Count)
+            Assert.Equal("True", 讀欄("PGS-PGE 260801-1", "報價放行"))
+            審核.Close()
+
+            Dim 驗收 = 畫面.合約驗收單
+            驗收.Show()
+            驗收.關鍵字搜尋_tb.Text = "PGE"
+            按(驗收, 驗收.查詢_bt)
+            Assert.Equal(2, 驗收.驗收單_dgv.Rows.Count)
+            呼叫(驗收, "驗收單_dgv_CellClick", 驗收.驗收單_dgv, New DataGridViewCellEventArgs(0, 列(驗收.驗收單_dgv, "合約編號", "PGS-PGE 260802-2")))
+            驗收.驗收開始_dtp.Value = New Date(2026, 11, 3)
+            按(驗收, 驗收.開始驗收_bt)
+            Assert.Equal("2026/11/03", 讀欄("PGS-PGE 260802-2", "驗收開始日期"))
+            驗收.Close()
+
+            PA = "PGS-PGE 260802-2" : PA1 = "2026/11/20" : PA2 = "1" : PA3 = "" : PA4 = "24" : PA5 = "90"
+            SQL_業務系統管理.SQL_控制表_驗收修改2()
+            conn.Close()
+            Dim 保固 = 畫面.合約保固書
+            保固.Show()
+            保固.關鍵字搜尋_tb.Text = "PGE"
+            按(保固, 保固.查詢_bt)
+            Assert.Equal(1, 保固.保固_dgv.Rows.Count)
+            呼叫(保固, "保固_dgv_CellClick", 保固.保固_dgv, New DataGridViewCellEventArgs(0, 0))
+            保固.保固地址_tb.Text = "台北市保固路1號"
+            按(保固, 保固.存檔_bt)
+            Assert.Equal("台北市保固路1號", 讀欄("PGS-PGE 260802-2", "保固地址"))
+            保固.Close()
+
+            For Each f As Form In {畫面.合約利潤預估表, 畫面.合約請款控制表, 畫面.合約文件簽核控制表}
+                f.Show()
+                Dim 格 = f.Controls.OfType(Of DataGridView)().Single()
+                f.Controls("關鍵字搜尋_tb").Text = "PGE"
+                呼叫(f, "查詢_bt_Click", Nothing, EventArgs.Empty)
+                Assert.Equal(2, 格.Rows.Count)
+                f.Close()
+            Next
+        End Using
+    End Sub
+
 End Class
