@@ -27,7 +27,7 @@ Partial Public Class 合約保固書
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()
         Me.Controls.AddRange(New Control() {Me.Label1, Me.關鍵字搜尋_tb, Me.查詢_bt, Me.Label2, Me.合約編號_tb, Me.Label3, Me.保固地址_tb, Me.存檔_bt, Me.保固_dgv})
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 600)
         Me.Font = New Font("微軟正黑體", 9.0!)

@@ -23,13 +23,13 @@ Partial Public Class 合約報價單審核
         Me.合約編號_tb = New TextBox() With {.Name = "合約編號_tb", .Location = New Point(529, 8), .Size = New Size(180, 23), .ReadOnly = True}
         Me.審核通過_bt = New Button() With {.Name = "審核通過_bt", .Text = "審核通過", .Location = New Point(719, 6), .Size = New Size(90, 27)}
         Me.取消審核_bt = New Button() With {.Name = "取消審核_bt", .Text = "取消審核", .Location = New Point(817, 6), .Size = New Size(90, 27)}
-        Me.審核_dgv = New DataGridView() With {.Name = "審核_dgv", .Location = New Point(5, 40), .Size = New Size(1580, 880), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
+        Me.審核_dgv = New DataGridView() With {.Name = "審核_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()
         Me.Controls.AddRange(New Control() {Me.Label1, Me.關鍵字搜尋_tb, Me.查詢_bt, Me.未審核_ch, Me.Label2, Me.合約編號_tb, Me.審核通過_bt, Me.取消審核_bt, Me.審核_dgv})
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1595, 925)
+        Me.ClientSize = New System.Drawing.Size(1349, 681)
         Me.Font = New Font("微軟正黑體", 9.0!)
         Me.Name = "合約報價單審核"
         Me.Text = "合約報價單審核"

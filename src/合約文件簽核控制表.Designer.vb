@@ -23,13 +23,13 @@ Partial Public Class 合約文件簽核控制表
         Me.Label3 = New Label() With {.Text = "階段", .AutoSize = True, .Location = New Point(609, 12)}
         Me.階段_tb = New TextBox() With {.Name = "階段_tb", .Location = New Point(645, 8), .Size = New Size(80, 23), .ReadOnly = True}
         Me.查閱文件_bt = New Button() With {.Name = "查閱文件_bt", .Text = "查閱文件", .Location = New Point(735, 6), .Size = New Size(90, 27)}
-        Me.簽核_dgv = New DataGridView() With {.Name = "簽核_dgv", .Location = New Point(5, 40), .Size = New Size(1580, 880), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
+        Me.簽核_dgv = New DataGridView() With {.Name = "簽核_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()
         Me.Controls.AddRange(New Control() {Me.Label1, Me.關鍵字搜尋_tb, Me.查詢_bt, Me.Label2, Me.合約編號_tb, Me.Label3, Me.階段_tb, Me.查閱文件_bt, Me.簽核_dgv})
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1595, 925)
+        Me.ClientSize = New System.Drawing.Size(1349, 681)
         Me.Font = New Font("微軟正黑體", 9.0!)
         Me.Name = "合約文件簽核控制表"
         Me.Text = "合約文件簽核控制表"

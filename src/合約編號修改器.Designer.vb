@@ -37,7 +37,7 @@ Partial Public Class 合約編號修改器
         Me.SuspendLayout()
         Me.Controls.AddRange(New Control() {Me.舊合約編號_lb, Me.舊合約編號_tb, Me.乙方_lb, Me.乙方_cb, Me.甲方_lb, Me.甲方_tb,
             Me.日期_lb, Me.日期_tb, Me.序號_lb, Me.序號_tb, Me.新合約編號_lb, Me.新合約編號_tb, Me.確定_bt, Me.取消_bt})
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(570, 125)
         Me.FormBorderStyle = FormBorderStyle.FixedDialog

@@ -13,13 +13,13 @@ Partial Public Class 合約請款控制表
         Me.Label1 = New Label() With {.Text = "關鍵字", .AutoSize = True, .Location = New Point(10, 12)}
         Me.關鍵字搜尋_tb = New TextBox() With {.Name = "關鍵字搜尋_tb", .Location = New Point(65, 8), .Size = New Size(200, 23)}
         Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Text = "查詢", .Location = New Point(270, 6), .Size = New Size(70, 27)}
-        Me.請款控制_dgv = New DataGridView() With {.Name = "請款控制_dgv", .Location = New Point(5, 40), .Size = New Size(1580, 880), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
+        Me.請款控制_dgv = New DataGridView() With {.Name = "請款控制_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()
         Me.Controls.AddRange(New Control() {Me.Label1, Me.關鍵字搜尋_tb, Me.查詢_bt, Me.請款控制_dgv})
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1595, 925)
+        Me.ClientSize = New System.Drawing.Size(1349, 681)
         Me.Font = New Font("微軟正黑體", 9.0!)
         Me.Name = "合約請款控制表"
         Me.Text = "合約請款控制表"

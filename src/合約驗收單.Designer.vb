@@ -27,13 +27,13 @@ Partial Public Class 合約驗收單
         Me.Label4 = New Label() With {.Text = "驗收備註", .AutoSize = True, .Location = New Point(841, 12)}
         Me.備註_tb = New TextBox() With {.Name = "備註_tb", .Location = New Point(905, 8), .Size = New Size(300, 23)}
         Me.開始驗收_bt = New Button() With {.Name = "開始驗收_bt", .Text = "開始驗收", .Location = New Point(1215, 6), .Size = New Size(90, 27)}
-        Me.驗收單_dgv = New DataGridView() With {.Name = "驗收單_dgv", .Location = New Point(5, 40), .Size = New Size(1580, 880), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
+        Me.驗收單_dgv = New DataGridView() With {.Name = "驗收單_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()
         Me.Controls.AddRange(New Control() {Me.Label1, Me.關鍵字搜尋_tb, Me.查詢_bt, Me.Label2, Me.合約編號_tb, Me.Label3, Me.驗收開始_dtp, Me.Label4, Me.備註_tb, Me.開始驗收_bt, Me.驗收單_dgv})
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1595, 925)
+        Me.ClientSize = New System.Drawing.Size(1349, 681)
         Me.Font = New Font("微軟正黑體", 9.0!)
         Me.Name = "合約驗收單"
         Me.Text = "合約驗收單"
