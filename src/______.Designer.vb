@@ -85,7 +85,7 @@ Partial Class 合約執行進度
         Me.修改合約編號_bt.ForeColor = System.Drawing.Color.Black
         Me.修改合約編號_bt.Location = New System.Drawing.Point(503, 2)
         Me.修改合約編號_bt.Name = "修改合約編號_bt"
-        Me.修改合約編號_bt.Size = New System.Drawing.Size(249, 23)
+        Me.修改合約編號_bt.Size = New System.Drawing.Size(249, 30)
         Me.修改合約編號_bt.TabIndex = 1748
         Me.修改合約編號_bt.Text = "修改合約編號 / Ubah nomor kontrak"
         Me.修改合約編號_bt.UseVisualStyleBackColor = True
@@ -107,7 +107,7 @@ Partial Class 合約執行進度
         Me.語轉扭_bt.ForeColor = System.Drawing.Color.Black
         Me.語轉扭_bt.Location = New System.Drawing.Point(477, 2)
         Me.語轉扭_bt.Name = "語轉扭_bt"
-        Me.語轉扭_bt.Size = New System.Drawing.Size(23, 23)
+        Me.語轉扭_bt.Size = New System.Drawing.Size(23, 30)
         Me.語轉扭_bt.TabIndex = 1746
         Me.語轉扭_bt.Text = "L"
         Me.語轉扭_bt.UseVisualStyleBackColor = True

@@ -101,7 +101,7 @@ Partial Class 合約結案控制表
         Me.完工結案單_bt.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.完工結案單_bt.Location = New System.Drawing.Point(1248, 28)
         Me.完工結案單_bt.Name = "完工結案單_bt"
-        Me.完工結案單_bt.Size = New System.Drawing.Size(78, 25)
+        Me.完工結案單_bt.Size = New System.Drawing.Size(78, 30)
         Me.完工結案單_bt.TabIndex = 1698
         Me.完工結案單_bt.Text = "完工結案單"
         Me.完工結案單_bt.UseVisualStyleBackColor = True
@@ -122,7 +122,7 @@ Partial Class 合約結案控制表
         Me.備註存檔_bt.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.備註存檔_bt.Location = New System.Drawing.Point(1169, 28)
         Me.備註存檔_bt.Name = "備註存檔_bt"
-        Me.備註存檔_bt.Size = New System.Drawing.Size(78, 25)
+        Me.備註存檔_bt.Size = New System.Drawing.Size(78, 30)
         Me.備註存檔_bt.TabIndex = 1697
         Me.備註存檔_bt.Text = "備註存檔"
         Me.備註存檔_bt.UseVisualStyleBackColor = True
@@ -234,7 +234,7 @@ Partial Class 合約結案控制表
         Me.查詢_bt.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.查詢_bt.Location = New System.Drawing.Point(207, 2)
         Me.查詢_bt.Name = "查詢_bt"
-        Me.查詢_bt.Size = New System.Drawing.Size(40, 25)
+        Me.查詢_bt.Size = New System.Drawing.Size(40, 30)
         Me.查詢_bt.TabIndex = 1687
         Me.查詢_bt.Text = "◄"
         Me.查詢_bt.UseVisualStyleBackColor = True

@@ -352,7 +352,7 @@ Partial Class 合約驗收控制表
         Me.查詢_bt.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.查詢_bt.Location = New System.Drawing.Point(233, 2)
         Me.查詢_bt.Name = "查詢_bt"
-        Me.查詢_bt.Size = New System.Drawing.Size(26, 25)
+        Me.查詢_bt.Size = New System.Drawing.Size(26, 30)
         Me.查詢_bt.TabIndex = 1755
         Me.查詢_bt.UseVisualStyleBackColor = True
         '

@@ -12,7 +12,8 @@ Partial Public Class 合約利潤預估表
     Private Sub InitializeComponent()
         Me.Label1 = New Label() With {.Text = "關鍵字", .AutoSize = True, .Location = New Point(10, 12)}
         Me.關鍵字搜尋_tb = New TextBox() With {.Name = "關鍵字搜尋_tb", .Location = New Point(65, 8), .Size = New Size(200, 23)}
-        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Text = "查詢", .Location = New Point(270, 6), .Size = New Size(70, 27)}
+        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Location = New Point(270, 3), .Size = New Size(70, 34)}
+        Me.查詢_bt.Text = "查詢"
         Me.利潤_dgv = New DataGridView() With {.Name = "利潤_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()

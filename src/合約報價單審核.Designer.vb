@@ -17,12 +17,15 @@ Partial Public Class 合約報價單審核
     Private Sub InitializeComponent()
         Me.Label1 = New Label() With {.Text = "關鍵字", .AutoSize = True, .Location = New Point(10, 12)}
         Me.關鍵字搜尋_tb = New TextBox() With {.Name = "關鍵字搜尋_tb", .Location = New Point(65, 8), .Size = New Size(200, 23)}
-        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Text = "查詢", .Location = New Point(270, 6), .Size = New Size(70, 27)}
+        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Location = New Point(270, 3), .Size = New Size(70, 34)}
+        Me.查詢_bt.Text = "查詢"
         Me.未審核_ch = New CheckBox() With {.Name = "未審核_ch", .Text = "只列未審核", .AutoSize = True, .Checked = True, .Location = New Point(355, 10)}
         Me.Label2 = New Label() With {.Text = "合約編號", .AutoSize = True, .Location = New Point(465, 12)}
         Me.合約編號_tb = New TextBox() With {.Name = "合約編號_tb", .Location = New Point(529, 8), .Size = New Size(180, 23), .ReadOnly = True}
-        Me.審核通過_bt = New Button() With {.Name = "審核通過_bt", .Text = "審核通過", .Location = New Point(719, 6), .Size = New Size(90, 27)}
-        Me.取消審核_bt = New Button() With {.Name = "取消審核_bt", .Text = "取消審核", .Location = New Point(817, 6), .Size = New Size(90, 27)}
+        Me.審核通過_bt = New Button() With {.Name = "審核通過_bt", .Location = New Point(719, 6), .Size = New Size(90, 34)}
+        Me.審核通過_bt.Text = "審核通過"
+        Me.取消審核_bt = New Button() With {.Name = "取消審核_bt", .Location = New Point(817, 6), .Size = New Size(90, 34)}
+        Me.取消審核_bt.Text = "取消審核"
         Me.審核_dgv = New DataGridView() With {.Name = "審核_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()

@@ -48,9 +48,9 @@ Partial Class 合約文件簽回存檔
         Me.合約編號1_cb.Name = "合約編號1_cb" : Me.合約編號1_cb.SetBounds(45, 6, 110, 23)
         Me.Label6.Text = "關鍵字" : Me.Label6.AutoSize = True : Me.Label6.Location = New Point(165, 10)
         Me.關鍵字搜尋_tb.Name = "關鍵字搜尋_tb" : Me.關鍵字搜尋_tb.SetBounds(215, 6, 160, 23)
-        Me.查詢_bt.Name = "查詢_bt" : Me.查詢_bt.Text = "查詢" : Me.查詢_bt.SetBounds(380, 4, 60, 27)
-        Me.縮放2_bt.Name = "縮放2_bt" : Me.縮放2_bt.Text = "放大/縮小" : Me.縮放2_bt.SetBounds(445, 4, 90, 27)
-        Me.總表編輯_bt.Name = "總表編輯_bt" : Me.總表編輯_bt.Text = "簽回文件上傳" : Me.總表編輯_bt.SetBounds(540, 4, 120, 27)
+        Me.查詢_bt.Name = "查詢_bt" : Me.查詢_bt.Text = "查詢" : Me.查詢_bt.SetBounds(380, 1, 60, 34)
+        Me.縮放2_bt.Name = "縮放2_bt" : Me.縮放2_bt.Text = "放大/縮小" : Me.縮放2_bt.SetBounds(445, 1, 90, 34)
+        Me.總表編輯_bt.Name = "總表編輯_bt" : Me.總表編輯_bt.Text = "簽回文件上傳" : Me.總表編輯_bt.SetBounds(540, 1, 120, 34)
         Me.Panel2.Controls.AddRange(New Control() {Me.Label372, Me.合約編號1_cb, Me.Label6, Me.關鍵字搜尋_tb, Me.查詢_bt, Me.縮放2_bt, Me.總表編輯_bt})
 
         '左：合約清單
@@ -75,8 +75,8 @@ Partial Class 合約文件簽回存檔
         Me.工程名稱_英_tb.Name = "工程名稱_英_tb" : Me.工程名稱_英_tb.ReadOnly = True : Me.工程名稱_英_tb.SetBounds(820, 72, 280, 23)
         Me.簽回檔圖庫_tb.Name = "簽回檔圖庫_tb" : Me.簽回檔圖庫_tb.ReadOnly = True
         Me.階段_tb.Name = "階段_tb" : Me.階段_tb.ReadOnly = True : Me.文件號_tb.Name = "文件號_tb" : Me.文件號_tb.ReadOnly = True
-        Me.刪除圖片_bt.Name = "刪除圖片_bt" : Me.刪除圖片_bt.Text = "刪除圖片" : Me.刪除圖片_bt.SetBounds(580, 70, 90, 27)
-        Me.導成圖片_bt.Name = "導成圖片_bt" : Me.導成圖片_bt.Text = "導成圖片" : Me.導成圖片_bt.SetBounds(675, 70, 90, 27)
+        Me.刪除圖片_bt.Name = "刪除圖片_bt" : Me.刪除圖片_bt.Text = "刪除圖片" : Me.刪除圖片_bt.SetBounds(580, 67, 90, 34)
+        Me.導成圖片_bt.Name = "導成圖片_bt" : Me.導成圖片_bt.Text = "導成圖片" : Me.導成圖片_bt.SetBounds(675, 67, 90, 34)
 
         '兩頁各三個階段：標籤、旋轉翻轉鈕、圖片清單、圖片
         Me.TabControl1.SetBounds(310, 105, 1035, 570)
@@ -112,9 +112,9 @@ Partial Class 合約文件簽回存檔
         Me.視窗2_pl.SetBounds(320, 110, 1000, 520) : Me.視窗2_pl.BorderStyle = BorderStyle.FixedSingle
         Me.視窗2_pl.BackColor = Color.FromArgb(230, 240, 255) : Me.視窗2_pl.Visible = False
         Me.日報表編輯_lb.Text = "簽回文件上傳" : Me.日報表編輯_lb.AutoSize = True : Me.日報表編輯_lb.Location = New Point(8, 8)
-        Me.CanceL2_bt.Name = "CanceL2_bt" : Me.CanceL2_bt.Text = "X" : Me.CanceL2_bt.SetBounds(960, 3, 32, 27)
+        Me.CanceL2_bt.Name = "CanceL2_bt" : Me.CanceL2_bt.Text = "X" : Me.CanceL2_bt.SetBounds(960, 0, 32, 34)
         Me.電腦_lb.Text = "電腦" : Me.電腦_lb.AutoSize = True : Me.電腦_lb.Location = New Point(8, 40)
-        Me.讀取資料夾路徑_bt.Name = "讀取資料夾路徑_bt" : Me.讀取資料夾路徑_bt.Text = "讀取資料夾路徑" : Me.讀取資料夾路徑_bt.SetBounds(60, 35, 130, 27)
+        Me.讀取資料夾路徑_bt.Name = "讀取資料夾路徑_bt" : Me.讀取資料夾路徑_bt.Text = "讀取資料夾路徑" : Me.讀取資料夾路徑_bt.SetBounds(60, 32, 130, 34)
         Me.本機_wb.SetBounds(8, 68, 480, 330)
         Me.伺服器FTP文件夾_lb.Text = "伺服器FTP文件夾" : Me.伺服器FTP文件夾_lb.AutoSize = True : Me.伺服器FTP文件夾_lb.Location = New Point(500, 40)
         Me.伺服器_wb.SetBounds(500, 68, 490, 330)
@@ -128,7 +128,7 @@ Partial Class 合約文件簽回存檔
         Me.檔案名稱_tb.Name = "檔案名稱_tb" : Me.檔案名稱_tb.AllowDrop = True : Me.檔案名稱_tb.SetBounds(5, 40, 300, 23)
         Me.副檔名_tb.Name = "副檔名_tb" : Me.副檔名_tb.SetBounds(310, 40, 70, 23)
         Me.檔案路徑_tb.Name = "檔案路徑_tb" : Me.檔案路徑_tb.SetBounds(385, 40, 400, 23) : Me.檔案路徑_tb.ReadOnly = True
-        Me.圖檔入系統_bt.Name = "圖檔入系統_bt" : Me.圖檔入系統_bt.Text = "圖檔入系統" : Me.圖檔入系統_bt.SetBounds(795, 37, 120, 28)
+        Me.圖檔入系統_bt.Name = "圖檔入系統_bt" : Me.圖檔入系統_bt.Text = "圖檔入系統" : Me.圖檔入系統_bt.SetBounds(795, 34, 120, 34)
         Me.Panel3.Controls.AddRange(勾選)
         Me.Panel3.Controls.AddRange(New Control() {Me.檔案名稱_tb, Me.副檔名_tb, Me.檔案路徑_tb, Me.圖檔入系統_bt})
         Me.視窗2_pl.Controls.AddRange(New Control() {Me.日報表編輯_lb, Me.CanceL2_bt, Me.電腦_lb, Me.讀取資料夾路徑_bt, Me.本機_wb, Me.伺服器FTP文件夾_lb, Me.伺服器_wb, Me.Panel3})

@@ -17,12 +17,14 @@ Partial Public Class 合約文件簽核控制表
     Private Sub InitializeComponent()
         Me.Label1 = New Label() With {.Text = "關鍵字", .AutoSize = True, .Location = New Point(10, 12)}
         Me.關鍵字搜尋_tb = New TextBox() With {.Name = "關鍵字搜尋_tb", .Location = New Point(65, 8), .Size = New Size(200, 23)}
-        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Text = "查詢", .Location = New Point(270, 6), .Size = New Size(70, 27)}
+        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Location = New Point(270, 3), .Size = New Size(70, 34)}
+        Me.查詢_bt.Text = "查詢"
         Me.Label2 = New Label() With {.Text = "合約編號", .AutoSize = True, .Location = New Point(355, 12)}
         Me.合約編號_tb = New TextBox() With {.Name = "合約編號_tb", .Location = New Point(419, 8), .Size = New Size(180, 23), .ReadOnly = True}
         Me.Label3 = New Label() With {.Text = "階段", .AutoSize = True, .Location = New Point(609, 12)}
         Me.階段_tb = New TextBox() With {.Name = "階段_tb", .Location = New Point(645, 8), .Size = New Size(80, 23), .ReadOnly = True}
-        Me.查閱文件_bt = New Button() With {.Name = "查閱文件_bt", .Text = "查閱文件", .Location = New Point(735, 6), .Size = New Size(90, 27)}
+        Me.查閱文件_bt = New Button() With {.Name = "查閱文件_bt", .Location = New Point(735, 3), .Size = New Size(90, 34)}
+        Me.查閱文件_bt.Text = "查閱文件"
         Me.簽核_dgv = New DataGridView() With {.Name = "簽核_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()

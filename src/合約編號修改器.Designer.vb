@@ -32,8 +32,10 @@ Partial Public Class 合約編號修改器
         Me.序號_tb = New TextBox() With {.Name = "序號_tb", .Location = New Point(500, 50), .Size = New Size(50, 23)}
         Me.新合約編號_lb = New Label() With {.Text = "新合約編號", .AutoSize = True, .Location = New Point(15, 88)}
         Me.新合約編號_tb = New TextBox() With {.Name = "新合約編號_tb", .ReadOnly = True, .Location = New Point(110, 85), .Size = New Size(260, 23)}
-        Me.確定_bt = New Button() With {.Name = "確定_bt", .Text = "修改存檔", .Location = New Point(380, 83), .Size = New Size(85, 28)}
-        Me.取消_bt = New Button() With {.Name = "取消_bt", .Text = "取消", .Location = New Point(470, 83), .Size = New Size(80, 28)}
+        Me.確定_bt = New Button() With {.Name = "確定_bt", .Location = New Point(380, 83), .Size = New Size(85, 34)}
+        Me.確定_bt.Text = "修改存檔"
+        Me.取消_bt = New Button() With {.Name = "取消_bt", .Location = New Point(470, 83), .Size = New Size(80, 34)}
+        Me.取消_bt.Text = "取消"
         Me.SuspendLayout()
         Me.Controls.AddRange(New Control() {Me.舊合約編號_lb, Me.舊合約編號_tb, Me.乙方_lb, Me.乙方_cb, Me.甲方_lb, Me.甲方_tb,
             Me.日期_lb, Me.日期_tb, Me.序號_lb, Me.序號_tb, Me.新合約編號_lb, Me.新合約編號_tb, Me.確定_bt, Me.取消_bt})

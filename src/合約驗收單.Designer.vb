@@ -19,14 +19,16 @@ Partial Public Class 合約驗收單
     Private Sub InitializeComponent()
         Me.Label1 = New Label() With {.Text = "關鍵字", .AutoSize = True, .Location = New Point(10, 12)}
         Me.關鍵字搜尋_tb = New TextBox() With {.Name = "關鍵字搜尋_tb", .Location = New Point(65, 8), .Size = New Size(200, 23)}
-        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Text = "查詢", .Location = New Point(270, 6), .Size = New Size(70, 27)}
+        Me.查詢_bt = New Button() With {.Name = "查詢_bt", .Location = New Point(270, 3), .Size = New Size(70, 34)}
+        Me.查詢_bt.Text = "查詢"
         Me.Label2 = New Label() With {.Text = "合約編號", .AutoSize = True, .Location = New Point(355, 12)}
         Me.合約編號_tb = New TextBox() With {.Name = "合約編號_tb", .Location = New Point(419, 8), .Size = New Size(180, 23), .ReadOnly = True}
         Me.Label3 = New Label() With {.Text = "驗收開始日期", .AutoSize = True, .Location = New Point(609, 12)}
         Me.驗收開始_dtp = New DateTimePicker() With {.Name = "驗收開始_dtp", .Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy/MM/dd", .Location = New Point(701, 8), .Size = New Size(130, 23)}
         Me.Label4 = New Label() With {.Text = "驗收備註", .AutoSize = True, .Location = New Point(841, 12)}
         Me.備註_tb = New TextBox() With {.Name = "備註_tb", .Location = New Point(905, 8), .Size = New Size(300, 23)}
-        Me.開始驗收_bt = New Button() With {.Name = "開始驗收_bt", .Text = "開始驗收", .Location = New Point(1215, 6), .Size = New Size(90, 27)}
+        Me.開始驗收_bt = New Button() With {.Name = "開始驗收_bt", .Location = New Point(1215, 3), .Size = New Size(90, 34)}
+        Me.開始驗收_bt.Text = "開始驗收"
         Me.驗收單_dgv = New DataGridView() With {.Name = "驗收單_dgv", .Location = New Point(5, 40), .Size = New Size(1340, 636), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}
         Me.SuspendLayout()
