@@ -13,17 +13,6 @@ Partial Public Class 合約文件簽回存檔
     Private ReadOnly 階段名 As String() = {"報價", "合約", "請款", "驗收", "保固", "其他"}
     Private ReadOnly 注記欄 As String() = {"報價簽回", "合約簽回", "請款簽回", "驗收簽回", "保固簽回", "其他文件"}
 
-    '設定頁指定給本頁的 FTP 資料夾 (FTP資料夾管理：指定 → 資料夾名稱)，Target1 與 BULK 路徑都以 AA(1) 組成
-    Private Sub FTP資料夾讀取()
-        Dim 表 As New DataTable
-        SQL_跨介面共用.SQL_FTP資料夾路徑分配()
-        da.Fill(表)
-        conn.Close()
-        For Each 列 As DataRow In 表.Rows
-            AA(CInt(列("指定"))) = 列("資料夾名稱").ToString
-        Next
-    End Sub
-
     Private Sub CanceL2_bt_Click(sender As Object, e As EventArgs) Handles CanceL2_bt.Click, 總表編輯_bt.Click
         If 視窗2_pl.Visible = False Then
             視窗2_pl.Visible = True

@@ -269,4 +269,33 @@ Public Class 合約控制測試
         End Using
     End Sub
 
+    <Fact>
+    Public Sub 文件圖庫管理上傳文件與新版本()
+        登入()
+        FTP物理位置 = "/tmp/seldavik-ftp/"
+        IO.Directory.CreateDirectory("/tmp/seldavik-ftp/documents")
+        Dim 合約 = "PGS-PGF " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        IO.File.WriteAllText("/tmp/seldavik-ftp/documents/w8圖說.pdf", "%PDF-1.4 w8")
+        Using 攔截 As New 訊息攔截()
+            Dim f = 畫面.合約文件圖庫管理
+            f.Show()
+            f.合約號_tb.Text = 合約
+            按(f, f.查詢_bt)
+            Assert.Equal(0, f.文檔_dgv.Rows.Count)
+            呼叫(f, "新增_bt_Click", f.新增文件_bt, EventArgs.Empty)
+            Assert.Contains("都要填", 攔截.全部)
+            f.文檔類型_cb.Text = "圖說" : f.檔案名稱_tb.Text = "w8圖說" : f.副檔名_tb.Text = ".pdf"
+            f.文檔說明1_tb.Text = "一樓平面圖"
+            呼叫(f, "新增_bt_Click", f.新增文件_bt, EventArgs.Empty)
+            呼叫(f, "新增_bt_Click", f.新增版本_bt, EventArgs.Empty)
+            Assert.Contains("上傳完畢", 攔截.全部)
+            Assert.Equal(2, f.文檔_dgv.Rows.Count)
+            Assert.Equal("2", f.文檔_dgv("版次", 0).Value.ToString)
+            呼叫(f, "文檔_dgv_CellClick", f.文檔_dgv, New DataGridViewCellEventArgs(0, 1))
+            Assert.Equal("一樓平面圖", f.文檔說明1_tb.Text)
+            Assert.Equal(2, f.紀錄_dgv.Rows.Count)
+            f.Close()
+        End Using
+    End Sub
+
 End Class
