@@ -348,4 +348,10 @@ Partial Public Class 財務_收支單一覽表
         PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
 
+    Private Sub 重新讀取ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 重新讀取ToolStripMenuItem.Click
+        Set_清單1()
+        Set_清單2()
+        彙總計算()
+    End Sub
+
 End Class

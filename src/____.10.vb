@@ -5,7 +5,7 @@ Partial Public Class 月份查詢
     ''' Opens as a child of the main window with the range set from the first of this month to
     ''' today. For example, opening it on the 15th gives the 1st to the 15th.
     ''' </summary>
-    Private Sub 月份查詢_Load(sender As Object, e As EventArgs)
+    Private Sub 月份查詢_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = TORRIDOR_ERP_SYS
 
         '------------------------初始化------------------------ 

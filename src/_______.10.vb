@@ -66,20 +66,14 @@ Partial Public Class 財務流水帳系統
         dr.Close()
 
         ConnOpen()
-        ConnOpen()
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 台幣資金 From 財務流水帳 Where (銀行 Like '%台幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%王大明%')"
-        SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 人民幣資金 From 財務流水帳 Where (銀行 Like '%人民幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%王大明%')"
-
-
-        CmdSet_For_dr()
+        SQL2 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 人民幣資金 From 財務流水帳 Where (銀行 Like '%人民幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%王大明%')"
+        ' Both sums come back as two columns of one row, so one Read serves both labels.
+        SQL1 = "SELECT * FROM (" & SQL1 & ") AS T1, (" & SQL2 & ") AS T2"
         CmdSet_For_dr()
         If dr.Read Then
             Label12.Text = "$" & dr("台幣資金").ToString
-        End If
-
-        If dr.Read Then
             Label10.Text = "￥" & dr("人民幣資金").ToString
-
         End If
 
         ' A label holding only its currency sign means that currency's sum was empty. The branch
@@ -112,19 +106,14 @@ Partial Public Class 財務流水帳系統
         dr.Close()
 
         ConnOpen()
-        ConnOpen()
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 台幣資金 From 財務流水帳 WHERE (銀行 Like '%台幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%陳志強%')"
-        SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 人民幣資金 From 財務流水帳 Where (銀行 Like '%人民幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%陳志強%')"
-
-        CmdSet_For_dr()
+        SQL2 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 人民幣資金 From 財務流水帳 Where (銀行 Like '%人民幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%陳志強%')"
+        ' Both sums come back as two columns of one row, so one Read serves both labels.
+        SQL1 = "SELECT * FROM (" & SQL1 & ") AS T1, (" & SQL2 & ") AS T2"
         CmdSet_For_dr()
         If dr.Read Then
             Label11.Text = "$" & dr("台幣資金").ToString
-        End If
-
-        If dr.Read Then
             Label9.Text = "￥" & dr("人民幣資金").ToString
-
         End If
         ' Same branching as above, for the second partner, into N2 and R2.
         If Label11.Text = "$" And Label9.Text <> "￥" Then
@@ -153,19 +142,14 @@ Partial Public Class 財務流水帳系統
         dr.Close()
 
         ConnOpen()
-        ConnOpen()
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 台幣資金 From 財務流水帳 Where (銀行 Like '%台幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%林美華%')"
-        SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 人民幣資金 From 財務流水帳 Where (銀行 Like '%人民幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%林美華%')"
-
-        CmdSet_For_dr()
+        SQL2 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)), 2) AS 人民幣資金 From 財務流水帳 Where (銀行 Like '%人民幣現金%') AND (類別 LIKE '%互沖帳%') AND (明細 LIKE '%轉入款-%') AND (人員 LIKE '%林美華%')"
+        ' Both sums come back as two columns of one row, so one Read serves both labels.
+        SQL1 = "SELECT * FROM (" & SQL1 & ") AS T1, (" & SQL2 & ") AS T2"
         CmdSet_For_dr()
         If dr.Read Then
             Label13.Text = "$" & dr("台幣資金").ToString
-        End If
-
-        If dr.Read Then
             Label5.Text = "￥" & dr("人民幣資金").ToString
-
         End If
         ' Same branching as above, for the third partner, into N3 and R3.
         If Label13.Text = "$" And Label5.Text <> "￥" Then

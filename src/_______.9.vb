@@ -48,4 +48,8 @@ Partial Public Class 財務流水帳系統
         End If
     End Sub
 
+
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
+        Set_匯總()
+    End Sub
 End Class
