@@ -68,4 +68,5 @@ Partial Class 財務_收支單一覽表
     Friend WithEvents 含稅_ch As CheckBox
     Friend WithEvents 非稅_ch As CheckBox
     Friend WithEvents 印尼匯率_tb As TextBox
+    Friend WithEvents Panel1 As Panel
 End Class

@@ -215,9 +215,9 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
         收支單_dgv.Enabled = True
     End Sub
     ''' <summary>
-    ''' Has no Handles clause, so it runs only where AddHandler attaches it.
+    ''' Switches to the summary view, as 明細_rb switches back.
     ''' </summary>
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles 彙總_rb.Click
         明細_dgv.Visible = False
         彙總_dgv.Visible = True
         明細_rb.Checked = False
@@ -384,4 +384,67 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
     Private Shared Function NewMethod(xlBook As Workbook) As Worksheet
         Return xlBook.Worksheets.Add
     End Function
+    Private Sub 營運費用支付單一覽表_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        MdiParent = TORRIDOR_ERP_SYS
+        WindowState = FormWindowState.Maximized
+        AutoScroll = True
+        DTP = Microsoft.VisualBasic.Left(Format(Today, "yyyy/MM/dd"), 8) & "01"
+        開始日期_dtp.Value = DTP
+        結束日期_dtp.Value = Today
+        日期格式()
+        開始日期_dtp.Value = 開始日期_dtp.Value.AddMonths(-1)
+        彙總_dgv.Visible = False
+        明細_rb.Checked = True
+    End Sub
+
+    Private Sub 收支單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 收支單_dgv.CellClick
+        If e.RowIndex = -1 Then Exit Sub
+        收支單號_tb.Text = 收支單_dgv(0, e.RowIndex).Value.ToString
+        TextBox13.Text = 收支單_dgv(6, e.RowIndex).Value.ToString
+        申請人_tb.Text = 收支單_dgv(1, e.RowIndex).Value.ToString
+        申請日期_dtp.Value = 收支單_dgv(2, e.RowIndex).Value.ToString
+        審核人_tb.Text = 收支單_dgv(3, e.RowIndex).Value.ToString
+        審核日期_dtp.Value = 收支單_dgv(4, e.RowIndex).Value.ToString
+        TextBox14.Text = 收支單_dgv(5, e.RowIndex).Value.ToString
+        Set_費用清單()
+    End Sub
+
+    ''' <summary>Lines of the picked LANTAVIA voucher, with the tax filter of the three boxes.</summary>
+    Private Sub Set_費用清單()
+        明細_dgv.DataSource = Nothing
+        ds.Clear()
+        明細_dgv.AllowUserToAddRows = False
+        ConnOpen()
+        If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
+            SQL2 = ""
+        ElseIf 全部_ch.Checked = False And 含稅_ch.Checked = True And 非稅_ch.Checked = False Then
+            SQL2 = " AND (財務流水帳_LANTAVIA.含稅 = 1)"
+        ElseIf 全部_ch.Checked = False And 含稅_ch.Checked = False And 非稅_ch.Checked = True Then
+            SQL2 = " AND (財務流水帳_LANTAVIA.含稅 = 0 OR 財務流水帳_LANTAVIA.含稅 IS NULL)"
+        End If
+        SQL1 = "SELECT 財務流水帳_LANTAVIA.支付單號, 財務流水帳_LANTAVIA.項次, 會計科目.會計科目, 財務流水帳_LANTAVIA.明細 AS 用途,
+                       Cast(財務流水帳_LANTAVIA.零用金 AS money) AS 零用金, Cast(財務流水帳_LANTAVIA.支票數 AS money) AS 支票, Cast(財務流水帳_LANTAVIA.收入 AS money) AS 收入,
+                       Cast(財務流水帳_LANTAVIA.支出 AS money) AS 支出, 財務流水帳_LANTAVIA.備註 AS 票期, 財務流水帳_LANTAVIA.匯率, 財務流水帳_LANTAVIA.銀行 AS 幣別, 財務流水帳_LANTAVIA.含稅
+                FROM 財務流水帳_LANTAVIA INNER JOIN 會計科目 ON 財務流水帳_LANTAVIA.類別 = 會計科目.編號
+                WHERE (財務流水帳_LANTAVIA.支付單號 LIKE @支付單號) " & SQL2 & " ORDER BY 財務流水帳_LANTAVIA.項次"
+        CmdSet_For_DGV()
+        da.SelectCommand.Parameters.AddWithValue("@支付單號", 收支單號_tb.Text)
+        da.Fill(ds)
+        明細_dgv.DataSource = ds.Tables(0)
+        conn.Close()
+        明細_dgv.Columns(0).Visible = False
+        For Each 欄 In {4, 5, 6, 7}
+            明細_dgv.Columns(欄).DefaultCellStyle.Format = "#,##0.00"
+            明細_dgv.Columns(欄).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Next
+    End Sub
+
+    Private Sub 稅別_Click(sender As Object, e As EventArgs) Handles 全部_ch.Click, 含稅_ch.Click, 非稅_ch.Click
+        全部_ch.Checked = sender Is 全部_ch
+        含稅_ch.Checked = sender Is 含稅_ch
+        非稅_ch.Checked = sender Is 非稅_ch
+        Set_費用清單()
+        Set_清單2()
+        彙總計算()
+    End Sub
 End Class
