@@ -36,6 +36,9 @@ Partial Public Class 私有財務
     End Sub
 
     Private Sub 月份查詢_bt_Click(sender As Object, e As EventArgs) Handles 月份查詢_bt.Click
+        ' The parent is set before Show: under Mono, setting it first inside Load recreates the
+        ' window while it is being mapped, and the program hangs.
+        月份查詢.MdiParent = TORRIDOR_ERP_SYS
         月份查詢.Show()
         月份查詢.BringToFront()
     End Sub

@@ -5,8 +5,8 @@ Partial Class 月份查詢
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.Label59 = New Label() With {.Name = "Label59", .Location = New Point(12, 15), .AutoSize = True, .Text = "期間"}
-        Me.DateTimePicker1 = New DateTimePicker() With {.Name = "DateTimePicker1", .Location = New Point(60, 12), .Size = New Size(140, 23)}
-        Me.DateTimePicker2 = New DateTimePicker() With {.Name = "DateTimePicker2", .Location = New Point(210, 12), .Size = New Size(140, 23)}
+        Me.DateTimePicker1 = New DateTimePicker() With {.Name = "DateTimePicker1", .Location = New Point(60, 12), .Size = New Size(140, 23), .Format = DateTimePickerFormat.Short}
+        Me.DateTimePicker2 = New DateTimePicker() With {.Name = "DateTimePicker2", .Location = New Point(210, 12), .Size = New Size(140, 23), .Format = DateTimePickerFormat.Short}
         Me.Button1 = New Button() With {.Name = "Button1", .Location = New Point(360, 10), .Size = New Size(90, 28), .Text = "查詢"}
         Me.Label60 = New Label() With {.Name = "Label60", .Location = New Point(480, 15), .AutoSize = True, .Text = "人民幣兌台幣匯率"}
         Me.TextBox59 = New TextBox() With {.Name = "TextBox59", .Location = New Point(600, 12), .Size = New Size(80, 23)}
@@ -168,7 +168,7 @@ Partial Class 月份查詢
         Me.GroupBox3.Controls.AddRange(New Control() {Me.TextBox54, Me.Label15, Me.TextBox41, Me.Label16, Me.TextBox38})
         Me.Controls.AddRange(New Control() {Me.Label59, Me.DateTimePicker1, Me.DateTimePicker2, Me.Button1, Me.Label60, Me.TextBox59, Me.GroupBox3, Me.GroupBox1})
         Me.Controls.AddRange(New Control() {Me.GroupBox11})
-        Me.AutoScroll = True
+        Me.AutoScroll = False
         Me.AutoScaleMode = AutoScaleMode.None
         Me.ClientSize = New Size(1100, 560)
         Me.Name = "月份查詢"

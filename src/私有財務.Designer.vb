@@ -114,7 +114,7 @@ Partial Public Class 私有財務
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.GroupBox11 = New GroupBox() With {.Name = "GroupBox11", .Location = New Point(12, 8), .Size = New Size(740, 60), .Text = "記帳"}
-        Me.DateTimePicker1 = New DateTimePicker() With {.Name = "DateTimePicker1", .Location = New Point(10, 22), .Size = New Size(120, 23)}
+        Me.DateTimePicker1 = New DateTimePicker() With {.Name = "DateTimePicker1", .Location = New Point(10, 22), .Size = New Size(120, 23), .Format = DateTimePickerFormat.Short}
         Me.CheckBox3 = New CheckBox() With {.Name = "CheckBox3", .Location = New Point(138, 24), .AutoSize = True, .Text = "今日"}
         Me.CheckBox1 = New CheckBox() With {.Name = "CheckBox1", .Location = New Point(200, 24), .AutoSize = True, .Text = "收入"}
         Me.CheckBox2 = New CheckBox() With {.Name = "CheckBox2", .Location = New Point(262, 24), .AutoSize = True, .Text = "支出"}

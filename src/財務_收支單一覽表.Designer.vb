@@ -105,7 +105,7 @@ Partial Class 財務_收支單一覽表
         Button2.ForeColor = Color.Blue
         Button2.Location = New Point(492, 3)
         Button2.Name = "Button2"
-        Button2.Size = New Size(57, 25)
+        Button2.Size = New Size(57, 30)
         Button2.TabIndex = 879
         Button2.Text = "列印"
         Button2.UseVisualStyleBackColor = True
@@ -259,11 +259,10 @@ Partial Class 財務_收支單一覽表
         ' 
         ' Button1
         ' 
-        Button1.Font = New Font("微軟正黑體", 9F, FontStyle.Regular, GraphicsUnit.Point, CByte(136))
         Button1.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
-        Button1.Location = New Point(266, 28)
+        Button1.Location = New Point(266, 33)
         Button1.Name = "Button1"
-        Button1.Size = New Size(52, 25)
+        Button1.Size = New Size(52, 30)
         Button1.TabIndex = 890
         Button1.Text = "當月"
         Button1.UseVisualStyleBackColor = True
@@ -272,9 +271,9 @@ Partial Class 財務_收支單一覽表
         ' 
         Button3.Font = New Font("微軟正黑體", 9F, FontStyle.Regular, GraphicsUnit.Point, CByte(136))
         Button3.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
-        Button3.Location = New Point(213, 28)
+        Button3.Location = New Point(213, 33)
         Button3.Name = "Button3"
-        Button3.Size = New Size(52, 25)
+        Button3.Size = New Size(52, 30)
         Button3.TabIndex = 889
         Button3.Text = "當日"
         Button3.UseVisualStyleBackColor = True
@@ -596,7 +595,7 @@ Partial Class 財務_收支單一覽表
         下個月_bt.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
         下個月_bt.Location = New Point(266, 3)
         下個月_bt.Name = "下個月_bt"
-        下個月_bt.Size = New Size(52, 25)
+        下個月_bt.Size = New Size(52, 30)
         下個月_bt.TabIndex = 1170
         下個月_bt.Text = "下個月"
         下個月_bt.UseVisualStyleBackColor = True
@@ -607,7 +606,7 @@ Partial Class 財務_收支單一覽表
         上個月_bt.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
         上個月_bt.Location = New Point(213, 3)
         上個月_bt.Name = "上個月_bt"
-        上個月_bt.Size = New Size(52, 25)
+        上個月_bt.Size = New Size(52, 30)
         上個月_bt.TabIndex = 1169
         上個月_bt.Text = "上個月"
         上個月_bt.UseVisualStyleBackColor = True
@@ -826,7 +825,6 @@ Partial Class 財務_收支單一覽表
         AutoScaleMode = AutoScaleMode.Font
         ClientSize = New Size(1331, 611)
         ContextMenuStrip = ContextMenuStrip1
-        Controls.Add(Panel1)
         Controls.Add(非稅_ch)
         Controls.Add(含稅_ch)
         Controls.Add(全部_ch)
@@ -881,6 +879,7 @@ Partial Class 財務_收支單一覽表
         Controls.Add(DataGridView4)
         Controls.Add(彙總_dgv)
         Controls.Add(明細_dgv)
+        Controls.Add(Panel1)
         Font = New Font("微軟正黑體", 9F, FontStyle.Regular, GraphicsUnit.Point, CByte(136))
         Margin = New Padding(3, 4, 3, 4)
         Name = "財務_收支單一覽表"

@@ -115,7 +115,7 @@ Partial Class 財務_收支單一覽表_LANTAVIA
         列印_bt.ForeColor = Color.Blue
         列印_bt.Location = New Point(492, 3)
         列印_bt.Name = "列印_bt"
-        列印_bt.Size = New Size(57, 25)
+        列印_bt.Size = New Size(57, 30)
         列印_bt.TabIndex = 879
         列印_bt.Text = "列印"
         列印_bt.UseVisualStyleBackColor = True
@@ -271,9 +271,9 @@ Partial Class 財務_收支單一覽表_LANTAVIA
         ' 
         當月_tb.Font = New Font("微軟正黑體", 9F, FontStyle.Regular, GraphicsUnit.Point, CByte(136))
         當月_tb.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
-        當月_tb.Location = New Point(266, 28)
+        當月_tb.Location = New Point(266, 33)
         當月_tb.Name = "當月_tb"
-        當月_tb.Size = New Size(52, 25)
+        當月_tb.Size = New Size(52, 30)
         當月_tb.TabIndex = 890
         當月_tb.Text = "當月"
         當月_tb.UseVisualStyleBackColor = True
@@ -282,9 +282,9 @@ Partial Class 財務_收支單一覽表_LANTAVIA
         ' 
         當日_tb.Font = New Font("微軟正黑體", 9F, FontStyle.Regular, GraphicsUnit.Point, CByte(136))
         當日_tb.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
-        當日_tb.Location = New Point(213, 28)
+        當日_tb.Location = New Point(213, 33)
         當日_tb.Name = "當日_tb"
-        當日_tb.Size = New Size(52, 25)
+        當日_tb.Size = New Size(52, 30)
         當日_tb.TabIndex = 889
         當日_tb.Text = "當日"
         當日_tb.UseVisualStyleBackColor = True
@@ -606,7 +606,7 @@ Partial Class 財務_收支單一覽表_LANTAVIA
         下個月_bt.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
         下個月_bt.Location = New Point(266, 3)
         下個月_bt.Name = "下個月_bt"
-        下個月_bt.Size = New Size(52, 25)
+        下個月_bt.Size = New Size(52, 30)
         下個月_bt.TabIndex = 1170
         下個月_bt.Text = "下個月"
         下個月_bt.UseVisualStyleBackColor = True
@@ -617,7 +617,7 @@ Partial Class 財務_收支單一覽表_LANTAVIA
         上個月_bt.ForeColor = Color.FromArgb(CByte(0), CByte(0), CByte(192))
         上個月_bt.Location = New Point(213, 3)
         上個月_bt.Name = "上個月_bt"
-        上個月_bt.Size = New Size(52, 25)
+        上個月_bt.Size = New Size(52, 30)
         上個月_bt.TabIndex = 1169
         上個月_bt.Text = "上個月"
         上個月_bt.UseVisualStyleBackColor = True

@@ -5,7 +5,7 @@ Partial Class 財務流水帳系統
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.Label1 = New Label() With {.Name = "Label1", .Location = New Point(12, 15), .AutoSize = True, .Text = "匯率月份"}
-        Me.DateTimePicker3 = New DateTimePicker() With {.Name = "DateTimePicker3", .Location = New Point(80, 12), .Size = New Size(140, 23)}
+        Me.DateTimePicker3 = New DateTimePicker() With {.Name = "DateTimePicker3", .Location = New Point(80, 12), .Size = New Size(140, 23), .Format = DateTimePickerFormat.Short}
         Me.Label3 = New Label() With {.Name = "Label3", .Location = New Point(235, 15), .AutoSize = True, .Text = "人民幣兌台幣"}
         Me.Label2 = New Label() With {.Name = "Label2", .Location = New Point(330, 13), .Size = New Size(80, 20), .Text = "", .TextAlign = ContentAlignment.MiddleRight, .BorderStyle = BorderStyle.FixedSingle}
         Me.Button9 = New Button() With {.Name = "Button9", .Location = New Point(425, 10), .Size = New Size(90, 28), .Text = "匯總"}
@@ -13,7 +13,7 @@ Partial Class 財務流水帳系統
         Me.TextBox14 = New TextBox() With {.Name = "TextBox14", .Location = New Point(610, 12), .Size = New Size(50, 23)}
         Me.TextBox15 = New TextBox() With {.Name = "TextBox15", .Location = New Point(665, 12), .Size = New Size(35, 23)}
         Me.Label14 = New Label() With {.Name = "Label14", .Location = New Point(715, 15), .AutoSize = True, .Text = "本月"}
-        Me.DateTimePicker4 = New DateTimePicker() With {.Name = "DateTimePicker4", .Location = New Point(755, 12), .Size = New Size(130, 23)}
+        Me.DateTimePicker4 = New DateTimePicker() With {.Name = "DateTimePicker4", .Location = New Point(755, 12), .Size = New Size(130, 23), .Format = DateTimePickerFormat.Short}
         Me.TextBox17 = New TextBox() With {.Name = "TextBox17", .Location = New Point(890, 12), .Size = New Size(50, 23)}
         Me.TextBox18 = New TextBox() With {.Name = "TextBox18", .Location = New Point(945, 12), .Size = New Size(35, 23)}
         Me.GroupBox1 = New GroupBox() With {.Name = "GroupBox1", .Location = New Point(12, 50), .Size = New Size(420, 150), .Text = "現金總資產"}
