@@ -11,7 +11,16 @@ Public Class 訊息攔截
     Public 回答 As DialogResult = DialogResult.Yes
     Private WithEvents 計時 As New Timer With {.Interval = 200}
 
+    ' A message box takes the active form as its owner; when an earlier test's form was disposed
+    ' while active, Mono still hands it out, so a live form is made active first.
+    <ThreadStatic> Private Shared 錨點 As Form
+
     Public Sub New()
+        If 錨點 Is Nothing OrElse 錨點.IsDisposed Then
+            錨點 = New Form With {.ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .Location = New Point(-2000, -2000), .Size = New Size(10, 10)}
+            錨點.Show()
+        End If
+        錨點.Activate()
         計時.Start()
     End Sub
 

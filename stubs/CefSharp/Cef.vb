@@ -1,5 +1,6 @@
 ' Stand-in for CefSharp (a browser renderer): Cef.Initialize and CefSettings. There is no Chromium
-' here; initializing records the settings, once a process, as CefSharp allows.
+' here; initializing records the settings of the first call, and a later call in the same process
+' (each new main window calls it) changes nothing and returns False.
 Namespace CefSharp
 
     Public Class CefSettings
@@ -27,9 +28,7 @@ Namespace CefSharp
 
         Public Shared Function Initialize(settings As CefSettings) As Boolean
             If settings Is Nothing Then Throw New ArgumentNullException(NameOf(settings))
-            If _settings IsNot Nothing Then
-                Throw New InvalidOperationException("Cef.Initialize can only be called once per process.")
-            End If
+            If _settings IsNot Nothing Then Return False
             _settings = settings
             Return True
         End Function
