@@ -943,7 +943,6 @@ Partial Class 財務_收支單一覽表_LANTAVIA
         AutoScaleMode = AutoScaleMode.Font
         ClientSize = New Size(1331, 611)
         ContextMenuStrip = ContextMenuStrip1
-        Controls.Add(Panel1)
         Controls.Add(Label25)
         Controls.Add(合4_tb)
         Controls.Add(Label26)
@@ -1005,6 +1004,7 @@ Partial Class 財務_收支單一覽表_LANTAVIA
         Controls.Add(收支單_dgv)
         Controls.Add(彙總_dgv)
         Controls.Add(明細_dgv)
+        Controls.Add(Panel1)
         Font = New Font("微軟正黑體", 9F, FontStyle.Regular, GraphicsUnit.Point, CByte(136))
         Margin = New Padding(3, 4, 3, 4)
         Name = "財務_收支單一覽表_LANTAVIA"

@@ -5,6 +5,8 @@ Public Class 財務測試
 
     Shared Sub New()
         登入()
+        ' The screens join the main window as MDI children; its handle must exist for them to load.
+        Dim 主畫面 = 畫面.TORRIDOR_ERP_SYS.Handle
     End Sub
 
     Private Shared Function 讀值(sql As String) As String
@@ -216,8 +218,8 @@ Public Class 財務測試
             Assert.Equal(3, 表.DataGridView1.Rows.Count)
             Assert.Equal("50,000.00", 表.TextBox26.Text)
             Assert.Equal("48,500.00", 表.TextBox38.Text)
-            按(表.月份查詢_bt)
             Dim 月 = 畫面.月份查詢
+            月.Show()
             月.DateTimePicker1.Value = #2031/05/01#
             月.DateTimePicker2.Value = #2031/05/31#
             按(月.Button1)
