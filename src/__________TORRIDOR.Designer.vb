@@ -256,6 +256,7 @@ Partial Class 財務_收支單一覽表_TORRIDOR
         彙總_dgv.RowTemplate.Height = 24
         彙總_dgv.Size = New Size(1010, 524)
         彙總_dgv.TabIndex = 883
+        彙總_dgv.Visible = False
         ' 
         ' 現1_tb
         ' 
