@@ -120,7 +120,7 @@ Partial Class 採購單編輯
         Me.Controls.Add(Me.最新單價_dgv)
         Me.品名_tb.Name = "品名_tb"
         Me.品名_tb.Size = New System.Drawing.Size(200, 23)
-        Me.品名_tb.Location = New System.Drawing.Point(556, 618)
+        Me.品名_tb.Location = New System.Drawing.Point(1366, 440)
         Me.Controls.Add(Me.品名_tb)
         Me.語言_dgv.Name = "語言_dgv"
         Me.語言_dgv.Size = New System.Drawing.Size(380, 180)
@@ -132,8 +132,8 @@ Partial Class 採購單編輯
         Me.請購單_dgv.Location = New System.Drawing.Point(8, 34)
         Me.Controls.Add(Me.請購單_dgv)
         Me.料號1_tb.Name = "料號1_tb"
-        Me.料號1_tb.Size = New System.Drawing.Size(150, 23)
-        Me.料號1_tb.Location = New System.Drawing.Point(400, 618)
+        Me.料號1_tb.Size = New System.Drawing.Size(130, 23)
+        Me.料號1_tb.Location = New System.Drawing.Point(1230, 440)
         Me.Controls.Add(Me.料號1_tb)
         Me.價錢_dgv.Name = "價錢_dgv"
         Me.價錢_dgv.Size = New System.Drawing.Size(380, 140)
@@ -149,19 +149,19 @@ Partial Class 採購單編輯
         Me.Controls.Add(Me.供應商編碼_tb)
         Me.核對員_tb.Name = "核對員_tb"
         Me.核對員_tb.Size = New System.Drawing.Size(90, 23)
-        Me.核對員_tb.Location = New System.Drawing.Point(762, 618)
+        Me.核對員_tb.Location = New System.Drawing.Point(1180, 620)
         Me.Controls.Add(Me.核對員_tb)
         Me.核對日期_tb.Name = "核對日期_tb"
-        Me.核對日期_tb.Size = New System.Drawing.Size(120, 23)
-        Me.核對日期_tb.Location = New System.Drawing.Point(858, 618)
+        Me.核對日期_tb.Size = New System.Drawing.Size(90, 23)
+        Me.核對日期_tb.Location = New System.Drawing.Point(1276, 620)
         Me.Controls.Add(Me.核對日期_tb)
         Me.詢價員_tb.Name = "詢價員_tb"
         Me.詢價員_tb.Size = New System.Drawing.Size(90, 23)
-        Me.詢價員_tb.Location = New System.Drawing.Point(984, 618)
+        Me.詢價員_tb.Location = New System.Drawing.Point(1372, 620)
         Me.Controls.Add(Me.詢價員_tb)
         Me.尋價日期_tb.Name = "尋價日期_tb"
-        Me.尋價日期_tb.Size = New System.Drawing.Size(120, 23)
-        Me.尋價日期_tb.Location = New System.Drawing.Point(1080, 618)
+        Me.尋價日期_tb.Size = New System.Drawing.Size(90, 23)
+        Me.尋價日期_tb.Location = New System.Drawing.Point(1468, 620)
         Me.Controls.Add(Me.尋價日期_tb)
         Me.大間距_ch.Name = "大間距_ch"
         Me.大間距_ch.Text = "大間距"
@@ -198,8 +198,8 @@ Partial Class 採購單編輯
         Me.Label4.Name = "Label4"
         Me.Label4.Text = "供應商"
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(668, 41)
-        Me.Label4.Size = New System.Drawing.Size(50, 23)
+        Me.Label4.Location = New System.Drawing.Point(400, 620)
+        Me.Label4.Size = New System.Drawing.Size(700, 20)
         Me.Controls.Add(Me.Label4)
         Me.全部取消_bt.Name = "全部取消_bt"
         Me.全部取消_bt.Text = "全部取消"
@@ -284,8 +284,8 @@ Partial Class 採購單編輯
         Me.Label12.Name = "Label12"
         Me.Label12.Text = "Label12"
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(1284, 443)
-        Me.Label12.Size = New System.Drawing.Size(60, 23)
+        Me.Label12.Location = New System.Drawing.Point(1110, 620)
+        Me.Label12.Size = New System.Drawing.Size(60, 20)
         Me.Label12.Visible = False
         Me.Controls.Add(Me.Label12)
         Me.傳真_tb.Name = "傳真_tb"
@@ -293,11 +293,10 @@ Partial Class 採購單編輯
         Me.傳真_tb.Location = New System.Drawing.Point(970, 68)
         Me.Controls.Add(Me.傳真_tb)
         Me.Label11.Name = "Label11"
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "供應商"
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(1218, 443)
-        Me.Label11.Size = New System.Drawing.Size(60, 23)
-        Me.Label11.Visible = False
+        Me.Label11.Location = New System.Drawing.Point(662, 41)
+        Me.Label11.Size = New System.Drawing.Size(50, 20)
         Me.Controls.Add(Me.Label11)
         Me.總金額_tb.Name = "總金額_tb"
         Me.總金額_tb.Size = New System.Drawing.Size(120, 23)
