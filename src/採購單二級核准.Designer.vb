@@ -72,7 +72,7 @@ Partial Public Class 採購單二級核准
         Me.清單_dgv.AllowUserToAddRows = False
         Me.採購單號_tb.ReadOnly = True
         Me.驗證碼_tb.ReadOnly = True
-        Me.AutoScroll = True
+        Me.AutoScroll = False
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1584, 870)

@@ -54,19 +54,20 @@ Partial Public Class 請購單歷史檔案
         Me.Controls.Add(Me.重新整理_bt)
         Me.清單_dgv.Name = "清單_dgv"
         Me.清單_dgv.Location = New System.Drawing.Point(12, 48)
-        Me.清單_dgv.Size = New System.Drawing.Size(1560, 380)
+        Me.清單_dgv.Size = New System.Drawing.Size(1560, 300)
         Me.Controls.Add(Me.清單_dgv)
         Me.明細_dgv.Name = "明細_dgv"
-        Me.明細_dgv.Location = New System.Drawing.Point(12, 436)
-        Me.明細_dgv.Size = New System.Drawing.Size(1560, 420)
+        Me.明細_dgv.Location = New System.Drawing.Point(12, 356)
+        Me.明細_dgv.Size = New System.Drawing.Size(1560, 500)
         Me.Controls.Add(Me.明細_dgv)
         Me.依請購單_ch.Checked = True
+        Me.清單_dgv.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.清單_dgv.ReadOnly = True
         Me.清單_dgv.AllowUserToAddRows = False
         Me.明細_dgv.ReadOnly = True
         Me.明細_dgv.AllowUserToAddRows = False
         Me.明細_dgv.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.AutoScroll = True
+        Me.AutoScroll = False
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1584, 870)
