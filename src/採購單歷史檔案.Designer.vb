@@ -70,8 +70,8 @@ Partial Class 採購單歷史檔案
         Me.詳細資料2_ch = New System.Windows.Forms.CheckBox()
         Me.SuspendLayout()
         Me.QRCode2_pb.Name = "QRCode2_pb"
-        Me.QRCode2_pb.Size = New System.Drawing.Size(60, 60)
-        Me.QRCode2_pb.Location = New System.Drawing.Point(980, 498)
+        Me.QRCode2_pb.Size = New System.Drawing.Size(100, 100)
+        Me.QRCode2_pb.Location = New System.Drawing.Point(1150, 498)
         Me.Controls.Add(Me.QRCode2_pb)
         Me.小間距1_ch.Name = "小間距1_ch"
         Me.小間距1_ch.Text = "小間距1"
@@ -115,7 +115,7 @@ Partial Class 採購單歷史檔案
         Me.ContextMenuStrip1.Items.Add(Me.重新整理_tsm)
         Me.物料圖檔_pb.Name = "物料圖檔_pb"
         Me.物料圖檔_pb.Size = New System.Drawing.Size(200, 150)
-        Me.物料圖檔_pb.Location = New System.Drawing.Point(1050, 498)
+        Me.物料圖檔_pb.Location = New System.Drawing.Point(1150, 610)
         Me.Controls.Add(Me.物料圖檔_pb)
         Me.稅金比_tb.Name = "稅金比_tb"
         Me.稅金比_tb.Size = New System.Drawing.Size(50, 23)
@@ -329,7 +329,7 @@ Partial Class 採購單歷史檔案
         Me.驗證碼1_tb.Location = New System.Drawing.Point(1410, 554)
         Me.Controls.Add(Me.驗證碼1_tb)
         Me.QRCode_pb.Name = "QRCode_pb"
-        Me.QRCode_pb.Size = New System.Drawing.Size(150, 150)
+        Me.QRCode_pb.Size = New System.Drawing.Size(320, 320)
         Me.QRCode_pb.Location = New System.Drawing.Point(820, 498)
         Me.Controls.Add(Me.QRCode_pb)
         Me.圖片編碼_lb.Name = "圖片編碼_lb"

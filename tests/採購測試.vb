@@ -380,7 +380,13 @@ Public Class 採購測試
             Assert.Equal(驗證碼, f.驗證碼1_tb.Text)
             Assert.NotNull(f.QRCode_pb.Image)
             Dim 圖 = CType(f.QRCode_pb.Image, Bitmap)
-            Assert.True(Enumerable.Range(0, 圖.Width).Any(Function(x) 圖.GetPixel(x, 圖.Height \ 2).GetBrightness() < 0.5))
+            ' The code is drawn with no quiet zone, so it is read from a copy with a white margin.
+            Dim 邊框 As New Bitmap(圖.Width + 80, 圖.Height + 80)
+            Using g = Graphics.FromImage(邊框)
+                g.Clear(Color.White)
+                g.DrawImage(圖, 40, 40, 圖.Width, 圖.Height)
+            End Using
+            Assert.Equal(驗證碼, New ZXing.BarcodeReader().Decode(邊框)?.Text)
             Assert.Equal(2, f.明細1_dgv.Rows.Count)
             觸發(f, "確認列印_bt_Click_1")
             Assert.Equal("系統管理員", 查("SELECT 採購員 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
