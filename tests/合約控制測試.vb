@@ -82,10 +82,12 @@ Public Class 合約控制測試
                                        End Sub)
                 按(f, f.修改合約編號_bt)
             End Using
+            畫面.合約編號修改器.Dispose()
             Assert.Contains("合約編號修改完成", 攔截.全部)
             Assert.True(列(f.合約清單_dgv, 表頭(134), "PGS-PGA 261201-5") >= 0)
             Assert.Equal(-1, 列(f.合約清單_dgv, 表頭(134), "PGS-PGA 261201-1"))
             f.Close()
+            Application.DoEvents()
         End Using
     End Sub
 
@@ -116,6 +118,7 @@ Public Class 合約控制測試
             Next
             Assert.Contains("驗收回報完成", 攔截.全部)
             f.Close()
+            Application.DoEvents()
         End Using
         Assert.Equal("True", 讀欄("PGS-PGB 261101-2", "驗收結果"))
         Assert.Equal("2026/12/10", 讀欄("PGS-PGB 261101-1", "驗收完成日期"))
@@ -151,6 +154,7 @@ Public Class 合約控制測試
             按(f, f.完工結案單_bt)
             Assert.Contains("列印完成", 攔截.全部)
             f.Close()
+            Application.DoEvents()
         End Using
         Assert.Equal("保固款已請", 讀欄("PGS-PGC 261001-1", "結案備註"))
         Dim 表 = IO.File.ReadAllText(IO.Directory.GetFiles(輸出).Single(Function(x) x.Contains("完工結案單")))
@@ -206,6 +210,7 @@ Public Class 合約控制測試
                 Assert.Equal(0, f.圖片清單1_dgv.Rows.Count)
                 Assert.Equal("False", 讀欄("PGS-PGD 260901-1", "報價簽回"))
                 f.Close()
+                Application.DoEvents()
             End Using
         Finally
             If Not ftp.HasExited Then ftp.Kill()
@@ -232,6 +237,29 @@ Public Class 合約控制測試
             Assert.Equal(0, 審核.審核_dgv.Rows.Count)
             Assert.Equal("True", 讀欄("PGS-PGE 260801-1", "報價放行"))
             審核.Close()
+            Application.DoEvents()
+
+            Dim 利潤 = 畫面.合約利潤預估表
+            利潤.Show()
+            利潤.關鍵字搜尋_tb.Text = "PGE"
+            按(利潤, 利潤.查詢_bt)
+            Assert.Equal(2, 利潤.利潤_dgv.Rows.Count)
+            利潤.Close()
+            Application.DoEvents()
+            Dim 請款 = 畫面.合約請款控制表
+            請款.Show()
+            請款.關鍵字搜尋_tb.Text = "PGE"
+            按(請款, 請款.查詢_bt)
+            Assert.Equal(2, 請款.請款控制_dgv.Rows.Count)
+            請款.Close()
+            Application.DoEvents()
+            Dim 簽核 = 畫面.合約文件簽核控制表
+            簽核.Show()
+            簽核.關鍵字搜尋_tb.Text = "PGE"
+            按(簽核, 簽核.查詢_bt)
+            Assert.Equal(2, 簽核.簽核_dgv.Rows.Count)
+            簽核.Close()
+            Application.DoEvents()
 
             Dim 驗收 = 畫面.合約驗收單
             驗收.Show()
@@ -243,29 +271,27 @@ Public Class 合約控制測試
             按(驗收, 驗收.開始驗收_bt)
             Assert.Equal("2026/11/03", 讀欄("PGS-PGE 260802-2", "驗收開始日期"))
             驗收.Close()
+            Application.DoEvents()
 
             PA = "PGS-PGE 260802-2" : PA1 = "2026/11/20" : PA2 = "1" : PA3 = "" : PA4 = "24" : PA5 = "90"
             SQL_業務系統管理.SQL_控制表_驗收修改2()
             conn.Close()
-            Dim 保固 = 畫面.合約保固書
-            保固.Show()
-            保固.關鍵字搜尋_tb.Text = "PGE"
-            按(保固, 保固.查詢_bt)
-            Assert.Equal(1, 保固.保固_dgv.Rows.Count)
-            呼叫(保固, "保固_dgv_CellClick", 保固.保固_dgv, New DataGridViewCellEventArgs(0, 0))
-            保固.保固地址_tb.Text = "台北市保固路1號"
-            按(保固, 保固.存檔_bt)
+            Dim 保固列數 = -1
+            Using 出現時(Of 合約保固書)(Sub(保固)
+                                        保固.關鍵字搜尋_tb.Text = "PGE"
+                                        按(保固, 保固.查詢_bt)
+                                        保固列數 = 保固.保固_dgv.Rows.Count
+                                        呼叫(保固, "保固_dgv_CellClick", 保固.保固_dgv, New DataGridViewCellEventArgs(0, 0))
+                                        保固.保固地址_tb.Text = "台北市保固路1號"
+                                        按(保固, 保固.存檔_bt)
+                                        保固.Close()
+                                    End Sub)
+                畫面.合約保固書.ShowDialog()
+            End Using
+            畫面.合約保固書.Dispose()
+            Assert.Equal(1, 保固列數)
             Assert.Equal("台北市保固路1號", 讀欄("PGS-PGE 260802-2", "保固地址"))
-            保固.Close()
 
-            For Each f As Form In {畫面.合約利潤預估表, 畫面.合約請款控制表, 畫面.合約文件簽核控制表}
-                f.Show()
-                Dim 格 = f.Controls.OfType(Of DataGridView)().Single()
-                f.Controls("關鍵字搜尋_tb").Text = "PGE"
-                呼叫(f, "查詢_bt_Click", Nothing, EventArgs.Empty)
-                Assert.Equal(2, 格.Rows.Count)
-                f.Close()
-            Next
         End Using
     End Sub
 
@@ -295,7 +321,9 @@ Public Class 合約控制測試
             Assert.Equal("一樓平面圖", f.文檔說明1_tb.Text)
             Assert.Equal(2, f.紀錄_dgv.Rows.Count)
             f.Close()
+            Application.DoEvents()
         End Using
     End Sub
 
 End Class
+
