@@ -250,6 +250,8 @@ Public Class 合約執行進度
             End If
         Next
 
+        ' Accepted first, as in 合約結案控制表: Mono's sorted view of modified rows maps some rows wrongly.
+        ds7.Tables(0).AcceptChanges()
         合約清單_dgv.Sort(合約清單_dgv.Columns("日期"), ListSortDirection.Descending)
 
         ' Columns 3 to 21 are hidden by position, so this depends on the column order of the list

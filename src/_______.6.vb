@@ -234,6 +234,9 @@ Public Class 合約結案控制表
         驗收欄.ImageLayout = DataGridViewImageCellLayout.Zoom
         保固欄.ImageLayout = DataGridViewImageCellLayout.Zoom
 
+        ' The values set above are accepted first: Mono's sorted view of rows still marked modified
+        ' maps some rows wrongly, and selecting one of them throws.
+        dst.Tables(0).AcceptChanges()
         合約控制表_dgv.Sort(合約控制表_dgv.Columns("排序"), ListSortDirection.Ascending)
 
     End Sub

@@ -2,11 +2,11 @@
 ''' Mono's DataGridView makes no column for a Byte() field (it skips every ICollection property) and
 ''' only text columns for others, so the picture columns of a list (HX空白圖片.圖片, 合約簽回圖庫.圖片)
 ''' would be missing. This binds 表 to 格 with each Byte() column turned into an Image column of the
-''' same name and place, shown through a DataGridViewImageColumn bound to it, as .NET shows it.
+''' same name and place, and builds the grid's columns itself (image, check box or text, as .NET
+''' generates them) so every row gets a cell for each column.
 ''' </summary>
 Module 合約控制共用
     Friend Sub 圖片清單綁定(ByVal 格 As DataGridView, ByVal 表 As DataTable)
-        Dim 圖名 As New List(Of String)
         For Each 欄 As DataColumn In 表.Columns.Cast(Of DataColumn).ToList()
             If 欄.DataType Is GetType(Byte()) Then
                 Dim 圖欄 As DataColumn = 表.Columns.Add(欄.ColumnName & "_圖", GetType(Image))
@@ -17,19 +17,27 @@ Module 合約控制共用
                 表.Columns.Remove(欄)
                 圖欄.ColumnName = 欄.ColumnName
                 圖欄.SetOrdinal(位置)
-                圖名.Add(欄.ColumnName)
             End If
         Next
         表.AcceptChanges()
+        格.DataSource = Nothing
+        格.AutoGenerateColumns = False
+        格.Columns.Clear()
+        For Each 欄 As DataColumn In 表.Columns
+            Dim 格欄 As DataGridViewColumn
+            If 欄.DataType Is GetType(Image) Then
+                格欄 = New DataGridViewImageColumn
+            ElseIf 欄.DataType Is GetType(Boolean) Then
+                格欄 = New DataGridViewCheckBoxColumn
+            Else
+                格欄 = New DataGridViewTextBoxColumn With {.ValueType = 欄.DataType}
+            End If
+            格欄.Name = 欄.ColumnName
+            格欄.HeaderText = 欄.ColumnName
+            格欄.DataPropertyName = 欄.ColumnName
+            格.Columns.Add(格欄)
+        Next
         格.DataSource = 表
-        For Each 名 As String In 圖名
-            Do While 格.Columns.Contains(名)
-                格.Columns.Remove(名)
-            Loop
-        Next
-        For Each 名 As String In 圖名
-            格.Columns.Insert(Math.Min(表.Columns(名).Ordinal, 格.Columns.Count), New DataGridViewImageColumn With {.Name = 名, .HeaderText = 名, .DataPropertyName = 名})
-        Next
     End Sub
 
     '設定頁指定給各頁的 FTP 資料夾 (FTP資料夾管理：指定 → 資料夾名稱，1 合約文件簽回存檔，2 合約文件圖庫管理)；
