@@ -161,6 +161,7 @@ Partial Class 人員ID卡系統配置設定
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AcceptButton = Me.卡片配對_bT
         Me.ClientSize = New System.Drawing.Size(649, 450)
         Me.Controls.Add(Me.編號_tb)
         Me.Controls.Add(Me.Label5)
