@@ -116,7 +116,7 @@ Partial Public Class 系統使用者權限設定
         '
         Me.使用者_dgv.AllowUserToAddRows = False
         Me.使用者_dgv.ReadOnly = True
-        Me.使用者_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.使用者_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.使用者_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.使用者_dgv.RowHeadersWidth = 20
         Me.使用者_dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect

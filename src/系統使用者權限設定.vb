@@ -4,8 +4,10 @@ Public Class 系統使用者權限設定
     Private Sub Set_使用者清單()
         SQL_系統設定.SQL_系統使用者管理清單()
         載入清單(使用者_dgv, ds)
-        使用者_dgv.Columns("Password").Visible = False
-        If 使用者_dgv.Columns.Contains("密碼") Then 使用者_dgv.Columns("密碼").Visible = False
+        '權限逐項顯示在右邊的勾選框，清單只留編號、姓名與帳號
+        For Each 欄 As DataGridViewColumn In 使用者_dgv.Columns
+            欄.Visible = 欄.Name = "DIN_O" Or 欄.Name = "UserName" Or 欄.Name = "帳號"
+        Next
     End Sub
     Private Sub 系統使用者權限設定_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = TORRIDOR_ERP_SYS
