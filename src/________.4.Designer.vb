@@ -113,7 +113,7 @@ Partial Class 人事系統變數設定
         '
         Me.時段刪除_bt.Location = New System.Drawing.Point(454, 427)
         Me.時段刪除_bt.Name = "時段刪除_bt"
-        Me.時段刪除_bt.Size = New System.Drawing.Size(219, 25)
+        Me.時段刪除_bt.Size = New System.Drawing.Size(219, 28)
         Me.時段刪除_bt.TabIndex = 707
         Me.時段刪除_bt.Text = "刪除"
         Me.時段刪除_bt.UseVisualStyleBackColor = True
@@ -122,7 +122,7 @@ Partial Class 人事系統變數設定
         '
         Me.時段修改_bt.Location = New System.Drawing.Point(231, 427)
         Me.時段修改_bt.Name = "時段修改_bt"
-        Me.時段修改_bt.Size = New System.Drawing.Size(219, 25)
+        Me.時段修改_bt.Size = New System.Drawing.Size(219, 28)
         Me.時段修改_bt.TabIndex = 706
         Me.時段修改_bt.Text = "修改"
         Me.時段修改_bt.UseVisualStyleBackColor = True
@@ -131,7 +131,7 @@ Partial Class 人事系統變數設定
         '
         Me.時段新增_bt.Location = New System.Drawing.Point(6, 427)
         Me.時段新增_bt.Name = "時段新增_bt"
-        Me.時段新增_bt.Size = New System.Drawing.Size(219, 25)
+        Me.時段新增_bt.Size = New System.Drawing.Size(219, 28)
         Me.時段新增_bt.TabIndex = 703
         Me.時段新增_bt.Text = "新增"
         Me.時段新增_bt.UseVisualStyleBackColor = True
@@ -279,20 +279,20 @@ Partial Class 人事系統變數設定
         Me.職務_dgv.AlternatingRowsDefaultCellStyle = 職務_dgvCellStyle
         Me.職務_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.職務_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.職務_dgv.Location = New System.Drawing.Point(5, 122)
+        Me.職務_dgv.Location = New System.Drawing.Point(5, 136)
         Me.職務_dgv.Name = "職務_dgv"
         Me.職務_dgv.RowHeadersWidth = 5
         Me.職務_dgv.RowTemplate.Height = 24
-        Me.職務_dgv.Size = New System.Drawing.Size(152, 770)
+        Me.職務_dgv.Size = New System.Drawing.Size(152, 756)
         Me.職務_dgv.TabIndex = 227
         '
         '職務刪除_bt
         '
         Me.職務刪除_bt.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.職務刪除_bt.ForeColor = System.Drawing.Color.Red
-        Me.職務刪除_bt.Location = New System.Drawing.Point(5, 94)
+        Me.職務刪除_bt.Location = New System.Drawing.Point(5, 103)
         Me.職務刪除_bt.Name = "職務刪除_bt"
-        Me.職務刪除_bt.Size = New System.Drawing.Size(152, 25)
+        Me.職務刪除_bt.Size = New System.Drawing.Size(152, 30)
         Me.職務刪除_bt.TabIndex = 226
         Me.職務刪除_bt.Text = "刪除"
         Me.職務刪除_bt.UseVisualStyleBackColor = True
@@ -301,9 +301,9 @@ Partial Class 人事系統變數設定
         '
         Me.職務修改_bt.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.職務修改_bt.ForeColor = System.Drawing.Color.DarkGreen
-        Me.職務修改_bt.Location = New System.Drawing.Point(5, 67)
+        Me.職務修改_bt.Location = New System.Drawing.Point(5, 72)
         Me.職務修改_bt.Name = "職務修改_bt"
-        Me.職務修改_bt.Size = New System.Drawing.Size(152, 25)
+        Me.職務修改_bt.Size = New System.Drawing.Size(152, 30)
         Me.職務修改_bt.TabIndex = 225
         Me.職務修改_bt.Text = "修改"
         Me.職務修改_bt.UseVisualStyleBackColor = True
@@ -314,7 +314,7 @@ Partial Class 人事系統變數設定
         Me.職務新增_bt.ForeColor = System.Drawing.Color.Blue
         Me.職務新增_bt.Location = New System.Drawing.Point(5, 41)
         Me.職務新增_bt.Name = "職務新增_bt"
-        Me.職務新增_bt.Size = New System.Drawing.Size(152, 25)
+        Me.職務新增_bt.Size = New System.Drawing.Size(152, 30)
         Me.職務新增_bt.TabIndex = 224
         Me.職務新增_bt.Text = "新增"
         Me.職務新增_bt.UseVisualStyleBackColor = True
@@ -416,9 +416,9 @@ Partial Class 人事系統變數設定
         '
         Me.時間修改_bt.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.時間修改_bt.ForeColor = System.Drawing.Color.DarkGreen
-        Me.時間修改_bt.Location = New System.Drawing.Point(8, 19)
+        Me.時間修改_bt.Location = New System.Drawing.Point(8, 16)
         Me.時間修改_bt.Name = "時間修改_bt"
-        Me.時間修改_bt.Size = New System.Drawing.Size(86, 25)
+        Me.時間修改_bt.Size = New System.Drawing.Size(86, 30)
         Me.時間修改_bt.TabIndex = 225
         Me.時間修改_bt.Text = "修改"
         Me.時間修改_bt.UseVisualStyleBackColor = True
@@ -457,7 +457,7 @@ Partial Class 人事系統變數設定
         Me.年份_新增_bt.ForeColor = System.Drawing.Color.Blue
         Me.年份_新增_bt.Location = New System.Drawing.Point(8, 53)
         Me.年份_新增_bt.Name = "年份_新增_bt"
-        Me.年份_新增_bt.Size = New System.Drawing.Size(86, 25)
+        Me.年份_新增_bt.Size = New System.Drawing.Size(86, 30)
         Me.年份_新增_bt.TabIndex = 223
         Me.年份_新增_bt.Text = "新增"
         Me.年份_新增_bt.UseVisualStyleBackColor = True
@@ -481,7 +481,7 @@ Partial Class 人事系統變數設定
         Me.年份_修改_bt.ForeColor = System.Drawing.Color.DarkGreen
         Me.年份_修改_bt.Location = New System.Drawing.Point(6, 84)
         Me.年份_修改_bt.Name = "年份_修改_bt"
-        Me.年份_修改_bt.Size = New System.Drawing.Size(86, 25)
+        Me.年份_修改_bt.Size = New System.Drawing.Size(86, 30)
         Me.年份_修改_bt.TabIndex = 224
         Me.年份_修改_bt.Text = "修改"
         Me.年份_修改_bt.UseVisualStyleBackColor = True
@@ -501,7 +501,7 @@ Partial Class 人事系統變數設定
         Me.年份_刪除_bt.ForeColor = System.Drawing.Color.Red
         Me.年份_刪除_bt.Location = New System.Drawing.Point(6, 115)
         Me.年份_刪除_bt.Name = "年份_刪除_bt"
-        Me.年份_刪除_bt.Size = New System.Drawing.Size(86, 25)
+        Me.年份_刪除_bt.Size = New System.Drawing.Size(86, 30)
         Me.年份_刪除_bt.TabIndex = 225
         Me.年份_刪除_bt.Text = "刪除"
         Me.年份_刪除_bt.UseVisualStyleBackColor = True
