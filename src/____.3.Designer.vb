@@ -52,9 +52,9 @@ Partial Class 加班核准
         Me.默認核准_bt.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.默認核准_bt.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.默認核准_bt.ForeColor = System.Drawing.Color.Blue
-        Me.默認核准_bt.Location = New System.Drawing.Point(1150, 78)
+        Me.默認核准_bt.Location = New System.Drawing.Point(1150, 76)
         Me.默認核准_bt.Name = "默認核准_bt"
-        Me.默認核准_bt.Size = New System.Drawing.Size(25, 25)
+        Me.默認核准_bt.Size = New System.Drawing.Size(25, 36)
         Me.默認核准_bt.TabIndex = 849
         Me.默認核准_bt.Text = "R"
         Me.默認核准_bt.UseVisualStyleBackColor = True
@@ -82,9 +82,9 @@ Partial Class 加班核准
         Me.加班未准_bt.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.加班未准_bt.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.加班未准_bt.ForeColor = System.Drawing.Color.Red
-        Me.加班未准_bt.Location = New System.Drawing.Point(742, 78)
+        Me.加班未准_bt.Location = New System.Drawing.Point(742, 76)
         Me.加班未准_bt.Name = "加班未准_bt"
-        Me.加班未准_bt.Size = New System.Drawing.Size(404, 25)
+        Me.加班未准_bt.Size = New System.Drawing.Size(404, 36)
         Me.加班未准_bt.TabIndex = 846
         Me.加班未准_bt.Text = "加班未准"
         Me.加班未准_bt.UseVisualStyleBackColor = True
@@ -148,9 +148,9 @@ Partial Class 加班核准
         Me.加班核准_bt.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.加班核准_bt.Font = New System.Drawing.Font("微軟正黑體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.加班核准_bt.ForeColor = System.Drawing.Color.Blue
-        Me.加班核准_bt.Location = New System.Drawing.Point(317, 78)
+        Me.加班核准_bt.Location = New System.Drawing.Point(317, 76)
         Me.加班核准_bt.Name = "加班核准_bt"
-        Me.加班核准_bt.Size = New System.Drawing.Size(419, 25)
+        Me.加班核准_bt.Size = New System.Drawing.Size(419, 36)
         Me.加班核准_bt.TabIndex = 839
         Me.加班核准_bt.Text = "加班核准"
         Me.加班核准_bt.UseVisualStyleBackColor = True
@@ -162,11 +162,11 @@ Partial Class 加班核准
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.月清單_DGV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.月清單_DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.月清單_DGV.Location = New System.Drawing.Point(12, 107)
+        Me.月清單_DGV.Location = New System.Drawing.Point(12, 114)
         Me.月清單_DGV.Name = "月清單_DGV"
         Me.月清單_DGV.RowHeadersWidth = 5
         Me.月清單_DGV.RowTemplate.Height = 24
-        Me.月清單_DGV.Size = New System.Drawing.Size(1163, 489)
+        Me.月清單_DGV.Size = New System.Drawing.Size(1163, 482)
         Me.月清單_DGV.TabIndex = 838
         '
         '事由_tb
