@@ -336,4 +336,23 @@ Public Class 人事系統測試
             關閉(變數)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub 單次授權碼只能用一次()
+        登入()
+        PA = "T9-0001" : PA1 = gUserName : PA2 = "A01"
+        SQL_章程管理系統.SQL_授權碼新增()
+        conn.Close()
+        Dim 提示 = 畫面.輸入密碼
+        提示.Show()
+        提示.密碼_tb.Text = "T9-0001"
+        按(提示.確認_bt)
+        PA20 = PA
+        SQL_章程管理系統.SQL_請購功能單次授權碼使用驗證()
+        Assert.True(dr.Read)
+        SQL_章程管理系統.SQL_授權使用()
+        SQL_章程管理系統.SQL_請購功能單次授權碼使用驗證()
+        Assert.False(dr.Read)
+        conn.Close()
+    End Sub
 End Class
