@@ -203,4 +203,96 @@ Public Class 倉儲測試
             建立成本(畫面.機構件零件成本建檔, "機構件成本紀錄表", "六號夾爪", 攔截)
         End Using
     End Sub
+
+    ''' <summary>Answers every InputBox shown while it lives with 答案, as a user typing it and pressing OK.</summary>
+    Private Class 輸入攔截
+        Implements IDisposable
+        Public 答案 As String = ""
+        Private WithEvents 計時 As New Timer With {.Interval = 200}
+
+        Public Sub New()
+            計時.Start()
+        End Sub
+
+        Private Sub 計時_Tick(sender As Object, e As EventArgs) Handles 計時.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If f.GetType().Namespace = "seldavik" OrElse f.GetType().Name.Contains("MessageBox") Then Continue For
+                Dim 框 = f.Controls.OfType(Of TextBox).FirstOrDefault()
+                If 框 Is Nothing Then Continue For
+                框.Text = 答案
+                Dim 鈕 = TryCast(f.AcceptButton, Button)
+                If 鈕 IsNot Nothing Then 鈕.PerformClick() Else f.DialogResult = DialogResult.OK
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            計時.Dispose()
+        End Sub
+    End Class
+
+    Private Shared ReadOnly BOM資料 As String() = {
+        "INSERT INTO 零件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6Q1', N'六牌', N'六商', N'D-週邊設備', N'六號螺桿', N'Q1', 20, N'NTD')",
+        "INSERT INTO 機構件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6MP1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號夾爪', N'MP1', 100, N'NTD')",
+        "INSERT INTO 機台成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6CM1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號機台', N'CM1', 900, N'NTD')"}
+
+    ''' <summary>Excel sheets written under a fresh folder by 動作.</summary>
+    Private Shared Function 列印內容(動作 As Action) As String
+        Dim 出處 = IO.Path.Combine(IO.Path.GetTempPath(), "w6表" & Now.Ticks)
+        IO.Directory.CreateDirectory(出處)
+        Environment.SetEnvironmentVariable("SELDAVIK_EXCEL_OUT", 出處)
+        動作()
+        Return String.Join("", IO.Directory.GetFiles(出處).Select(Function(x) IO.File.ReadAllText(x)))
+    End Function
+
+    ''' <summary>
+    ''' A mechanism BOM (機構件 W6MP1 from part W6Q1) and a machine BOM (機台 W6CM1 from that
+    ''' mechanism part) are built, each line asked a quantity, and both are printed.
+    ''' </summary>
+    <Fact>
+    Public Sub BOM表_機構件與機台BOM建立並列印()
+        登入()
+        For Each 行 In BOM資料
+            查(行)
+        Next
+        Using 攔截 As New 訊息攔截(), 輸入 As New 輸入攔截()
+            Dim m = 畫面.機構件零件BOM表
+            m.Show()
+            m.ComboBox1.Text = "W6MP1"
+            觸發(m, "ComboBox1_SelectedIndexChanged")
+            觸發(m, "Button8_Click")
+            m.CheckBox1.Checked = True : m.CheckBox2.Checked = False
+            觸發(m, "Button1_Click")
+            觸發(m, "DataGridView2_CellClick", New DataGridViewCellEventArgs(0, 列(m.DataGridView2, 0, "W6Q1")))
+            Assert.Equal("W6Q1", m.TextBox1.Text)
+            輸入.答案 = "3"
+            觸發(m, "Button2_Click")
+            Assert.Equal(3.0, CDbl(查("SELECT 數量 FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP1' AND 零件流水碼 = N'W6Q1'")))
+            Dim 表 = 列印內容(Sub() 觸發(m, "Button6_Click"))
+            Assert.Contains("六號螺桿", 表)
+            m.Close()
+
+            Dim f = 畫面.機台零件BOM表
+            f.Show()
+            f.ComboBox1.Text = "W6CM1"
+            觸發(f, "ComboBox1_SelectedIndexChanged")
+            Assert.Equal("六號機台", f.TextBox2.Text)
+            觸發(f, "Button8_Click")
+            f.CheckBox1.Checked = False : f.CheckBox3.Checked = True
+            輸入.答案 = ""
+            觸發(f, "Button1_Click")
+            觸發(f, "DataGridView2_CellClick", New DataGridViewCellEventArgs(0, 列(f.DataGridView2, 0, "W6MP1")))
+            f.TextBox1.Text = ""
+            觸發(f, "Button2_Click")
+            Assert.Contains("請選擇零件", 攔截.全部)
+            觸發(f, "DataGridView2_CellClick", New DataGridViewCellEventArgs(0, 列(f.DataGridView2, 0, "W6MP1")))
+            輸入.答案 = "2"
+            觸發(f, "Button2_Click")
+            Assert.Equal("W6MP1", f.DataGridView1(1, 0).Value.ToString)
+            Assert.Equal(200.0, CDbl(f.DataGridView1("成本", 0).Value))
+            表 = 列印內容(Sub() 觸發(f, "Button6_Click"))
+            Assert.Contains("六號夾爪", 表)
+            Assert.Contains("六號機台", 表)
+            f.Close()
+        End Using
+    End Sub
 End Class
