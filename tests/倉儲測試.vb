@@ -108,7 +108,7 @@ Public Class 倉儲測試
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料編碼庫 WHERE 料號原則 = N'W6B'")))
             觸發(f, "群組刪除_bt_Click")
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料群組 WHERE 群組碼 = N'W6'")))
-            f.Close()
+            f.Hide()
         End Using
     End Sub
 
@@ -133,8 +133,8 @@ Public Class 倉儲測試
             Dim 表 = String.Join("", IO.Directory.GetFiles(出處).Select(Function(x) IO.File.ReadAllText(x)))
             Assert.Contains("六號軸承", 表)
             Assert.Contains("六號齒輪", 表)
-            p.Close()
-            f.Close()
+            p.Hide()
+            f.Hide()
         End Using
     End Sub
 
@@ -155,7 +155,7 @@ Public Class 倉儲測試
             Next
             Assert.Equal("六號乙倉", 查("SELECT 倉名 FROM 倉儲分區控制表 WHERE 倉名編號 = N'Z6009'"))
             Assert.Equal(f.清單_dgv.Rows.Count, CInt(查("SELECT COUNT(*) FROM 倉儲分區控制表")))
-            f.Close()
+            f.Hide()
         End Using
     End Sub
 
@@ -233,7 +233,16 @@ Public Class 倉儲測試
     Private Shared ReadOnly BOM資料 As String() = {
         "INSERT INTO 零件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6Q1', N'六牌', N'六商', N'D-週邊設備', N'六號螺桿', N'Q1', 20, N'NTD')",
         "INSERT INTO 機構件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6MP1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號夾爪', N'MP1', 100, N'NTD')",
+        "INSERT INTO 機構成本科目類型表 (科目, 類型) VALUES (N'D-週邊設備', N'六號類')",
         "INSERT INTO 機台成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6CM1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號機台', N'CM1', 900, N'NTD')"}
+
+    ''' <summary>Picks subject, type and code in that order, as the screen's labels 1 to 3 ask.</summary>
+    Private Shared Sub 選擇(f As Form, 代碼 As String)
+        For Each 組 In {({"ComboBox3", "D-週邊設備"}), ({"ComboBox4", "六號類"}), ({"ComboBox1", 代碼})}
+            Dim 清單 = CType(f.Controls.Find(組(0), True)(0), ComboBox)
+            清單.SelectedIndex = 清單.Items.IndexOf(組(1))
+        Next
+    End Sub
 
     ''' <summary>Excel sheets written under a fresh folder by 動作.</summary>
     Private Shared Function 列印內容(動作 As Action) As String
@@ -257,8 +266,7 @@ Public Class 倉儲測試
         Using 攔截 As New 訊息攔截(), 輸入 As New 輸入攔截()
             Dim m = 畫面.機構件零件BOM表
             m.Show()
-            m.ComboBox1.Text = "W6MP1"
-            觸發(m, "ComboBox1_SelectedIndexChanged")
+            選擇(m, "W6MP1")
             觸發(m, "Button8_Click")
             m.CheckBox1.Checked = True : m.CheckBox2.Checked = False
             觸發(m, "Button1_Click")
@@ -269,12 +277,11 @@ Public Class 倉儲測試
             Assert.Equal(3.0, CDbl(查("SELECT 數量 FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP1' AND 零件流水碼 = N'W6Q1'")))
             Dim 表 = 列印內容(Sub() 觸發(m, "Button6_Click"))
             Assert.Contains("六號螺桿", 表)
-            m.Close()
+            m.Hide()
 
             Dim f = 畫面.機台零件BOM表
             f.Show()
-            f.ComboBox1.Text = "W6CM1"
-            觸發(f, "ComboBox1_SelectedIndexChanged")
+            選擇(f, "W6CM1")
             Assert.Equal("六號機台", f.TextBox2.Text)
             觸發(f, "Button8_Click")
             f.CheckBox1.Checked = False : f.CheckBox3.Checked = True
@@ -292,7 +299,7 @@ Public Class 倉儲測試
             表 = 列印內容(Sub() 觸發(f, "Button6_Click"))
             Assert.Contains("六號夾爪", 表)
             Assert.Contains("六號機台", 表)
-            f.Close()
+            f.Hide()
         End Using
     End Sub
 End Class
