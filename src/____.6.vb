@@ -100,6 +100,8 @@ Public Class 庫存管理
     Private Sub 庫存管理_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = TORRIDOR_ERP_SYS
         Me.WindowState = FormWindowState.Maximized
+        ' PA is shared with every other screen; the list opens unfiltered.
+        PA = ""
         讀取庫存資料表()
         Set_grid2()
     End Sub

@@ -527,8 +527,8 @@ Partial Public Class 工程項目BOM表
     Private Sub 新建_bt_Click(sender As Object, e As EventArgs) Handles 新建_bt.Click
         PA1 = InputBox("請輸入BOM表主項目名稱!!", "", "", -1, -1)
         主項目_tb.Text = PA1
-        項目流水_tb.Text = PA
         新建主項()
+        項目流水_tb.Text = PA
         Set_BOM表控制()
     End Sub
 

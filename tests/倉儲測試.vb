@@ -302,4 +302,40 @@ Public Class 倉儲測試
             f.Hide()
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A project BOM is created under a name asked for, two blank lines are added and filled, and
+    ''' the whole is saved; adding lines with no project picked is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub 工程項目BOM表_建立並存檔()
+        登入()
+        ' the screen opens on the first material group, so one is there
+        查("INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES (N'W6G', N'繁體中文', N'六號群組')")
+        Using 攔截 As New 訊息攔截(), 輸入 As New 輸入攔截()
+            Dim f = 畫面.工程項目BOM表
+            f.Show()
+            f.項目流水_tb.Text = ""
+            觸發(f, "新增資料2_bt_Click")
+            Assert.Contains("沒有選擇項目", 攔截.全部)
+            輸入.答案 = "六號工程"
+            觸發(f, "新建_bt_Click")
+            Dim 流水號 = 查("SELECT 流水號 FROM BOM表控制 WHERE 項目 = N'六號工程'").ToString
+            觸發(f, "BOM表控制_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.BOM表控制_dgv, "流水號", 流水號)))
+            Assert.Equal(流水號, f.項目流水_tb.Text)
+            輸入.答案 = "2"
+            觸發(f, "新增資料2_bt_Click")
+            Assert.Equal(2, f.BOM表明細_dgv.Rows.Count)
+            For i = 0 To 1
+                f.BOM表明細_dgv("項目", i).Value = "六號管路" & i
+                f.BOM表明細_dgv("數量", i).Value = 5 + i
+            Next
+            f.主項目_tb.Text = "六號工程甲"
+            觸發(f, "存檔_bt_Click")
+            Assert.Contains("存檔完成", 攔截.全部)
+            Assert.Equal("六號工程甲", 查("SELECT 項目 FROM BOM表控制 WHERE 流水號 = N'" & 流水號 & "'"))
+            Assert.Equal(6.0, CDbl(查("SELECT 數量 FROM BOM表明細 WHERE 流水號 = N'" & 流水號 & "' AND 項目 = N'六號管路1'")))
+            f.Hide()
+        End Using
+    End Sub
 End Class
