@@ -31,8 +31,9 @@ Partial Public Class 倉儲分區控制表
         Me.清單_dgv = New System.Windows.Forms.DataGridView()
         Me.SuspendLayout()
         Dim x = 12
+        Me.倉級_lb.Text = "倉級" : Me.倉名編號_lb.Text = "倉名編號" : Me.倉名_lb.Text = "倉名"
+        Me.新增_bt.Text = "新增" : Me.修改_bt.Text = "修改" : Me.刪除_bt.Text = "刪除"
         For Each 組 In {New Control() {Me.倉級_lb, Me.倉級_tb}, New Control() {Me.倉名編號_lb, Me.倉名編號_tb}, New Control() {Me.倉名_lb, Me.倉名_tb}}
-            組(0).Text = 組(0).Name.Replace("_lb", "")
             組(0).Location = New System.Drawing.Point(x, 15)
             組(0).Size = New System.Drawing.Size(70, 23)
             組(1).Location = New System.Drawing.Point(x + 72, 12)
@@ -46,7 +47,6 @@ Partial Public Class 倉儲分區控制表
         Me.Controls.Add(Me.CXL_ch)
         x += 70
         For Each 鈕 In {Me.新增_bt, Me.修改_bt, Me.刪除_bt}
-            鈕.Text = 鈕.Name.Replace("_bt", "")
             鈕.Location = New System.Drawing.Point(x, 10)
             鈕.Size = New System.Drawing.Size(80, 28)
             Me.Controls.Add(鈕)

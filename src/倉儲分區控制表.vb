@@ -5,6 +5,10 @@
 Public Class 倉儲分區控制表
     Private Sub 倉儲分區控制表_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = TORRIDOR_ERP_SYS
+        ' The list query names its columns after 表頭(68) to 表頭(70).
+        表頭(68) = "倉級"
+        表頭(69) = "倉名編號"
+        表頭(70) = "倉名"
         讀取清單()
     End Sub
 
