@@ -78,6 +78,14 @@ Public Class Login
             timeExit2 = Val(dr("timeExit2").ToString())
         End If
         conn.Close()
+        'FTP 各頁面的資料夾，依指定順序放進 AA()
+        SQL_跨介面共用.SQL_FTP資料夾路徑分配()
+        Dim FTP資料夾 As New DataTable
+        da.Fill(FTP資料夾)
+        conn.Close()
+        For Each 列 As DataRow In FTP資料夾.Rows
+            AA(CInt(列("指定"))) = 列("資料夾名稱").ToString()
+        Next
         系統語言 = 語言_cb.Text
         DialogResult = DialogResult.OK
         Close()

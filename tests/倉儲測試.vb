@@ -44,7 +44,8 @@ Public Class 倉儲測試
     Public Sub 物料資料庫_群組料號規格圖片()
         登入()
         FTP物理位置 = IO.Path.GetTempPath()
-        IO.File.WriteAllBytes(IO.Path.Combine(FTP物理位置, "w6圖.png"), {137, 80, 78, 71, 1, 2, 3})
+        IO.Directory.CreateDirectory(IO.Path.Combine(FTP物理位置, AA(1)))
+        IO.File.WriteAllBytes(IO.Path.Combine(FTP物理位置, AA(1), "w6圖.png"), {137, 80, 78, 71, 1, 2, 3})
         Using 攔截 As New 訊息攔截()
             攔截.回答 = DialogResult.OK
             Dim f = 畫面.物料資料庫

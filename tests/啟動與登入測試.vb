@@ -19,6 +19,7 @@ Public Class 啟動與登入測試
         Assert.True(CC(1))
         Assert.Equal(1800, timeExit)
         Assert.Equal("繁體中文", 系統語言)
+        Assert.Equal("images", AA(1))
     End Sub
 
     <Fact>
