@@ -466,6 +466,13 @@ Module SQL_業務系統管理
         cmd.Parameters.Clear()
     End Sub
 
+    '客戶資料表 畫面的清單
+    Friend Sub SQL_客戶資料表_清單()
+        Call ConnOpen_ERP()
+        SQL1 = "SELECT 流水號, 簡稱, 客戶名稱, 負責人, 地址 FROM 客戶資料表 ORDER BY 流水號"
+        Call CmdSet_For_DGV()
+    End Sub
+
     Friend Sub SQL_客戶名稱讀取()
         Call ConnOpen_ERP()
         SQL1 = "SELECT 客戶名稱 FROM 客戶資料表 WHERE 客戶名稱 <> N'' GROUP BY 客戶名稱 ORDER BY 客戶名稱"

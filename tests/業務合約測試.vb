@@ -1,5 +1,21 @@
 ''' <summary>Contracts part one: quotation (合約報價單), addendum (附錄合約) and billing (合約請款單).</summary>
 Public Class 業務合約測試
+    Implements IClassFixture(Of 業務合約測試.收尾)
+
+    ' After the last test the screens are closed on their own thread, before the runner unloads.
+    Public Class 收尾
+        Implements IDisposable
+        Public Sub Dispose() Implements IDisposable.Dispose
+            執行(Sub(攔截)
+                     For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                         f.Dispose()
+                     Next
+                     GC.Collect()
+                     GC.WaitForPendingFinalizers()
+                 End Sub)
+            工作.CompleteAdding()
+        End Sub
+    End Class
 
     ' My.Forms keeps one set of default forms per thread and the main window may be made once a
     ' process (Cef.Initialize), so every test here runs on this one thread.
@@ -294,6 +310,23 @@ Public Class 業務合約測試
                  開選單(Function(m) m.合約請款單_tsm)
                  畫面.合約請款單.存檔_bt.PerformClick()
                  Assert.Contains("請先選擇合約", 攔截.全部)
+             End Sub)
+    End Sub
+    <Fact>
+    Public Sub 客戶資料表新增客戶()
+        執行(Sub(攔截)
+                 開選單(Function(m) m.客戶資料表_tsm)
+                 Dim f = 畫面.客戶資料表
+                 f.簡稱_tb.Text = "CUA"
+                 f.客戶名稱_tb.Text = "甲乙工業"
+                 f.負責人_tb.Text = "林先生"
+                 f.新增_bt.PerformClick()
+                 Dim 列 = 讀("SELECT 流水號, 客戶名稱 FROM 客戶資料表 WHERE 簡稱 = N'CUA'")
+                 Assert.Equal(1, 列.Rows.Count)
+                 Assert.StartsWith("CL", 列.Rows(0)("流水號").ToString())
+                 Assert.Contains(f.客戶_dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("簡稱").Value.ToString() = "CUA")
+                 f.新增_bt.PerformClick()
+                 Assert.Contains("已有相同簡稱", 攔截.全部)
              End Sub)
     End Sub
 End Class
