@@ -468,6 +468,11 @@ Partial Public Class 合約報價單
         報價明細表2_dgv.RowsDefaultCellStyle.Font() = New System.Drawing.Font("微軟正黑體", 7.6)
     End Sub
     Private Sub 合約報價單_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' The detail grids sit on the second tab; showing it once lets them bind their columns
+        ' before the first load (Mono binds a grid only after it has been shown).
+        TabControl1.SelectedIndex = 1
+        Application.DoEvents()
+        TabControl1.SelectedIndex = 0
         Set_合約清單1()
         Set_合約清單()
         群組碼_cb_語轉_下拉表單資料載入()

@@ -10,8 +10,10 @@ Public Class 業務合約測試
                      For Each f In Application.OpenForms.Cast(Of Form).ToList()
                          f.Dispose()
                      Next
-                     GC.Collect()
-                     GC.WaitForPendingFinalizers()
+                     For i = 1 To 2
+                         GC.Collect()
+                         GC.WaitForPendingFinalizers()
+                     Next
                  End Sub)
             工作.CompleteAdding()
         End Sub
@@ -121,7 +123,10 @@ Public Class 業務合約測試
         控件(f, "係數項目_cb").Text = "材料A"
         f.係數_nup.Value = 125
         f.係數單位_cb.Text = "%"
+        f.TabControl1.SelectedIndex = 1
+        f.編輯係數_bt.PerformClick()
         f.係數項目新增_bt.PerformClick()
+        f.Cancel1_bt.PerformClick()
         For i = 0 To 1
             Dim r = f.報價明細表_dgv.Rows(i)
             r.Cells("ITEM").Value = CStr(i + 1)
@@ -135,6 +140,7 @@ Public Class 業務合約測試
         f.TabControl1.SelectedIndex = 1
         f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(0).Cells("ITEM")
         f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(1).Cells("ITEM")
+        f.報價明細表_dgv.CurrentCell = Nothing
         f.報價明細表存檔_bt.PerformClick()
         ' The first summary line takes its price from the detail subtotal line (明細連動).
         f.TabControl1.SelectedIndex = 0
@@ -145,6 +151,7 @@ Public Class 業務合約測試
         總.Cells("明細連動").Value = f.報價明細表_dgv.Rows(2).Cells("流水號").Value
         f.報價總表_dgv.CurrentCell = 總.Cells("ITEM")
         f.報價總表_dgv.CurrentCell = f.報價總表_dgv.Rows(1).Cells("ITEM")
+        f.報價總表_dgv.CurrentCell = Nothing
         f.報價總表存檔_bt.PerformClick()
         Application.DoEvents()
     End Sub
