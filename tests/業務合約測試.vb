@@ -27,10 +27,7 @@ Public Class 業務合約測試
     Private Shared Function 啟動畫面執行緒() As Threading.Thread
         Dim t As New Threading.Thread(Sub()
                                           ' An error inside a window event would otherwise end the application (and its main window).
-                                          ' Messages still queued for a screen the menu has just closed are not counted.
-                                          AddHandler Application.ThreadException, Sub(o, e)
-                                                                                      If Not TypeOf e.Exception Is ObjectDisposedException Then 事件錯誤 = e.Exception
-                                                                                  End Sub
+                                          AddHandler Application.ThreadException, Sub(o, e) 事件錯誤 = e.Exception
                                           For Each a In 工作.GetConsumingEnumerable()
                                               a()
                                           Next
