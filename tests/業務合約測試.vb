@@ -7,7 +7,7 @@ Public Class 業務合約測試
         Implements IDisposable
         Public Sub Dispose() Implements IDisposable.Dispose
             執行(Sub(攔截)
-                     For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                     For Each f In Application.OpenForms.Cast(Of Form).Concat({畫面.Login, 畫面.網段}).ToList()
                          f.Dispose()
                      Next
                      For i = 1 To 2
