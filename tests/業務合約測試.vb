@@ -7,7 +7,9 @@ Public Class 業務合約測試
         Implements IDisposable
         Public Sub Dispose() Implements IDisposable.Dispose
             執行(Sub(攔截)
-                     For Each f In Application.OpenForms.Cast(Of Form).Concat({畫面.Login, 畫面.網段}).ToList()
+                     ' Message boxes closed by 訊息攔截 stay owned by their screen; they go first.
+                     Dim 畫面們 = Application.OpenForms.Cast(Of Form).Concat({畫面.Login, 畫面.網段, 畫面.附錄合約}).ToList()
+                     For Each f In 畫面們.SelectMany(Function(x) x.OwnedForms).Concat(畫面們).ToList()
                          f.Dispose()
                      Next
                      For i = 1 To 2
