@@ -1,5 +1,25 @@
 ''' <summary>Contracts part one: quotation (合約報價單), addendum (附錄合約) and billing (合約請款單).</summary>
 Public Class 業務合約測試
+    Implements IClassFixture(Of 業務合約測試.收尾)
+
+    ' After the last test the screens are closed on their own thread, before the runner unloads.
+    Public Class 收尾
+        Implements IDisposable
+        Public Sub Dispose() Implements IDisposable.Dispose
+            執行(Sub(攔截)
+                     ' Message boxes closed by 訊息攔截 stay owned by their screen; they go first.
+                     Dim 畫面們 = Application.OpenForms.Cast(Of Form).Concat({畫面.Login, 畫面.網段, 畫面.附錄合約}).ToList()
+                     For Each f In 畫面們.SelectMany(Function(x) x.OwnedForms).Concat(畫面們).ToList()
+                         f.Dispose()
+                     Next
+                     For i = 1 To 2
+                         GC.Collect()
+                         GC.WaitForPendingFinalizers()
+                     Next
+                 End Sub)
+            工作.CompleteAdding()
+        End Sub
+    End Class
 
     ' My.Forms keeps one set of default forms per thread and the main window may be made once a
     ' process (Cef.Initialize), so every test here runs on this one thread.
@@ -9,10 +29,7 @@ Public Class 業務合約測試
     Private Shared Function 啟動畫面執行緒() As Threading.Thread
         Dim t As New Threading.Thread(Sub()
                                           ' An error inside a window event would otherwise end the application (and its main window).
-                                          ' Messages still queued for a screen the menu has just closed are not counted.
-                                          AddHandler Application.ThreadException, Sub(o, e)
-                                                                                      If Not TypeOf e.Exception Is ObjectDisposedException Then 事件錯誤 = e.Exception
-                                                                                  End Sub
+                                          AddHandler Application.ThreadException, Sub(o, e) 事件錯誤 = e.Exception
                                           For Each a In 工作.GetConsumingEnumerable()
                                               a()
                                           Next
@@ -105,7 +122,10 @@ Public Class 業務合約測試
         控件(f, "係數項目_cb").Text = "材料A"
         f.係數_nup.Value = 125
         f.係數單位_cb.Text = "%"
+        f.TabControl1.SelectedIndex = 1
+        f.編輯係數_bt.PerformClick()
         f.係數項目新增_bt.PerformClick()
+        f.Cancel1_bt.PerformClick()
         For i = 0 To 1
             Dim r = f.報價明細表_dgv.Rows(i)
             r.Cells("ITEM").Value = CStr(i + 1)
@@ -119,6 +139,7 @@ Public Class 業務合約測試
         f.TabControl1.SelectedIndex = 1
         f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(0).Cells("ITEM")
         f.報價明細表_dgv.CurrentCell = f.報價明細表_dgv.Rows(1).Cells("ITEM")
+        f.報價明細表_dgv.CurrentCell = Nothing
         f.報價明細表存檔_bt.PerformClick()
         ' The first summary line takes its price from the detail subtotal line (明細連動).
         f.TabControl1.SelectedIndex = 0
@@ -129,6 +150,7 @@ Public Class 業務合約測試
         總.Cells("明細連動").Value = f.報價明細表_dgv.Rows(2).Cells("流水號").Value
         f.報價總表_dgv.CurrentCell = 總.Cells("ITEM")
         f.報價總表_dgv.CurrentCell = f.報價總表_dgv.Rows(1).Cells("ITEM")
+        f.報價總表_dgv.CurrentCell = Nothing
         f.報價總表存檔_bt.PerformClick()
         Application.DoEvents()
     End Sub
@@ -294,6 +316,23 @@ Public Class 業務合約測試
                  開選單(Function(m) m.合約請款單_tsm)
                  畫面.合約請款單.存檔_bt.PerformClick()
                  Assert.Contains("請先選擇合約", 攔截.全部)
+             End Sub)
+    End Sub
+    <Fact>
+    Public Sub 客戶資料表新增客戶()
+        執行(Sub(攔截)
+                 開選單(Function(m) m.客戶資料表_tsm)
+                 Dim f = 畫面.客戶資料表
+                 f.簡稱_tb.Text = "CUA"
+                 f.客戶名稱_tb.Text = "甲乙工業"
+                 f.負責人_tb.Text = "林先生"
+                 f.新增_bt.PerformClick()
+                 Dim 列 = 讀("SELECT 流水號, 客戶名稱 FROM 客戶資料表 WHERE 簡稱 = N'CUA'")
+                 Assert.Equal(1, 列.Rows.Count)
+                 Assert.StartsWith("CL", 列.Rows(0)("流水號").ToString())
+                 Assert.Contains(f.客戶_dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("簡稱").Value.ToString() = "CUA")
+                 f.新增_bt.PerformClick()
+                 Assert.Contains("已有相同簡稱", 攔截.全部)
              End Sub)
     End Sub
 End Class
