@@ -239,9 +239,7 @@ Module Module1
         ''' Above 20000 items the share rounds to 0 and the bar never moves.
         ''' </summary>
         Friend Shared Sub 進度條()
-            ' A count of 0 (a grid that was empty when the count was taken) fills the bar at once
-            ' instead of dividing by zero.
-            平均數 = If(資料數 > 0, 10000 / 資料數, 10000)
+            平均數 = 10000 / 資料數
             最終數 = 最終數 + 平均數
             ' Rounding up can overshoot, e.g. 資料數 = 6000 gives steps of 2 and reaches 10000 after
             ' 5000 calls. Without this clamp the total would pass the scale's top.

@@ -134,6 +134,7 @@ Partial Public Class 合約報價單
         SQL_合約報價明細表_新增資料()
         If 複製報價 = False Then
             Set_合約報價明細表()
+            資料數 = 報價明細表_dgv.Rows.Count
             For i As Integer = 0 To 報價明細表_dgv.Rows.Count - 1 Step 1
                 SQL_Module.MyModule1.計算顯示2()
                 SQL_Module.MyModule1.進度條1()

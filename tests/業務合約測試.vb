@@ -62,25 +62,15 @@ Public Class 業務合約測試
         If 錯 IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(錯).Throw()
     End Sub
 
-    ' Shows the main window (網段 and Login on the way in) and clicks one of its menu items.
+    ' Signs in through Login, shows the main window and clicks one of its menu items.
     Private Shared 已登入 As Boolean
 
     Friend Shared Sub 開選單(項目 As Func(Of TORRIDOR_ERP_SYS, ToolStripMenuItem))
         Dim 主 = 畫面.TORRIDOR_ERP_SYS
         If Not 已登入 Then
             已登入 = True
-            Dim 監看 As New Timer With {.Interval = 100}
-            AddHandler 監看.Tick, Sub()
-                                    If 畫面.Login.Visible Then
-                                        畫面.Login.UsernameTextBox.Text = "admin"
-                                        畫面.Login.PasswordTextBox.Text = "admin123"
-                                        畫面.Login.OK.PerformClick()
-                                    End If
-                                End Sub
-            監看.Start()
-            內外網 = True
+            登入()
             主.Show()
-            監看.Stop()
         End If
         項目(主).PerformClick()
         Application.DoEvents()
