@@ -435,7 +435,6 @@ Partial Public Class 合約文件簽回存檔
         本機_wb.Navigate(My.Computer.FileSystem.SpecialDirectories.Desktop)              '設定為「桌面」
         ' Target1 is the FTP folder on which the upload check and the delete both build their file
         ' URLs. The trailing slash lets the file name be appended directly.
-        FTP資料夾讀取()
         Target1 = Target & AA(1) & "/"
         伺服器_wb.Url = New Uri(Target1)
 

@@ -39,16 +39,4 @@ Module 合約控制共用
         Next
         格.DataSource = 表
     End Sub
-
-    '設定頁指定給各頁的 FTP 資料夾 (FTP資料夾管理：指定 → 資料夾名稱，1 合約文件簽回存檔，2 合約文件圖庫管理)；
-    'Target1 與 OPENROWSET 的路徑都以 AA(指定) 組成
-    Friend Sub FTP資料夾讀取()
-        Dim 表 As New DataTable
-        SQL_跨介面共用.SQL_FTP資料夾路徑分配()
-        da.Fill(表)
-        conn.Close()
-        For Each 列 As DataRow In 表.Rows
-            AA(CInt(列("指定"))) = 列("資料夾名稱").ToString
-        Next
-    End Sub
 End Module

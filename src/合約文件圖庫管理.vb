@@ -41,7 +41,6 @@ Public Class 合約文件圖庫管理
         SQL_跨介面共用.SQL_文件資料庫查詢()
         If dr.Read() Then 圖片庫 = dr("工程文件資料庫").ToString
         conn.Close()
-        FTP資料夾讀取()
         SQL_連線字串_圖片資料庫()
         SQL_工程系統管理.SQL_檔案類型下拉清單()
         文檔類型_cb.Items.Clear()
