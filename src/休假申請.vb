@@ -1,58 +1,20 @@
 Public Class 休假申請
-    Private ReadOnly ds As New DataSet
-    Private ReadOnly ds1 As New DataSet
-    Private Sub 休假申請_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = TORRIDOR_ERP_SYS
-        Me.WindowState = FormWindowState.Maximized
-        載入人員(人員_dgv, ds1)
-        載入年月(ComboBox1, ComboBox2)
-        請假類別_cb.SelectedIndex = 0
+    Inherits 人事申請畫面
+
+    Public Sub New()
+        Name = "休假申請"
+        Text = "休假申請"
+        請假類別_cb.Items.AddRange(New Object() {"特休", "事假", "病假", "公假", "婚假", "喪假"})
     End Sub
-    Private Sub Set_月清單() Handles ComboBox1.SelectedIndexChanged, ComboBox2.SelectedIndexChanged
-        If 員工編號_tb.Text = "" Then Exit Sub
-        PA = 員工編號_tb.Text
-        PA1 = ComboBox1.Text
-        PA2 = ComboBox2.Text
+    Protected Overrides Sub 月份考勤()
         SQL_休假與加班.SQL_國定假日設定_月份考勤()
-        載入清單(月清單_DGV, ds)
     End Sub
-    Private Sub 人員_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 人員_dgv.CellClick
-        If e.RowIndex = -1 Then Exit Sub
-        員工編號_tb.Text = 人員_dgv.Item("編號", e.RowIndex).Value.ToString
-        姓名_tb.Text = 人員_dgv.Item("姓名", e.RowIndex).Value.ToString
-        Set_月清單()
-    End Sub
-    Private Sub 月清單_DGV_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 月清單_DGV.CellClick
-        If e.RowIndex = -1 Then Exit Sub
-        特假日期_tb.Text = 月清單_DGV.Item("日期", e.RowIndex).Value.ToString
-    End Sub
-    Private Sub 申請_bt_Click(sender As Object, e As EventArgs) Handles 申請_bt.Click
-        If 員工編號_tb.Text = "" Or 特假日期_tb.Text = "" Or 請假類別_cb.Text = "" Then
-            MsgBox("請檢查資料是否有填選完畢")
-            Exit Sub
-        End If
-        '同一人同一天只留一筆請假單
-        PA = 員工編號_tb.Text
-        PA1 = 特假日期_tb.Text
-        SQL_休假與加班.SQL_國定假日設定_查詢()
-        If dr.Read Then
-            conn.Close()
-            MsgBox("資料重複，請從新輸入或檢查")
-            Exit Sub
-        End If
+    Protected Overrides Function 新增() As Boolean
+        If 同日已有紀錄() Then Return False
         SQL_休假與加班.SQL_申請新增()
-        conn.Close()
-        Set_月清單()
-        MsgBox("申請完成")
-    End Sub
-    Private Sub 刪除_bt_Click(sender As Object, e As EventArgs) Handles 刪除_bt.Click
-        If 員工編號_tb.Text = "" Or 特假日期_tb.Text = "" Then
-            MsgBox("沒有選擇刪除內容")
-            Exit Sub
-        End If
-        If MsgBox("確定要刪除該筆資料?", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
+        Return True
+    End Function
+    Protected Overrides Sub 刪除()
         SQL_休假與加班.SQL_申請刪除()
-        conn.Close()
-        Set_月清單()
     End Sub
 End Class

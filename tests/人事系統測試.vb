@@ -282,7 +282,7 @@ Public Class 人事系統測試
             點選(到離職.月清單_DGV, "日期", "2027/07/01")
             到離職.請假類別_cb.SelectedItem = "到職"
             到離職.事由_tb.Text = "新進工程師"
-            按(到離職.新增_bt)
+            按(到離職.申請_bt)
             Assert.Equal("到職", 到離職.月清單_DGV.Rows(0).Cells("請假類別").Value.ToString)
             關閉(到離職)
         End Using
