@@ -17,6 +17,10 @@ Partial Public Class 請購單核准
             Dim 內容 = 語言_dgv("內容", i).Value.ToString
             If Array.IndexOf(鍵, 控件) >= 0 Then 表頭(11 + Array.IndexOf(鍵, 控件)) = 內容
             If 控件 = "合約號_lb" Then 表頭(134) = 內容
+            If 控件 = "對話框16" Then 對話框(0) = 內容
+            If 控件 = "對話框17" Then 對話框(6) = 內容
+            If 控件 = "對話框7" Then 對話框(7) = 內容
+            If 控件 = "對話框26" Then 對話框(8) = 內容
         Next
     End Sub
 
