@@ -46,8 +46,8 @@ Partial Public Class 請購單核准
         AAA6 = ""
         AAA7 = ""
         AAA8 = ""
-        ' An empty grid skips the loop. Row i of 請購明細_dgv is read and overwritten for every
-        ' row here, so it must have at least as many rows as 請購明細1_dgv.
+        ' An empty grid skips the loop. Row i of 請購明細1_dgv is read and overwritten for every
+        ' row here.
         For i = 0 To 請購明細1_dgv.Rows.Count - 1 '建立表頭
 
             ' Headers are read for the first row and again only when 規格庫抬頭指定 changes from the
@@ -98,64 +98,63 @@ Partial Public Class 請購單核准
             ' with no leading separator. For example, labels L and W with values 30 and 5 give
             ' "L=30、W=5", or "30、5" without details.
             If 詳細資料2_ch.Checked = True Then
-                ' This cell is both the first source and the destination. Running the method
-                ' again feeds the combined text back in as the first part. A DBNull cell reads
+                ' This cell is both the first source and the destination. A DBNull cell reads
                 ' as "", but a cell holding Nothing throws here.
-                If 請購明細_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
-                    Dim FFF1 As String = AAA1 & "=" & 請購明細_dgv.Rows(i).Cells(表頭(13)).Value.ToString
+                If 請購明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
+                    Dim FFF1 As String = AAA1 & "=" & 請購明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = FFF1
                 End If
 
-                If 請購明細_dgv.Rows(i).Cells("A2").Value.ToString <> "" Then
-                    Dim FFF2 As String = AAA2 & "=" & 請購明細_dgv.Rows(i).Cells("A2").Value
+                If 請購明細1_dgv.Rows(i).Cells("A2").Value.ToString <> "" Then
+                    Dim FFF2 As String = AAA2 & "=" & 請購明細1_dgv.Rows(i).Cells("A2").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A3").Value.ToString <> "" Then
-                    Dim FFF2 As String = AAA3 & "=" & 請購明細_dgv.Rows(i).Cells("A3").Value
+                If 請購明細1_dgv.Rows(i).Cells("A3").Value.ToString <> "" Then
+                    Dim FFF2 As String = AAA3 & "=" & 請購明細1_dgv.Rows(i).Cells("A3").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A4").Value.ToString <> "" Then
-                    Dim FFF2 As String = AAA4 & "=" & 請購明細_dgv.Rows(i).Cells("A4").Value
+                If 請購明細1_dgv.Rows(i).Cells("A4").Value.ToString <> "" Then
+                    Dim FFF2 As String = AAA4 & "=" & 請購明細1_dgv.Rows(i).Cells("A4").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A5").Value.ToString <> "" Then
-                    Dim FFF2 As String = AAA5 & "=" & 請購明細_dgv.Rows(i).Cells("A5").Value
+                If 請購明細1_dgv.Rows(i).Cells("A5").Value.ToString <> "" Then
+                    Dim FFF2 As String = AAA5 & "=" & 請購明細1_dgv.Rows(i).Cells("A5").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A6").Value.ToString <> "" Then
-                    Dim FFF2 As String = AAA6 & "=" & 請購明細_dgv.Rows(i).Cells("A6").Value
+                If 請購明細1_dgv.Rows(i).Cells("A6").Value.ToString <> "" Then
+                    Dim FFF2 As String = AAA6 & "=" & 請購明細1_dgv.Rows(i).Cells("A6").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A7").Value.ToString <> "" Then
-                    Dim FFF2 As String = AAA7 & "=" & 請購明細_dgv.Rows(i).Cells("A7").Value
+                If 請購明細1_dgv.Rows(i).Cells("A7").Value.ToString <> "" Then
+                    Dim FFF2 As String = AAA7 & "=" & 請購明細1_dgv.Rows(i).Cells("A7").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A8").Value.ToString <> "" Then
-                    Dim FFF2 As String = AAA8 & "=" & 請購明細_dgv.Rows(i).Cells("A8").Value
+                If 請購明細1_dgv.Rows(i).Cells("A8").Value.ToString <> "" Then
+                    Dim FFF2 As String = AAA8 & "=" & 請購明細1_dgv.Rows(i).Cells("A8").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
@@ -163,61 +162,61 @@ Partial Public Class 請購單核准
                     End If
                 End If
             Else
-                If 請購明細_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
+                If 請購明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
 
-                    Dim FFF1 As String = 請購明細_dgv.Rows(i).Cells(表頭(13)).Value.ToString
+                    Dim FFF1 As String = 請購明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = FFF1
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A2").Value.ToString <> "" Then
-                    Dim FFF2 As String = 請購明細_dgv.Rows(i).Cells("A2").Value
+                If 請購明細1_dgv.Rows(i).Cells("A2").Value.ToString <> "" Then
+                    Dim FFF2 As String = 請購明細1_dgv.Rows(i).Cells("A2").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A3").Value.ToString <> "" Then
-                    Dim FFF2 As String = 請購明細_dgv.Rows(i).Cells("A3").Value
+                If 請購明細1_dgv.Rows(i).Cells("A3").Value.ToString <> "" Then
+                    Dim FFF2 As String = 請購明細1_dgv.Rows(i).Cells("A3").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A4").Value.ToString <> "" Then
-                    Dim FFF2 As String = 請購明細_dgv.Rows(i).Cells("A4").Value
+                If 請購明細1_dgv.Rows(i).Cells("A4").Value.ToString <> "" Then
+                    Dim FFF2 As String = 請購明細1_dgv.Rows(i).Cells("A4").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A5").Value.ToString <> "" Then
-                    Dim FFF2 As String = 請購明細_dgv.Rows(i).Cells("A5").Value
+                If 請購明細1_dgv.Rows(i).Cells("A5").Value.ToString <> "" Then
+                    Dim FFF2 As String = 請購明細1_dgv.Rows(i).Cells("A5").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A6").Value.ToString <> "" Then
-                    Dim FFF2 As String = 請購明細_dgv.Rows(i).Cells("A6").Value
+                If 請購明細1_dgv.Rows(i).Cells("A6").Value.ToString <> "" Then
+                    Dim FFF2 As String = 請購明細1_dgv.Rows(i).Cells("A6").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A7").Value.ToString <> "" Then
-                    Dim FFF2 As String = 請購明細_dgv.Rows(i).Cells("A7").Value
+                If 請購明細1_dgv.Rows(i).Cells("A7").Value.ToString <> "" Then
+                    Dim FFF2 As String = 請購明細1_dgv.Rows(i).Cells("A7").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
                         物料規格 = 物料規格 & "、" & FFF2
                     End If
                 End If
-                If 請購明細_dgv.Rows(i).Cells("A8").Value.ToString <> "" Then
-                    Dim FFF2 As String = 請購明細_dgv.Rows(i).Cells("A8").Value
+                If 請購明細1_dgv.Rows(i).Cells("A8").Value.ToString <> "" Then
+                    Dim FFF2 As String = 請購明細1_dgv.Rows(i).Cells("A8").Value
                     If 物料規格 = "" Then
                         物料規格 = FFF2
                     Else
@@ -228,7 +227,7 @@ Partial Public Class 請購單核准
             End If
 
 
-            請購明細_dgv.Rows(i).Cells(表頭(13)).Value = 物料規格
+            請購明細1_dgv.Rows(i).Cells(表頭(13)).Value = 物料規格
 
         Next
     End Sub

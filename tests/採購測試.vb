@@ -133,9 +133,27 @@ Public Class 採購測試
             關閉(畫面.請購單申請)
             Dim f = 畫面.請購單核准
             f.Show()
+            觸發(f, "存檔_bt_Click")
+            Assert.Contains("請先選擇請購單", 攔截.全部)
             觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 甲)))
             Assert.Equal(甲, f.請購單號_tb.Text)
             Assert.Equal(2, f.請購明細_dgv.Rows.Count)
+            Assert.Equal("尺寸=M8 - 長度=6mm - 材質=SUS304", f.請購明細_dgv.Rows(0).Cells(表頭(13)).Value)
+            Assert.Equal("M8、6mm、SUS304", f.請購明細1_dgv.Rows(0).Cells(表頭(13)).Value)
+            觸發(f, "請購明細_dgv_CellClick", 格(0))
+            攔截.回答 = DialogResult.Cancel
+            觸發(f, "刪除請購單上點選資料_bt_Click")
+            攔截.回答 = DialogResult.Yes
+            Assert.Contains("確定要刪除嗎", 攔截.全部)
+            Assert.Equal(2, f.請購明細_dgv.Rows.Count)
+            f.詳細資料2_ch.Checked = True
+            觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 甲)))
+            Dim 輸出 = Environment.GetEnvironmentVariable("SELDAVIK_EXCEL_OUT")
+            Dim 開始 = Now.AddSeconds(-1)
+            觸發(f, "確認列印_bt_Click")
+            Assert.Contains("請購單已輸出至Excel", 攔截.全部)
+            Dim 內容 = String.Join(vbLf, From p In IO.Directory.GetFiles(輸出) Where IO.File.GetLastWriteTime(p) >= 開始 Select IO.File.ReadAllText(p))
+            Assert.Contains("尺寸=M8、長度=6mm、材質=SUS304", 內容)
             觸發(f, "請購單核准_bt_Click")
             觸發(f, "未核准_dgv_CellClick", 格(列號(f.未核准_dgv, 乙)))
             觸發(f, "請購單作廢_bt_Click")
