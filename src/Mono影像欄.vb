@@ -2,12 +2,23 @@
 ''' Mono's DataGridView makes no column for a Byte() (picture) field of its data source; .NET makes a
 ''' DataGridViewImageColumn. This adds that column at the field's own position after each binding,
 ''' so the code that reads Columns("Image") or a column index finds what it would on Windows.
+''' A NULL picture is shown as an empty image (Mono's ImageConverter cannot convert DBNull).
 ''' </summary>
 Friend Module Mono影像欄
+    Private ReadOnly 無圖 As New Bitmap(1, 1)
+
     Friend Sub 補影像欄(ParamArray 清單 As DataGridView())
         For Each g In 清單
             AddHandler g.DataBindingComplete, AddressOf 綁定完成
+            AddHandler g.CellFormatting, AddressOf 空影像
         Next
+    End Sub
+
+    Private Sub 空影像(sender As Object, e As DataGridViewCellFormattingEventArgs)
+        If TypeOf e.Value Is DBNull AndAlso TypeOf CType(sender, DataGridView).Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+            e.Value = 無圖
+            e.FormattingApplied = True
+        End If
     End Sub
 
     Private Sub 綁定完成(sender As Object, e As DataGridViewBindingCompleteEventArgs)

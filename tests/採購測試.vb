@@ -428,6 +428,8 @@ Public Class 採購測試
             觸發(f, "重新整理_bt_Click")
             Dim 列 = 列號(f.清單_dgv, 請購)
             Assert.Equal("系統管理員", f.清單_dgv.Item(3, 列).Value)
+            Assert.IsType(Of DBNull)(f.清單_dgv.Rows(列).Cells("SOP1").Value)
+            Assert.IsAssignableFrom(Of Image)(f.清單_dgv.Rows(列).Cells("SOP1").FormattedValue)
             觸發(f, "清單_dgv_CellClick", 格(列))
             Assert.Equal(採購, f.採購單號_tb.Text)
             Assert.Equal(2, f.明細_dgv.Rows.Count)
