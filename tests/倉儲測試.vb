@@ -202,6 +202,20 @@ Public Class 倉儲測試
         Using 攔截 As New 訊息攔截()
             建立成本(畫面.機台零件成本建檔, "機台成本紀錄表", "六號機台", 攔截)
             建立成本(畫面.機構件零件成本建檔, "機構件成本紀錄表", "六號夾爪", 攔截)
+            ' a supplier of 供應商管理 (its category code in 供應商) is neither listed nor deleted here
+            查("INSERT INTO 供應商資料表 (流水碼, 供應商, 公司名) VALUES (N'S0601', N'N0601', N'六號公司')")
+            Dim 供應商 = 畫面.供應商資料
+            觸發(畫面.機台零件成本建檔, "Button8_Click")
+            Dim 名單 = 供應商.清單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString).ToList()
+            Assert.Contains("六號機台商", 名單)
+            Assert.DoesNotContain("N0601", 名單)
+            供應商.供應商_tb.Text = "N0601"
+            觸發(供應商, "刪除_bt_Click")
+            Assert.Equal("六號公司", 查("SELECT 公司名 FROM 供應商資料表 WHERE 流水碼 = N'S0601'"))
+            供應商.供應商_tb.Text = "六號機台商"
+            觸發(供應商, "刪除_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 供應商資料表 WHERE 供應商 = N'六號機台商'")))
+            供應商.Close()
         End Using
     End Sub
 
