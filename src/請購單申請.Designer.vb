@@ -269,6 +269,7 @@ Partial Class 請購單申請
         Me.申請數_nud.Name = "申請數_nud"
         Me.申請數_nud.Size = New System.Drawing.Size(80, 23)
         Me.申請數_nud.Location = New System.Drawing.Point(1084, 462)
+        Me.申請數_nud.Maximum = New Decimal(999999999999)
         Me.Controls.Add(Me.申請數_nud)
         Me.申請數_lb.Name = "申請數_lb"
         Me.申請數_lb.Text = "申請數"
