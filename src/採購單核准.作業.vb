@@ -43,6 +43,8 @@ End Module
 Partial Public Class 採購單一級核准
     Inherits System.Windows.Forms.Form
 
+    Private 總價 As Double
+
     Private Sub 採購單一級核准_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = TORRIDOR_ERP_SYS
         Me.WindowState = FormWindowState.Maximized
@@ -52,6 +54,7 @@ Partial Public Class 採購單一級核准
     Private Sub 清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 清單_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         採購單號_tb.Text = 清單_dgv.Item(0, e.RowIndex).Value.ToString
+        總價 = Val(清單_dgv.Item("總價", e.RowIndex).Value.ToString)
         驗證碼_tb.Text = ""
     End Sub
 
@@ -59,11 +62,17 @@ Partial Public Class 採購單一級核准
         簽名檔讀取(簽名檔_pb, 圖片編碼_tb.Text)
     End Sub
 
-    ''' <summary>核准_bt approves the order outright; 送二級_bt records the first approval and leaves it to the second.</summary>
+    ''' <summary>
+    ''' 核准_bt approves the order outright unless its total is above 建築採購簽核級別基數; such an order, and
+    ''' any sent with 送二級_bt, gets the first approval only and is left to the second.
+    ''' </summary>
     Private Sub 核准_bt_Click(sender As Object, e As EventArgs) Handles 核准_bt.Click, 送二級_bt.Click
         If 採購單號_tb.Text = "" Then MsgBox(採購單號_lb.Text & " ?") : Exit Sub
         DTP = Format(Now, "yyyy/MM/dd HH:mm:ss")
-        If sender Is 核准_bt Then
+        If sender Is 核准_bt AndAlso 總價 > 建築採購簽核級別基數 Then
+            MsgBox(採購單號_tb.Text & " 總價 " & Format(總價, "#,##0") & " > " & Format(建築採購簽核級別基數, "#,##0") & "，轉送採購單二級核准")
+            SQL_請採購系統管理.SQL_建築物料採購單一級核准_需二級()
+        ElseIf sender Is 核准_bt Then
             驗證碼_tb.Text = 新驗證碼()
             SQL_請採購系統管理.SQL_建築物料採購單一級核准_不需二級()
         Else
