@@ -113,6 +113,8 @@ Partial Class 採購單歷史檔案
         Me.重新整理_tsm.Name = "重新整理_tsm"
         Me.重新整理_tsm.Text = "重新整理"
         Me.ContextMenuStrip1.Items.Add(Me.重新整理_tsm)
+        Me.已核准_dgv.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.已作廢_dgv.ContextMenuStrip = Me.ContextMenuStrip1
         Me.物料圖檔_pb.Name = "物料圖檔_pb"
         Me.物料圖檔_pb.Size = New System.Drawing.Size(200, 150)
         Me.物料圖檔_pb.Location = New System.Drawing.Point(1150, 610)

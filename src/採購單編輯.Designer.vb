@@ -218,6 +218,8 @@ Partial Class 採購單編輯
         Me.重新整理_tsm.Name = "重新整理_tsm"
         Me.重新整理_tsm.Text = "重新整理"
         Me.ContextMenuStrip1.Items.Add(Me.重新整理_tsm)
+        Me.請購單_dgv.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.採購單_dgv.ContextMenuStrip = Me.ContextMenuStrip1
         Me.物料圖1_pb.Name = "物料圖1_pb"
         Me.物料圖1_pb.Size = New System.Drawing.Size(180, 140)
         Me.物料圖1_pb.Location = New System.Drawing.Point(400, 470)
