@@ -84,7 +84,7 @@ Public Class 採購測試
         登入()
         準備物料()
         Using 攔截 As New 訊息攔截()
-            Dim 單號 = 開立請購單(3)
+            Dim 單號 = 開立請購單(150)
             Dim f = 畫面.請購單申請
             Assert.Equal(2, f.請購明細_dgv.Rows.Count)
             f.需求日期_dtp.Format = DateTimePickerFormat.Short
@@ -92,7 +92,7 @@ Public Class 採購測試
             觸發(f, "申請完成_bt_Click")
             Assert.Contains("請購單申請完成", 攔截.全部)
             Assert.Equal("2027/01/15", 查("SELECT 需求日期 FROM 請購單控制表 WHERE 請購單號 = N'" & 單號 & "'"))
-            Assert.Equal(7.0, CDbl(查("SELECT SUM(數量) FROM 請購單明細表 WHERE 請購單號 = N'" & 單號 & "'")))
+            Assert.Equal(301.0, CDbl(查("SELECT SUM(數量) FROM 請購單明細表 WHERE 請購單號 = N'" & 單號 & "'")))
             關閉(f)
         End Using
     End Sub
@@ -268,11 +268,20 @@ Public Class 採購測試
             Dim 名稱 = "乙五金" & Now.Ticks Mod 1000000
             Dim 供應商 = 新增供應商(名稱)
             關閉(畫面.供應商管理)
-            Dim 採購 = 詢價成採購單(已核准請購單(2))
+            Dim 請購 = 已核准請購單(2)
+            ' The lines of an approved requisition, as 採購單編輯 reads them to make an order straight from it.
+            PA20 = "A" : PA1 = 請購
+            SQL_請採購系統管理.SQL_建築物料採購單生成_明細()
+            Dim 明細 As New DataSet
+            da.Fill(明細)
+            conn.Close()
+            Assert.Equal(2, 明細.Tables(0).Rows.Count)
+            Dim 採購 = 詢價成採購單(請購)
             編輯採購單(採購, 名稱, 12.5D)
             Assert.Equal(供應商, 查("SELECT 供應商編號 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
             Assert.Equal(12.5 * (2 + 3), CDbl(查("SELECT SUM(數量 * 單價) FROM 採購單明細表 WHERE 採購單號 = N'" & 採購 & "'")))
             Dim f = 畫面.採購單編輯
+            Assert.Contains(f.重新整理_tsm, f.採購單_dgv.ContextMenuStrip.Items.Cast(Of ToolStripItem))
             觸發(f, "明細_dgv_CellClick", 格(0))
             觸發(f, "料號_bt_Click")
             Assert.True(f.Chart1.Series.Count > 0)
@@ -282,12 +291,12 @@ Public Class 採購測試
     End Sub
 
     ''' <summary>A priced order with a supplier, ready for approval.</summary>
-    Private Shared Function 待核准採購單() As String
+    Private Shared Function 待核准採購單(Optional 單價 As Decimal = 20D) As String
         Dim 名稱 = "丙五金" & Now.Ticks Mod 1000000
         新增供應商(名稱)
         關閉(畫面.供應商管理)
         Dim 採購 = 詢價成採購單(已核准請購單(1))
-        編輯採購單(採購, 名稱, 20D)
+        編輯採購單(採購, 名稱, 單價)
         關閉(畫面.採購單編輯)
         Return 採購
     End Function
@@ -321,6 +330,20 @@ Public Class 採購測試
             Assert.Equal("系統管理員", 查("SELECT 一級核准 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
             Assert.Equal("系統管理員", 查("SELECT 核准 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
             Assert.Equal(8, 查("SELECT 驗證碼 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'").ToString.Length)
+            ' 3 x 5,000,000 is above 建築採購二級 (10,000,000): 核准 gives the first approval only and sends it on.
+            Dim 大額 = 待核准採購單(5000000D)
+            一 = 畫面.採購單一級核准
+            一.Show()
+            觸發(一, "清單_dgv_CellClick", 格(列號(一.清單_dgv, 大額)))
+            觸發(一, "核准_bt_Click", , 一.核准_bt)
+            Assert.Contains("轉送採購單二級核准", 攔截.全部)
+            Assert.Equal("系統管理員", 查("SELECT 一級核准 FROM 採購單控制表 WHERE 採購單號 = N'" & 大額 & "'"))
+            Assert.Equal("", 查("SELECT 核准 FROM 採購單控制表 WHERE 採購單號 = N'" & 大額 & "'"))
+            關閉(一)
+            Dim 二 = 畫面.採購單二級核准
+            二.Show()
+            Assert.NotEqual(-1, 列號(二.清單_dgv, 大額))
+            關閉(二)
         End Using
     End Sub
 
@@ -375,6 +398,7 @@ Public Class 採購測試
             Dim 開始 = Now.AddSeconds(-1)
             Dim f = 畫面.採購單歷史檔案
             f.Show()
+            Assert.Contains(f.重新整理_tsm, f.已核准_dgv.ContextMenuStrip.Items.Cast(Of ToolStripItem))
             觸發(f, "重新整理_tsm_Click")
             觸發(f, "已核准_dgv_CellContentClick", 格(列號(f.已核准_dgv, 採購)))
             Assert.Equal(驗證碼, f.驗證碼1_tb.Text)
