@@ -527,9 +527,9 @@ Partial Class 財務_決算表_TORRIDOR
         '
         '重新整理_bt
         '
-        Me.重新整理_bt.Location = New System.Drawing.Point(189, 3)
+        Me.重新整理_bt.Location = New System.Drawing.Point(189, 0)
         Me.重新整理_bt.Name = "重新整理_bt"
-        Me.重新整理_bt.Size = New System.Drawing.Size(75, 23)
+        Me.重新整理_bt.Size = New System.Drawing.Size(75, 28)
         Me.重新整理_bt.TabIndex = 1124
         Me.重新整理_bt.Text = "重新整理"
         Me.重新整理_bt.UseVisualStyleBackColor = True
@@ -1343,9 +1343,9 @@ Partial Class 財務_決算表_TORRIDOR
         'Button2
         '
         Me.Button2.ForeColor = System.Drawing.Color.Blue
-        Me.Button2.Location = New System.Drawing.Point(267, 3)
+        Me.Button2.Location = New System.Drawing.Point(267, 0)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(113, 23)
+        Me.Button2.Size = New System.Drawing.Size(113, 28)
         Me.Button2.TabIndex = 1190
         Me.Button2.Text = "全部資料合併計算"
         Me.Button2.UseVisualStyleBackColor = True
