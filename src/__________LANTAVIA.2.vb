@@ -437,6 +437,24 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
             明細_dgv.Columns(欄).DefaultCellStyle.Format = "#,##0.00"
             明細_dgv.Columns(欄).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         Next
+        ' Totals per currency as in 財務_收支單一覽表_TORRIDOR: only 台幣現金 is multiplied by 匯率; 合 = 零 + 現 - 出.
+        Dim 框 = {({現1_tb, 出1_tb, 零1_tb, 支1_tb, 合1_tb}), ({現2_tb, 出2_tb, 零2_tb, 支2_tb, 合2_tb}), ({現3_tb, 出3_tb, 零3_tb, 支3_tb, 合3_tb}), ({現4_tb, 出4_tb, 零4_tb, 支4_tb, 合4_tb})}
+        Dim 幣別 = {"台幣現金", "人民幣現金", "美金", "印尼盾"}
+        For g = 0 To 3
+            Dim 計 = {0.0, 0.0, 0.0, 0.0}
+            For Each 列 As DataGridViewRow In 明細_dgv.Rows
+                If 列.Cells("幣別").Value = 幣別(g) Then
+                    For k = 0 To 3
+                        計(k) += 列.Cells({"收入", "支出", "零用金", "支票"}(k)).Value * If(g = 0, 列.Cells("匯率").Value, 1)
+                    Next
+                End If
+            Next
+            For k = 0 To 3
+                框(g)(k).Text = Format(計(k), "#,##0.00")
+            Next
+            框(g)(4).Text = Format(計(2) + 計(0) - 計(1), "#,##0.00")
+            框(g)(4).ForeColor = If(CLng(計(2) + 計(0) - 計(1)) < 0, Color.Red, Color.Black)
+        Next
     End Sub
 
     Private Sub 稅別_Click(sender As Object, e As EventArgs) Handles 全部_ch.Click, 含稅_ch.Click, 非稅_ch.Click

@@ -161,6 +161,15 @@ Public Class 財務測試
             表.開始日期_dtp.Value = #2031/03/01#
             表.結束日期_dtp.Value = #2031/04/30#
             Assert.Equal(2, 表.收支單_dgv.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells(0).Value.ToString.StartsWith("T9L")))
+            Dim 列 = 表.收支單_dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "T9L04")
+            表.收支單_dgv.CurrentCell = 列.Cells(0)
+            GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(表.收支單_dgv, {New DataGridViewCellEventArgs(0, 列.Index)})
+            Assert.Equal(2, 表.明細_dgv.Rows.Count)
+            Assert.Equal("800.00", 表.出1_tb.Text)
+            Assert.Equal("-800.00", 表.合1_tb.Text)
+            Assert.Equal("3,000.00", 表.現2_tb.Text)
+            Assert.Equal("3,000.00", 表.合2_tb.Text)
+            Assert.Equal("0.00", 表.合3_tb.Text)
             按(表.彙總_rb)
             按(表.非稅_ch)
             Dim 子細項 = 表.彙總_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("子細項").Value.ToString).ToList()
