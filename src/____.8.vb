@@ -27,12 +27,14 @@ Partial Public Class 私有財務
         設定格式()
         Set_明細()
         Set_grid()
+        Set_匯總()
     End Sub
 
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         TextBox2.Text = ComboBox2.Text
         Set_明細()
         Set_grid()
+        Set_匯總()
     End Sub
 
     Private Sub 月份查詢_bt_Click(sender As Object, e As EventArgs) Handles 月份查詢_bt.Click

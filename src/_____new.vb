@@ -11,15 +11,15 @@ Partial Public Class 私有財務
         Call ConnOpen()
         Call ConnOpen()
         SQL1 = "SELECT 匯率 FROM 匯率表 WHERE (對應 = '人民幣兌台幣')"
+        Call CmdSet_For_dr()
+        If dr.Read Then Label2.Text = dr("匯率").ToString
+        ER = Double.Parse(dr("匯率").ToString)
         ' TextBox60 shows the net of 互沖帳 rows whose 明細 contains 跟公司借款 or 與公司還款: 收入 minus 支出, so a
         ' positive figure means more came in than went out.
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 剩餘 From 流水帳 Where (類別 Like '互沖帳') AND (明細 LIKE '%跟公司借款%' OR 明細 Like '%與公司還款%')"
 
         Call CmdSet_For_dr()
-        Call CmdSet_For_dr()
         If dr.Read Then TextBox60.Text = Format(Val(dr("剩餘").ToString), "#,##0.00")
-        If dr.Read Then Label2.Text = dr("匯率").ToString
-        ER = Double.Parse(dr("匯率").ToString)
         conn.Close()
         dr.Close()
         conn.Close()
@@ -32,7 +32,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 中國工商銀行總資產 FROM 流水帳 WHERE (銀行 LIKE '%中國工商銀行%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R1 = Double.Parse(dr("中國工商銀行總資產").ToString)
+            R1 = Val(dr("中國工商銀行總資產").ToString)
             ' In ￥ accounts R keeps the table value and N its $ value, rounded to two places. With
             ' a rate of 4.5, ￥1,000 becomes $4,500.00. ER must already hold the rate before this
             ' block runs.
@@ -54,7 +54,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農業銀行立偉總資產 FROM 流水帳 WHERE (銀行 LIKE '%農業銀行(立偉)%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R2 = Double.Parse(dr("農業銀行立偉總資產").ToString)
+            R2 = Val(dr("農業銀行立偉總資產").ToString)
             N2 = CStr(Math.Round(ER * R2, 2))
             Label100.Text = "￥" + Format(Val(dr("農業銀行立偉總資產").ToString), "#,##0.00")
             Label133.Text = "$" + Format(Val(N2), "#,##0.00")
@@ -70,7 +70,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農業銀行福建叡 FROM 流水帳 WHERE (銀行 LIKE '%農業銀行福建叡%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R3 = Double.Parse(dr("農業銀行福建叡").ToString)
+            R3 = Val(dr("農業銀行福建叡").ToString)
             N3 = CStr(Math.Round(ER * R3, 2))
             Label101.Text = "￥" + Format(Val(dr("農業銀行福建叡").ToString), "#,##0.00")
             Label132.Text = "$" + Format(Val(N3), "#,##0.00")
@@ -86,7 +86,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農業銀行肇慶叡 FROM 流水帳 WHERE (銀行 LIKE '%農業銀行肇慶叡%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R4 = Double.Parse(dr("農業銀行肇慶叡").ToString)
+            R4 = Val(dr("農業銀行肇慶叡").ToString)
             N4 = CStr(Math.Round(ER * R4, 2))
             Label102.Text = "￥" + Format(Val(dr("農業銀行肇慶叡").ToString), "#,##0.00")
             Label131.Text = "$" + Format(Val(N4), "#,##0.00")
@@ -102,7 +102,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 中國銀行總資產 FROM 流水帳 WHERE (銀行 LIKE '%中國銀行%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R5 = Double.Parse(dr("中國銀行總資產").ToString)
+            R5 = Val(dr("中國銀行總資產").ToString)
             N5 = CStr(Math.Round(ER * R5, 2))
             Label103.Text = "￥" + Format(Val(dr("中國銀行總資產").ToString), "#,##0.00")
             Label130.Text = "$" + Format(Val(N5), "#,##0.00")
@@ -118,7 +118,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農業銀行雅婷總資產 FROM 流水帳 WHERE (銀行 LIKE '%農業銀行(雅婷)%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R6 = Double.Parse(dr("農業銀行雅婷總資產").ToString)
+            R6 = Val(dr("農業銀行雅婷總資產").ToString)
             N6 = CStr(Math.Round(ER * R6, 2))
             Label104.Text = "￥" + Format(Val(dr("農業銀行雅婷總資產").ToString), "#,##0.00")
             Label129.Text = "$" + Format(Val(N6), "#,##0.00")
@@ -134,7 +134,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 工行定存總資產 FROM 流水帳 WHERE (銀行 LIKE '%工行定存%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R8 = Double.Parse(dr("工行定存總資產").ToString)
+            R8 = Val(dr("工行定存總資產").ToString)
             N8 = CStr(Math.Round(ER * R8, 2))
             Label106.Text = "￥" + Format(Val(dr("工行定存總資產").ToString), "#,##0.00")
             Label127.Text = "$" + Format(Val(N8), "#,##0.00")
@@ -150,7 +150,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農行立偉定存總資產 FROM 流水帳 WHERE (銀行 LIKE '%農行定存立偉%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R9 = Double.Parse(dr("農行立偉定存總資產").ToString)
+            R9 = Val(dr("農行立偉定存總資產").ToString)
             N9 = CStr(Math.Round(ER * R9, 2))
             Label107.Text = "￥" + Format(Val(dr("農行立偉定存總資產").ToString), "#,##0.00")
             Label126.Text = "$" + Format(Val(N9), "#,##0.00")
@@ -166,7 +166,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農行定存福建叡 FROM 流水帳 WHERE (銀行 LIKE '%農行定存福建叡%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R10 = Double.Parse(dr("農行定存福建叡").ToString)
+            R10 = Val(dr("農行定存福建叡").ToString)
             N10 = CStr(Math.Round(ER * R10, 2))
             Label108.Text = "￥" + Format(Val(dr("農行定存福建叡").ToString), "#,##0.00")
             Label125.Text = "$" + Format(Val(N10), "#,##0.00")
@@ -182,7 +182,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農行定存肇慶叡 FROM 流水帳 WHERE (銀行 LIKE '%農行定存肇慶叡%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R11 = Double.Parse(dr("農行定存肇慶叡").ToString)
+            R11 = Val(dr("農行定存肇慶叡").ToString)
             N11 = CStr(Math.Round(ER * R11, 2))
             Label109.Text = "￥" + Format(Val(dr("農行定存肇慶叡").ToString), "#,##0.00")
             Label124.Text = "$" + Format(Val(N11), "#,##0.00")
@@ -198,7 +198,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 中行定存總資產 FROM 流水帳 WHERE (銀行 LIKE '%中行定存%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R12 = Double.Parse(dr("中行定存總資產").ToString)
+            R12 = Val(dr("中行定存總資產").ToString)
             N12 = CStr(Math.Round(ER * R12, 2))
             Label110.Text = "￥" + Format(Val(dr("中行定存總資產").ToString), "#,##0.00")
             Label123.Text = "$" + Format(Val(N12), "#,##0.00")
@@ -214,7 +214,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 農行雅婷定存總資產 FROM 流水帳 WHERE (銀行 LIKE '%農行定存雅婷%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            R13 = Double.Parse(dr("農行雅婷定存總資產").ToString)
+            R13 = Val(dr("農行雅婷定存總資產").ToString)
             N13 = CStr(Math.Round(ER * R13, 2))
             Label111.Text = "￥" + Format(Val(dr("農行雅婷定存總資產").ToString), "#,##0.00")
             Label122.Text = "$" + Format(Val(N13), "#,##0.00")
@@ -233,7 +233,7 @@ Partial Public Class 私有財務
             ' From this account through 台幣現金 the balances are held in $, so the roles swap. N is
             ' read from the table and R is the ￥ value, found by dividing by ER. With a rate of
             ' 4.5, $9,000 gives ￥2,000.00.
-            N15 = Double.Parse(dr("郵局立偉總資產").ToString)
+            N15 = Val(dr("郵局立偉總資產").ToString)
             R15 = CStr(Math.Round(N15 / ER, 2))
             Label113.Text = "$" + Format(Val(dr("郵局立偉總資產").ToString), "#,##0.00")
             Label142.Text = "￥" + Format(Val(R15), "#,##0.00")
@@ -249,7 +249,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 新光銀行立偉總資產 FROM 流水帳 WHERE (銀行 LIKE '%新光銀行(立偉)%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N16 = Double.Parse(dr("新光銀行立偉總資產").ToString)
+            N16 = Val(dr("新光銀行立偉總資產").ToString)
             R16 = CStr(Math.Round(N16 / ER, 2))
             Label114.Text = "$" + Format(Val(dr("新光銀行立偉總資產").ToString), "#,##0.00")
             Label141.Text = "￥" + Format(Val(R16), "#,##0.00")
@@ -265,7 +265,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 中國信託立偉總資產 FROM 流水帳 WHERE (銀行 LIKE '%中國信託(立偉)%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N17 = Double.Parse(dr("中國信託立偉總資產").ToString)
+            N17 = Val(dr("中國信託立偉總資產").ToString)
             R17 = CStr(Math.Round(N17 / ER, 2))
             Label115.Text = "$" + Format(Val(dr("中國信託立偉總資產").ToString), "#,##0.00")
             Label140.Text = "￥" + Format(Val(R17), "#,##0.00")
@@ -282,7 +282,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 郵局雅婷總資產 FROM 流水帳 WHERE (銀行 LIKE '%郵局(雅婷)%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N18 = Double.Parse(dr("郵局雅婷總資產").ToString)
+            N18 = Val(dr("郵局雅婷總資產").ToString)
             R18 = CStr(Math.Round(N18 / ER, 2))
             Label116.Text = "$" + Format(Val(dr("郵局雅婷總資產").ToString), "#,##0.00")
             Label139.Text = "￥" + Format(Val(R18), "#,##0.00")
@@ -298,7 +298,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 新光銀行雅婷總資產 FROM 流水帳 WHERE (銀行 LIKE '%新光銀行(雅婷)%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N19 = Double.Parse(dr("新光銀行雅婷總資產").ToString)
+            N19 = Val(dr("新光銀行雅婷總資產").ToString)
             R19 = CStr(Math.Round(N19 / ER, 2))
             Label117.Text = "$" + Format(Val(dr("新光銀行雅婷總資產").ToString), "#,##0.00")
             Label138.Text = "￥" + Format(Val(R19), "#,##0.00")
@@ -314,7 +314,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 中國信託雅婷總資產 FROM 流水帳 WHERE (銀行 LIKE '%中國信託(雅婷)%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N20 = Double.Parse(dr("中國信託雅婷總資產").ToString)
+            N20 = Val(dr("中國信託雅婷總資產").ToString)
             R20 = CStr(Math.Round(N20 / ER, 2))
             Label118.Text = "$" + Format(Val(dr("中國信託雅婷總資產").ToString), "#,##0.00")
             Label137.Text = "￥" + Format(Val(R20), "#,##0.00")
@@ -331,7 +331,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 元大銀行 FROM 流水帳 WHERE (銀行 LIKE '%元大銀行%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N21 = Double.Parse(dr("元大銀行").ToString)
+            N21 = Val(dr("元大銀行").ToString)
             R21 = CStr(Math.Round(N21 / ER, 2))
             Label119.Text = "$" + Format(Val(dr("元大銀行").ToString), "#,##0.00")
             Label136.Text = "￥" + Format(Val(R21), "#,##0.00")
@@ -347,7 +347,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 元大證卷 FROM 流水帳 WHERE (銀行 LIKE '%元大證卷%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N22 = Double.Parse(dr("元大證卷").ToString)
+            N22 = Val(dr("元大證卷").ToString)
             R22 = CStr(Math.Round(N22 / ER, 2))
             Label120.Text = "$" + Format(Val(dr("元大證卷").ToString), "#,##0.00")
             Label135.Text = "￥" + Format(Val(R22), "#,##0.00")
@@ -363,7 +363,7 @@ Partial Public Class 私有財務
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 台幣現金總資產 FROM 流水帳 WHERE (銀行 LIKE '%台幣現金%')"
         Call CmdSet_For_dr()
         If dr.Read Then
-            N23 = Double.Parse(dr("台幣現金總資產").ToString)
+            N23 = Val(dr("台幣現金總資產").ToString)
             R23 = CStr(Math.Round(N23 / ER, 2))
             Label150.Text = "$" + Format(Val(dr("台幣現金總資產").ToString), "#,##0.00")
             Label148.Text = "￥" + Format(Val(R23), "#,##0.00")
@@ -381,7 +381,7 @@ Partial Public Class 私有財務
         If dr.Read Then
             ' 人民幣現金 goes back to the ￥ pattern: R is read and N = ER × R. It is still counted in
             ' the group totals at Label165 and Label164, though not in SUM3.
-            R24 = Double.Parse(dr("人民幣現金總資產").ToString)
+            R24 = Val(dr("人民幣現金總資產").ToString)
             N24 = CStr(Math.Round(ER * R24, 2))
             Label147.Text = "￥" + Format(Val(dr("人民幣現金總資產").ToString), "#,##0.00")
             Label149.Text = "$" + Format(Val(N24), "#,##0.00")

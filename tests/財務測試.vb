@@ -217,7 +217,8 @@ Public Class 財務測試
             Dim 加 = "INSERT INTO 流水帳 (流水號, 銀行, 日期, 類別, 明細, 收入, 支出) VALUES "
             執行(加 & "('T9P1', N'T9郵局', '2031/05/02', N'薪資收入', N'五月薪資', 50000, 0)",
                  加 & "('T9P2', N'T9郵局', '2031/05/09', N'伙食費', N'午餐', 0, 300)",
-                 加 & "('T9P3', N'T9郵局', '2031/06/01', N'交通費', N'加油', 0, 1200)")
+                 加 & "('T9P3', N'T9郵局', '2031/06/01', N'交通費', N'加油', 0, 1200)",
+                 加 & "('T9P4', N'中國工商銀行', '2031/05/03', N'其他收入', N'轉入', 1000, 0)")
         End If
         執行("UPDATE 匯率表 SET 匯率 = 4.5 WHERE 對應 = N'人民幣兌台幣'")
         Using New 訊息攔截()
@@ -227,6 +228,11 @@ Public Class 財務測試
             Assert.Equal(3, 表.DataGridView1.Rows.Count)
             Assert.Equal("50,000.00", 表.TextBox26.Text)
             Assert.Equal("48,500.00", 表.TextBox38.Text)
+            ' 帳戶總資產: the rate, an account with entries converted by it, and an account with none.
+            Assert.Equal("4.5", 表.Label2.Text)
+            Assert.Equal("￥1,000.00", 表.Label99.Text)
+            Assert.Equal("$4,500.00", 表.Label134.Text)
+            Assert.Equal("￥0.00", 表.Label147.Text)
             Dim 月 = 畫面.月份查詢
             月.Show()
             月.DateTimePicker1.Value = #2031/05/01#
