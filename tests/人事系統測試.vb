@@ -166,6 +166,8 @@ Public Class 人事系統測試
         Using 攔截 As New 訊息攔截()
             Dim 補登 = 畫面.考勤打卡資料補登
             補登.Show()
+            ' The seeded staff member (CC27 = 0, 在職) is listed on a new database.
+            Assert.True(有列(補登.DataGridView2, "員工編號", "A0002"))
             補登.ComboBox1.SelectedItem = "2027"
             補登.ComboBox2.SelectedItem = "05"
             點選(補登.DataGridView2, "員工編號", "9121")
@@ -256,6 +258,7 @@ Public Class 人事系統測試
         Using 攔截 As New 訊息攔截()
             Dim 假日 = 畫面.國定假日設定_舊
             假日.Show()
+            Assert.True(有列(假日.人員_dgv, "員工編號", "A0002"))
             假日.ComboBox1.SelectedItem = "2027"
             假日.ComboBox2.SelectedItem = "09"
             點選(假日.人員_dgv, "員工編號", "9143")
