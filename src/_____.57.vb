@@ -642,9 +642,8 @@ Partial Public Class 合約請款單
                 End If
             Else
 
-                ' With the button hidden no handover sheet is built, yet its box still counts
-                ' toward the index. With all three boxes checked, two sheets are built and sheet 3
-                ' is deleted.
+                ' With the button hidden no handover sheet is built, so only 請款單 and 主頁 count:
+                ' both checked delete sheet 3, one of them sheet 2.
                 If 報告移交單_ch.Checked = True And 請款單_ch.Checked = True And 主頁_ch.Checked = True Then
 
                     xlApp.Sheets(3).Delete()
@@ -659,7 +658,7 @@ Partial Public Class 合約請款單
 
                 ElseIf 報告移交單_ch.Checked = False And 請款單_ch.Checked = True And 主頁_ch.Checked = True Then
 
-                    xlApp.Sheets(2).Delete()
+                    xlApp.Sheets(3).Delete()
 
                 ElseIf 報告移交單_ch.Checked = True And 請款單_ch.Checked = False And 主頁_ch.Checked = False Then
 
@@ -667,11 +666,11 @@ Partial Public Class 合約請款單
 
                 ElseIf 報告移交單_ch.Checked = False And 請款單_ch.Checked = True And 主頁_ch.Checked = False Then
 
-                    xlApp.Sheets(1).Delete()
+                    xlApp.Sheets(2).Delete()
 
                 ElseIf 報告移交單_ch.Checked = False And 請款單_ch.Checked = False And 主頁_ch.Checked = True Then
 
-                    xlApp.Sheets(1).Delete()
+                    xlApp.Sheets(2).Delete()
 
                 End If
 

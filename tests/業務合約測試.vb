@@ -288,9 +288,20 @@ Public Class 業務合約測試
                  ' 30 % of the grand total 742 (625 + 7 % fee + 11 % tax) before its tax.
                  Assert.Equal(742D, f.NUD3.Value)
                  Assert.Equal(742 * 100 / 111 * 0.3, CDbl(列.Rows(0)("請款金額")), 2)
+                 Dim 輸出 = Environment.GetEnvironmentVariable("SELDAVIK_EXCEL_OUT")
+                 Dim 之前 = IO.Directory.GetFiles(輸出)
                  Dim 開始 = DateTime.Now.AddSeconds(-1)
                  f.列印_bt.PerformClick()
                  Assert.Contains(約, 新檔內容(開始))
+                 ' Both ticked sheets stay, and then the one left ticked: only the blank sheet of
+                 ' Workbooks.Add goes.
+                 Dim 新表 = IO.Directory.GetFiles(輸出).Except(之前).ToList()
+                 Assert.Contains(新表, Function(x) x.EndsWith("_請款單.txt") AndAlso IO.File.ReadAllText(x).Contains("請款明細表"))
+                 Assert.Contains(新表, Function(x) x.EndsWith("_主頁.txt") AndAlso IO.File.ReadAllText(x).Contains(約))
+                 f.主頁_ch.Checked = False
+                 之前 = IO.Directory.GetFiles(輸出)
+                 f.列印_bt.PerformClick()
+                 Assert.Contains(IO.Directory.GetFiles(輸出).Except(之前), Function(x) x.EndsWith("_請款單.txt"))
              End Sub)
     End Sub
     <Fact>
