@@ -4,6 +4,8 @@ Public Class 合約驗收控制表
     Dim 簽回檔 As Boolean
     Private Sub Set_驗收清單()
         驗收單_dgv.DataSource = Nothing
+        ' The drop-down column added below stays after unbinding, so all columns go before each binding.
+        驗收單_dgv.Columns.Clear()
         ds2.Clear()
 
         驗收單_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing

@@ -117,6 +117,14 @@ Public Class 合約控制測試
                 按(f, f.驗收完成_bt)
             Next
             Assert.Contains("驗收回報完成", 攔截.全部)
+            ' However often the list is refreshed it keeps one 工程主管 drop-down column, hides the
+            ' bound one and shows the others.
+            呼叫(f, "請款未結束_ch_CheckedChanged", f.請款未結束_ch, EventArgs.Empty)
+            呼叫(f, "全部資料_ch_CheckedChanged", f.全部資料_ch, EventArgs.Empty)
+            按(f, f.查詢_bt)
+            Assert.Equal(14, f.驗收單_dgv.Columns.Count)
+            Assert.True(f.驗收單_dgv.Columns.OfType(Of DataGridViewComboBoxColumn)().Single().Visible)
+            Assert.Equal({"工地驗收備註", "工程主管", "簽回檔圖庫"}, f.驗收單_dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not c.Visible).Select(Function(c) c.Name))
             f.Close()
             Application.DoEvents()
         End Using
