@@ -105,6 +105,8 @@ Partial Public Class 合約文件簽回存檔
             If n >= 0 Then
                 Dim 圖 As PictureBox = 階段圖片()(n)
                 If 圖.Image Is Nothing Then Exit Sub
+                ' Under Mono a flip leaves a bitmap that has been drawn unchanged, so a copy is turned.
+                圖.Image = CType(圖.Image.Clone(), Image)
                 圖.Image.RotateFlip(方式(k))
                 圖.Refresh()
                 圖.SizeMode = PictureBoxSizeMode.Zoom

@@ -190,6 +190,7 @@ Public Class 合約控制測試
             Using 圖 As New Bitmap(40, 20), g = Graphics.FromImage(圖)
                 g.Clear(Color.Red)
                 g.FillRectangle(Brushes.Blue, 20, 0, 20, 20)
+                g.FillRectangle(Brushes.Lime, 0, 0, 20, 5)
                 圖.Save("/tmp/seldavik-ftp/images/" & 檔名 & ".png", Imaging.ImageFormat.Png)
             End Using
             Using 攔截 As New 訊息攔截() With {.回答 = DialogResult.OK}
@@ -208,11 +209,19 @@ Public Class 合約控制測試
                 Assert.Equal("True", 讀欄("PGS-PGD 260901-1", "報價簽回"))
                 Assert.Equal(1, f.圖片清單1_dgv.Rows.Count)
                 Assert.Equal(New Size(40, 20), f.圖片1_pb.Image.Size)
+                ' The picture box paints its picture, as on screen, before it is turned.
+                Using 畫 As New Bitmap(f.圖片1_pb.Width, f.圖片1_pb.Height)
+                    f.圖片1_pb.DrawToBitmap(畫, New Rectangle(Point.Empty, 畫.Size))
+                End Using
                 呼叫(f, "旋轉翻轉_bt_Click", f.順時鐘90度旋轉1_bt, EventArgs.Empty)
                 Assert.Equal(New Size(20, 40), f.圖片1_pb.Image.Size)
                 呼叫(f, "旋轉翻轉_bt_Click", f.逆時鐘90度旋轉1_bt, EventArgs.Empty)
                 呼叫(f, "旋轉翻轉_bt_Click", f.水平翻轉1_bt, EventArgs.Empty)
                 Assert.Equal(Color.Blue.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(0, 0).ToArgb())
+                Assert.Equal(Color.Lime.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 0).ToArgb())
+                呼叫(f, "旋轉翻轉_bt_Click", f.垂直翻轉1_bt, EventArgs.Empty)
+                Assert.Equal(Color.Lime.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 19).ToArgb())
+                Assert.Equal(Color.Red.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 0).ToArgb())
                 呼叫(f, "圖片清單1_dgv_CellClick", f.圖片清單1_dgv, New DataGridViewCellEventArgs(0, 0))
                 按(f, f.刪除圖片_bt)
                 Assert.Equal(0, f.圖片清單1_dgv.Rows.Count)
