@@ -19,7 +19,7 @@ Public Class 文件查閱視窗
         SQL_業務系統管理.SQL_合約清單_簽回存檔_圖片清單()
 
         da.Fill(DS)
-        圖片清單1_dgv.DataSource = DS.Tables(0)
+        圖片清單綁定(圖片清單1_dgv, DS.Tables(0))
 
         conn.Close()
         圖片清單1_dgv.Columns(0).ReadOnly = True

@@ -222,6 +222,25 @@ Public Class 合約控制測試
                 呼叫(f, "旋轉翻轉_bt_Click", f.垂直翻轉1_bt, EventArgs.Empty)
                 Assert.Equal(Color.Lime.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 19).ToArgb())
                 Assert.Equal(Color.Red.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 0).ToArgb())
+                ' 查閱文件 on 合約文件簽核控制表 lists the stage's pictures, the next time too.
+                Dim 簽核 = 畫面.合約文件簽核控制表
+                簽核.Show()
+                簽核.關鍵字搜尋_tb.Text = "PGD"
+                按(簽核, 簽核.查詢_bt)
+                呼叫(簽核, "簽核_dgv_CellClick", 簽核.簽核_dgv, New DataGridViewCellEventArgs(簽核.簽核_dgv.Columns("報價簽回").Index, 列(簽核.簽核_dgv, "合約編號", "PGS-PGD 260901-1")))
+                For 次 = 1 To 2
+                    Dim 查閱 As String = Nothing
+                    Using 出現時(Of 文件查閱視窗)(Sub(d)
+                                                查閱 = d.圖片清單1_dgv.Rows.Count & " " & TypeOf d.圖片清單1_dgv.Columns("IMG") Is DataGridViewImageColumn & " " & d.圖片1_pb.Image.Size.ToString
+                                                d.Close()
+                                            End Sub)
+                        按(簽核, 簽核.查閱文件_bt)
+                    End Using
+                    Assert.Equal("1 True " & New Size(40, 20).ToString, 查閱)
+                Next
+                畫面.文件查閱視窗.Dispose()
+                簽核.Close()
+                Application.DoEvents()
                 呼叫(f, "圖片清單1_dgv_CellClick", f.圖片清單1_dgv, New DataGridViewCellEventArgs(0, 0))
                 按(f, f.刪除圖片_bt)
                 Assert.Equal(0, f.圖片清單1_dgv.Rows.Count)
