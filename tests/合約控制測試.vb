@@ -117,6 +117,14 @@ Public Class 合約控制測試
                 按(f, f.驗收完成_bt)
             Next
             Assert.Contains("驗收回報完成", 攔截.全部)
+            ' However often the list is refreshed it keeps one 工程主管 drop-down column, hides the
+            ' bound one and shows the others.
+            呼叫(f, "請款未結束_ch_CheckedChanged", f.請款未結束_ch, EventArgs.Empty)
+            呼叫(f, "全部資料_ch_CheckedChanged", f.全部資料_ch, EventArgs.Empty)
+            按(f, f.查詢_bt)
+            Assert.Equal(14, f.驗收單_dgv.Columns.Count)
+            Assert.True(f.驗收單_dgv.Columns.OfType(Of DataGridViewComboBoxColumn)().Single().Visible)
+            Assert.Equal({"工地驗收備註", "工程主管", "簽回檔圖庫"}, f.驗收單_dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not c.Visible).Select(Function(c) c.Name))
             f.Close()
             Application.DoEvents()
         End Using
@@ -182,6 +190,7 @@ Public Class 合約控制測試
             Using 圖 As New Bitmap(40, 20), g = Graphics.FromImage(圖)
                 g.Clear(Color.Red)
                 g.FillRectangle(Brushes.Blue, 20, 0, 20, 20)
+                g.FillRectangle(Brushes.Lime, 0, 0, 20, 5)
                 圖.Save("/tmp/seldavik-ftp/images/" & 檔名 & ".png", Imaging.ImageFormat.Png)
             End Using
             Using 攔截 As New 訊息攔截() With {.回答 = DialogResult.OK}
@@ -200,11 +209,38 @@ Public Class 合約控制測試
                 Assert.Equal("True", 讀欄("PGS-PGD 260901-1", "報價簽回"))
                 Assert.Equal(1, f.圖片清單1_dgv.Rows.Count)
                 Assert.Equal(New Size(40, 20), f.圖片1_pb.Image.Size)
+                ' The picture box paints its picture, as on screen, before it is turned.
+                Using 畫 As New Bitmap(f.圖片1_pb.Width, f.圖片1_pb.Height)
+                    f.圖片1_pb.DrawToBitmap(畫, New Rectangle(Point.Empty, 畫.Size))
+                End Using
                 呼叫(f, "旋轉翻轉_bt_Click", f.順時鐘90度旋轉1_bt, EventArgs.Empty)
                 Assert.Equal(New Size(20, 40), f.圖片1_pb.Image.Size)
                 呼叫(f, "旋轉翻轉_bt_Click", f.逆時鐘90度旋轉1_bt, EventArgs.Empty)
                 呼叫(f, "旋轉翻轉_bt_Click", f.水平翻轉1_bt, EventArgs.Empty)
                 Assert.Equal(Color.Blue.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(0, 0).ToArgb())
+                Assert.Equal(Color.Lime.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 0).ToArgb())
+                呼叫(f, "旋轉翻轉_bt_Click", f.垂直翻轉1_bt, EventArgs.Empty)
+                Assert.Equal(Color.Lime.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 19).ToArgb())
+                Assert.Equal(Color.Red.ToArgb(), CType(f.圖片1_pb.Image, Bitmap).GetPixel(39, 0).ToArgb())
+                ' 查閱文件 on 合約文件簽核控制表 lists the stage's pictures, the next time too.
+                Dim 簽核 = 畫面.合約文件簽核控制表
+                簽核.Show()
+                簽核.關鍵字搜尋_tb.Text = "PGD"
+                按(簽核, 簽核.查詢_bt)
+                呼叫(簽核, "簽核_dgv_CellClick", 簽核.簽核_dgv, New DataGridViewCellEventArgs(簽核.簽核_dgv.Columns("報價簽回").Index, 列(簽核.簽核_dgv, "合約編號", "PGS-PGD 260901-1")))
+                For 次 = 1 To 2
+                    Dim 查閱 As String = Nothing
+                    Using 出現時(Of 文件查閱視窗)(Sub(d)
+                                                查閱 = d.圖片清單1_dgv.Rows.Count & " " & TypeOf d.圖片清單1_dgv.Columns("IMG") Is DataGridViewImageColumn & " " & d.圖片1_pb.Image.Size.ToString
+                                                d.Close()
+                                            End Sub)
+                        按(簽核, 簽核.查閱文件_bt)
+                    End Using
+                    Assert.Equal("1 True " & New Size(40, 20).ToString, 查閱)
+                Next
+                畫面.文件查閱視窗.Dispose()
+                簽核.Close()
+                Application.DoEvents()
                 呼叫(f, "圖片清單1_dgv_CellClick", f.圖片清單1_dgv, New DataGridViewCellEventArgs(0, 0))
                 按(f, f.刪除圖片_bt)
                 Assert.Equal(0, f.圖片清單1_dgv.Rows.Count)
