@@ -22,8 +22,8 @@ Partial Public Class 合約保固書
         Me.Label2 = New Label() With {.Text = "合約編號", .AutoSize = True, .Location = New Point(355, 12)}
         Me.合約編號_tb = New TextBox() With {.Name = "合約編號_tb", .Location = New Point(419, 8), .Size = New Size(180, 23), .ReadOnly = True}
         Me.Label3 = New Label() With {.Text = "保固地址", .AutoSize = True, .Location = New Point(609, 12)}
-        Me.保固地址_tb = New TextBox() With {.Name = "保固地址_tb", .Location = New Point(673, 8), .Size = New Size(360, 23)}
-        Me.存檔_bt = New Button() With {.Name = "存檔_bt", .Location = New Point(1043, 3), .Size = New Size(110, 34)}
+        Me.保固地址_tb = New TextBox() With {.Name = "保固地址_tb", .Location = New Point(673, 8), .Size = New Size(200, 23)}
+        Me.存檔_bt = New Button() With {.Name = "存檔_bt", .Location = New Point(880, 3), .Size = New Size(110, 34)}
         Me.存檔_bt.Text = "保固地址存檔"
         Me.保固_dgv = New DataGridView() With {.Name = "保固_dgv", .Location = New Point(5, 40), .Size = New Size(990, 555), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right,
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .BackgroundColor = Color.White, .RowHeadersWidth = 5, .AllowUserToAddRows = False, .ReadOnly = True}

@@ -277,7 +277,9 @@ Public Class 合約控制測試
             SQL_業務系統管理.SQL_控制表_驗收修改2()
             conn.Close()
             Dim 保固列數 = -1
+            Dim 保固欄位在內 = False
             Using 出現時(Of 合約保固書)(Sub(保固)
+                                        保固欄位在內 = 保固.ClientRectangle.Contains(保固.存檔_bt.Bounds) AndAlso 保固.ClientRectangle.Contains(保固.保固地址_tb.Bounds) AndAlso Not 保固.保固地址_tb.Bounds.IntersectsWith(保固.存檔_bt.Bounds)
                                         保固.關鍵字搜尋_tb.Text = "PGE"
                                         按(保固, 保固.查詢_bt)
                                         保固列數 = 保固.保固_dgv.Rows.Count
@@ -290,6 +292,7 @@ Public Class 合約控制測試
             End Using
             畫面.合約保固書.Dispose()
             Assert.Equal(1, 保固列數)
+            Assert.True(保固欄位在內)
             Assert.Equal("台北市保固路1號", 讀欄("PGS-PGE 260802-2", "保固地址"))
 
         End Using
