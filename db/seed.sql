@@ -4,6 +4,7 @@ INSERT INTO [dbo].[版本號管理] ([系統認證版本號]) VALUES (N'20230522
 INSERT INTO [dbo].[系統預設值] ([密碼重設天數], [行政採購二級], [建築採購二級], [比例1], [比例2], [比例3], [圖片伺服器上限]) VALUES (30, 10000000, 10000000, 5, 10, 20, 10240);
 INSERT INTO [dbo].[系統閒置時間設定] ([timeExit], [timeExit2]) VALUES (1800, 60);
 INSERT INTO [dbo].[匯率表] ([對應], [匯率]) VALUES (N'人民幣兌台幣', 4.4);
+INSERT INTO [dbo].[歷史匯率表] ([年], [月], [買進匯率], [賣出匯率], [中心匯率], [美金匯率], [印尼匯率]) VALUES (LEFT(CONVERT(nvarchar(8), GETDATE(), 112), 4), SUBSTRING(CONVERT(nvarchar(8), GETDATE(), 112), 5, 2), 4.35, 4.45, 4.4, 31, 0.002);
 INSERT INTO [dbo].[FTP資料夾管理] ([指定], [資料夾名稱], [指定頁面], [備註]) VALUES (0, N'public', N'共用', N'共用檔案');
 INSERT INTO [dbo].[FTP資料夾管理] ([指定], [資料夾名稱], [指定頁面], [備註]) VALUES (1, N'images', N'物料資料庫, 合約文件簽回存檔', N'物料圖片與合約簽回檔');
 INSERT INTO [dbo].[FTP資料夾管理] ([指定], [資料夾名稱], [指定頁面], [備註]) VALUES (2, N'documents', N'合約文件圖庫管理', N'合約文件');
@@ -140,8 +141,8 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'dgv_立約日期', N'English', N'Contract Date');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'dgv_附錄編號', N'繁體中文', N'附錄編號');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'dgv_附錄編號', N'English', N'Appendix No');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'dgv_保固到期', N'繁體中文', N'保固到期');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'dgv_保固到期', N'English', N'Warranty Due');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'dgv_停用', N'繁體中文', N'停用');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'dgv_停用', N'English', N'Disabled');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'對話框1', N'繁體中文', N'請先選擇合約編號!!');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'對話框1', N'English', N'Please choose a contract number first!!');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H104', N'對話框2', N'繁體中文', N'請先選擇附錄編號!!');

@@ -66,7 +66,7 @@ Partial Public Class 附錄合約
             If 語言_dgv.Item("控件", XD).Value.ToString = "dgv_附錄編號" Then
                 表頭(99) = 語言_dgv.Item("內容", XD).Value.ToString
             End If
-            If 語言_dgv.Item("控件", XD).Value.ToString = "dgv_保固到期" Then
+            If 語言_dgv.Item("控件", XD).Value.ToString = "dgv_停用" Then
                 表頭(179) = 語言_dgv.Item("內容", XD).Value.ToString
             End If
             If 語言_dgv.Item("控件", XD).Value.ToString = "對話框1" Then

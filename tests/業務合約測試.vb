@@ -151,6 +151,7 @@ Public Class 業務合約測試
             建立報價("QTA", "71")
             Dim f = 畫面.合約報價單
             Console.WriteLine(攔截.全部)
+            Assert.DoesNotContain("新增匯率資料", 攔截.全部)
             Assert.Equal("T-QTA 261215-71", f.合約編號_tb.Text)
             Assert.Equal(1, 讀("SELECT * FROM 客戶資料表 WHERE 簡稱 = N'QTA' AND 客戶名稱 = N'客戶QTA'").Rows.Count)
             Assert.Equal(1, 讀("SELECT * FROM 合約報價係數 WHERE 合約編號 = N'T-QTA 261215-71' AND 項目 = N'材料A'").Rows.Count)
@@ -259,6 +260,7 @@ Public Class 業務合約測試
                                Assert.Equal(1, 列.Rows.Count)
                                Assert.Equal(98000.0, CDbl(列.Rows(0)("總金額")))
                                Assert.Equal(1, f.合約附錄_dgv.Rows.Count)
+                               Assert.Equal("停用", f.合約附錄_dgv.Columns(7).HeaderText)
                                f.列印_bt.PerformClick()
                                Assert.Contains("追加照明", 新檔內容(開始))
                                f.刪除_bt.PerformClick()
