@@ -496,7 +496,7 @@ Partial Class 合約報價單
         Me.複製轉移_bt.Text = "複製轉移"
         Me.複製轉移_bt.Size = New System.Drawing.Size(110, 28)
         Me.Label48.Name = "Label48"
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "新合約編號"
         Me.Label48.AutoSize = True
         Me.合約編號3_n_tb.Name = "合約編號3_n_tb"
         Me.合約編號3_n_tb.Size = New System.Drawing.Size(120, 23)
@@ -507,7 +507,7 @@ Partial Class 合約報價單
         Me.合約編號_n_cb.Name = "合約編號_n_cb"
         Me.合約編號_n_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label46.Name = "Label46"
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = "原合約編號"
         Me.Label46.AutoSize = True
         Me.合約編號3_o_tb.Name = "合約編號3_o_tb"
         Me.合約編號3_o_tb.Size = New System.Drawing.Size(120, 23)
@@ -518,16 +518,16 @@ Partial Class 合約報價單
         Me.合約編號_o_cb.Name = "合約編號_o_cb"
         Me.合約編號_o_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label47.Name = "Label47"
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "方式"
         Me.Label47.AutoSize = True
         Me.新建_ch.Name = "新建_ch"
         Me.新建_ch.Text = "新建"
         Me.新建_ch.AutoSize = True
         Me.Label72.Name = "Label72"
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = ""
         Me.Label72.AutoSize = True
         Me.Label56.Name = "Label56"
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         Me.Label56.AutoSize = True
         Me.CanceL4_bt.Name = "CanceL4_bt"
         Me.CanceL4_bt.Text = "CanceL4"
@@ -540,7 +540,7 @@ Partial Class 合約報價單
         Me.物料_ch.Text = "物料"
         Me.物料_ch.AutoSize = True
         Me.Label41.Name = "Label41"
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "工程期數"
         Me.Label41.AutoSize = True
         Me.合約編號清單_bt.Name = "合約編號清單_bt"
         Me.合約編號清單_bt.Text = "合約編號清單"
@@ -548,7 +548,7 @@ Partial Class 合約報價單
         Me.工程期1_ch.Name = "工程期1_ch"
         Me.工程期1_ch.Size = New System.Drawing.Size(140, 23)
         Me.Label40.Name = "Label40"
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "甲方"
         Me.Label40.AutoSize = True
         Me.縮放_bt.Name = "縮放_bt"
         Me.縮放_bt.Text = "縮放"
@@ -556,7 +556,7 @@ Partial Class 合約報價單
         Me.合約編號1_cb.Name = "合約編號1_cb"
         Me.合約編號1_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label2.Name = "Label2"
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "合約編號"
         Me.Label2.AutoSize = True
         Me.合約編號_tb.Name = "合約編號_tb"
         Me.合約編號_tb.Size = New System.Drawing.Size(120, 23)
@@ -619,10 +619,10 @@ Partial Class 合約報價單
         Me.合約停止_ch.Text = "合約停止"
         Me.合約停止_ch.AutoSize = True
         Me.Label53.Name = "Label53"
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = "進度"
         Me.Label53.AutoSize = True
         Me.Label7.Name = "Label7"
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "關鍵字搜尋"
         Me.Label7.AutoSize = True
         Me.工材分離_ch.Name = "工材分離_ch"
         Me.工材分離_ch.Text = "工材分離"
@@ -632,7 +632,7 @@ Partial Class 合約報價單
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(200, 60)
         Me.Label44.Name = "Label44"
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "報價總表編輯"
         Me.Label44.AutoSize = True
         Me.報價明細表1_dgv.Name = "報價明細表1_dgv"
         Me.報價明細表1_dgv.Size = New System.Drawing.Size(560, 220)
@@ -718,7 +718,7 @@ Partial Class 合約報價單
         Me.計算式_tb.Name = "計算式_tb"
         Me.計算式_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label24.Name = "Label24"
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "數值"
         Me.Label24.AutoSize = True
         Me.數值1_tb.Name = "數值1_tb"
         Me.數值1_tb.Size = New System.Drawing.Size(120, 23)
@@ -732,15 +732,15 @@ Partial Class 合約報價單
         Me.數量_tb.Name = "數量_tb"
         Me.數量_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label45.Name = "Label45"
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "數量"
         Me.Label45.AutoSize = True
         Me.Label31.Name = "Label31"
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "合計項"
         Me.Label31.AutoSize = True
         Me.合計項_cb.Name = "合計項_cb"
         Me.合計項_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label30.Name = "Label30"
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "單位"
         Me.Label30.AutoSize = True
         Me.單位_tb.Name = "單位_tb"
         Me.單位_tb.Size = New System.Drawing.Size(120, 23)
@@ -760,13 +760,13 @@ Partial Class 合約報價單
         Me.ITEM1_cb.Name = "ITEM1_cb"
         Me.ITEM1_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label25.Name = "Label25"
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "項次"
         Me.Label25.AutoSize = True
         Me.Label23.Name = "Label23"
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "備註"
         Me.Label23.AutoSize = True
         Me.Label16.Name = "Label16"
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "內容"
         Me.Label16.AutoSize = True
         Me.CanceL2_bt.Name = "CanceL2_bt"
         Me.CanceL2_bt.Text = "CanceL2"
@@ -774,50 +774,50 @@ Partial Class 合約報價單
         Me.空間3.Name = "空間3"
         Me.空間3.Size = New System.Drawing.Size(200, 60)
         Me.Label76.Name = "Label76"
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = "工資利潤比"
         Me.Label76.AutoSize = True
         Me.利潤比4_tb.Name = "利潤比4_tb"
         Me.利潤比4_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label71.Name = "Label71"
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = "材料利潤比"
         Me.Label71.AutoSize = True
         Me.Label70.Name = "Label70"
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = "總利潤比"
         Me.Label70.AutoSize = True
         Me.Label69.Name = "Label69"
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = "折讓後利潤比"
         Me.Label69.AutoSize = True
         Me.Label68.Name = "Label68"
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = "總報價"
         Me.Label68.AutoSize = True
         Me.Label67.Name = "Label67"
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = "總成本"
         Me.Label67.AutoSize = True
         Me.Label64.Name = "Label64"
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = "預估利潤"
         Me.Label64.AutoSize = True
         Me.Label63.Name = "Label63"
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = "材料總報價"
         Me.Label63.AutoSize = True
         Me.利潤比3_tb.Name = "利潤比3_tb"
         Me.利潤比3_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label60.Name = "Label60"
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = "報價說明"
         Me.Label60.AutoSize = True
         Me.總報價_tb.Name = "總報價_tb"
         Me.總報價_tb.Size = New System.Drawing.Size(120, 23)
         Me.總成本_tb.Name = "總成本_tb"
         Me.總成本_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label58.Name = "Label58"
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         Me.Label58.AutoSize = True
         Me.Label59.Name = "Label59"
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         Me.Label59.AutoSize = True
         Me.利潤比2_tb.Name = "利潤比2_tb"
         Me.利潤比2_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label57.Name = "Label57"
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         Me.Label57.AutoSize = True
         Me.利潤比1_tb.Name = "利潤比1_tb"
         Me.利潤比1_tb.Size = New System.Drawing.Size(120, 23)
@@ -830,23 +830,23 @@ Partial Class 合約報價單
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(200, 60)
         Me.Label42.Name = "Label42"
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "合約種類"
         Me.Label42.AutoSize = True
         Me.Label379.Name = "Label379"
-        Me.Label379.Text = "Label379"
+        Me.Label379.Text = "工程期數"
         Me.Label379.AutoSize = True
         Me.工程期_ch.Name = "工程期_ch"
         Me.工程期_ch.Size = New System.Drawing.Size(140, 23)
         Me.Label19.Name = "Label19"
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "金額"
         Me.Label19.AutoSize = True
         Me.Label15.Name = "Label15"
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "最末頁"
         Me.Label15.AutoSize = True
         Me.最末頁_cb.Name = "最末頁_cb"
         Me.最末頁_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label20.Name = "Label20"
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "合約編號"
         Me.Label20.AutoSize = True
         Me.合約編號3_tb.Name = "合約編號3_tb"
         Me.合約編號3_tb.Size = New System.Drawing.Size(120, 23)
@@ -868,7 +868,7 @@ Partial Class 合約報價單
         Me.自動讀取_bt.Text = "自動讀取"
         Me.自動讀取_bt.Size = New System.Drawing.Size(110, 28)
         Me.Label397.Name = "Label397"
-        Me.Label397.Text = "Label397"
+        Me.Label397.Text = "第四期工程款"
         Me.Label397.AutoSize = True
         Me.手動輸入_bt.Name = "手動輸入_bt"
         Me.手動輸入_bt.Text = "手動輸入"
@@ -876,7 +876,7 @@ Partial Class 合約報價單
         Me.金額6_und.Name = "金額6_und"
         Me.金額6_und.Size = New System.Drawing.Size(70, 23)
         Me.Label5.Name = "Label5"
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "金額"
         Me.Label5.AutoSize = True
         Me.工程款6_nud.Name = "工程款6_nud"
         Me.工程款6_nud.Size = New System.Drawing.Size(70, 23)
@@ -889,57 +889,57 @@ Partial Class 合約報價單
         Me.NUD1.Name = "NUD1"
         Me.NUD1.Size = New System.Drawing.Size(70, 23)
         Me.Label372.Name = "Label372"
-        Me.Label372.Text = "Label372"
+        Me.Label372.Text = "客戶名稱"
         Me.Label372.AutoSize = True
         Me.Label394.Name = "Label394"
-        Me.Label394.Text = "Label394"
+        Me.Label394.Text = "甲方負責人"
         Me.Label394.AutoSize = True
         Me.客戶名稱_tb.Name = "客戶名稱_tb"
         Me.客戶名稱_tb.Size = New System.Drawing.Size(140, 23)
         Me.Label396.Name = "Label396"
-        Me.Label396.Text = "Label396"
+        Me.Label396.Text = "第一期工程款"
         Me.Label396.AutoSize = True
         Me.Label373.Name = "Label373"
-        Me.Label373.Text = "Label373"
+        Me.Label373.Text = "含稅總價"
         Me.Label373.AutoSize = True
         Me.NUD3.Name = "NUD3"
         Me.NUD3.Size = New System.Drawing.Size(70, 23)
         Me.Label374.Name = "Label374"
-        Me.Label374.Text = "Label374"
+        Me.Label374.Text = "未稅金額"
         Me.Label374.AutoSize = True
         Me.合約種類_cb.Name = "合約種類_cb"
         Me.合約種類_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label375.Name = "Label375"
-        Me.Label375.Text = "Label375"
+        Me.Label375.Text = "工程名稱(中文)"
         Me.Label375.AutoSize = True
         Me.逾期_bt.Name = "逾期_bt"
         Me.逾期_bt.Size = New System.Drawing.Size(120, 23)
         Me.工程名稱_中_tb.Name = "工程名稱_中_tb"
         Me.工程名稱_中_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label395.Name = "Label395"
-        Me.Label395.Text = "Label395"
+        Me.Label395.Text = "客戶地址"
         Me.Label395.AutoSize = True
         Me.客戶地址_tb.Name = "客戶地址_tb"
         Me.客戶地址_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label393.Name = "Label393"
-        Me.Label393.Text = "Label393"
+        Me.Label393.Text = "工程廠區"
         Me.Label393.AutoSize = True
         Me.金額5_und.Name = "金額5_und"
         Me.金額5_und.Size = New System.Drawing.Size(70, 23)
         Me.Label380.Name = "Label380"
-        Me.Label380.Text = "Label380"
+        Me.Label380.Text = "工程地點"
         Me.Label380.AutoSize = True
         Me.工程地點_tb.Name = "工程地點_tb"
         Me.工程地點_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label406.Name = "Label406"
-        Me.Label406.Text = "Label406"
+        Me.Label406.Text = "英文"
         Me.Label406.AutoSize = True
         Me.金額4_und.Name = "金額4_und"
         Me.金額4_und.Size = New System.Drawing.Size(70, 23)
         Me.逾期_英_bt.Name = "逾期_英_bt"
         Me.逾期_英_bt.Size = New System.Drawing.Size(120, 23)
         Me.Label376.Name = "Label376"
-        Me.Label376.Text = "Label376"
+        Me.Label376.Text = "工期"
         Me.Label376.AutoSize = True
         Me.工期_nud.Name = "工期_nud"
         Me.工期_nud.Size = New System.Drawing.Size(70, 23)
@@ -948,15 +948,15 @@ Partial Class 合約報價單
         Me.最高扣款_英_bt.Name = "最高扣款_英_bt"
         Me.最高扣款_英_bt.Size = New System.Drawing.Size(120, 23)
         Me.Label414.Name = "Label414"
-        Me.Label414.Text = "Label414"
+        Me.Label414.Text = "逾期罰款"
         Me.Label414.AutoSize = True
         Me.Label391.Name = "Label391"
-        Me.Label391.Text = "Label391"
+        Me.Label391.Text = "英文"
         Me.Label391.AutoSize = True
         Me.金額2_und.Name = "金額2_und"
         Me.金額2_und.Size = New System.Drawing.Size(70, 23)
         Me.Label403.Name = "Label403"
-        Me.Label403.Text = "Label403"
+        Me.Label403.Text = "選擇公司"
         Me.Label403.AutoSize = True
         Me.選擇公司_cb.Name = "選擇公司_cb"
         Me.選擇公司_cb.Size = New System.Drawing.Size(140, 23)
@@ -965,23 +965,23 @@ Partial Class 合約報價單
         Me.金額1_und.Name = "金額1_und"
         Me.金額1_und.Size = New System.Drawing.Size(70, 23)
         Me.Label407.Name = "Label407"
-        Me.Label407.Text = "Label407"
+        Me.Label407.Text = "立約日期"
         Me.Label407.AutoSize = True
         Me.立約日期_dtp.Name = "立約日期_dtp"
         Me.立約日期_dtp.Size = New System.Drawing.Size(130, 23)
         Me.Label410.Name = "Label410"
-        Me.Label410.Text = "Label410"
+        Me.Label410.Text = "頁數"
         Me.Label410.AutoSize = True
         Me.工程款5_nud.Name = "工程款5_nud"
         Me.工程款5_nud.Size = New System.Drawing.Size(70, 23)
         Me.Label408.Name = "Label408"
-        Me.Label408.Text = "Label408"
+        Me.Label408.Text = "減價"
         Me.Label408.AutoSize = True
         Me.Label377.Name = "Label377"
-        Me.Label377.Text = "Label377"
+        Me.Label377.Text = "天"
         Me.Label377.AutoSize = True
         Me.Label405.Name = "Label405"
-        Me.Label405.Text = "Label405"
+        Me.Label405.Text = "金額"
         Me.Label405.AutoSize = True
         Me.工程款4_nud.Name = "工程款4_nud"
         Me.工程款4_nud.Size = New System.Drawing.Size(70, 23)
@@ -990,10 +990,10 @@ Partial Class 合約報價單
         Me.頁數_bt.Name = "頁數_bt"
         Me.頁數_bt.Size = New System.Drawing.Size(120, 23)
         Me.Label409.Name = "Label409"
-        Me.Label409.Text = "Label409"
+        Me.Label409.Text = "我司負責人"
         Me.Label409.AutoSize = True
         Me.Label399.Name = "Label399"
-        Me.Label399.Text = "Label399"
+        Me.Label399.Text = "我司地址"
         Me.Label399.AutoSize = True
         Me.負責人_A_cb.Name = "負責人_A_cb"
         Me.負責人_A_cb.Size = New System.Drawing.Size(140, 23)
@@ -1004,31 +1004,31 @@ Partial Class 合約報價單
         Me.工程款3_nud.Name = "工程款3_nud"
         Me.工程款3_nud.Size = New System.Drawing.Size(70, 23)
         Me.Label404.Name = "Label404"
-        Me.Label404.Text = "Label404"
+        Me.Label404.Text = "最高扣罰"
         Me.Label404.AutoSize = True
         Me.Label413.Name = "Label413"
-        Me.Label413.Text = "Label413"
+        Me.Label413.Text = "英文"
         Me.Label413.AutoSize = True
         Me.Label412.Name = "Label412"
-        Me.Label412.Text = "Label412"
+        Me.Label412.Text = "期款細項"
         Me.Label412.AutoSize = True
         Me.Label400.Name = "Label400"
-        Me.Label400.Text = "Label400"
+        Me.Label400.Text = "輸入方式"
         Me.Label400.AutoSize = True
         Me.工程款1_nud.Name = "工程款1_nud"
         Me.工程款1_nud.Size = New System.Drawing.Size(70, 23)
         Me.Label378.Name = "Label378"
-        Me.Label378.Text = "Label378"
+        Me.Label378.Text = "工程名稱(英文)"
         Me.Label378.AutoSize = True
         Me.廠區_中文_tb.Name = "廠區_中文_tb"
         Me.廠區_中文_tb.Size = New System.Drawing.Size(120, 23)
         Me.工程款2_nud.Name = "工程款2_nud"
         Me.工程款2_nud.Size = New System.Drawing.Size(70, 23)
         Me.Label28.Name = "Label28"
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "第三期工程款"
         Me.Label28.AutoSize = True
         Me.Label382.Name = "Label382"
-        Me.Label382.Text = "Label382"
+        Me.Label382.Text = "金額"
         Me.Label382.AutoSize = True
         Me.稅額顯示_lb.Name = "稅額顯示_lb"
         Me.稅額顯示_lb.Text = "稅額顯示"
@@ -1040,19 +1040,19 @@ Partial Class 合約報價單
         Me.CH1.Text = "CH1"
         Me.CH1.AutoSize = True
         Me.Label402.Name = "Label402"
-        Me.Label402.Text = "Label402"
+        Me.Label402.Text = "金額"
         Me.Label402.AutoSize = True
         Me.Label392.Name = "Label392"
-        Me.Label392.Text = "Label392"
+        Me.Label392.Text = "第二期工程款"
         Me.Label392.AutoSize = True
         Me.Label381.Name = "Label381"
-        Me.Label381.Text = "Label381"
+        Me.Label381.Text = "金額"
         Me.Label381.AutoSize = True
         Me.Label386.Name = "Label386"
-        Me.Label386.Text = "Label386"
+        Me.Label386.Text = "第五期工程款"
         Me.Label386.AutoSize = True
         Me.Label21.Name = "Label21"
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "工程款總數"
         Me.Label21.AutoSize = True
         Me.TabControl2.Name = "TabControl2"
         Me.TabControl2.Size = New System.Drawing.Size(560, 260)
@@ -1077,52 +1077,52 @@ Partial Class 合約報價單
         Me.第5期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabPage9.Controls.Add(Me.第5期_dgv)
         Me.Label388.Name = "Label388"
-        Me.Label388.Text = "Label388"
+        Me.Label388.Text = "工資總報價"
         Me.Label388.AutoSize = True
         Me.Label387.Name = "Label387"
-        Me.Label387.Text = "Label387"
+        Me.Label387.Text = "工資總成本"
         Me.Label387.AutoSize = True
         Me.Label390.Name = "Label390"
-        Me.Label390.Text = "Label390"
+        Me.Label390.Text = "材料總成本"
         Me.Label390.AutoSize = True
         Me.Label389.Name = "Label389"
-        Me.Label389.Text = "Label389"
+        Me.Label389.Text = "報價總表"
         Me.Label389.AutoSize = True
         Me.Label411.Name = "Label411"
-        Me.Label411.Text = "Label411"
+        Me.Label411.Text = ""
         Me.Label411.AutoSize = True
         Me.Label29.Name = "Label29"
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         Me.Label29.AutoSize = True
         Me.Label35.Name = "Label35"
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         Me.Label35.AutoSize = True
         Me.Label34.Name = "Label34"
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         Me.Label34.AutoSize = True
         Me.預估工資總報價_tb.Name = "預估工資總報價_tb"
         Me.預估工資總報價_tb.Size = New System.Drawing.Size(120, 23)
         Me.預估材料總成本_tb.Name = "預估材料總成本_tb"
         Me.預估材料總成本_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label54.Name = "Label54"
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         Me.Label54.AutoSize = True
         Me.預估工資總成本_tb.Name = "預估工資總成本_tb"
         Me.預估工資總成本_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label55.Name = "Label55"
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         Me.Label55.AutoSize = True
         Me.Label65.Name = "Label65"
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         Me.Label65.AutoSize = True
         Me.Label62.Name = "Label62"
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         Me.Label62.AutoSize = True
         Me.Label66.Name = "Label66"
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         Me.Label66.AutoSize = True
         Me.Label61.Name = "Label61"
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         Me.Label61.AutoSize = True
         Me.報價總表_dgv.Name = "報價總表_dgv"
         Me.報價總表_dgv.Size = New System.Drawing.Size(560, 220)
@@ -1219,7 +1219,7 @@ Partial Class 合約報價單
         Me.文字資料輸入2_bt.Text = "文字資料輸入2"
         Me.文字資料輸入2_bt.Size = New System.Drawing.Size(110, 28)
         Me.Label13.Name = "Label13"
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "選擇項"
         Me.Label13.AutoSize = True
         Me.選擇項1_tb.Name = "選擇項1_tb"
         Me.選擇項1_tb.Size = New System.Drawing.Size(120, 23)
@@ -1227,7 +1227,7 @@ Partial Class 合約報價單
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
         Me.Label14.Name = "Label14"
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "合計項"
         Me.Label14.AutoSize = True
         Me.合計項1_cb.Name = "合計項1_cb"
         Me.合計項1_cb.Size = New System.Drawing.Size(140, 23)
@@ -1249,10 +1249,10 @@ Partial Class 合約報價單
         Me.ITEM2_cb.Name = "ITEM2_cb"
         Me.ITEM2_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label18.Name = "Label18"
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "單位"
         Me.Label18.AutoSize = True
         Me.Label17.Name = "Label17"
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "備註"
         Me.Label17.AutoSize = True
         Me.結果1_tb.Name = "結果1_tb"
         Me.結果1_tb.Size = New System.Drawing.Size(120, 23)
@@ -1263,10 +1263,10 @@ Partial Class 合約報價單
         Me.數值4_tb.Name = "數值4_tb"
         Me.數值4_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label36.Name = "Label36"
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "項次"
         Me.Label36.AutoSize = True
         Me.Label38.Name = "Label38"
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "內容"
         Me.Label38.AutoSize = True
         Me.CanceL3_bt.Name = "CanceL3_bt"
         Me.CanceL3_bt.Text = "CanceL3"
@@ -1290,15 +1290,15 @@ Partial Class 合約報價單
         Me.係數單位_cb.Name = "係數單位_cb"
         Me.係數單位_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label10.Name = "Label10"
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "係數"
         Me.Label10.AutoSize = True
         Me.Label12.Name = "Label12"
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "單位"
         Me.Label12.AutoSize = True
         Me.係數項目_cb.Name = "係數項目_cb"
         Me.係數項目_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label11.Name = "Label11"
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "係數項目"
         Me.Label11.AutoSize = True
         Me.係數_nup.Name = "係數_nup"
         Me.係數_nup.Size = New System.Drawing.Size(70, 23)
@@ -1309,17 +1309,17 @@ Partial Class 合約報價單
         Me.合約_lb.Text = "合約"
         Me.合約_lb.AutoSize = True
         Me.Label37.Name = "Label37"
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "係數表"
         Me.Label37.AutoSize = True
         Me.報價係數_dgv.Name = "報價係數_dgv"
         Me.報價係數_dgv.Size = New System.Drawing.Size(560, 220)
         Me.報價單立約日期_dtp.Name = "報價單立約日期_dtp"
         Me.報價單立約日期_dtp.Size = New System.Drawing.Size(130, 23)
         Me.Label27.Name = "Label27"
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "立約日期"
         Me.Label27.AutoSize = True
         Me.Label26.Name = "Label26"
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "合約編號"
         Me.Label26.AutoSize = True
         Me.報價單合約編號_tb.Name = "報價單合約編號_tb"
         Me.報價單合約編號_tb.Size = New System.Drawing.Size(120, 23)
@@ -1328,28 +1328,28 @@ Partial Class 合約報價單
         Me.報價工程名稱_中_tb.Name = "報價工程名稱_中_tb"
         Me.報價工程名稱_中_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label9.Name = "Label9"
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = "工程名稱(中文)"
         Me.Label9.AutoSize = True
         Me.Label8.Name = "Label8"
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "工程名稱(英文)"
         Me.Label8.AutoSize = True
         Me.報價單客戶名稱_cb.Name = "報價單客戶名稱_cb"
         Me.報價單客戶名稱_cb.Size = New System.Drawing.Size(140, 23)
         Me.Label6.Name = "Label6"
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "客戶名稱"
         Me.Label6.AutoSize = True
         Me.報價明細表_dgv.Name = "報價明細表_dgv"
         Me.報價明細表_dgv.Size = New System.Drawing.Size(560, 220)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(200, 60)
         Me.Label75.Name = "Label75"
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "顯示欄位"
         Me.Label75.AutoSize = True
         Me.Label22.Name = "Label22"
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "項次"
         Me.Label22.AutoSize = True
         Me.Label33.Name = "Label33"
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "料號"
         Me.Label33.AutoSize = True
         Me.工資_ch.Name = "工資_ch"
         Me.工資_ch.Text = "工資"
@@ -1359,7 +1359,7 @@ Partial Class 合約報價單
         Me.單位2_tb.Name = "單位2_tb"
         Me.單位2_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label32.Name = "Label32"
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "單位"
         Me.Label32.AutoSize = True
         Me.申請數_lb.Name = "申請數_lb"
         Me.申請數_lb.Text = "申請數"
@@ -1410,7 +1410,7 @@ Partial Class 合約報價單
         Me.詳細資料3_ch.Text = "詳細資料3"
         Me.詳細資料3_ch.AutoSize = True
         Me.Label4.Name = "Label4"
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "係數"
         Me.Label4.AutoSize = True
         Me.刪除1_bt.Name = "刪除1_bt"
         Me.刪除1_bt.Text = "刪除1"
@@ -1443,7 +1443,7 @@ Partial Class 合約報價單
         Me.料號1_tb.Name = "料號1_tb"
         Me.料號1_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "樓層/迴路"
         Me.Label3.AutoSize = True
         Me.修改試算表名稱_bt.Name = "修改試算表名稱_bt"
         Me.修改試算表名稱_bt.Text = "修改試算表名稱"
@@ -1452,7 +1452,7 @@ Partial Class 合約報價單
         Me.新增試算表_bt.Text = "新增試算表"
         Me.新增試算表_bt.Size = New System.Drawing.Size(110, 28)
         Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "試算表"
         Me.Label1.AutoSize = True
         Me.試算表_cb.Name = "試算表_cb"
         Me.試算表_cb.Size = New System.Drawing.Size(140, 23)
@@ -1468,7 +1468,7 @@ Partial Class 合約報價單
         Me.詳細資料1_ch.Text = "詳細資料1"
         Me.詳細資料1_ch.AutoSize = True
         Me.Label73.Name = "Label73"
-        Me.Label73.Text = "Label73"
+        Me.Label73.Text = "主項目"
         Me.Label73.AutoSize = True
         Me.BOM新增到明細表_bt.Name = "BOM新增到明細表_bt"
         Me.BOM新增到明細表_bt.Text = "BOM新增到明細表"
@@ -1477,10 +1477,10 @@ Partial Class 合約報價單
         Me.中文小寫3_ch.Text = "中文小寫3"
         Me.中文小寫3_ch.AutoSize = True
         Me.Label52.Name = "Label52"
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "項次"
         Me.Label52.AutoSize = True
         Me.Label51.Name = "Label51"
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "項次格式"
         Me.Label51.AutoSize = True
         Me.主項目_tb.Name = "主項目_tb"
         Me.主項目_tb.Size = New System.Drawing.Size(120, 23)
@@ -1524,7 +1524,7 @@ Partial Class 合約報價單
         Me.係數合約號_tb.Name = "係數合約號_tb"
         Me.係數合約號_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label43.Name = "Label43"
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "係數合約號"
         Me.Label43.AutoSize = True
         Me.係數流水號_tb.Name = "係數流水號_tb"
         Me.係數流水號_tb.Size = New System.Drawing.Size(120, 23)
@@ -1562,14 +1562,14 @@ Partial Class 合約報價單
         Me.詳細資料_ch.Text = "詳細資料"
         Me.詳細資料_ch.AutoSize = True
         Me.Label77.Name = "Label77"
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = "甲方"
         Me.Label77.AutoSize = True
         Me.合約編號2_cb.Name = "合約編號2_cb"
         Me.合約編號2_cb.Size = New System.Drawing.Size(140, 23)
         Me.合約編號_1_tb.Name = "合約編號_1_tb"
         Me.合約編號_1_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label78.Name = "Label78"
-        Me.Label78.Text = "Label78"
+        Me.Label78.Text = "關鍵字"
         Me.Label78.AutoSize = True
         Me.關鍵字搜尋1_tb.Name = "關鍵字搜尋1_tb"
         Me.關鍵字搜尋1_tb.Size = New System.Drawing.Size(120, 23)
@@ -1584,7 +1584,7 @@ Partial Class 合約報價單
         Me.合約1_dgv.Name = "合約1_dgv"
         Me.合約1_dgv.Size = New System.Drawing.Size(560, 220)
         Me.Label74.Name = "Label74"
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = "合約編號"
         Me.Label74.AutoSize = True
         Me.物料_p.Name = "物料_p"
         Me.物料_p.Size = New System.Drawing.Size(200, 60)
@@ -1595,12 +1595,12 @@ Partial Class 合約報價單
         Me.群組編碼_lb.Text = "群組編碼"
         Me.群組編碼_lb.AutoSize = True
         Me.Label50.Name = "Label50"
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = "群組"
         Me.Label50.AutoSize = True
         Me.歷史單價_tb.Name = "歷史單價_tb"
         Me.歷史單價_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label49.Name = "Label49"
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "歷史單價"
         Me.Label49.AutoSize = True
         Me.物料規格_dgv.Name = "物料規格_dgv"
         Me.物料規格_dgv.Size = New System.Drawing.Size(560, 220)
@@ -1625,19 +1625,19 @@ Partial Class 合約報價單
         Me.TabControl3.Name = "TabControl3"
         Me.TabControl3.Size = New System.Drawing.Size(560, 260)
         Me.Label83.Name = "Label83"
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "甲方"
         Me.Label83.AutoSize = True
         Me.甲方_cb.Name = "甲方_cb"
         Me.甲方_cb.Size = New System.Drawing.Size(140, 23)
         Me.未折價前_tb.Name = "未折價前_tb"
         Me.未折價前_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label82.Name = "Label82"
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = "未折價前"
         Me.Label82.AutoSize = True
         Me.歸零位數_nud.Name = "歸零位數_nud"
         Me.歸零位數_nud.Size = New System.Drawing.Size(70, 23)
         Me.Label81.Name = "Label81"
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "歸零位數"
         Me.Label81.AutoSize = True
         Me.稅後歸零_ch.Name = "稅後歸零_ch"
         Me.稅後歸零_ch.Text = "稅後歸零"
@@ -1646,17 +1646,17 @@ Partial Class 合約報價單
         Me.稅前歸零_ch.Text = "稅前歸零"
         Me.稅前歸零_ch.AutoSize = True
         Me.Label80.Name = "Label80"
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = "折讓比例"
         Me.Label80.AutoSize = True
         Me.折讓比例_nud.Name = "折讓比例_nud"
         Me.折讓比例_nud.Size = New System.Drawing.Size(70, 23)
         Me.Label79.Name = "Label79"
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = "%"
         Me.Label79.AutoSize = True
         Me.報價小計_tb.Name = "報價小計_tb"
         Me.報價小計_tb.Size = New System.Drawing.Size(120, 23)
         Me.Label39.Name = "Label39"
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "報價小計"
         Me.Label39.AutoSize = True
         Me.折價計算_bt.Name = "折價計算_bt"
         Me.折價計算_bt.Text = "折價計算"
@@ -1813,31 +1813,31 @@ Partial Class 合約報價單
         Me.錨點1.Location = New System.Drawing.Point(244, 8)
         Me.錨點1.Size = New System.Drawing.Size(120, 23)
         Me.Controls.Add(Me.錨點1)
-        Me.空間2.Location = New System.Drawing.Point(372, 8)
+        Me.空間2.Location = New System.Drawing.Point(372, 2059)
         Me.空間2.Size = New System.Drawing.Size(200, 60)
         Me.Controls.Add(Me.空間2)
-        Me.物料_ch.Location = New System.Drawing.Point(580, 8)
+        Me.物料_ch.Location = New System.Drawing.Point(372, 8)
         Me.物料_ch.Size = New System.Drawing.Size(110, 26)
         Me.Controls.Add(Me.物料_ch)
-        Me.Label41.Location = New System.Drawing.Point(698, 8)
+        Me.Label41.Location = New System.Drawing.Point(490, 8)
         Me.Controls.Add(Me.Label41)
-        Me.合約編號清單_bt.Location = New System.Drawing.Point(769, 8)
+        Me.合約編號清單_bt.Location = New System.Drawing.Point(880, 8)
         Me.合約編號清單_bt.Size = New System.Drawing.Size(110, 28)
         Me.Controls.Add(Me.合約編號清單_bt)
-        Me.工程期1_ch.Location = New System.Drawing.Point(887, 8)
+        Me.工程期1_ch.Location = New System.Drawing.Point(550, 8)
         Me.工程期1_ch.Size = New System.Drawing.Size(140, 23)
         Me.Controls.Add(Me.工程期1_ch)
-        Me.Label40.Location = New System.Drawing.Point(1035, 8)
+        Me.Label40.Location = New System.Drawing.Point(698, 8)
         Me.Controls.Add(Me.Label40)
-        Me.縮放_bt.Location = New System.Drawing.Point(1106, 8)
+        Me.縮放_bt.Location = New System.Drawing.Point(998, 8)
         Me.縮放_bt.Size = New System.Drawing.Size(110, 28)
         Me.Controls.Add(Me.縮放_bt)
-        Me.合約編號1_cb.Location = New System.Drawing.Point(1224, 8)
+        Me.合約編號1_cb.Location = New System.Drawing.Point(732, 8)
         Me.合約編號1_cb.Size = New System.Drawing.Size(140, 23)
         Me.Controls.Add(Me.合約編號1_cb)
-        Me.Label2.Location = New System.Drawing.Point(1372, 8)
+        Me.Label2.Location = New System.Drawing.Point(1116, 8)
         Me.Controls.Add(Me.Label2)
-        Me.合約編號_tb.Location = New System.Drawing.Point(1434, 8)
+        Me.合約編號_tb.Location = New System.Drawing.Point(1176, 8)
         Me.合約編號_tb.Size = New System.Drawing.Size(120, 23)
         Me.Controls.Add(Me.合約編號_tb)
         Me.TabControl1.Location = New System.Drawing.Point(8, 74)
@@ -1852,53 +1852,53 @@ Partial Class 合約報價單
         Me.Panel6.Location = New System.Drawing.Point(8, 8)
         Me.Panel6.Size = New System.Drawing.Size(200, 60)
         Me.視窗4_pl.Controls.Add(Me.Panel6)
-        Me.轉移_ch.Location = New System.Drawing.Point(216, 8)
+        Me.轉移_ch.Location = New System.Drawing.Point(278, 132)
         Me.轉移_ch.Size = New System.Drawing.Size(110, 26)
         Me.視窗4_pl.Controls.Add(Me.轉移_ch)
-        Me.改版_ch.Location = New System.Drawing.Point(334, 8)
+        Me.改版_ch.Location = New System.Drawing.Point(160, 132)
         Me.改版_ch.Size = New System.Drawing.Size(110, 26)
         Me.視窗4_pl.Controls.Add(Me.改版_ch)
-        Me.複製轉移_bt.Location = New System.Drawing.Point(452, 8)
+        Me.複製轉移_bt.Location = New System.Drawing.Point(216, 8)
         Me.複製轉移_bt.Size = New System.Drawing.Size(110, 28)
         Me.視窗4_pl.Controls.Add(Me.複製轉移_bt)
         Me.Label48.Location = New System.Drawing.Point(8, 74)
         Me.視窗4_pl.Controls.Add(Me.Label48)
-        Me.合約編號3_n_tb.Location = New System.Drawing.Point(79, 74)
+        Me.合約編號3_n_tb.Location = New System.Drawing.Point(485, 74)
         Me.合約編號3_n_tb.Size = New System.Drawing.Size(120, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號3_n_tb)
-        Me.合約編號2_n_tb.Location = New System.Drawing.Point(207, 74)
+        Me.合約編號2_n_tb.Location = New System.Drawing.Point(357, 74)
         Me.合約編號2_n_tb.Size = New System.Drawing.Size(120, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號2_n_tb)
-        Me.合約編號1_n_tb.Location = New System.Drawing.Point(335, 74)
+        Me.合約編號1_n_tb.Location = New System.Drawing.Point(229, 74)
         Me.合約編號1_n_tb.Size = New System.Drawing.Size(120, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號1_n_tb)
-        Me.合約編號_n_cb.Location = New System.Drawing.Point(463, 74)
+        Me.合約編號_n_cb.Location = New System.Drawing.Point(81, 74)
         Me.合約編號_n_cb.Size = New System.Drawing.Size(140, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號_n_cb)
         Me.Label46.Location = New System.Drawing.Point(8, 103)
         Me.視窗4_pl.Controls.Add(Me.Label46)
-        Me.合約編號3_o_tb.Location = New System.Drawing.Point(79, 103)
+        Me.合約編號3_o_tb.Location = New System.Drawing.Point(485, 103)
         Me.合約編號3_o_tb.Size = New System.Drawing.Size(120, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號3_o_tb)
-        Me.合約編號2_o_tb.Location = New System.Drawing.Point(207, 103)
+        Me.合約編號2_o_tb.Location = New System.Drawing.Point(357, 103)
         Me.合約編號2_o_tb.Size = New System.Drawing.Size(120, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號2_o_tb)
-        Me.合約編號1_o_tb.Location = New System.Drawing.Point(335, 103)
+        Me.合約編號1_o_tb.Location = New System.Drawing.Point(229, 103)
         Me.合約編號1_o_tb.Size = New System.Drawing.Size(120, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號1_o_tb)
-        Me.合約編號_o_cb.Location = New System.Drawing.Point(463, 103)
+        Me.合約編號_o_cb.Location = New System.Drawing.Point(81, 103)
         Me.合約編號_o_cb.Size = New System.Drawing.Size(140, 23)
         Me.視窗4_pl.Controls.Add(Me.合約編號_o_cb)
         Me.Label47.Location = New System.Drawing.Point(8, 132)
         Me.視窗4_pl.Controls.Add(Me.Label47)
-        Me.新建_ch.Location = New System.Drawing.Point(79, 132)
+        Me.新建_ch.Location = New System.Drawing.Point(42, 132)
         Me.新建_ch.Size = New System.Drawing.Size(110, 26)
         Me.視窗4_pl.Controls.Add(Me.新建_ch)
-        Me.Label72.Location = New System.Drawing.Point(197, 132)
+        Me.Label72.Location = New System.Drawing.Point(530, 132)
         Me.視窗4_pl.Controls.Add(Me.Label72)
-        Me.Label56.Location = New System.Drawing.Point(268, 132)
+        Me.Label56.Location = New System.Drawing.Point(542, 132)
         Me.視窗4_pl.Controls.Add(Me.Label56)
-        Me.CanceL4_bt.Location = New System.Drawing.Point(339, 132)
+        Me.CanceL4_bt.Location = New System.Drawing.Point(396, 132)
         Me.CanceL4_bt.Size = New System.Drawing.Size(110, 28)
         Me.視窗4_pl.Controls.Add(Me.CanceL4_bt)
         Me.發送_bt.Location = New System.Drawing.Point(8, 8)
@@ -1946,73 +1946,73 @@ Partial Class 合約報價單
         Me.查詢_bt.Location = New System.Drawing.Point(8, 282)
         Me.查詢_bt.Size = New System.Drawing.Size(110, 28)
         Me.建立合約資料_tc.Controls.Add(Me.查詢_bt)
-        Me.ProgressBar1.Location = New System.Drawing.Point(126, 282)
+        Me.ProgressBar1.Location = New System.Drawing.Point(361, 282)
         Me.ProgressBar1.Size = New System.Drawing.Size(200, 20)
         Me.建立合約資料_tc.Controls.Add(Me.ProgressBar1)
-        Me.關鍵字搜尋_tb.Location = New System.Drawing.Point(334, 282)
+        Me.關鍵字搜尋_tb.Location = New System.Drawing.Point(199, 282)
         Me.關鍵字搜尋_tb.Size = New System.Drawing.Size(120, 23)
         Me.建立合約資料_tc.Controls.Add(Me.關鍵字搜尋_tb)
-        Me.刪除合約_bt.Location = New System.Drawing.Point(462, 282)
+        Me.刪除合約_bt.Location = New System.Drawing.Point(569, 282)
         Me.刪除合約_bt.Size = New System.Drawing.Size(110, 28)
         Me.建立合約資料_tc.Controls.Add(Me.刪除合約_bt)
-        Me.存檔_tb.Location = New System.Drawing.Point(580, 282)
+        Me.存檔_tb.Location = New System.Drawing.Point(687, 282)
         Me.存檔_tb.Size = New System.Drawing.Size(110, 28)
         Me.建立合約資料_tc.Controls.Add(Me.存檔_tb)
-        Me.合約停止_ch.Location = New System.Drawing.Point(698, 282)
+        Me.合約停止_ch.Location = New System.Drawing.Point(805, 282)
         Me.合約停止_ch.Size = New System.Drawing.Size(110, 26)
         Me.建立合約資料_tc.Controls.Add(Me.合約停止_ch)
-        Me.Label53.Location = New System.Drawing.Point(816, 282)
+        Me.Label53.Location = New System.Drawing.Point(327, 282)
         Me.建立合約資料_tc.Controls.Add(Me.Label53)
-        Me.Label7.Location = New System.Drawing.Point(887, 282)
+        Me.Label7.Location = New System.Drawing.Point(126, 282)
         Me.建立合約資料_tc.Controls.Add(Me.Label7)
-        Me.工材分離_ch.Location = New System.Drawing.Point(949, 282)
+        Me.工材分離_ch.Location = New System.Drawing.Point(923, 282)
         Me.工材分離_ch.Size = New System.Drawing.Size(110, 26)
         Me.建立合約資料_tc.Controls.Add(Me.工材分離_ch)
         Me.空間3.Location = New System.Drawing.Point(8, 316)
         Me.空間3.Size = New System.Drawing.Size(1130, 70)
         Me.建立合約資料_tc.Controls.Add(Me.空間3)
-        Me.Panel2.Location = New System.Drawing.Point(8, 392)
-        Me.Panel2.Size = New System.Drawing.Size(1130, 278)
+        Me.Panel2.Location = New System.Drawing.Point(8, 412)
+        Me.Panel2.Size = New System.Drawing.Size(1130, 264)
         Me.建立合約資料_tc.Controls.Add(Me.Panel2)
         Me.TabControl2.Location = New System.Drawing.Point(8, 676)
         Me.TabControl2.Size = New System.Drawing.Size(1134, 230)
         Me.建立合約資料_tc.Controls.Add(Me.TabControl2)
         Me.Label388.Location = New System.Drawing.Point(8, 912)
         Me.建立合約資料_tc.Controls.Add(Me.Label388)
-        Me.Label387.Location = New System.Drawing.Point(88, 912)
+        Me.Label387.Location = New System.Drawing.Point(209, 912)
         Me.建立合約資料_tc.Controls.Add(Me.Label387)
-        Me.Label390.Location = New System.Drawing.Point(168, 912)
+        Me.Label390.Location = New System.Drawing.Point(410, 912)
         Me.建立合約資料_tc.Controls.Add(Me.Label390)
-        Me.Label389.Location = New System.Drawing.Point(248, 912)
+        Me.Label389.Location = New System.Drawing.Point(8, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label389)
-        Me.Label411.Location = New System.Drawing.Point(328, 912)
+        Me.Label411.Location = New System.Drawing.Point(700, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label411)
-        Me.Label29.Location = New System.Drawing.Point(408, 912)
+        Me.Label29.Location = New System.Drawing.Point(712, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label29)
-        Me.Label35.Location = New System.Drawing.Point(479, 912)
+        Me.Label35.Location = New System.Drawing.Point(724, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label35)
-        Me.Label34.Location = New System.Drawing.Point(550, 912)
+        Me.Label34.Location = New System.Drawing.Point(736, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label34)
-        Me.預估工資總報價_tb.Location = New System.Drawing.Point(621, 912)
+        Me.預估工資總報價_tb.Location = New System.Drawing.Point(81, 912)
         Me.預估工資總報價_tb.Size = New System.Drawing.Size(120, 23)
         Me.建立合約資料_tc.Controls.Add(Me.預估工資總報價_tb)
-        Me.預估材料總成本_tb.Location = New System.Drawing.Point(749, 912)
+        Me.預估材料總成本_tb.Location = New System.Drawing.Point(483, 912)
         Me.預估材料總成本_tb.Size = New System.Drawing.Size(120, 23)
         Me.建立合約資料_tc.Controls.Add(Me.預估材料總成本_tb)
-        Me.Label54.Location = New System.Drawing.Point(877, 912)
+        Me.Label54.Location = New System.Drawing.Point(748, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label54)
-        Me.預估工資總成本_tb.Location = New System.Drawing.Point(948, 912)
+        Me.預估工資總成本_tb.Location = New System.Drawing.Point(282, 912)
         Me.預估工資總成本_tb.Size = New System.Drawing.Size(120, 23)
         Me.建立合約資料_tc.Controls.Add(Me.預估工資總成本_tb)
-        Me.Label55.Location = New System.Drawing.Point(1076, 912)
+        Me.Label55.Location = New System.Drawing.Point(760, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label55)
-        Me.Label65.Location = New System.Drawing.Point(8, 941)
+        Me.Label65.Location = New System.Drawing.Point(772, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label65)
-        Me.Label62.Location = New System.Drawing.Point(79, 941)
+        Me.Label62.Location = New System.Drawing.Point(784, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label62)
-        Me.Label66.Location = New System.Drawing.Point(150, 941)
+        Me.Label66.Location = New System.Drawing.Point(796, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label66)
-        Me.Label61.Location = New System.Drawing.Point(221, 941)
+        Me.Label61.Location = New System.Drawing.Point(808, 941)
         Me.建立合約資料_tc.Controls.Add(Me.Label61)
         Me.報價總表_dgv.Location = New System.Drawing.Point(8, 967)
         Me.報價總表_dgv.Size = New System.Drawing.Size(1130, 300)
@@ -2130,321 +2130,321 @@ Partial Class 合約報價單
         Me.選擇項_tb.Location = New System.Drawing.Point(136, 425)
         Me.選擇項_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox1.Controls.Add(Me.選擇項_tb)
-        Me.數量_tb.Location = New System.Drawing.Point(8, 22)
+        Me.數量_tb.Location = New System.Drawing.Point(42, 22)
         Me.數量_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox2.Controls.Add(Me.數量_tb)
-        Me.Label45.Location = New System.Drawing.Point(136, 22)
+        Me.Label45.Location = New System.Drawing.Point(8, 22)
         Me.GroupBox2.Controls.Add(Me.Label45)
-        Me.Label31.Location = New System.Drawing.Point(207, 22)
+        Me.Label31.Location = New System.Drawing.Point(8, 51)
         Me.GroupBox2.Controls.Add(Me.Label31)
-        Me.合計項_cb.Location = New System.Drawing.Point(8, 51)
+        Me.合計項_cb.Location = New System.Drawing.Point(55, 51)
         Me.合計項_cb.Size = New System.Drawing.Size(140, 23)
         Me.GroupBox2.Controls.Add(Me.合計項_cb)
-        Me.Label30.Location = New System.Drawing.Point(156, 51)
+        Me.Label30.Location = New System.Drawing.Point(8, 80)
         Me.GroupBox2.Controls.Add(Me.Label30)
-        Me.單位_tb.Location = New System.Drawing.Point(227, 51)
+        Me.單位_tb.Location = New System.Drawing.Point(42, 80)
         Me.單位_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox2.Controls.Add(Me.單位_tb)
-        Me.備註_tb.Location = New System.Drawing.Point(8, 80)
+        Me.備註_tb.Location = New System.Drawing.Point(42, 109)
         Me.備註_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox2.Controls.Add(Me.備註_tb)
-        Me.內容_tb.Location = New System.Drawing.Point(136, 80)
+        Me.內容_tb.Location = New System.Drawing.Point(204, 109)
         Me.內容_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox2.Controls.Add(Me.內容_tb)
-        Me.數字1_ch.Location = New System.Drawing.Point(8, 109)
+        Me.數字1_ch.Location = New System.Drawing.Point(8, 138)
         Me.數字1_ch.Size = New System.Drawing.Size(110, 26)
         Me.GroupBox2.Controls.Add(Me.數字1_ch)
-        Me.中文小寫1_ch.Location = New System.Drawing.Point(126, 109)
+        Me.中文小寫1_ch.Location = New System.Drawing.Point(126, 138)
         Me.中文小寫1_ch.Size = New System.Drawing.Size(110, 26)
         Me.GroupBox2.Controls.Add(Me.中文小寫1_ch)
-        Me.中文大寫1_ch.Location = New System.Drawing.Point(8, 141)
+        Me.中文大寫1_ch.Location = New System.Drawing.Point(8, 170)
         Me.中文大寫1_ch.Size = New System.Drawing.Size(110, 26)
         Me.GroupBox2.Controls.Add(Me.中文大寫1_ch)
-        Me.ITEM1_cb.Location = New System.Drawing.Point(126, 141)
+        Me.ITEM1_cb.Location = New System.Drawing.Point(160, 170)
         Me.ITEM1_cb.Size = New System.Drawing.Size(140, 23)
         Me.GroupBox2.Controls.Add(Me.ITEM1_cb)
-        Me.Label25.Location = New System.Drawing.Point(274, 141)
+        Me.Label25.Location = New System.Drawing.Point(126, 170)
         Me.GroupBox2.Controls.Add(Me.Label25)
-        Me.Label23.Location = New System.Drawing.Point(8, 173)
+        Me.Label23.Location = New System.Drawing.Point(8, 109)
         Me.GroupBox2.Controls.Add(Me.Label23)
-        Me.Label16.Location = New System.Drawing.Point(79, 173)
+        Me.Label16.Location = New System.Drawing.Point(170, 109)
         Me.GroupBox2.Controls.Add(Me.Label16)
         Me.Label76.Location = New System.Drawing.Point(8, 8)
         Me.空間3.Controls.Add(Me.Label76)
-        Me.利潤比4_tb.Location = New System.Drawing.Point(79, 8)
+        Me.利潤比4_tb.Location = New System.Drawing.Point(684, 8)
         Me.利潤比4_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.利潤比4_tb)
-        Me.Label71.Location = New System.Drawing.Point(207, 8)
+        Me.Label71.Location = New System.Drawing.Point(209, 8)
         Me.空間3.Controls.Add(Me.Label71)
-        Me.Label70.Location = New System.Drawing.Point(278, 8)
+        Me.Label70.Location = New System.Drawing.Point(410, 8)
         Me.空間3.Controls.Add(Me.Label70)
-        Me.Label69.Location = New System.Drawing.Point(349, 8)
+        Me.Label69.Location = New System.Drawing.Point(598, 8)
         Me.空間3.Controls.Add(Me.Label69)
-        Me.Label68.Location = New System.Drawing.Point(420, 8)
+        Me.Label68.Location = New System.Drawing.Point(8, 37)
         Me.空間3.Controls.Add(Me.Label68)
-        Me.Label67.Location = New System.Drawing.Point(491, 8)
+        Me.Label67.Location = New System.Drawing.Point(183, 37)
         Me.空間3.Controls.Add(Me.Label67)
-        Me.Label64.Location = New System.Drawing.Point(562, 8)
+        Me.Label64.Location = New System.Drawing.Point(358, 37)
         Me.空間3.Controls.Add(Me.Label64)
-        Me.Label63.Location = New System.Drawing.Point(633, 8)
+        Me.Label63.Location = New System.Drawing.Point(546, 37)
         Me.空間3.Controls.Add(Me.Label63)
-        Me.利潤比3_tb.Location = New System.Drawing.Point(704, 8)
+        Me.利潤比3_tb.Location = New System.Drawing.Point(470, 8)
         Me.利潤比3_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.利潤比3_tb)
-        Me.Label60.Location = New System.Drawing.Point(832, 8)
+        Me.Label60.Location = New System.Drawing.Point(747, 37)
         Me.空間3.Controls.Add(Me.Label60)
-        Me.總報價_tb.Location = New System.Drawing.Point(903, 8)
+        Me.總報價_tb.Location = New System.Drawing.Point(55, 37)
         Me.總報價_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.總報價_tb)
-        Me.總成本_tb.Location = New System.Drawing.Point(8, 37)
+        Me.總成本_tb.Location = New System.Drawing.Point(230, 37)
         Me.總成本_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.總成本_tb)
-        Me.Label58.Location = New System.Drawing.Point(136, 37)
+        Me.Label58.Location = New System.Drawing.Point(1000, 8)
         Me.空間3.Controls.Add(Me.Label58)
-        Me.Label59.Location = New System.Drawing.Point(207, 37)
+        Me.Label59.Location = New System.Drawing.Point(1012, 8)
         Me.空間3.Controls.Add(Me.Label59)
-        Me.利潤比2_tb.Location = New System.Drawing.Point(278, 37)
+        Me.利潤比2_tb.Location = New System.Drawing.Point(282, 8)
         Me.利潤比2_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.利潤比2_tb)
-        Me.Label57.Location = New System.Drawing.Point(406, 37)
+        Me.Label57.Location = New System.Drawing.Point(1024, 8)
         Me.空間3.Controls.Add(Me.Label57)
-        Me.利潤比1_tb.Location = New System.Drawing.Point(477, 37)
+        Me.利潤比1_tb.Location = New System.Drawing.Point(81, 8)
         Me.利潤比1_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.利潤比1_tb)
-        Me.報價說明_tb.Location = New System.Drawing.Point(605, 37)
+        Me.報價說明_tb.Location = New System.Drawing.Point(807, 37)
         Me.報價說明_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.報價說明_tb)
-        Me.預估利潤_tb.Location = New System.Drawing.Point(733, 37)
+        Me.預估利潤_tb.Location = New System.Drawing.Point(418, 37)
         Me.預估利潤_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.預估利潤_tb)
-        Me.預估材料總報價_tb.Location = New System.Drawing.Point(861, 37)
+        Me.預估材料總報價_tb.Location = New System.Drawing.Point(619, 37)
         Me.預估材料總報價_tb.Size = New System.Drawing.Size(120, 23)
         Me.空間3.Controls.Add(Me.預估材料總報價_tb)
-        Me.Label42.Location = New System.Drawing.Point(8, 8)
+        Me.Label42.Location = New System.Drawing.Point(8, 124)
         Me.Panel2.Controls.Add(Me.Label42)
-        Me.Label379.Location = New System.Drawing.Point(79, 8)
+        Me.Label379.Location = New System.Drawing.Point(600, 8)
         Me.Panel2.Controls.Add(Me.Label379)
-        Me.工程期_ch.Location = New System.Drawing.Point(159, 8)
+        Me.工程期_ch.Location = New System.Drawing.Point(660, 8)
         Me.工程期_ch.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.工程期_ch)
-        Me.Label19.Location = New System.Drawing.Point(307, 8)
+        Me.Label19.Location = New System.Drawing.Point(711, 240)
         Me.Panel2.Controls.Add(Me.Label19)
-        Me.Label15.Location = New System.Drawing.Point(378, 8)
+        Me.Label15.Location = New System.Drawing.Point(808, 8)
         Me.Panel2.Controls.Add(Me.Label15)
-        Me.最末頁_cb.Location = New System.Drawing.Point(449, 8)
+        Me.最末頁_cb.Location = New System.Drawing.Point(855, 8)
         Me.最末頁_cb.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.最末頁_cb)
-        Me.Label20.Location = New System.Drawing.Point(597, 8)
+        Me.Label20.Location = New System.Drawing.Point(8, 8)
         Me.Panel2.Controls.Add(Me.Label20)
-        Me.合約編號3_tb.Location = New System.Drawing.Point(668, 8)
+        Me.合約編號3_tb.Location = New System.Drawing.Point(472, 8)
         Me.合約編號3_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.合約編號3_tb)
-        Me.合約編號2_tb.Location = New System.Drawing.Point(796, 8)
+        Me.合約編號2_tb.Location = New System.Drawing.Point(344, 8)
         Me.合約編號2_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.合約編號2_tb)
-        Me.明細選項_bt.Location = New System.Drawing.Point(924, 8)
+        Me.明細選項_bt.Location = New System.Drawing.Point(768, 153)
         Me.明細選項_bt.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.明細選項_bt)
-        Me.合約編號1_tb.Location = New System.Drawing.Point(8, 37)
+        Me.合約編號1_tb.Location = New System.Drawing.Point(216, 8)
         Me.合約編號1_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.合約編號1_tb)
-        Me.刪除資料_bt.Location = New System.Drawing.Point(136, 37)
+        Me.刪除資料_bt.Location = New System.Drawing.Point(126, 37)
         Me.刪除資料_bt.Size = New System.Drawing.Size(110, 28)
         Me.Panel2.Controls.Add(Me.刪除資料_bt)
-        Me.合約編號_cb.Location = New System.Drawing.Point(254, 37)
+        Me.合約編號_cb.Location = New System.Drawing.Point(68, 8)
         Me.合約編號_cb.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.合約編號_cb)
-        Me.新增資料_bt.Location = New System.Drawing.Point(402, 37)
+        Me.新增資料_bt.Location = New System.Drawing.Point(8, 37)
         Me.新增資料_bt.Size = New System.Drawing.Size(110, 28)
         Me.Panel2.Controls.Add(Me.新增資料_bt)
-        Me.自動讀取_bt.Location = New System.Drawing.Point(520, 37)
+        Me.自動讀取_bt.Location = New System.Drawing.Point(244, 37)
         Me.自動讀取_bt.Size = New System.Drawing.Size(110, 28)
         Me.Panel2.Controls.Add(Me.自動讀取_bt)
-        Me.Label397.Location = New System.Drawing.Point(638, 37)
+        Me.Label397.Location = New System.Drawing.Point(8, 240)
         Me.Panel2.Controls.Add(Me.Label397)
-        Me.手動輸入_bt.Location = New System.Drawing.Point(718, 37)
+        Me.手動輸入_bt.Location = New System.Drawing.Point(362, 37)
         Me.手動輸入_bt.Size = New System.Drawing.Size(110, 28)
         Me.Panel2.Controls.Add(Me.手動輸入_bt)
-        Me.金額6_und.Location = New System.Drawing.Point(836, 37)
+        Me.金額6_und.Location = New System.Drawing.Point(745, 240)
         Me.金額6_und.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.金額6_und)
-        Me.Label5.Location = New System.Drawing.Point(914, 37)
+        Me.Label5.Location = New System.Drawing.Point(172, 240)
         Me.Panel2.Controls.Add(Me.Label5)
-        Me.工程款6_nud.Location = New System.Drawing.Point(976, 37)
+        Me.工程款6_nud.Location = New System.Drawing.Point(633, 240)
         Me.工程款6_nud.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.工程款6_nud)
-        Me.最高扣款_bt.Location = New System.Drawing.Point(8, 71)
+        Me.最高扣款_bt.Location = New System.Drawing.Point(418, 153)
         Me.最高扣款_bt.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.最高扣款_bt)
-        Me.合約種類_tb.Location = New System.Drawing.Point(136, 71)
+        Me.合約種類_tb.Location = New System.Drawing.Point(250, 124)
         Me.合約種類_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.合約種類_tb)
-        Me.NUD2.Location = New System.Drawing.Point(264, 71)
+        Me.NUD2.Location = New System.Drawing.Point(416, 182)
         Me.NUD2.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.NUD2)
-        Me.NUD1.Location = New System.Drawing.Point(342, 71)
+        Me.NUD1.Location = New System.Drawing.Point(206, 182)
         Me.NUD1.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.NUD1)
-        Me.Label372.Location = New System.Drawing.Point(420, 71)
+        Me.Label372.Location = New System.Drawing.Point(480, 37)
         Me.Panel2.Controls.Add(Me.Label372)
-        Me.Label394.Location = New System.Drawing.Point(500, 71)
+        Me.Label394.Location = New System.Drawing.Point(688, 37)
         Me.Panel2.Controls.Add(Me.Label394)
-        Me.客戶名稱_tb.Location = New System.Drawing.Point(580, 71)
+        Me.客戶名稱_tb.Location = New System.Drawing.Point(540, 37)
         Me.客戶名稱_tb.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.客戶名稱_tb)
-        Me.Label396.Location = New System.Drawing.Point(728, 71)
+        Me.Label396.Location = New System.Drawing.Point(8, 211)
         Me.Panel2.Controls.Add(Me.Label396)
-        Me.Label373.Location = New System.Drawing.Point(808, 71)
+        Me.Label373.Location = New System.Drawing.Point(8, 182)
         Me.Panel2.Controls.Add(Me.Label373)
-        Me.NUD3.Location = New System.Drawing.Point(888, 71)
+        Me.NUD3.Location = New System.Drawing.Point(68, 182)
         Me.NUD3.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.NUD3)
-        Me.Label374.Location = New System.Drawing.Point(966, 71)
+        Me.Label374.Location = New System.Drawing.Point(146, 182)
         Me.Panel2.Controls.Add(Me.Label374)
-        Me.合約種類_cb.Location = New System.Drawing.Point(8, 100)
+        Me.合約種類_cb.Location = New System.Drawing.Point(68, 124)
         Me.合約種類_cb.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.合約種類_cb)
-        Me.Label375.Location = New System.Drawing.Point(156, 100)
+        Me.Label375.Location = New System.Drawing.Point(8, 95)
         Me.Panel2.Controls.Add(Me.Label375)
-        Me.逾期_bt.Location = New System.Drawing.Point(236, 100)
+        Me.逾期_bt.Location = New System.Drawing.Point(68, 153)
         Me.逾期_bt.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.逾期_bt)
-        Me.工程名稱_中_tb.Location = New System.Drawing.Point(364, 100)
+        Me.工程名稱_中_tb.Location = New System.Drawing.Point(108, 95)
         Me.工程名稱_中_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.工程名稱_中_tb)
-        Me.Label395.Location = New System.Drawing.Point(492, 100)
+        Me.Label395.Location = New System.Drawing.Point(8, 66)
         Me.Panel2.Controls.Add(Me.Label395)
-        Me.客戶地址_tb.Location = New System.Drawing.Point(572, 100)
+        Me.客戶地址_tb.Location = New System.Drawing.Point(68, 66)
         Me.客戶地址_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.客戶地址_tb)
-        Me.Label393.Location = New System.Drawing.Point(700, 100)
+        Me.Label393.Location = New System.Drawing.Point(384, 66)
         Me.Panel2.Controls.Add(Me.Label393)
-        Me.金額5_und.Location = New System.Drawing.Point(780, 100)
+        Me.金額5_und.Location = New System.Drawing.Point(482, 240)
         Me.金額5_und.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.金額5_und)
-        Me.Label380.Location = New System.Drawing.Point(858, 100)
+        Me.Label380.Location = New System.Drawing.Point(196, 66)
         Me.Panel2.Controls.Add(Me.Label380)
-        Me.工程地點_tb.Location = New System.Drawing.Point(938, 100)
+        Me.工程地點_tb.Location = New System.Drawing.Point(256, 66)
         Me.工程地點_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.工程地點_tb)
-        Me.Label406.Location = New System.Drawing.Point(8, 129)
+        Me.Label406.Location = New System.Drawing.Point(216, 124)
         Me.Panel2.Controls.Add(Me.Label406)
-        Me.金額4_und.Location = New System.Drawing.Point(88, 129)
+        Me.金額4_und.Location = New System.Drawing.Point(206, 240)
         Me.金額4_und.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.金額4_und)
-        Me.逾期_英_bt.Location = New System.Drawing.Point(166, 129)
+        Me.逾期_英_bt.Location = New System.Drawing.Point(230, 153)
         Me.逾期_英_bt.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.逾期_英_bt)
-        Me.Label376.Location = New System.Drawing.Point(294, 129)
+        Me.Label376.Location = New System.Drawing.Point(576, 124)
         Me.Panel2.Controls.Add(Me.Label376)
-        Me.工期_nud.Location = New System.Drawing.Point(374, 129)
+        Me.工期_nud.Location = New System.Drawing.Point(610, 124)
         Me.工期_nud.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.工期_nud)
-        Me.金額3_und.Location = New System.Drawing.Point(452, 129)
+        Me.金額3_und.Location = New System.Drawing.Point(758, 211)
         Me.金額3_und.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.金額3_und)
-        Me.最高扣款_英_bt.Location = New System.Drawing.Point(530, 129)
+        Me.最高扣款_英_bt.Location = New System.Drawing.Point(580, 153)
         Me.最高扣款_英_bt.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.最高扣款_英_bt)
-        Me.Label414.Location = New System.Drawing.Point(658, 129)
+        Me.Label414.Location = New System.Drawing.Point(8, 153)
         Me.Panel2.Controls.Add(Me.Label414)
-        Me.Label391.Location = New System.Drawing.Point(738, 129)
+        Me.Label391.Location = New System.Drawing.Point(196, 153)
         Me.Panel2.Controls.Add(Me.Label391)
-        Me.金額2_und.Location = New System.Drawing.Point(818, 129)
+        Me.金額2_und.Location = New System.Drawing.Point(482, 211)
         Me.金額2_und.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.金額2_und)
-        Me.Label403.Location = New System.Drawing.Point(896, 129)
+        Me.Label403.Location = New System.Drawing.Point(464, 95)
         Me.Panel2.Controls.Add(Me.Label403)
-        Me.選擇公司_cb.Location = New System.Drawing.Point(976, 129)
+        Me.選擇公司_cb.Location = New System.Drawing.Point(524, 95)
         Me.選擇公司_cb.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.選擇公司_cb)
-        Me.負責人_B_cb.Location = New System.Drawing.Point(8, 158)
+        Me.負責人_B_cb.Location = New System.Drawing.Point(745, 95)
         Me.負責人_B_cb.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.負責人_B_cb)
-        Me.金額1_und.Location = New System.Drawing.Point(156, 158)
+        Me.金額1_und.Location = New System.Drawing.Point(206, 211)
         Me.金額1_und.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.金額1_und)
-        Me.Label407.Location = New System.Drawing.Point(234, 158)
+        Me.Label407.Location = New System.Drawing.Point(378, 124)
         Me.Panel2.Controls.Add(Me.Label407)
-        Me.立約日期_dtp.Location = New System.Drawing.Point(314, 158)
+        Me.立約日期_dtp.Location = New System.Drawing.Point(438, 124)
         Me.立約日期_dtp.Size = New System.Drawing.Size(130, 23)
         Me.Panel2.Controls.Add(Me.立約日期_dtp)
-        Me.Label410.Location = New System.Drawing.Point(452, 158)
+        Me.Label410.Location = New System.Drawing.Point(709, 124)
         Me.Panel2.Controls.Add(Me.Label410)
-        Me.工程款5_nud.Location = New System.Drawing.Point(532, 158)
+        Me.工程款5_nud.Location = New System.Drawing.Point(370, 240)
         Me.工程款5_nud.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.工程款5_nud)
-        Me.Label408.Location = New System.Drawing.Point(610, 158)
+        Me.Label408.Location = New System.Drawing.Point(871, 124)
         Me.Panel2.Controls.Add(Me.Label408)
-        Me.Label377.Location = New System.Drawing.Point(690, 158)
+        Me.Label377.Location = New System.Drawing.Point(688, 124)
         Me.Panel2.Controls.Add(Me.Label377)
-        Me.Label405.Location = New System.Drawing.Point(770, 158)
+        Me.Label405.Location = New System.Drawing.Point(448, 240)
         Me.Panel2.Controls.Add(Me.Label405)
-        Me.工程款4_nud.Location = New System.Drawing.Point(850, 158)
+        Me.工程款4_nud.Location = New System.Drawing.Point(94, 240)
         Me.工程款4_nud.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.工程款4_nud)
-        Me.減價_bt.Location = New System.Drawing.Point(928, 158)
+        Me.減價_bt.Location = New System.Drawing.Point(905, 124)
         Me.減價_bt.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.減價_bt)
-        Me.頁數_bt.Location = New System.Drawing.Point(8, 187)
+        Me.頁數_bt.Location = New System.Drawing.Point(743, 124)
         Me.頁數_bt.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.頁數_bt)
-        Me.Label409.Location = New System.Drawing.Point(136, 187)
+        Me.Label409.Location = New System.Drawing.Point(672, 95)
         Me.Panel2.Controls.Add(Me.Label409)
-        Me.Label399.Location = New System.Drawing.Point(216, 187)
+        Me.Label399.Location = New System.Drawing.Point(572, 66)
         Me.Panel2.Controls.Add(Me.Label399)
-        Me.負責人_A_cb.Location = New System.Drawing.Point(296, 187)
+        Me.負責人_A_cb.Location = New System.Drawing.Point(761, 37)
         Me.負責人_A_cb.Size = New System.Drawing.Size(140, 23)
         Me.Panel2.Controls.Add(Me.負責人_A_cb)
-        Me.我司地址_tb.Location = New System.Drawing.Point(444, 187)
+        Me.我司地址_tb.Location = New System.Drawing.Point(632, 66)
         Me.我司地址_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.我司地址_tb)
-        Me.工程名稱_英_tb.Location = New System.Drawing.Point(572, 187)
+        Me.工程名稱_英_tb.Location = New System.Drawing.Point(336, 95)
         Me.工程名稱_英_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.工程名稱_英_tb)
-        Me.工程款3_nud.Location = New System.Drawing.Point(700, 187)
+        Me.工程款3_nud.Location = New System.Drawing.Point(646, 211)
         Me.工程款3_nud.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.工程款3_nud)
-        Me.Label404.Location = New System.Drawing.Point(778, 187)
+        Me.Label404.Location = New System.Drawing.Point(358, 153)
         Me.Panel2.Controls.Add(Me.Label404)
-        Me.Label413.Location = New System.Drawing.Point(858, 187)
+        Me.Label413.Location = New System.Drawing.Point(546, 153)
         Me.Panel2.Controls.Add(Me.Label413)
-        Me.Label412.Location = New System.Drawing.Point(938, 187)
+        Me.Label412.Location = New System.Drawing.Point(708, 153)
         Me.Panel2.Controls.Add(Me.Label412)
-        Me.Label400.Location = New System.Drawing.Point(1018, 187)
+        Me.Label400.Location = New System.Drawing.Point(494, 182)
         Me.Panel2.Controls.Add(Me.Label400)
-        Me.工程款1_nud.Location = New System.Drawing.Point(8, 216)
+        Me.工程款1_nud.Location = New System.Drawing.Point(94, 211)
         Me.工程款1_nud.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.工程款1_nud)
-        Me.Label378.Location = New System.Drawing.Point(86, 216)
+        Me.Label378.Location = New System.Drawing.Point(236, 95)
         Me.Panel2.Controls.Add(Me.Label378)
-        Me.廠區_中文_tb.Location = New System.Drawing.Point(166, 216)
+        Me.廠區_中文_tb.Location = New System.Drawing.Point(444, 66)
         Me.廠區_中文_tb.Size = New System.Drawing.Size(120, 23)
         Me.Panel2.Controls.Add(Me.廠區_中文_tb)
-        Me.工程款2_nud.Location = New System.Drawing.Point(294, 216)
+        Me.工程款2_nud.Location = New System.Drawing.Point(370, 211)
         Me.工程款2_nud.Size = New System.Drawing.Size(70, 23)
         Me.Panel2.Controls.Add(Me.工程款2_nud)
-        Me.Label28.Location = New System.Drawing.Point(372, 216)
+        Me.Label28.Location = New System.Drawing.Point(560, 211)
         Me.Panel2.Controls.Add(Me.Label28)
-        Me.Label382.Location = New System.Drawing.Point(443, 216)
+        Me.Label382.Location = New System.Drawing.Point(724, 211)
         Me.Panel2.Controls.Add(Me.Label382)
-        Me.稅額顯示_lb.Location = New System.Drawing.Point(523, 216)
+        Me.稅額顯示_lb.Location = New System.Drawing.Point(284, 182)
         Me.Panel2.Controls.Add(Me.稅額顯示_lb)
-        Me.CH2.Location = New System.Drawing.Point(591, 216)
+        Me.CH2.Location = New System.Drawing.Point(554, 182)
         Me.CH2.Size = New System.Drawing.Size(110, 26)
         Me.Panel2.Controls.Add(Me.CH2)
-        Me.CH1.Location = New System.Drawing.Point(709, 216)
+        Me.CH1.Location = New System.Drawing.Point(672, 182)
         Me.CH1.Size = New System.Drawing.Size(110, 26)
         Me.Panel2.Controls.Add(Me.CH1)
-        Me.Label402.Location = New System.Drawing.Point(827, 216)
+        Me.Label402.Location = New System.Drawing.Point(172, 211)
         Me.Panel2.Controls.Add(Me.Label402)
-        Me.Label392.Location = New System.Drawing.Point(907, 216)
+        Me.Label392.Location = New System.Drawing.Point(284, 211)
         Me.Panel2.Controls.Add(Me.Label392)
-        Me.Label381.Location = New System.Drawing.Point(987, 216)
+        Me.Label381.Location = New System.Drawing.Point(448, 211)
         Me.Panel2.Controls.Add(Me.Label381)
-        Me.Label386.Location = New System.Drawing.Point(8, 248)
+        Me.Label386.Location = New System.Drawing.Point(284, 240)
         Me.Panel2.Controls.Add(Me.Label386)
-        Me.Label21.Location = New System.Drawing.Point(88, 248)
+        Me.Label21.Location = New System.Drawing.Point(560, 240)
         Me.Panel2.Controls.Add(Me.Label21)
         Me.詳細資料2_ch.Location = New System.Drawing.Point(8, 8)
         Me.詳細資料2_ch.Size = New System.Drawing.Size(110, 26)
@@ -2452,30 +2452,30 @@ Partial Class 合約報價單
         Me.啟用批量選擇_ch.Location = New System.Drawing.Point(126, 8)
         Me.啟用批量選擇_ch.Size = New System.Drawing.Size(110, 26)
         Me.工程合約報價明細_tc.Controls.Add(Me.啟用批量選擇_ch)
-        Me.報價單立約日期_dtp.Location = New System.Drawing.Point(244, 8)
+        Me.報價單立約日期_dtp.Location = New System.Drawing.Point(304, 8)
         Me.報價單立約日期_dtp.Size = New System.Drawing.Size(130, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.報價單立約日期_dtp)
-        Me.Label27.Location = New System.Drawing.Point(382, 8)
+        Me.Label27.Location = New System.Drawing.Point(244, 8)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label27)
-        Me.Label26.Location = New System.Drawing.Point(453, 8)
+        Me.Label26.Location = New System.Drawing.Point(442, 8)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label26)
-        Me.報價單合約編號_tb.Location = New System.Drawing.Point(524, 8)
+        Me.報價單合約編號_tb.Location = New System.Drawing.Point(502, 8)
         Me.報價單合約編號_tb.Size = New System.Drawing.Size(120, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.報價單合約編號_tb)
-        Me.報價工程名稱_英_tb.Location = New System.Drawing.Point(652, 8)
+        Me.報價工程名稱_英_tb.Location = New System.Drawing.Point(336, 40)
         Me.報價工程名稱_英_tb.Size = New System.Drawing.Size(120, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.報價工程名稱_英_tb)
-        Me.報價工程名稱_中_tb.Location = New System.Drawing.Point(780, 8)
+        Me.報價工程名稱_中_tb.Location = New System.Drawing.Point(108, 40)
         Me.報價工程名稱_中_tb.Size = New System.Drawing.Size(120, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.報價工程名稱_中_tb)
-        Me.Label9.Location = New System.Drawing.Point(908, 8)
+        Me.Label9.Location = New System.Drawing.Point(8, 40)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label9)
-        Me.Label8.Location = New System.Drawing.Point(970, 8)
+        Me.Label8.Location = New System.Drawing.Point(236, 40)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label8)
-        Me.報價單客戶名稱_cb.Location = New System.Drawing.Point(8, 40)
+        Me.報價單客戶名稱_cb.Location = New System.Drawing.Point(690, 8)
         Me.報價單客戶名稱_cb.Size = New System.Drawing.Size(140, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.報價單客戶名稱_cb)
-        Me.Label6.Location = New System.Drawing.Point(156, 40)
+        Me.Label6.Location = New System.Drawing.Point(630, 8)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label6)
         Me.報價明細表_dgv.Location = New System.Drawing.Point(8, 69)
         Me.報價明細表_dgv.Size = New System.Drawing.Size(1130, 420)
@@ -2483,56 +2483,56 @@ Partial Class 合約報價單
         Me.Panel5.Location = New System.Drawing.Point(8, 495)
         Me.Panel5.Size = New System.Drawing.Size(200, 60)
         Me.工程合約報價明細_tc.Controls.Add(Me.Panel5)
-        Me.Label75.Location = New System.Drawing.Point(216, 495)
+        Me.Label75.Location = New System.Drawing.Point(8, 561)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label75)
-        Me.Label22.Location = New System.Drawing.Point(287, 495)
+        Me.Label22.Location = New System.Drawing.Point(216, 495)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label22)
-        Me.Label33.Location = New System.Drawing.Point(358, 495)
+        Me.Label33.Location = New System.Drawing.Point(398, 495)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label33)
-        Me.工資_ch.Location = New System.Drawing.Point(429, 495)
+        Me.工資_ch.Location = New System.Drawing.Point(68, 561)
         Me.工資_ch.Size = New System.Drawing.Size(110, 26)
         Me.工程合約報價明細_tc.Controls.Add(Me.工資_ch)
-        Me.料號_tb.Location = New System.Drawing.Point(547, 495)
+        Me.料號_tb.Location = New System.Drawing.Point(432, 495)
         Me.料號_tb.Size = New System.Drawing.Size(120, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.料號_tb)
-        Me.單位2_tb.Location = New System.Drawing.Point(675, 495)
+        Me.單位2_tb.Location = New System.Drawing.Point(594, 495)
         Me.單位2_tb.Size = New System.Drawing.Size(120, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.單位2_tb)
-        Me.Label32.Location = New System.Drawing.Point(803, 495)
+        Me.Label32.Location = New System.Drawing.Point(560, 495)
         Me.工程合約報價明細_tc.Controls.Add(Me.Label32)
-        Me.申請數_lb.Location = New System.Drawing.Point(874, 495)
+        Me.申請數_lb.Location = New System.Drawing.Point(722, 495)
         Me.工程合約報價明細_tc.Controls.Add(Me.申請數_lb)
-        Me.ITEM3_cb.Location = New System.Drawing.Point(927, 495)
+        Me.ITEM3_cb.Location = New System.Drawing.Point(250, 495)
         Me.ITEM3_cb.Size = New System.Drawing.Size(140, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.ITEM3_cb)
-        Me.申請數_nud.Location = New System.Drawing.Point(8, 561)
+        Me.申請數_nud.Location = New System.Drawing.Point(769, 495)
         Me.申請數_nud.Size = New System.Drawing.Size(70, 23)
         Me.工程合約報價明細_tc.Controls.Add(Me.申請數_nud)
-        Me.利潤表_ch.Location = New System.Drawing.Point(86, 561)
+        Me.利潤表_ch.Location = New System.Drawing.Point(304, 561)
         Me.利潤表_ch.Size = New System.Drawing.Size(110, 26)
         Me.工程合約報價明細_tc.Controls.Add(Me.利潤表_ch)
-        Me.材料_ch.Location = New System.Drawing.Point(204, 561)
+        Me.材料_ch.Location = New System.Drawing.Point(186, 561)
         Me.材料_ch.Size = New System.Drawing.Size(110, 26)
         Me.工程合約報價明細_tc.Controls.Add(Me.材料_ch)
-        Me.係數範本_tb.Location = New System.Drawing.Point(322, 561)
+        Me.係數範本_tb.Location = New System.Drawing.Point(422, 561)
         Me.係數範本_tb.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.係數範本_tb)
-        Me.編輯係數_bt.Location = New System.Drawing.Point(440, 561)
+        Me.編輯係數_bt.Location = New System.Drawing.Point(540, 561)
         Me.編輯係數_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.編輯係數_bt)
-        Me.規格顯示修改_bt.Location = New System.Drawing.Point(558, 561)
+        Me.規格顯示修改_bt.Location = New System.Drawing.Point(658, 561)
         Me.規格顯示修改_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.規格顯示修改_bt)
-        Me.修改明細表上的材料指定_bt.Location = New System.Drawing.Point(676, 561)
+        Me.修改明細表上的材料指定_bt.Location = New System.Drawing.Point(776, 561)
         Me.修改明細表上的材料指定_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.修改明細表上的材料指定_bt)
-        Me.選擇材料新增到明細表_bt.Location = New System.Drawing.Point(794, 561)
+        Me.選擇材料新增到明細表_bt.Location = New System.Drawing.Point(894, 561)
         Me.選擇材料新增到明細表_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.選擇材料新增到明細表_bt)
-        Me.新增資料2_bt.Location = New System.Drawing.Point(912, 561)
+        Me.新增資料2_bt.Location = New System.Drawing.Point(1012, 561)
         Me.新增資料2_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.新增資料2_bt)
-        Me.總表選擇刪除1_bt.Location = New System.Drawing.Point(1030, 561)
+        Me.總表選擇刪除1_bt.Location = New System.Drawing.Point(362, 595)
         Me.總表選擇刪除1_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.總表選擇刪除1_bt)
         Me.明細表編輯_bt.Location = New System.Drawing.Point(8, 595)
@@ -2544,7 +2544,7 @@ Partial Class 合約報價單
         Me.排序2_bt.Location = New System.Drawing.Point(244, 595)
         Me.排序2_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約報價明細_tc.Controls.Add(Me.排序2_bt)
-        Me.物料圖1_pb.Location = New System.Drawing.Point(362, 595)
+        Me.物料圖1_pb.Location = New System.Drawing.Point(480, 595)
         Me.物料圖1_pb.Size = New System.Drawing.Size(160, 120)
         Me.工程合約報價明細_tc.Controls.Add(Me.物料圖1_pb)
         Me.Panel4.Location = New System.Drawing.Point(8, 8)
@@ -2645,49 +2645,49 @@ Partial Class 合約報價單
         Me.GroupBox4.Controls.Add(Me.選擇項1_tb)
         Me.Label14.Location = New System.Drawing.Point(8, 22)
         Me.GroupBox3.Controls.Add(Me.Label14)
-        Me.合計項1_cb.Location = New System.Drawing.Point(79, 22)
+        Me.合計項1_cb.Location = New System.Drawing.Point(55, 22)
         Me.合計項1_cb.Size = New System.Drawing.Size(140, 23)
         Me.GroupBox3.Controls.Add(Me.合計項1_cb)
-        Me.單位1_tb.Location = New System.Drawing.Point(227, 22)
+        Me.單位1_tb.Location = New System.Drawing.Point(42, 51)
         Me.單位1_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Controls.Add(Me.單位1_tb)
-        Me.備註1_tb.Location = New System.Drawing.Point(8, 51)
+        Me.備註1_tb.Location = New System.Drawing.Point(42, 80)
         Me.備註1_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Controls.Add(Me.備註1_tb)
-        Me.內容1_tb.Location = New System.Drawing.Point(136, 51)
+        Me.內容1_tb.Location = New System.Drawing.Point(204, 80)
         Me.內容1_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Controls.Add(Me.內容1_tb)
-        Me.數字2_ch.Location = New System.Drawing.Point(8, 80)
+        Me.數字2_ch.Location = New System.Drawing.Point(8, 109)
         Me.數字2_ch.Size = New System.Drawing.Size(110, 26)
         Me.GroupBox3.Controls.Add(Me.數字2_ch)
-        Me.中文小寫2_ch.Location = New System.Drawing.Point(126, 80)
+        Me.中文小寫2_ch.Location = New System.Drawing.Point(126, 109)
         Me.中文小寫2_ch.Size = New System.Drawing.Size(110, 26)
         Me.GroupBox3.Controls.Add(Me.中文小寫2_ch)
-        Me.中文大寫2_ch.Location = New System.Drawing.Point(8, 112)
+        Me.中文大寫2_ch.Location = New System.Drawing.Point(8, 141)
         Me.中文大寫2_ch.Size = New System.Drawing.Size(110, 26)
         Me.GroupBox3.Controls.Add(Me.中文大寫2_ch)
-        Me.ITEM2_cb.Location = New System.Drawing.Point(126, 112)
+        Me.ITEM2_cb.Location = New System.Drawing.Point(160, 141)
         Me.ITEM2_cb.Size = New System.Drawing.Size(140, 23)
         Me.GroupBox3.Controls.Add(Me.ITEM2_cb)
-        Me.Label18.Location = New System.Drawing.Point(274, 112)
+        Me.Label18.Location = New System.Drawing.Point(8, 51)
         Me.GroupBox3.Controls.Add(Me.Label18)
-        Me.Label17.Location = New System.Drawing.Point(8, 144)
+        Me.Label17.Location = New System.Drawing.Point(8, 80)
         Me.GroupBox3.Controls.Add(Me.Label17)
-        Me.結果1_tb.Location = New System.Drawing.Point(79, 144)
+        Me.結果1_tb.Location = New System.Drawing.Point(8, 173)
         Me.結果1_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Controls.Add(Me.結果1_tb)
-        Me.計算式1_tb.Location = New System.Drawing.Point(207, 144)
+        Me.計算式1_tb.Location = New System.Drawing.Point(136, 173)
         Me.計算式1_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Controls.Add(Me.計算式1_tb)
-        Me.數值3_tb.Location = New System.Drawing.Point(8, 173)
+        Me.數值3_tb.Location = New System.Drawing.Point(8, 202)
         Me.數值3_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Controls.Add(Me.數值3_tb)
-        Me.數值4_tb.Location = New System.Drawing.Point(136, 173)
+        Me.數值4_tb.Location = New System.Drawing.Point(136, 202)
         Me.數值4_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Controls.Add(Me.數值4_tb)
-        Me.Label36.Location = New System.Drawing.Point(264, 173)
+        Me.Label36.Location = New System.Drawing.Point(126, 141)
         Me.GroupBox3.Controls.Add(Me.Label36)
-        Me.Label38.Location = New System.Drawing.Point(8, 202)
+        Me.Label38.Location = New System.Drawing.Point(170, 80)
         Me.GroupBox3.Controls.Add(Me.Label38)
         Me.物料群組_Panel.Location = New System.Drawing.Point(8, 8)
         Me.物料群組_Panel.Size = New System.Drawing.Size(200, 60)
@@ -2704,27 +2704,27 @@ Partial Class 合約報價單
         Me.係數項目修改_bt.Location = New System.Drawing.Point(126, 74)
         Me.係數項目修改_bt.Size = New System.Drawing.Size(110, 28)
         Me.視窗1_pl.Controls.Add(Me.係數項目修改_bt)
-        Me.係數單位_cb.Location = New System.Drawing.Point(244, 74)
+        Me.係數單位_cb.Location = New System.Drawing.Point(362, 108)
         Me.係數單位_cb.Size = New System.Drawing.Size(140, 23)
         Me.視窗1_pl.Controls.Add(Me.係數單位_cb)
-        Me.Label10.Location = New System.Drawing.Point(392, 74)
+        Me.Label10.Location = New System.Drawing.Point(216, 108)
         Me.視窗1_pl.Controls.Add(Me.Label10)
-        Me.Label12.Location = New System.Drawing.Point(463, 74)
+        Me.Label12.Location = New System.Drawing.Point(328, 108)
         Me.視窗1_pl.Controls.Add(Me.Label12)
-        Me.係數項目_cb.Location = New System.Drawing.Point(8, 108)
+        Me.係數項目_cb.Location = New System.Drawing.Point(68, 108)
         Me.係數項目_cb.Size = New System.Drawing.Size(140, 23)
         Me.視窗1_pl.Controls.Add(Me.係數項目_cb)
-        Me.Label11.Location = New System.Drawing.Point(156, 108)
+        Me.Label11.Location = New System.Drawing.Point(8, 108)
         Me.視窗1_pl.Controls.Add(Me.Label11)
-        Me.係數_nup.Location = New System.Drawing.Point(227, 108)
+        Me.係數_nup.Location = New System.Drawing.Point(250, 108)
         Me.係數_nup.Size = New System.Drawing.Size(70, 23)
         Me.視窗1_pl.Controls.Add(Me.係數_nup)
-        Me.Cancel1_bt.Location = New System.Drawing.Point(305, 108)
+        Me.Cancel1_bt.Location = New System.Drawing.Point(244, 74)
         Me.Cancel1_bt.Size = New System.Drawing.Size(110, 28)
         Me.視窗1_pl.Controls.Add(Me.Cancel1_bt)
-        Me.合約_lb.Location = New System.Drawing.Point(423, 108)
+        Me.合約_lb.Location = New System.Drawing.Point(362, 74)
         Me.視窗1_pl.Controls.Add(Me.合約_lb)
-        Me.Label37.Location = New System.Drawing.Point(461, 108)
+        Me.Label37.Location = New System.Drawing.Point(396, 74)
         Me.視窗1_pl.Controls.Add(Me.Label37)
         Me.報價係數_dgv.Location = New System.Drawing.Point(8, 142)
         Me.報價係數_dgv.Size = New System.Drawing.Size(540, 200)
@@ -2732,51 +2732,51 @@ Partial Class 合約報價單
         Me.詳細資料3_ch.Location = New System.Drawing.Point(8, 8)
         Me.詳細資料3_ch.Size = New System.Drawing.Size(110, 26)
         Me.工程合約試算表_tc.Controls.Add(Me.詳細資料3_ch)
-        Me.Label4.Location = New System.Drawing.Point(126, 8)
+        Me.Label4.Location = New System.Drawing.Point(244, 8)
         Me.工程合約試算表_tc.Controls.Add(Me.Label4)
-        Me.刪除1_bt.Location = New System.Drawing.Point(188, 8)
+        Me.刪除1_bt.Location = New System.Drawing.Point(126, 8)
         Me.刪除1_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約試算表_tc.Controls.Add(Me.刪除1_bt)
-        Me.係數_nud.Location = New System.Drawing.Point(306, 8)
+        Me.係數_nud.Location = New System.Drawing.Point(278, 8)
         Me.係數_nud.Size = New System.Drawing.Size(70, 23)
         Me.工程合約試算表_tc.Controls.Add(Me.係數_nud)
-        Me.存檔_bt.Location = New System.Drawing.Point(384, 8)
+        Me.存檔_bt.Location = New System.Drawing.Point(356, 8)
         Me.存檔_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約試算表_tc.Controls.Add(Me.存檔_bt)
-        Me.使用計算機_ch.Location = New System.Drawing.Point(502, 8)
+        Me.使用計算機_ch.Location = New System.Drawing.Point(474, 8)
         Me.使用計算機_ch.Size = New System.Drawing.Size(110, 26)
         Me.工程合約試算表_tc.Controls.Add(Me.使用計算機_ch)
-        Me.直接輸入_ch.Location = New System.Drawing.Point(620, 8)
+        Me.直接輸入_ch.Location = New System.Drawing.Point(592, 8)
         Me.直接輸入_ch.Size = New System.Drawing.Size(110, 26)
         Me.工程合約試算表_tc.Controls.Add(Me.直接輸入_ch)
-        Me.材料加入1_bt.Location = New System.Drawing.Point(738, 8)
+        Me.材料加入1_bt.Location = New System.Drawing.Point(710, 8)
         Me.材料加入1_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約試算表_tc.Controls.Add(Me.材料加入1_bt)
-        Me.修改樓層_迴圈_bt.Location = New System.Drawing.Point(856, 8)
+        Me.修改樓層_迴圈_bt.Location = New System.Drawing.Point(828, 8)
         Me.修改樓層_迴圈_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約試算表_tc.Controls.Add(Me.修改樓層_迴圈_bt)
-        Me.新增物件_bt.Location = New System.Drawing.Point(974, 8)
+        Me.新增物件_bt.Location = New System.Drawing.Point(946, 8)
         Me.新增物件_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約試算表_tc.Controls.Add(Me.新增物件_bt)
-        Me.料號_lb.Location = New System.Drawing.Point(1092, 8)
+        Me.料號_lb.Location = New System.Drawing.Point(223, 42)
         Me.工程合約試算表_tc.Controls.Add(Me.料號_lb)
-        Me.樓層_迴路_cb.Location = New System.Drawing.Point(8, 42)
+        Me.樓層_迴路_cb.Location = New System.Drawing.Point(75, 42)
         Me.樓層_迴路_cb.Size = New System.Drawing.Size(140, 23)
         Me.工程合約試算表_tc.Controls.Add(Me.樓層_迴路_cb)
-        Me.料號1_tb.Location = New System.Drawing.Point(156, 42)
+        Me.料號1_tb.Location = New System.Drawing.Point(257, 42)
         Me.料號1_tb.Size = New System.Drawing.Size(120, 23)
         Me.工程合約試算表_tc.Controls.Add(Me.料號1_tb)
-        Me.Label3.Location = New System.Drawing.Point(284, 42)
+        Me.Label3.Location = New System.Drawing.Point(8, 42)
         Me.工程合約試算表_tc.Controls.Add(Me.Label3)
-        Me.修改試算表名稱_bt.Location = New System.Drawing.Point(346, 42)
+        Me.修改試算表名稱_bt.Location = New System.Drawing.Point(385, 42)
         Me.修改試算表名稱_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約試算表_tc.Controls.Add(Me.修改試算表名稱_bt)
-        Me.新增試算表_bt.Location = New System.Drawing.Point(464, 42)
+        Me.新增試算表_bt.Location = New System.Drawing.Point(503, 42)
         Me.新增試算表_bt.Size = New System.Drawing.Size(110, 28)
         Me.工程合約試算表_tc.Controls.Add(Me.新增試算表_bt)
-        Me.Label1.Location = New System.Drawing.Point(582, 42)
+        Me.Label1.Location = New System.Drawing.Point(621, 42)
         Me.工程合約試算表_tc.Controls.Add(Me.Label1)
-        Me.試算表_cb.Location = New System.Drawing.Point(644, 42)
+        Me.試算表_cb.Location = New System.Drawing.Point(668, 42)
         Me.試算表_cb.Size = New System.Drawing.Size(140, 23)
         Me.工程合約試算表_tc.Controls.Add(Me.試算表_cb)
         Me.試算表_dgv.Location = New System.Drawing.Point(8, 76)
@@ -2800,28 +2800,28 @@ Partial Class 合約報價單
         Me.詳細資料1_ch.Location = New System.Drawing.Point(8, 8)
         Me.詳細資料1_ch.Size = New System.Drawing.Size(110, 26)
         Me.BOM_p.Controls.Add(Me.詳細資料1_ch)
-        Me.Label73.Location = New System.Drawing.Point(126, 8)
+        Me.Label73.Location = New System.Drawing.Point(8, 74)
         Me.BOM_p.Controls.Add(Me.Label73)
-        Me.BOM新增到明細表_bt.Location = New System.Drawing.Point(197, 8)
+        Me.BOM新增到明細表_bt.Location = New System.Drawing.Point(126, 8)
         Me.BOM新增到明細表_bt.Size = New System.Drawing.Size(110, 28)
         Me.BOM_p.Controls.Add(Me.BOM新增到明細表_bt)
-        Me.中文小寫3_ch.Location = New System.Drawing.Point(8, 42)
+        Me.中文小寫3_ch.Location = New System.Drawing.Point(68, 42)
         Me.中文小寫3_ch.Size = New System.Drawing.Size(110, 26)
         Me.BOM_p.Controls.Add(Me.中文小寫3_ch)
-        Me.Label52.Location = New System.Drawing.Point(126, 42)
+        Me.Label52.Location = New System.Drawing.Point(8, 409)
         Me.BOM_p.Controls.Add(Me.Label52)
-        Me.Label51.Location = New System.Drawing.Point(197, 42)
+        Me.Label51.Location = New System.Drawing.Point(8, 42)
         Me.BOM_p.Controls.Add(Me.Label51)
-        Me.主項目_tb.Location = New System.Drawing.Point(8, 74)
+        Me.主項目_tb.Location = New System.Drawing.Point(55, 74)
         Me.主項目_tb.Size = New System.Drawing.Size(120, 23)
         Me.BOM_p.Controls.Add(Me.主項目_tb)
         Me.BOM表明細_dgv.Location = New System.Drawing.Point(8, 103)
         Me.BOM表明細_dgv.Size = New System.Drawing.Size(380, 300)
         Me.BOM_p.Controls.Add(Me.BOM表明細_dgv)
-        Me.中文大寫3_ch.Location = New System.Drawing.Point(8, 409)
+        Me.中文大寫3_ch.Location = New System.Drawing.Point(186, 42)
         Me.中文大寫3_ch.Size = New System.Drawing.Size(110, 26)
         Me.BOM_p.Controls.Add(Me.中文大寫3_ch)
-        Me.ITEM4_cb.Location = New System.Drawing.Point(126, 409)
+        Me.ITEM4_cb.Location = New System.Drawing.Point(42, 409)
         Me.ITEM4_cb.Size = New System.Drawing.Size(140, 23)
         Me.BOM_p.Controls.Add(Me.ITEM4_cb)
         Me.主管_dgv.Location = New System.Drawing.Point(8, 8)
@@ -2918,18 +2918,18 @@ Partial Class 合約報價單
         Me.合約_p.Controls.Add(Me.詳細資料_ch)
         Me.Label77.Location = New System.Drawing.Point(8, 42)
         Me.合約_p.Controls.Add(Me.Label77)
-        Me.合約編號2_cb.Location = New System.Drawing.Point(79, 42)
+        Me.合約編號2_cb.Location = New System.Drawing.Point(42, 42)
         Me.合約編號2_cb.Size = New System.Drawing.Size(140, 23)
         Me.合約_p.Controls.Add(Me.合約編號2_cb)
-        Me.合約編號_1_tb.Location = New System.Drawing.Point(227, 42)
+        Me.合約編號_1_tb.Location = New System.Drawing.Point(250, 42)
         Me.合約編號_1_tb.Size = New System.Drawing.Size(120, 23)
         Me.合約_p.Controls.Add(Me.合約編號_1_tb)
         Me.Label78.Location = New System.Drawing.Point(8, 71)
         Me.合約_p.Controls.Add(Me.Label78)
-        Me.關鍵字搜尋1_tb.Location = New System.Drawing.Point(79, 71)
+        Me.關鍵字搜尋1_tb.Location = New System.Drawing.Point(55, 71)
         Me.關鍵字搜尋1_tb.Size = New System.Drawing.Size(120, 23)
         Me.合約_p.Controls.Add(Me.關鍵字搜尋1_tb)
-        Me.查詢1_bt.Location = New System.Drawing.Point(207, 71)
+        Me.查詢1_bt.Location = New System.Drawing.Point(183, 71)
         Me.查詢1_bt.Size = New System.Drawing.Size(110, 28)
         Me.合約_p.Controls.Add(Me.查詢1_bt)
         Me.選取資料新增到明細表_bt.Location = New System.Drawing.Point(8, 105)
@@ -2941,19 +2941,19 @@ Partial Class 合約報價單
         Me.合約1_dgv.Location = New System.Drawing.Point(8, 395)
         Me.合約1_dgv.Size = New System.Drawing.Size(380, 200)
         Me.合約_p.Controls.Add(Me.合約1_dgv)
-        Me.Label74.Location = New System.Drawing.Point(8, 601)
+        Me.Label74.Location = New System.Drawing.Point(190, 42)
         Me.合約_p.Controls.Add(Me.Label74)
         Me.帶上歷史單價_ch.Location = New System.Drawing.Point(8, 8)
         Me.帶上歷史單價_ch.Size = New System.Drawing.Size(110, 26)
         Me.物料_p.Controls.Add(Me.帶上歷史單價_ch)
         Me.群組編碼_lb.Location = New System.Drawing.Point(126, 8)
         Me.物料_p.Controls.Add(Me.群組編碼_lb)
-        Me.Label50.Location = New System.Drawing.Point(194, 8)
+        Me.Label50.Location = New System.Drawing.Point(8, 307)
         Me.物料_p.Controls.Add(Me.Label50)
-        Me.歷史單價_tb.Location = New System.Drawing.Point(8, 40)
+        Me.歷史單價_tb.Location = New System.Drawing.Point(68, 40)
         Me.歷史單價_tb.Size = New System.Drawing.Size(120, 23)
         Me.物料_p.Controls.Add(Me.歷史單價_tb)
-        Me.Label49.Location = New System.Drawing.Point(136, 40)
+        Me.Label49.Location = New System.Drawing.Point(8, 40)
         Me.物料_p.Controls.Add(Me.Label49)
         Me.物料規格_dgv.Location = New System.Drawing.Point(8, 69)
         Me.物料規格_dgv.Size = New System.Drawing.Size(380, 200)
@@ -2964,10 +2964,10 @@ Partial Class 合約報價單
         Me.大間距_ch.Location = New System.Drawing.Point(136, 275)
         Me.大間距_ch.Size = New System.Drawing.Size(110, 26)
         Me.物料_p.Controls.Add(Me.大間距_ch)
-        Me.新群組1_cb.Location = New System.Drawing.Point(8, 307)
+        Me.新群組1_cb.Location = New System.Drawing.Point(42, 307)
         Me.新群組1_cb.Size = New System.Drawing.Size(140, 23)
         Me.物料_p.Controls.Add(Me.新群組1_cb)
-        Me.搜尋_bt.Location = New System.Drawing.Point(156, 307)
+        Me.搜尋_bt.Location = New System.Drawing.Point(190, 307)
         Me.搜尋_bt.Size = New System.Drawing.Size(110, 28)
         Me.物料_p.Controls.Add(Me.搜尋_bt)
         Me.中間距_ch.Location = New System.Drawing.Point(8, 341)
@@ -2981,53 +2981,53 @@ Partial Class 合約報價單
         Me.物料_p.Controls.Add(Me.物料清單_dgv)
         Me.Label83.Location = New System.Drawing.Point(8, 8)
         Me.TabPage1.Controls.Add(Me.Label83)
-        Me.甲方_cb.Location = New System.Drawing.Point(79, 8)
+        Me.甲方_cb.Location = New System.Drawing.Point(42, 8)
         Me.甲方_cb.Size = New System.Drawing.Size(140, 23)
         Me.TabPage1.Controls.Add(Me.甲方_cb)
-        Me.未折價前_tb.Location = New System.Drawing.Point(227, 8)
+        Me.未折價前_tb.Location = New System.Drawing.Point(250, 8)
         Me.未折價前_tb.Size = New System.Drawing.Size(120, 23)
         Me.TabPage1.Controls.Add(Me.未折價前_tb)
-        Me.Label82.Location = New System.Drawing.Point(355, 8)
+        Me.Label82.Location = New System.Drawing.Point(190, 8)
         Me.TabPage1.Controls.Add(Me.Label82)
-        Me.歸零位數_nud.Location = New System.Drawing.Point(426, 8)
+        Me.歸零位數_nud.Location = New System.Drawing.Point(438, 8)
         Me.歸零位數_nud.Size = New System.Drawing.Size(70, 23)
         Me.TabPage1.Controls.Add(Me.歸零位數_nud)
-        Me.Label81.Location = New System.Drawing.Point(504, 8)
+        Me.Label81.Location = New System.Drawing.Point(378, 8)
         Me.TabPage1.Controls.Add(Me.Label81)
-        Me.稅後歸零_ch.Location = New System.Drawing.Point(575, 8)
+        Me.稅後歸零_ch.Location = New System.Drawing.Point(516, 8)
         Me.稅後歸零_ch.Size = New System.Drawing.Size(110, 26)
         Me.TabPage1.Controls.Add(Me.稅後歸零_ch)
-        Me.稅前歸零_ch.Location = New System.Drawing.Point(693, 8)
+        Me.稅前歸零_ch.Location = New System.Drawing.Point(634, 8)
         Me.稅前歸零_ch.Size = New System.Drawing.Size(110, 26)
         Me.TabPage1.Controls.Add(Me.稅前歸零_ch)
-        Me.Label80.Location = New System.Drawing.Point(811, 8)
+        Me.Label80.Location = New System.Drawing.Point(752, 8)
         Me.TabPage1.Controls.Add(Me.Label80)
-        Me.折讓比例_nud.Location = New System.Drawing.Point(882, 8)
+        Me.折讓比例_nud.Location = New System.Drawing.Point(812, 8)
         Me.折讓比例_nud.Size = New System.Drawing.Size(70, 23)
         Me.TabPage1.Controls.Add(Me.折讓比例_nud)
-        Me.Label79.Location = New System.Drawing.Point(960, 8)
+        Me.Label79.Location = New System.Drawing.Point(890, 8)
         Me.TabPage1.Controls.Add(Me.Label79)
-        Me.報價小計_tb.Location = New System.Drawing.Point(8, 40)
+        Me.報價小計_tb.Location = New System.Drawing.Point(68, 40)
         Me.報價小計_tb.Size = New System.Drawing.Size(120, 23)
         Me.TabPage1.Controls.Add(Me.報價小計_tb)
-        Me.Label39.Location = New System.Drawing.Point(136, 40)
+        Me.Label39.Location = New System.Drawing.Point(8, 40)
         Me.TabPage1.Controls.Add(Me.Label39)
-        Me.折價計算_bt.Location = New System.Drawing.Point(207, 40)
+        Me.折價計算_bt.Location = New System.Drawing.Point(196, 40)
         Me.折價計算_bt.Size = New System.Drawing.Size(110, 28)
         Me.TabPage1.Controls.Add(Me.折價計算_bt)
-        Me.歸零數_tb.Location = New System.Drawing.Point(325, 40)
+        Me.歸零數_tb.Location = New System.Drawing.Point(314, 40)
         Me.歸零數_tb.Size = New System.Drawing.Size(120, 23)
         Me.TabPage1.Controls.Add(Me.歸零數_tb)
-        Me.印尼盾_ch.Location = New System.Drawing.Point(453, 40)
+        Me.印尼盾_ch.Location = New System.Drawing.Point(442, 40)
         Me.印尼盾_ch.Size = New System.Drawing.Size(110, 26)
         Me.TabPage1.Controls.Add(Me.印尼盾_ch)
-        Me.人民幣_ch.Location = New System.Drawing.Point(571, 40)
+        Me.人民幣_ch.Location = New System.Drawing.Point(560, 40)
         Me.人民幣_ch.Size = New System.Drawing.Size(110, 26)
         Me.TabPage1.Controls.Add(Me.人民幣_ch)
-        Me.美金_ch.Location = New System.Drawing.Point(689, 40)
+        Me.美金_ch.Location = New System.Drawing.Point(678, 40)
         Me.美金_ch.Size = New System.Drawing.Size(110, 26)
         Me.TabPage1.Controls.Add(Me.美金_ch)
-        Me.台幣_ch.Location = New System.Drawing.Point(807, 40)
+        Me.台幣_ch.Location = New System.Drawing.Point(796, 40)
         Me.台幣_ch.Size = New System.Drawing.Size(110, 26)
         Me.TabPage1.Controls.Add(Me.台幣_ch)
         Me.視窗1_pl.Location = New System.Drawing.Point(300, 150)

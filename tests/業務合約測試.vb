@@ -145,6 +145,10 @@ Public Class 業務合約測試
         Application.DoEvents()
     End Sub
 
+    Private Shared Function 全部控件(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(全部控件(x)))
+    End Function
+
     <Fact>
     Public Sub 報價單新增客戶與兩筆明細及係數後讀回合計()
         執行(Sub(攔截)
@@ -161,6 +165,21 @@ Public Class 業務合約測試
             Assert.Equal(250.0 + 375.0, CDbl(明細.Compute("SUM(合價)", "")))
             Assert.Equal("625", f.預估材料總報價_tb.Text.Replace(",", ""))
             Assert.Equal(742.0, CDbl(讀("SELECT 合價 FROM 合約報價總表 WHERE 項目 = N'總計 Grand Total' AND 合約編號 = N'T-QTA 261215-71'").Rows(0)(0)))
+            ' Every label has a caption, and no two shown controls of the header, stages and summary overlap.
+            Assert.Empty(全部控件(f).OfType(Of Label).Where(Function(l) l.Text = l.Name).Select(Function(l) l.Name))
+            For Each 頁 In f.TabControl1.TabPages.Cast(Of TabPage)()
+                f.TabControl1.SelectedTab = 頁
+                Application.DoEvents()
+                For Each 區 As Control In {f, 頁, f.空間3, f.Panel2, f.TabPage1}
+                    Dim 子 = 區.Controls.Cast(Of Control).Where(Function(c) c.Visible).ToList()
+                    For i = 0 To 子.Count - 1
+                        For j = i + 1 To 子.Count - 1
+                            Assert.False(子(i).Bounds.IntersectsWith(子(j).Bounds), 區.Name & ": " & 子(i).Name & " / " & 子(j).Name)
+                        Next
+                    Next
+                Next
+            Next
+            f.TabControl1.SelectedIndex = 0
              End Sub)
     End Sub
     ' 合約改版_bt opens the copy panel; 改版_ch or 新建_ch picks the case, 複製轉移_bt copies to a new serial.
