@@ -831,6 +831,7 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H401', N'物料清單_dgv_單位', N'繁體中文', N'單位');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H401', N'物料清單_dgv_單位', N'English', N'Unit');
 INSERT INTO [dbo].[合約種類] ([中], [英]) VALUES (N'工程合約', N'Engineering Contract');
+INSERT INTO [dbo].[物料群組] ([群組碼]) VALUES (N'A');
 INSERT INTO [dbo].[物料群組轉語言] ([群組碼], [語言], [群組]) VALUES (N'A', N'繁體中文', N'一般物料');
 INSERT INTO [dbo].[物料群組轉語言] ([群組碼], [語言], [群組]) VALUES (N'A', N'English', N'General Material');
 

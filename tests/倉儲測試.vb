@@ -57,8 +57,10 @@ Public Class 倉儲測試
             f.群組碼_tb.Text = "W6" : f.類別1_tb.Text = "六號五金" : f.類別2_tb.Text = "Hw6" : f.類別3_tb.Text = "Pk6"
             觸發(f, "群組新增_bt_Click")
             Assert.Equal(3, CInt(查("SELECT COUNT(*) FROM 物料群組轉語言 WHERE 群組碼 = N'W6'")))
-            觸發(f, "物料群組_語言_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料群組_dgv, 0, "W6")))
+            ' the group is chosen by its visible entry (the seeded group A is listed before it)
+            觸發(f, "物料群組_語言_dgv_CellClick", New DataGridViewCellEventArgs(1, 列(f.物料群組_語言_dgv, 1, "六號五金")))
             Assert.Equal("W6", f.群組碼1_tb.Text)
+            Assert.Equal("六號五金", f.類別1_tb.Text)
             ' two rules, names translated
             For Each 原則 In {"W6B", "W6N"}
                 f.物料原則_tb.Text = 原則 : f.物料品名_tb.Text = 原則 & "螺" : f.品名2_tb.Text = ""
