@@ -7,7 +7,19 @@ Friend Module Mono影像欄
     Friend Sub 補影像欄(ParamArray 清單 As DataGridView())
         For Each g In 清單
             AddHandler g.DataBindingComplete, AddressOf 綁定完成
+            AddHandler g.CellFormatting, AddressOf 無圖
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A row without a picture holds DBNull. .NET paints such a cell empty; Mono hands DBNull to
+    ''' ImageConverter, which throws on every paint of the row.
+    ''' </summary>
+    Private Sub 無圖(sender As Object, e As DataGridViewCellFormattingEventArgs)
+        If TypeOf e.Value Is DBNull AndAlso TypeOf CType(sender, DataGridView).Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+            e.Value = Nothing
+            e.FormattingApplied = True
+        End If
     End Sub
 
     Private Sub 綁定完成(sender As Object, e As DataGridViewBindingCompleteEventArgs)

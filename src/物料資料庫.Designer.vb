@@ -642,32 +642,32 @@ Partial Public Class 物料資料庫
         Me.Label20.Size = New System.Drawing.Size(104, 22)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.Label20)
         Me.物料群組_dgv.Name = "物料群組_dgv"
-        Me.物料群組_dgv.Location = New System.Drawing.Point(6, 1624)
-        Me.物料群組_dgv.Size = New System.Drawing.Size(14, 154)
+        Me.物料群組_dgv.Location = New System.Drawing.Point(476, 36)
+        Me.物料群組_dgv.Size = New System.Drawing.Size(130, 400)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.物料群組_dgv)
         Me.物料群組_語言_dgv.Name = "物料群組_語言_dgv"
-        Me.物料群組_語言_dgv.Location = New System.Drawing.Point(26, 1624)
-        Me.物料群組_語言_dgv.Size = New System.Drawing.Size(14, 154)
+        Me.物料群組_語言_dgv.Location = New System.Drawing.Point(250, 36)
+        Me.物料群組_語言_dgv.Size = New System.Drawing.Size(220, 400)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.物料群組_語言_dgv)
         Me.物料編碼_dgv.Name = "物料編碼_dgv"
-        Me.物料編碼_dgv.Location = New System.Drawing.Point(6, 1784)
-        Me.物料編碼_dgv.Size = New System.Drawing.Size(14, 154)
+        Me.物料編碼_dgv.Location = New System.Drawing.Point(612, 36)
+        Me.物料編碼_dgv.Size = New System.Drawing.Size(938, 400)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.物料編碼_dgv)
         Me.物料品名_語轉_dgv.Name = "物料品名_語轉_dgv"
-        Me.物料品名_語轉_dgv.Location = New System.Drawing.Point(26, 1784)
-        Me.物料品名_語轉_dgv.Size = New System.Drawing.Size(14, 154)
+        Me.物料品名_語轉_dgv.Location = New System.Drawing.Point(250, 442)
+        Me.物料品名_語轉_dgv.Size = New System.Drawing.Size(600, 320)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.物料品名_語轉_dgv)
         Me.本機_wb.Name = "本機_wb"
-        Me.本機_wb.Location = New System.Drawing.Point(6, 1944)
-        Me.本機_wb.Size = New System.Drawing.Size(14, 154)
+        Me.本機_wb.Location = New System.Drawing.Point(250, 768)
+        Me.本機_wb.Size = New System.Drawing.Size(647, 300)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.本機_wb)
         Me.伺服器_wb.Name = "伺服器_wb"
-        Me.伺服器_wb.Location = New System.Drawing.Point(26, 1944)
-        Me.伺服器_wb.Size = New System.Drawing.Size(14, 154)
+        Me.伺服器_wb.Location = New System.Drawing.Point(903, 768)
+        Me.伺服器_wb.Size = New System.Drawing.Size(647, 300)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.伺服器_wb)
         Me.物料群組1_Panel.Name = "物料群組1_Panel"
-        Me.物料群組1_Panel.Location = New System.Drawing.Point(6, 2104)
-        Me.物料群組1_Panel.Size = New System.Drawing.Size(14, 154)
+        Me.物料群組1_Panel.Location = New System.Drawing.Point(856, 442)
+        Me.物料群組1_Panel.Size = New System.Drawing.Size(236, 140)
         Me.物料群組1_Panel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.物料群組1_Panel)
         Me.物料群組1_Panel.Controls.Add(New System.Windows.Forms.Label With {.Text = "新群組1", .Location = New System.Drawing.Point(6, 17), .Size = New System.Drawing.Size(52, 20), .TextAlign = System.Drawing.ContentAlignment.MiddleRight})
@@ -701,8 +701,8 @@ Partial Public Class 物料資料庫
         Me.物料群組_Panel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.物料群組_Panel)
         Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Location = New System.Drawing.Point(26, 2264)
-        Me.PictureBox1.Size = New System.Drawing.Size(14, 154)
+        Me.PictureBox1.Location = New System.Drawing.Point(1098, 442)
+        Me.PictureBox1.Size = New System.Drawing.Size(452, 320)
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.PictureBox1)
@@ -1034,16 +1034,6 @@ Partial Public Class 物料資料庫
         Me.修改料號權限_ch.Location = New System.Drawing.Point(6, 1699)
         Me.修改料號權限_ch.Size = New System.Drawing.Size(108, 24)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.修改料號權限_ch)
-        Me.全部選擇1_bt.Name = "全部選擇1_bt"
-        Me.全部選擇1_bt.Text = "全部選擇1"
-        Me.全部選擇1_bt.Location = New System.Drawing.Point(6, 1727)
-        Me.全部選擇1_bt.Size = New System.Drawing.Size(90, 28)
-        Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.全部選擇1_bt)
-        Me.全部取消1_bt.Name = "全部取消1_bt"
-        Me.全部取消1_bt.Text = "全部取消1"
-        Me.全部取消1_bt.Location = New System.Drawing.Point(6, 1759)
-        Me.全部取消1_bt.Size = New System.Drawing.Size(90, 28)
-        Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.全部取消1_bt)
         Me.單位_lb.Name = "單位_lb"
         Me.單位_lb.Text = "單位"
         Me.單位_lb.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1051,28 +1041,28 @@ Partial Public Class 物料資料庫
         Me.單位_lb.Size = New System.Drawing.Size(40, 22)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.單位_lb)
         Me.規格表頭_dgv.Name = "規格表頭_dgv"
-        Me.規格表頭_dgv.Location = New System.Drawing.Point(6, 1821)
-        Me.規格表頭_dgv.Size = New System.Drawing.Size(8, 154)
+        Me.規格表頭_dgv.Location = New System.Drawing.Point(266, 36)
+        Me.規格表頭_dgv.Size = New System.Drawing.Size(750, 240)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.規格表頭_dgv)
         Me.未指定表頭_dgv.Name = "未指定表頭_dgv"
-        Me.未指定表頭_dgv.Location = New System.Drawing.Point(20, 1821)
-        Me.未指定表頭_dgv.Size = New System.Drawing.Size(8, 154)
+        Me.未指定表頭_dgv.Location = New System.Drawing.Point(1022, 36)
+        Me.未指定表頭_dgv.Size = New System.Drawing.Size(528, 240)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.未指定表頭_dgv)
         Me.物料資訊_dgv.Name = "物料資訊_dgv"
-        Me.物料資訊_dgv.Location = New System.Drawing.Point(6, 1981)
-        Me.物料資訊_dgv.Size = New System.Drawing.Size(8, 154)
+        Me.物料資訊_dgv.Location = New System.Drawing.Point(608, 282)
+        Me.物料資訊_dgv.Size = New System.Drawing.Size(942, 240)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.物料資訊_dgv)
         Me.群組碼1_dgv.Name = "群組碼1_dgv"
-        Me.群組碼1_dgv.Location = New System.Drawing.Point(20, 1981)
-        Me.群組碼1_dgv.Size = New System.Drawing.Size(8, 154)
+        Me.群組碼1_dgv.Location = New System.Drawing.Point(472, 282)
+        Me.群組碼1_dgv.Size = New System.Drawing.Size(130, 240)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.群組碼1_dgv)
         Me.物料群組_語言1_dgv.Name = "物料群組_語言1_dgv"
-        Me.物料群組_語言1_dgv.Location = New System.Drawing.Point(6, 2141)
-        Me.物料群組_語言1_dgv.Size = New System.Drawing.Size(8, 154)
+        Me.物料群組_語言1_dgv.Location = New System.Drawing.Point(266, 282)
+        Me.物料群組_語言1_dgv.Size = New System.Drawing.Size(200, 240)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.物料群組_語言1_dgv)
         Me.物料明細1_dgv.Name = "物料明細1_dgv"
-        Me.物料明細1_dgv.Location = New System.Drawing.Point(20, 2141)
-        Me.物料明細1_dgv.Size = New System.Drawing.Size(8, 154)
+        Me.物料明細1_dgv.Location = New System.Drawing.Point(266, 528)
+        Me.物料明細1_dgv.Size = New System.Drawing.Size(1284, 250)
         Me.規格庫表頭_物料規格_資訊_控制_tp.Controls.Add(Me.物料明細1_dgv)
         Me.物料規格批量複製_tp.Name = "物料規格批量複製_tp"
         Me.物料規格批量複製_tp.Text = "物料規格批量複製_tp"
@@ -1135,6 +1125,16 @@ Partial Public Class 物料資料庫
         Me.資料複製_bt.Location = New System.Drawing.Point(6, 60)
         Me.資料複製_bt.Size = New System.Drawing.Size(90, 28)
         Me.物料規格批量複製_tp.Controls.Add(Me.資料複製_bt)
+        Me.全部選擇1_bt.Name = "全部選擇1_bt"
+        Me.全部選擇1_bt.Text = "全部選擇1"
+        Me.全部選擇1_bt.Location = New System.Drawing.Point(100, 60)
+        Me.全部選擇1_bt.Size = New System.Drawing.Size(90, 28)
+        Me.物料規格批量複製_tp.Controls.Add(Me.全部選擇1_bt)
+        Me.全部取消1_bt.Name = "全部取消1_bt"
+        Me.全部取消1_bt.Text = "全部取消1"
+        Me.全部取消1_bt.Location = New System.Drawing.Point(194, 60)
+        Me.全部取消1_bt.Size = New System.Drawing.Size(90, 28)
+        Me.物料規格批量複製_tp.Controls.Add(Me.全部取消1_bt)
         Me.物料規格批量複製_tp.Controls.Add(New System.Windows.Forms.Label With {.Text = "原始料號1", .Location = New System.Drawing.Point(6, 99), .Size = New System.Drawing.Size(65, 20), .TextAlign = System.Drawing.ContentAlignment.MiddleRight})
         Me.原始料號1_tb.Name = "原始料號1_tb"
         Me.原始料號1_tb.Location = New System.Drawing.Point(73, 96)
@@ -1230,36 +1230,36 @@ Partial Public Class 物料資料庫
         Me.全部取消2_bt.Size = New System.Drawing.Size(90, 28)
         Me.物料規格批量複製_tp.Controls.Add(Me.全部取消2_bt)
         Me.物料資訊1_dgv.Name = "物料資訊1_dgv"
-        Me.物料資訊1_dgv.Location = New System.Drawing.Point(6, 601)
-        Me.物料資訊1_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.物料資訊1_dgv.Location = New System.Drawing.Point(602, 36)
+        Me.物料資訊1_dgv.Size = New System.Drawing.Size(400, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.物料資訊1_dgv)
         Me.群組碼2_dgv.Name = "群組碼2_dgv"
-        Me.群組碼2_dgv.Location = New System.Drawing.Point(32, 601)
-        Me.群組碼2_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.群組碼2_dgv.Location = New System.Drawing.Point(486, 36)
+        Me.群組碼2_dgv.Size = New System.Drawing.Size(110, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.群組碼2_dgv)
         Me.物料群組_語言2_dgv.Name = "物料群組_語言2_dgv"
-        Me.物料群組_語言2_dgv.Location = New System.Drawing.Point(6, 761)
-        Me.物料群組_語言2_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.物料群組_語言2_dgv.Location = New System.Drawing.Point(290, 36)
+        Me.物料群組_語言2_dgv.Size = New System.Drawing.Size(190, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.物料群組_語言2_dgv)
         Me.物料明細2_dgv.Name = "物料明細2_dgv"
-        Me.物料明細2_dgv.Location = New System.Drawing.Point(32, 761)
-        Me.物料明細2_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.物料明細2_dgv.Location = New System.Drawing.Point(1008, 36)
+        Me.物料明細2_dgv.Size = New System.Drawing.Size(542, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.物料明細2_dgv)
         Me.物料資訊2_dgv.Name = "物料資訊2_dgv"
-        Me.物料資訊2_dgv.Location = New System.Drawing.Point(6, 921)
-        Me.物料資訊2_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.物料資訊2_dgv.Location = New System.Drawing.Point(602, 407)
+        Me.物料資訊2_dgv.Size = New System.Drawing.Size(400, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.物料資訊2_dgv)
         Me.群組碼3_dgv.Name = "群組碼3_dgv"
-        Me.群組碼3_dgv.Location = New System.Drawing.Point(32, 921)
-        Me.群組碼3_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.群組碼3_dgv.Location = New System.Drawing.Point(486, 407)
+        Me.群組碼3_dgv.Size = New System.Drawing.Size(110, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.群組碼3_dgv)
         Me.物料群組_語言3_dgv.Name = "物料群組_語言3_dgv"
-        Me.物料群組_語言3_dgv.Location = New System.Drawing.Point(6, 1081)
-        Me.物料群組_語言3_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.物料群組_語言3_dgv.Location = New System.Drawing.Point(290, 407)
+        Me.物料群組_語言3_dgv.Size = New System.Drawing.Size(190, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.物料群組_語言3_dgv)
         Me.物料明細3_dgv.Name = "物料明細3_dgv"
-        Me.物料明細3_dgv.Location = New System.Drawing.Point(32, 1081)
-        Me.物料明細3_dgv.Size = New System.Drawing.Size(20, 154)
+        Me.物料明細3_dgv.Location = New System.Drawing.Point(1008, 407)
+        Me.物料明細3_dgv.Size = New System.Drawing.Size(542, 365)
         Me.物料規格批量複製_tp.Controls.Add(Me.物料明細3_dgv)
         Me.物料檔案快速拷貝_tp.Name = "物料檔案快速拷貝_tp"
         Me.物料檔案快速拷貝_tp.Text = "物料檔案快速拷貝_tp"
@@ -1335,25 +1335,25 @@ Partial Public Class 物料資料庫
         Me.物料規格表1_lb.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.物料規格表1_lb)
         Me.物料資訊3_dgv.Name = "物料資訊3_dgv"
-        Me.物料資訊3_dgv.Location = New System.Drawing.Point(6, 68)
-        Me.物料資訊3_dgv.Size = New System.Drawing.Size(20, 193)
+        Me.物料資訊3_dgv.Location = New System.Drawing.Point(338, 68)
+        Me.物料資訊3_dgv.Size = New System.Drawing.Size(600, 400)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.物料資訊3_dgv)
         Me.群組碼4_dgv.Name = "群組碼4_dgv"
-        Me.群組碼4_dgv.Location = New System.Drawing.Point(32, 68)
-        Me.群組碼4_dgv.Size = New System.Drawing.Size(20, 193)
+        Me.群組碼4_dgv.Location = New System.Drawing.Point(212, 68)
+        Me.群組碼4_dgv.Size = New System.Drawing.Size(120, 400)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.群組碼4_dgv)
         Me.物料群組_語言4_dgv.Name = "物料群組_語言4_dgv"
-        Me.物料群組_語言4_dgv.Location = New System.Drawing.Point(6, 267)
-        Me.物料群組_語言4_dgv.Size = New System.Drawing.Size(20, 193)
+        Me.物料群組_語言4_dgv.Location = New System.Drawing.Point(6, 68)
+        Me.物料群組_語言4_dgv.Size = New System.Drawing.Size(200, 400)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.物料群組_語言4_dgv)
         Me.物料明細4_dgv.Name = "物料明細4_dgv"
-        Me.物料明細4_dgv.Location = New System.Drawing.Point(32, 267)
-        Me.物料明細4_dgv.Size = New System.Drawing.Size(20, 193)
+        Me.物料明細4_dgv.Location = New System.Drawing.Point(944, 68)
+        Me.物料明細4_dgv.Size = New System.Drawing.Size(606, 400)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.物料明細4_dgv)
         Me.舊的資料_gb.Name = "舊的資料_gb"
         Me.舊的資料_gb.Text = "舊的資料_gb"
-        Me.舊的資料_gb.Location = New System.Drawing.Point(6, 466)
-        Me.舊的資料_gb.Size = New System.Drawing.Size(20, 193)
+        Me.舊的資料_gb.Location = New System.Drawing.Point(6, 474)
+        Me.舊的資料_gb.Size = New System.Drawing.Size(245, 145)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.舊的資料_gb)
         Me.舊的資料_gb.Controls.Add(New System.Windows.Forms.Label With {.Text = "物料品名1", .Location = New System.Drawing.Point(6, 31), .Size = New System.Drawing.Size(65, 20), .TextAlign = System.Drawing.ContentAlignment.MiddleRight})
         Me.物料品名1_tb.Name = "物料品名1_tb"
@@ -1379,8 +1379,8 @@ Partial Public Class 物料資料庫
         Me.舊的資料_gb.Controls.Add(Me.料號原則4_tb)
         Me.新的資料_gb.Name = "新的資料_gb"
         Me.新的資料_gb.Text = "新的資料_gb"
-        Me.新的資料_gb.Location = New System.Drawing.Point(32, 466)
-        Me.新的資料_gb.Size = New System.Drawing.Size(20, 193)
+        Me.新的資料_gb.Location = New System.Drawing.Point(257, 474)
+        Me.新的資料_gb.Size = New System.Drawing.Size(245, 145)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.新的資料_gb)
         Me.新的資料_gb.Controls.Add(New System.Windows.Forms.Label With {.Text = "物料品名2", .Location = New System.Drawing.Point(6, 31), .Size = New System.Drawing.Size(65, 20), .TextAlign = System.Drawing.ContentAlignment.MiddleRight})
         Me.物料品名2_tb.Name = "物料品名2_tb"
@@ -1406,8 +1406,8 @@ Partial Public Class 物料資料庫
         Me.新的資料_gb.Controls.Add(Me.料號原則5_tb)
         Me.不變的資料_gb.Name = "不變的資料_gb"
         Me.不變的資料_gb.Text = "不變的資料_gb"
-        Me.不變的資料_gb.Location = New System.Drawing.Point(6, 665)
-        Me.不變的資料_gb.Size = New System.Drawing.Size(20, 193)
+        Me.不變的資料_gb.Location = New System.Drawing.Point(508, 474)
+        Me.不變的資料_gb.Size = New System.Drawing.Size(245, 195)
         Me.物料檔案快速拷貝_tp.Controls.Add(Me.不變的資料_gb)
         Me.不變的資料_gb.Controls.Add(New System.Windows.Forms.Label With {.Text = "單位", .Location = New System.Drawing.Point(6, 31), .Size = New System.Drawing.Size(40, 20), .TextAlign = System.Drawing.ContentAlignment.MiddleRight})
         Me.單位_tb.Name = "單位_tb"

@@ -45,11 +45,35 @@ Public Class 倉儲測試
         登入()
         FTP物理位置 = IO.Path.GetTempPath()
         IO.Directory.CreateDirectory(IO.Path.Combine(FTP物理位置, AA(1)))
-        IO.File.WriteAllBytes(IO.Path.Combine(FTP物理位置, AA(1), "w6圖.png"), {137, 80, 78, 71, 1, 2, 3})
+        Dim 圖 As Byte()
+        Using b As New Bitmap(8, 6), m As New IO.MemoryStream()
+            b.Save(m, Imaging.ImageFormat.Png)
+            圖 = m.ToArray()
+        End Using
+        IO.File.WriteAllBytes(IO.Path.Combine(FTP物理位置, AA(1), "w6圖.png"), 圖)
         Using 攔截 As New 訊息攔截()
             攔截.回答 = DialogResult.OK
             Dim f = 畫面.物料資料庫
             f.Show()
+            ' a button's Click with the button as sender (the screen stays hidden without its main window)
+            Dim 按 = Sub(b As Button) GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+            ' every tab opens: each grid starts within its tab's view, is large enough to show rows and paints,
+            ' and the screen is still open afterwards
+            Dim 各頁可見 =
+                Sub()
+                    For Each 頁 As TabPage In f.TabControl1.TabPages
+                        f.TabControl1.SelectedTab = 頁
+                        For Each 表 In 頁.Controls.OfType(Of DataGridView)()
+                            Assert.True(表.Width >= 100 AndAlso 表.Height >= 100 AndAlso 表.Top < 頁.ClientSize.Height, 表.Name & " " & 表.Bounds.ToString())
+                            Using 畫 As New Bitmap(表.Width, 表.Height)
+                                表.DrawToBitmap(畫, New Rectangle(Point.Empty, 表.Size))
+                            End Using
+                        Next
+                    Next
+                    f.TabControl1.SelectedIndex = 0
+                    Assert.False(f.IsDisposed)
+                End Sub
+            各頁可見()
             ' group: an empty code is refused, then W6 with three language names
             f.群組碼_tb.Text = ""
             觸發(f, "群組新增_bt_Click")
@@ -71,12 +95,18 @@ Public Class 倉儲測試
             Next
             Assert.Equal(6, CInt(查("SELECT COUNT(*) FROM 物料編碼庫轉語言 WHERE 群組碼 = N'W6'")))
             Assert.Equal(2, f.物料編碼_dgv.Rows.Count)
+            ' rules without a picture yet still paint; 全部選擇 and 全部取消 tick and clear Pick on the list
+            各頁可見()
+            按(f.全部選擇_bt)
+            Assert.True(f.物料編碼_dgv.Rows.Cast(Of DataGridViewRow).All(Function(r) CBool(r.Cells(4).Value)))
+            按(f.全部取消_bt)
+            Assert.True(f.物料編碼_dgv.Rows.Cast(Of DataGridViewRow).All(Function(r) Not CBool(r.Cells(4).Value)))
             ' a picture for each rule from the FTP folder (rules without one stay out of the spec list)
             For Each 原則 In {"W6B", "W6N"}
                 f.物料原則_tb.Text = 原則 : f.檔案名稱_tb.Text = "w6圖.png"
                 觸發(f, "圖檔入系統_bt_Click")
             Next
-            Assert.Equal(7, CType(查("SELECT 圖檔 FROM 物料圖庫 WHERE 料號原則 = N'W6B'"), Byte()).Length)
+            Assert.Equal(圖.Length, CType(查("SELECT 圖檔 FROM 物料圖庫 WHERE 料號原則 = N'W6B'"), Byte()).Length)
             ' edit the name of W6N
             觸發(f, "物料編碼_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料編碼_dgv, 1, "W6N")))
             f.物料品名_tb.Text = "W6N螺帽" : f.品名2_tb.Text = "Nut6"
@@ -104,6 +134,23 @@ Public Class 倉儲測試
             Assert.Equal("M8", 查("SELECT A1 FROM 物料規格表 WHERE 料號 = N'W6N-0001'"))
             觸發(f, "刪除料號_bt_Click")
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料規格表 WHERE 料號 = N'W6N-0001'")))
+            ' batch copy tab: pick a group and rule in each half, then 全部選擇1/2 and 全部取消1/2 beside its list
+            f.TabControl1.SelectedTab = f.物料規格批量複製_tp
+            For Each 組 In {({"物料群組_語言2_dgv", "物料資訊1_dgv", "物料明細2_dgv", "全部選擇1_bt", "全部取消1_bt"}),
+                           ({"物料群組_語言3_dgv", "物料資訊2_dgv", "物料明細3_dgv", "全部選擇2_bt", "全部取消2_bt"})}
+                Dim 件 = Function(i As Integer) f.Controls.Find(組(i), True)(0)
+                Dim 表 = Function(i As Integer) CType(件(i), DataGridView)
+                觸發(f, 組(0) & "_CellClick", New DataGridViewCellEventArgs(1, 列(表(0), 1, "六號五金")))
+                觸發(f, 組(1) & "_CellClick", New DataGridViewCellEventArgs(1, 列(表(1), 1, "W6B")))
+                Assert.Equal("W6B-0001", 表(2)("Nomor_Bagian", 0).Value)
+                Assert.Same(f.物料規格批量複製_tp, 件(3).Parent)
+                Assert.Same(f.物料規格批量複製_tp, 件(4).Parent)
+                按(CType(件(3), Button))
+                Assert.True(表(2).Rows.Cast(Of DataGridViewRow).All(Function(r) CBool(r.Cells("Pick").Value)), 組(3))
+                按(CType(件(4), Button))
+                Assert.True(表(2).Rows.Cast(Of DataGridViewRow).All(Function(r) Not CBool(r.Cells("Pick").Value)), 組(4))
+            Next
+            各頁可見()
             觸發(f, "物料編碼_dgv_CellClick", New DataGridViewCellEventArgs(0, 列(f.物料編碼_dgv, 1, "W6B")))
             觸發(f, "刪除圖檔_bt_Click")
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料圖庫 WHERE 料號原則 = N'W6B'")))
