@@ -3053,6 +3053,7 @@ Partial Class 合約報價單
         Me.AutoScroll = True
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        補影像欄(Me.物料清單_dgv)
         Me.ClientSize = New System.Drawing.Size(1580, 960)
         Me.Name = "合約報價單"
         Me.Text = "合約報價單"
