@@ -14,6 +14,7 @@ Partial Public Class 機台零件BOM表
         If My.Application.OpenForms.Item("機台零件成本建檔") IsNot Nothing Then
             機台零件成本建檔.BringToFront()
         Else
+            機台零件成本建檔.MdiParent = TORRIDOR_ERP_SYS
             機台零件成本建檔.Show()
         End If
     End Sub

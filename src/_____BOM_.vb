@@ -1085,6 +1085,7 @@ Public Class 機構件零件BOM表
         If My.Application.OpenForms.Item("機構件零件成本建檔") IsNot Nothing Then
             機構件零件成本建檔.BringToFront()
         Else
+            機構件零件成本建檔.MdiParent = TORRIDOR_ERP_SYS
             機構件零件成本建檔.Show()
         End If
     End Sub

@@ -602,6 +602,7 @@ Public Class 機台零件成本建檔
         If My.Application.OpenForms("機台零件BOM表") IsNot Nothing Then
             機台零件BOM表.BringToFront()
         Else
+            機台零件BOM表.MdiParent = TORRIDOR_ERP_SYS
             機台零件BOM表.Show()
         End If
     End Sub

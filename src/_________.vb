@@ -526,6 +526,7 @@ Public Class 機構件零件成本建檔
         If My.Application.OpenForms.Item("機構件零件BOM表") IsNot Nothing Then
             機構件零件BOM表.BringToFront()
         Else
+            機構件零件BOM表.MdiParent = TORRIDOR_ERP_SYS
             機構件零件BOM表.Show()
         End If
     End Sub
