@@ -674,7 +674,7 @@ Public Class 機構件零件BOM表
     End Sub
 
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
-        SQL_Module.SQL1 = "DELETE FROM 機構件成本紀錄表 WHERE (流水碼 = '" & ComboBox1.Text & "')"
+        SQL_Module.SQL = "DELETE FROM 機構件成本紀錄表 WHERE (流水碼 = '" & ComboBox1.Text & "')"
         SQL_Module.SQL1 = "DELETE FROM 機構件零件BOM表 WHERE (機構碼 = '" & ComboBox1.Text & "')"
         cmd.CommandText = SQL
         cmd.Connection = conn
@@ -687,6 +687,7 @@ Public Class 機構件零件BOM表
 
         If jin = vbOK Then
             cmd.ExecuteNonQuery()
+            cmd.CommandText = SQL
             cmd.ExecuteNonQuery()
             MsgBox("刪除完成")
         End If
