@@ -232,12 +232,12 @@ Partial Public Class 機台零件BOM表
     End Sub
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
-        If ComboBox1.Enabled = True Or ComboBox3.Text = "-請選擇-" Or ComboBox4.Text = "-請選擇-" Or TextBox2.Text = "" Or ComboBox2.Text = "" Then
+        If ComboBox1.Enabled = True Or ComboBox3.Text = "-請選擇-" Or ComboBox4.Text = "-請選擇-" Or TextBox2.Text = "" Or TextBox6.Text = "" Or ComboBox2.Text = "" Then
             MsgBox("資料不足請檢查後重新確認")
             Exit Sub
         End If
-        清單執行("UPDATE 機台成本紀錄表 SET 科目 = @P1, 類型 = @P2, 型號及備註 = @P3, 品名 = @P4, 幣別 = @P5 WHERE 流水碼 = @P0",
-                 ComboBox1.Text, ComboBox3.Text, ComboBox4.Text, TextBox5.Text, TextBox2.Text, ComboBox2.Text)
+        清單執行("UPDATE 機台成本紀錄表 SET 科目 = @P1, 類型 = @P2, 型號及備註 = @P3, 品名 = @P4, 進貨單價 = @P5, 幣別 = @P6 WHERE 流水碼 = @P0",
+                 ComboBox1.Text, ComboBox3.Text, ComboBox4.Text, TextBox5.Text, TextBox2.Text, Val(TextBox6.Text).ToString, ComboBox2.Text)
         MsgBox("修改完成")
         Call 格式設定()
         Call ComboBox1下拉表單資料載入()
