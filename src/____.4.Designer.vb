@@ -112,7 +112,7 @@ Partial Class 庫存管理
         '
         Me.Button7.Location = New System.Drawing.Point(12, 646)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(95, 25)
+        Me.Button7.Size = New System.Drawing.Size(95, 30)
         Me.Button7.TabIndex = 202
         Me.Button7.Text = "查詢"
         Me.Button7.UseVisualStyleBackColor = True
@@ -121,7 +121,7 @@ Partial Class 庫存管理
         '
         Me.Button1.Location = New System.Drawing.Point(113, 646)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(95, 25)
+        Me.Button1.Size = New System.Drawing.Size(95, 30)
         Me.Button1.TabIndex = 203
         Me.Button1.Text = "列印"
         Me.Button1.UseVisualStyleBackColor = True

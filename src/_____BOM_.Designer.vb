@@ -86,9 +86,9 @@ Partial Class 機構件零件BOM表
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(17, 11)
+        Me.Button15.Location = New System.Drawing.Point(17, 8)
         Me.Button15.Name = "Button15"
-        Me.Button15.Size = New System.Drawing.Size(75, 24)
+        Me.Button15.Size = New System.Drawing.Size(75, 30)
         Me.Button15.TabIndex = 151
         Me.Button15.Text = "查詢"
         Me.Button15.UseVisualStyleBackColor = True
@@ -325,27 +325,27 @@ Partial Class 機構件零件BOM表
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(909, 41)
+        Me.Button6.Location = New System.Drawing.Point(909, 38)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(69, 24)
+        Me.Button6.Size = New System.Drawing.Size(69, 30)
         Me.Button6.TabIndex = 128
         Me.Button6.Text = "列印"
         Me.Button6.UseVisualStyleBackColor = True
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(834, 41)
+        Me.Button5.Location = New System.Drawing.Point(834, 38)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(69, 24)
+        Me.Button5.Size = New System.Drawing.Size(69, 30)
         Me.Button5.TabIndex = 127
         Me.Button5.Text = "刪除"
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(759, 41)
+        Me.Button4.Location = New System.Drawing.Point(759, 38)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(69, 24)
+        Me.Button4.Size = New System.Drawing.Size(69, 30)
         Me.Button4.TabIndex = 126
         Me.Button4.Text = "修改"
         Me.Button4.UseVisualStyleBackColor = True
@@ -480,9 +480,9 @@ Partial Class 機構件零件BOM表
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(684, 41)
+        Me.Button2.Location = New System.Drawing.Point(684, 38)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(69, 24)
+        Me.Button2.Size = New System.Drawing.Size(69, 30)
         Me.Button2.TabIndex = 112
         Me.Button2.Text = "新增"
         Me.Button2.UseVisualStyleBackColor = True
@@ -502,9 +502,9 @@ Partial Class 機構件零件BOM表
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(358, 41)
+        Me.Button1.Location = New System.Drawing.Point(358, 38)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 24)
+        Me.Button1.Size = New System.Drawing.Size(75, 30)
         Me.Button1.TabIndex = 110
         Me.Button1.Text = "查詢"
         Me.Button1.UseVisualStyleBackColor = True

@@ -188,9 +188,9 @@ Partial Class 機構件零件成本建檔
         '
         Me.Button3.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button3.ForeColor = System.Drawing.Color.Red
-        Me.Button3.Location = New System.Drawing.Point(1127, 103)
+        Me.Button3.Location = New System.Drawing.Point(1127, 104)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(216, 25)
+        Me.Button3.Size = New System.Drawing.Size(216, 30)
         Me.Button3.TabIndex = 127
         Me.Button3.Text = "刪除"
         Me.Button3.UseVisualStyleBackColor = True
@@ -199,9 +199,9 @@ Partial Class 機構件零件成本建檔
         '
         Me.Button1.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button1.ForeColor = System.Drawing.Color.Blue
-        Me.Button1.Location = New System.Drawing.Point(1127, 42)
+        Me.Button1.Location = New System.Drawing.Point(1127, 40)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(216, 25)
+        Me.Button1.Size = New System.Drawing.Size(216, 30)
         Me.Button1.TabIndex = 125
         Me.Button1.Text = "新增"
         Me.Button1.UseVisualStyleBackColor = True
@@ -210,9 +210,9 @@ Partial Class 機構件零件成本建檔
         '
         Me.Button2.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button2.ForeColor = System.Drawing.Color.DarkGreen
-        Me.Button2.Location = New System.Drawing.Point(1127, 73)
+        Me.Button2.Location = New System.Drawing.Point(1127, 72)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(216, 25)
+        Me.Button2.Size = New System.Drawing.Size(216, 30)
         Me.Button2.TabIndex = 126
         Me.Button2.Text = "修改"
         Me.Button2.UseVisualStyleBackColor = True
@@ -446,7 +446,7 @@ Partial Class 機構件零件成本建檔
         Me.Button14.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button14.Location = New System.Drawing.Point(121, 100)
         Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(216, 25)
+        Me.Button14.Size = New System.Drawing.Size(216, 30)
         Me.Button14.TabIndex = 150
         Me.Button14.Text = "開啟機構件BOM表頁面"
         Me.Button14.UseVisualStyleBackColor = True
@@ -456,7 +456,7 @@ Partial Class 機構件零件成本建檔
         Me.Button6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Button6.Location = New System.Drawing.Point(991, 104)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(130, 25)
+        Me.Button6.Size = New System.Drawing.Size(130, 30)
         Me.Button6.TabIndex = 154
         Me.Button6.Text = "新增類型清單資料"
         Me.Button6.UseVisualStyleBackColor = True
@@ -464,9 +464,9 @@ Partial Class 機構件零件成本建檔
         'Button5
         '
         Me.Button5.ForeColor = System.Drawing.Color.Red
-        Me.Button5.Location = New System.Drawing.Point(991, 11)
+        Me.Button5.Location = New System.Drawing.Point(991, 8)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(130, 25)
+        Me.Button5.Size = New System.Drawing.Size(130, 30)
         Me.Button5.TabIndex = 153
         Me.Button5.Text = "重新載入下拉式清單"
         Me.Button5.UseVisualStyleBackColor = True
@@ -474,9 +474,9 @@ Partial Class 機構件零件成本建檔
         'Button8
         '
         Me.Button8.ForeColor = System.Drawing.Color.Blue
-        Me.Button8.Location = New System.Drawing.Point(991, 42)
+        Me.Button8.Location = New System.Drawing.Point(991, 40)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(130, 25)
+        Me.Button8.Size = New System.Drawing.Size(130, 30)
         Me.Button8.TabIndex = 152
         Me.Button8.Text = "新增供應商資料"
         Me.Button8.UseVisualStyleBackColor = True
@@ -484,9 +484,9 @@ Partial Class 機構件零件成本建檔
         'Button4
         '
         Me.Button4.ForeColor = System.Drawing.Color.Olive
-        Me.Button4.Location = New System.Drawing.Point(991, 73)
+        Me.Button4.Location = New System.Drawing.Point(991, 72)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(130, 25)
+        Me.Button4.Size = New System.Drawing.Size(130, 30)
         Me.Button4.TabIndex = 151
         Me.Button4.Text = "新增品牌清單資料"
         Me.Button4.UseVisualStyleBackColor = True

@@ -80,7 +80,7 @@ Partial Class 工程項目BOM表
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Controls.Add(Me.TabControl1)
         Me.工程項目BOM表_tp.Name = "工程項目BOM表_tp"
-        Me.工程項目BOM表_tp.Text = "工程項目BOM表_tp"
+        Me.工程項目BOM表_tp.Text = "工程項目BOM表"
         Me.工程項目BOM表_tp.AutoScroll = True
         Me.TabControl1.Controls.Add(Me.工程項目BOM表_tp)
         Me.翻譯_bt.Name = "翻譯_bt"
@@ -89,7 +89,7 @@ Partial Class 工程項目BOM表
         Me.翻譯_bt.Size = New System.Drawing.Size(90, 28)
         Me.工程項目BOM表_tp.Controls.Add(Me.翻譯_bt)
         Me.Label2.Name = "Label2"
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "數量"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label2.Location = New System.Drawing.Point(100, 6)
         Me.Label2.Size = New System.Drawing.Size(78, 22)
@@ -105,7 +105,7 @@ Partial Class 工程項目BOM表
         Me.申請數_lb.Size = New System.Drawing.Size(78, 22)
         Me.工程項目BOM表_tp.Controls.Add(Me.申請數_lb)
         Me.Label32.Name = "Label32"
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "料號"
         Me.Label32.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label32.Location = New System.Drawing.Point(388, 6)
         Me.Label32.Size = New System.Drawing.Size(91, 22)
@@ -140,13 +140,13 @@ Partial Class 工程項目BOM表
         Me.排序2_bt.Size = New System.Drawing.Size(90, 28)
         Me.工程項目BOM表_tp.Controls.Add(Me.排序2_bt)
         Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "主項目"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label1.Location = New System.Drawing.Point(1342, 6)
+        Me.Label1.Location = New System.Drawing.Point(6, 70)
         Me.Label1.Size = New System.Drawing.Size(78, 22)
         Me.工程項目BOM表_tp.Controls.Add(Me.Label1)
         Me.主項目_tb.Name = "主項目_tb"
-        Me.主項目_tb.Location = New System.Drawing.Point(6, 38)
+        Me.主項目_tb.Location = New System.Drawing.Point(88, 70)
         Me.主項目_tb.Size = New System.Drawing.Size(160, 23)
         Me.工程項目BOM表_tp.Controls.Add(Me.主項目_tb)
         Me.項目_tb.Name = "項目_tb"
@@ -200,7 +200,7 @@ Partial Class 工程項目BOM表
         Me.選擇項3_tb.Size = New System.Drawing.Size(160, 23)
         Me.工程項目BOM表_tp.Controls.Add(Me.選擇項3_tb)
         Me.選擇項2_tb.Name = "選擇項2_tb"
-        Me.選擇項2_tb.Location = New System.Drawing.Point(6, 70)
+        Me.選擇項2_tb.Location = New System.Drawing.Point(6, 38)
         Me.選擇項2_tb.Size = New System.Drawing.Size(160, 23)
         Me.工程項目BOM表_tp.Controls.Add(Me.選擇項2_tb)
         Me.空間1.Name = "空間1"
@@ -295,7 +295,7 @@ Partial Class 工程項目BOM表
         Me.物料圖1_pb.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.工程項目BOM表_tp.Controls.Add(Me.物料圖1_pb)
         Me.報價單資料轉BOM表_tp.Name = "報價單資料轉BOM表_tp"
-        Me.報價單資料轉BOM表_tp.Text = "報價單資料轉BOM表_tp"
+        Me.報價單資料轉BOM表_tp.Text = "報價單資料轉BOM表"
         Me.報價單資料轉BOM表_tp.AutoScroll = True
         Me.TabControl1.Controls.Add(Me.報價單資料轉BOM表_tp)
         Me.Label40.Name = "Label40"
