@@ -234,6 +234,8 @@ Public Class 倉儲測試
     Private Shared ReadOnly BOM資料 As String() = {
         "INSERT INTO 零件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6Q1', N'六牌', N'六商', N'D-週邊設備', N'六號螺桿', N'Q1', 20, N'NTD')",
         "INSERT INTO 機構件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6MP1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號夾爪', N'MP1', 100, N'NTD')",
+        "INSERT INTO 機構件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6MP2', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號舊爪', N'MP2', 50, N'NTD')",
+        "INSERT INTO 機構件零件BOM表 (機構碼, 零件流水碼, 數量) VALUES (N'W6MP2', N'W6Q1', 1)",
         "INSERT INTO 機構成本科目類型表 (科目, 類型) VALUES (N'D-週邊設備', N'六號類')",
         "INSERT INTO 機台成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6CM1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號機台', N'CM1', 900, N'NTD')"}
 
@@ -256,7 +258,10 @@ Public Class 倉儲測試
 
     ''' <summary>
     ''' A mechanism BOM (機構件 W6MP1 from part W6Q1) and a machine BOM (機台 W6CM1 from that
-    ''' mechanism part) are built, each line asked a quantity, and both are printed.
+    ''' mechanism part) are built, each line asked a quantity, and both are printed; the machine keeps
+    ''' its BOM total as 進貨單價 and a second mechanism is deleted with its lines. The mechanism BOM
+    ''' screen is opened by its cost screen's Button14, and the machine BOM screen's Button14 opens its
+    ''' cost screen, each beside the open caller in the shown main window.
     ''' </summary>
     <Fact>
     Public Sub BOM表_機構件與機台BOM建立並列印()
@@ -265,8 +270,15 @@ Public Class 倉儲測試
             查(行)
         Next
         Using 攔截 As New 訊息攔截(), 輸入 As New 輸入攔截()
+            ' the calling cost screen joins the main window before it shows, as the opened screens now do
+            畫面.TORRIDOR_ERP_SYS.Show()
+            畫面.機構件零件成本建檔.MdiParent = 畫面.TORRIDOR_ERP_SYS
+            畫面.機構件零件成本建檔.Show()
+            觸發(畫面.機構件零件成本建檔, "Button14_Click")
             Dim m = 畫面.機構件零件BOM表
-            m.Show()
+            Assert.True(m.Visible)
+            Assert.Same(畫面.TORRIDOR_ERP_SYS, m.MdiParent)
+            畫面.TORRIDOR_ERP_SYS.Hide()
             選擇(m, "W6MP1")
             觸發(m, "Button8_Click")
             m.CheckBox1.Checked = True : m.CheckBox2.Checked = False
@@ -278,6 +290,15 @@ Public Class 倉儲測試
             Assert.Equal(3.0, CDbl(查("SELECT 數量 FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP1' AND 零件流水碼 = N'W6Q1'")))
             Dim 表 = 列印內容(Sub() 觸發(m, "Button6_Click"))
             Assert.Contains("六號螺桿", 表)
+            選擇(m, "W6MP2")
+            觸發(m, "Button10_Click")
+            攔截.回答 = DialogResult.OK
+            觸發(m, "Button11_Click")
+            攔截.回答 = DialogResult.Yes
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 機構件成本紀錄表 WHERE 流水碼 = N'W6MP2'")))
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP2'")))
+            Assert.Equal(1, CInt(查("SELECT COUNT(*) FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP1'")))
+            畫面.機構件零件成本建檔.Hide()
             m.Hide()
 
             Dim f = 畫面.機台零件BOM表
@@ -300,6 +321,15 @@ Public Class 倉儲測試
             表 = 列印內容(Sub() 觸發(f, "Button6_Click"))
             Assert.Contains("六號夾爪", 表)
             Assert.Contains("六號機台", 表)
+            觸發(f, "Button9_Click")
+            Assert.Equal(CDbl(f.TextBox6.Text), CDbl(查("SELECT 進貨單價 FROM 機台成本紀錄表 WHERE 流水碼 = N'W6CM1'")))
+            Assert.Equal(200.0, CDbl(f.TextBox6.Text))
+            畫面.TORRIDOR_ERP_SYS.Show()
+            觸發(f, "Button14_Click")
+            Assert.True(畫面.機台零件成本建檔.Visible)
+            Assert.Same(畫面.TORRIDOR_ERP_SYS, 畫面.機台零件成本建檔.MdiParent)
+            畫面.TORRIDOR_ERP_SYS.Hide()
+            畫面.機台零件成本建檔.Hide()
             f.Hide()
         End Using
     End Sub
@@ -316,6 +346,9 @@ Public Class 倉儲測試
         Using 攔截 As New 訊息攔截(), 輸入 As New 輸入攔截()
             Dim f = 畫面.工程項目BOM表
             f.Show()
+            ' the labels of the project tab and the tabs themselves show captions, not their names
+            Assert.DoesNotContain(f.工程項目BOM表_tp.Controls.OfType(Of Label)(), Function(l) l.Text = l.Name)
+            Assert.DoesNotContain(f.TabControl1.TabPages.Cast(Of TabPage)(), Function(t) t.Text = t.Name)
             f.項目流水_tb.Text = ""
             觸發(f, "新增資料2_bt_Click")
             Assert.Contains("沒有選擇項目", 攔截.全部)
