@@ -391,9 +391,8 @@ Public Class 倉儲測試
             觸發(f, "Button14_Click")
             Assert.True(畫面.機台零件成本建檔.Visible)
             Assert.Same(畫面.TORRIDOR_ERP_SYS, 畫面.機台零件成本建檔.MdiParent)
-            畫面.TORRIDOR_ERP_SYS.Hide()
-            畫面.機台零件成本建檔.Hide()
-            f.Hide()
+            ' the shown main window goes now with its screens; Mono's finalizers at exit would fail on it
+            畫面.TORRIDOR_ERP_SYS.Dispose()
         End Using
     End Sub
 
