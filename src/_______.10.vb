@@ -33,7 +33,7 @@ Partial Public Class 財務流水帳系統
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 台幣現金總資產 FROM 財務流水帳 WHERE (銀行 LIKE '%台幣現金%')"
         CmdSet_For_dr()
         If dr.Read Then
-            N23 = Double.Parse(dr("台幣現金總資產").ToString)
+            N23 = Val(dr("台幣現金總資產").ToString)
             ' For example, 9000 TWD at ER 4.5 gives ￥2,000.00.
             R23 = CStr(Math.Round(N23 / ER, 2))
             Label150.Text = "$" & Format(Val(dr("台幣現金總資產").ToString), "#,##0.00")
@@ -52,7 +52,7 @@ Partial Public Class 財務流水帳系統
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 人民幣現金總資產 FROM 財務流水帳 WHERE (銀行 LIKE '%人民幣現金%')"
         CmdSet_For_dr()
         If dr.Read Then
-            R24 = Double.Parse(dr("人民幣現金總資產").ToString)
+            R24 = Val(dr("人民幣現金總資產").ToString)
             ' For example, ￥2000 at ER 4.5 gives $9,000.00.
             N24 = CStr(Math.Round(ER * R24, 2))
             Label147.Text = "￥" & Format(Val(dr("人民幣現金總資產").ToString), "#,##0.00")

@@ -48,7 +48,28 @@ Public Class 卜卦測試
         Assert.Equal("月建日建", 卦.TextBox91.Text & 卦.TextBox93.Text)
         Assert.False(卦.TextBox80.Visible)
         Assert.False(卦.TextBox45.Visible)
+
+        ' The seeded 2026 days: 立春 on 2026/02/04 begins the 丙午 year and its 寅 month.
+        排卦(卦, #2/3/2026#, "- -", "O", "- -", "一", "一", "一")
+        Assert.Equal({"乙巳", "己丑", "甲辰", "戊申", "寅", "卯"}, {卦.TextBox1.Text, 卦.TextBox2.Text, 卦.TextBox3.Text, 卦.TextBox4.Text, 卦.TextBox97.Text, 卦.TextBox98.Text})
+        Assert.Equal("火土土金土金水火木", 卦.TextBox5.Text & 卦.TextBox6.Text & 卦.TextBox7.Text & 卦.TextBox8.Text & 卦.TextBox9.Text & 卦.TextBox10.Text & 卦.TextBox11.Text & 卦.TextBox187.Text & 卦.TextBox188.Text)
+        Assert.Equal("勾陳巳", 卦.Label9.Text & 卦.TextBox145.Text)
+        Assert.Equal("62旬空 63日沖 87日建", 標記(卦))
+        排卦(卦, #2/4/2026#, "- -", "O", "- -", "一", "一", "一")
+        Assert.Equal({"丙午", "庚寅", "甲辰", "己酉"}, {卦.TextBox1.Text, 卦.TextBox2.Text, 卦.TextBox3.Text, 卦.TextBox4.Text})
+        Assert.Equal("木木火土水金", 卦.TextBox6.Text & 卦.TextBox9.Text & 卦.TextBox10.Text & 卦.TextBox11.Text & 卦.TextBox187.Text & 卦.TextBox188.Text)
+        Assert.Equal("騰蛇", 卦.Label9.Text)
+        Assert.Equal("61月建 62旬空 85月破", 標記(卦))
+        排卦(卦, #12/15/2026#, "- -", "O", "- -", "一", "一", "一")
+        Assert.Equal({"丙午", "庚子", "甲寅", "癸亥", "子", "丑"}, {卦.TextBox1.Text, 卦.TextBox2.Text, 卦.TextBox3.Text, 卦.TextBox4.Text, 卦.TextBox97.Text, 卦.TextBox98.Text})
+        Assert.Equal("玄武申", 卦.Label9.Text & 卦.TextBox145.Text)
+        Assert.Equal("73月破 78日建 79月破", 標記(卦))
     End Sub
+
+    ''' <summary>The shown month, 旬空 and day marks of the lines and hidden lines (TextBox61 to TextBox96).</summary>
+    Private Shared Function 標記(卦 As seldavik.卜卦2) As String
+        Return String.Join(" ", Enumerable.Range(61, 36).Select(Function(i) 卦.Controls.Find("TextBox" & i, True)(0)).Where(Function(t) t.Visible).Select(Function(t) t.Name.Substring(7) & t.Text))
+    End Function
 
     <Fact>
     Public Sub 缺一爻時不出卦()

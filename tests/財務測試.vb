@@ -247,15 +247,17 @@ Public Class 財務測試
 
     <Fact>
     Public Sub 財務流水帳系統_匯總()
-        收支資料("", "T9G")
-        If 讀值("SELECT COUNT(*) FROM 財務流水帳 WHERE 流水號 = 'T9F1'") = "0" Then
-            執行("INSERT INTO 財務流水帳 (流水號, 類別, 明細, 人員, 銀行, 匯率, 收入, 支出) VALUES ('T9F1', N'互沖帳', N'轉入款-王大明', N'王大明', N'台幣現金', 1, 20000, 0)")
-        End If
+        ' First on an empty ledger, as a new database starts: the cash totals are 0.
+        執行("DELETE FROM 財務流水帳 WHERE 銀行 LIKE N'%現金%'", "DELETE FROM 財務控制表 WHERE 支付單號 LIKE 'T9G%'")
         執行("UPDATE 匯率表 SET 匯率 = 4.5 WHERE 對應 = N'人民幣兌台幣'")
         Using New 訊息攔截()
             Dim 表 = 畫面.財務流水帳系統
             表.Show()
             表.DateTimePicker3.Value = Today
+            按(表.Button9)
+            Assert.Equal({"$0.00", "￥0.00", "￥0.00", "$0.00"}, {表.Label150.Text, 表.Label148.Text, 表.Label147.Text, 表.Label149.Text})
+            收支資料("", "T9G")
+            執行("INSERT INTO 財務流水帳 (流水號, 類別, 明細, 人員, 銀行, 匯率, 收入, 支出) VALUES ('T9F1', N'互沖帳', N'轉入款-王大明', N'王大明', N'台幣現金', 1, 20000, 0)")
             按(表.Button9)
             Assert.Equal("4.5", 表.Label2.Text)
             Assert.Equal("$26,700.00", 表.Label150.Text)
