@@ -25,8 +25,8 @@ Partial Public Class 採購單編輯
             End If
             '折扣與稅金歸零
             折扣比_tb.Text = "0"
-            稅金計算_ch.Checked = True
             稅金比_tb.Text = "10"
+            稅金計算_ch.Checked = True
             採購單號_tb.Text = ""
         End If
         Set_明細清單()
@@ -308,6 +308,8 @@ Partial Public Class 採購單編輯
                 PA11 = 明細_dgv.Rows(i).Cells("群組碼").Value '群組碼
                 PA12 = 明細_dgv.Rows(i).Cells("料號原則").Value '料號原則
                 PA13 = 明細_dgv.Rows(i).Cells("料號").Value '料號
+                PA14 = 明細_dgv.Rows(i).Cells(表頭(134)).Value
+                PA15 = 明細_dgv.Rows(i).Cells(表頭(19)).Value
                 SQL_請購單明細表_轉採修改() '2-3，將送出的請購單明細表的"狀態"和時間更新
                 SQL_採購單明細表_新增() '11-3，採購明細表新增資料
                 conn.Close()

@@ -263,11 +263,15 @@ Public Class 採購測試
         End Using
     End Sub
 
-    ''' <summary>Gives an order its supplier and unit prices in 採購單編輯 and saves it.</summary>
-    Private Shared Sub 編輯採購單(採購單號 As String, 公司名 As String, 單價 As Decimal)
+    ''' <summary>
+    ''' Gives an order its supplier and unit prices in 採購單編輯 and saves it; with 清單 "請購單" a new
+    ''' order is made straight from the requisition 採購單號 names.
+    ''' </summary>
+    Private Shared Sub 編輯採購單(採購單號 As String, 公司名 As String, 單價 As Decimal, Optional 清單 As String = "採購單")
         Dim f = 畫面.採購單編輯
         f.Show()
-        觸發(f, "採購單_dgv_CellContentClick", 格(列號(f.採購單_dgv, 採購單號)))
+        f.選擇公司_cb.Text = "NORTHWIND MANUFACTURING"
+        觸發(f, 清單 & "_dgv_CellContentClick", 格(列號(If(清單 = "採購單", f.採購單_dgv, f.請購單_dgv), 採購單號)))
         f.類別管理_cb.Text = "類別" & 公司名
         觸發(f, "類別管理_cb_SelectedIndexChanged")
         f.廠商_cb.Text = 公司名
@@ -275,6 +279,7 @@ Public Class 採購測試
         For Each 列 As DataGridViewRow In f.明細_dgv.Rows
             列.Cells(表頭(26)).Value = 單價
         Next
+        觸發(f, "全部選擇_bt_Click")
         觸發(f, "生成採購單_bt_Click")
     End Sub
 
@@ -287,13 +292,19 @@ Public Class 採購測試
             Dim 供應商 = 新增供應商(名稱)
             關閉(畫面.供應商管理)
             Dim 請購 = 已核准請購單(2)
-            ' The lines of an approved requisition, as 採購單編輯 reads them to make an order straight from it.
-            PA20 = "A" : PA1 = 請購
-            SQL_請採購系統管理.SQL_建築物料採購單生成_明細()
-            Dim 明細 As New DataSet
-            da.Fill(明細)
-            conn.Close()
-            Assert.Equal(2, 明細.Tables(0).Rows.Count)
+            ' An order made straight from another approved requisition: both lines with spec, price and 申請人.
+            Dim 直接 = 已核准請購單(30)
+            編輯採購單(直接, 名稱, 150D, "請購單")
+            Dim 直購 = 畫面.採購單編輯.採購單號_tb.Text
+            關閉(畫面.採購單編輯)
+            Assert.StartsWith("HXI-C-" & Format(Today, "yyyyMMdd"), 直購)
+            Assert.Equal(2, CInt(查("SELECT COUNT(*) FROM 採購單明細表 WHERE 採購單號 = N'" & 直購 & "' AND 請購單號 = N'" & 直接 & "' AND 規格 LIKE N'M8、%、SUS304' AND 單價 = 150 AND 申請人 = N'系統管理員' AND 合約號 = N''")))
+            Assert.Equal(直購, 查("SELECT 採購單號 FROM 請購單控制表 WHERE 請購單號 = N'" & 直接 & "' AND 已採購 = 1"))
+            Assert.Equal(2, CInt(查("SELECT COUNT(*) FROM 請購單明細表 WHERE 請購單號 = N'" & 直接 & "' AND 已採購 = 1")))
+            Dim 一 = 畫面.採購單一級核准
+            一.Show()
+            Assert.NotEqual(-1, 列號(一.清單_dgv, 直購))
+            關閉(一)
             Dim 採購 = 詢價成採購單(請購)
             編輯採購單(採購, 名稱, 12.5D)
             Assert.Equal(供應商, 查("SELECT 供應商編號 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
