@@ -18,7 +18,7 @@ Partial Public Class 合約報價單
         客戶名稱下拉清單讀取()
         我司負責人下拉清單讀取()
 
-        If Microsoft.VisualBasic.Left(合約_dgv.Item("合約編號", 選取位置).Value.ToString, 3) = "TORRIDOR" Then
+        If Microsoft.VisualBasic.Left(合約_dgv.Item("合約編號", 選取位置).Value.ToString, 8) = "TORRIDOR" Then
             合約編號_cb.Text = "TORRIDOR"
         Else
             合約編號_cb.Text = "LANTAVIA"

@@ -165,7 +165,7 @@ Partial Public Class 合約請款單
                     End If
 
                     AB(xlApp, xlSheet)
-                    If Strings.Left(合約編號_tb.Text, 3) = "TORRIDOR" Then
+                    If Strings.Left(合約編號_tb.Text, 8) = "TORRIDOR" Then
                         CC(xlApp, xlSheet)
                     Else
                         DD(xlApp, xlSheet)
@@ -428,7 +428,7 @@ Partial Public Class 合約請款單
 
                     BB2(xlApp, xlSheet)
                 End If
-                If Strings.Left(合約編號_tb.Text, 3) = "TORRIDOR" Then
+                If Strings.Left(合約編號_tb.Text, 8) = "TORRIDOR" Then
                     CC(xlApp, xlSheet)
                 Else
                     DD(xlApp, xlSheet)
@@ -445,7 +445,7 @@ Partial Public Class 合約請款單
                 xlSheet.Activate()
                 Dim 甲方A As String
 
-                If Strings.Left(合約編號_tb.Text, 3) = "TORRIDOR" Then
+                If Strings.Left(合約編號_tb.Text, 8) = "TORRIDOR" Then
                     甲方A = "G.C.M. Smart Enterprise LTD." + Chr(13) + Chr(10) + "(工巧明智能企業有限公司)"
                 Else
                     甲方A = "PT.RenraTec System" + Chr(13) + Chr(10) + "(dalderel)"
@@ -600,7 +600,7 @@ Partial Public Class 合約請款單
                 ElseIf 甲方_tb.Text = "J2" Then
                     J2(xlApp, xlSheet)
                 Else
-                    If Strings.Left(合約編號_tb.Text, 3) = "TORRIDOR" Then
+                    If Strings.Left(合約編號_tb.Text, 8) = "TORRIDOR" Then
                         CC(xlApp, xlSheet)
                     Else
                         DD(xlApp, xlSheet)

@@ -299,7 +299,7 @@ Partial Class 工程項目BOM表
         Me.報價單資料轉BOM表_tp.AutoScroll = True
         Me.TabControl1.Controls.Add(Me.報價單資料轉BOM表_tp)
         Me.Label40.Name = "Label40"
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "合約編號"
         Me.Label40.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label40.Location = New System.Drawing.Point(6, 6)
         Me.Label40.Size = New System.Drawing.Size(91, 22)
@@ -314,13 +314,13 @@ Partial Class 工程項目BOM表
         Me.開始選擇_ch.Size = New System.Drawing.Size(91, 24)
         Me.報價單資料轉BOM表_tp.Controls.Add(Me.開始選擇_ch)
         Me.Label4.Name = "Label4"
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label4.Location = New System.Drawing.Point(360, 6)
         Me.Label4.Size = New System.Drawing.Size(78, 22)
         Me.報價單資料轉BOM表_tp.Controls.Add(Me.Label4)
         Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "主項目"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label3.Location = New System.Drawing.Point(442, 6)
         Me.Label3.Size = New System.Drawing.Size(78, 22)
@@ -334,7 +334,7 @@ Partial Class 工程項目BOM表
         Me.合約編號_tb.Size = New System.Drawing.Size(160, 23)
         Me.報價單資料轉BOM表_tp.Controls.Add(Me.合約編號_tb)
         Me.Label7.Name = "Label7"
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "關鍵字搜尋"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label7.Location = New System.Drawing.Point(852, 6)
         Me.Label7.Size = New System.Drawing.Size(78, 22)

@@ -408,8 +408,8 @@ Public Class 倉儲測試
         Using 攔截 As New 訊息攔截(), 輸入 As New 輸入攔截()
             Dim f = 畫面.工程項目BOM表
             f.Show()
-            ' the labels of the project tab and the tabs themselves show captions, not their names
-            Assert.DoesNotContain(f.工程項目BOM表_tp.Controls.OfType(Of Label)(), Function(l) l.Text = l.Name)
+            ' the labels of both tabs and the tabs themselves show captions, not their names
+            Assert.DoesNotContain(f.工程項目BOM表_tp.Controls.OfType(Of Label)().Concat(f.報價單資料轉BOM表_tp.Controls.OfType(Of Label)()), Function(l) l.Text = l.Name)
             Assert.DoesNotContain(f.TabControl1.TabPages.Cast(Of TabPage)(), Function(t) t.Text = t.Name)
             f.項目流水_tb.Text = ""
             觸發(f, "新增資料2_bt_Click")

@@ -76,10 +76,10 @@ Public Class 業務合約測試
         Application.DoEvents()
     End Sub
 
-    Private Shared Sub 開報價單(甲方 As String, 序號 As String)
+    Private Shared Sub 開報價單(甲方 As String, 序號 As String, Optional 我方 As String = "T")
         開選單(Function(m) m.合約報價單_tsm)
         Dim f = 畫面.合約報價單
-        f.合約編號_cb.Text = "T"
+        f.合約編號_cb.Text = 我方
         f.合約編號1_tb.Text = 甲方
         f.合約編號2_tb.Text = "261215"
         f.合約編號3_tb.Text = 序號
@@ -105,8 +105,8 @@ Public Class 業務合約測試
     End Function
 
     ' Saves a contract, adds the coefficient 材料A (125 %) and prices two detail lines with it.
-    Private Shared Sub 建立報價(甲方 As String, 序號 As String)
-        開報價單(甲方, 序號)
+    Private Shared Sub 建立報價(甲方 As String, 序號 As String, Optional 我方 As String = "T")
+        開報價單(甲方, 序號, 我方)
         Dim f = 畫面.合約報價單
         f.存檔_tb.PerformClick()
         控件(f, "係數項目_cb").Text = "材料A"
@@ -291,8 +291,15 @@ Public Class 業務合約測試
     <Fact>
     Public Sub 請款單第一期新增存檔列印()
         執行(Sub(攔截)
-                 建立報價("QTE", "77")
-                 Const 約 = "T-QTE 261215-77"
+                 建立報價("QTE", "77", "TORRIDOR")
+                 Const 約 = "TORRIDOR-QTE 261215-77"
+                 ' A stage line of period 1; chosen again from the list, the contract keeps its
+                 ' TORRIDOR prefix and its stage lines load.
+                 Dim q = 畫面.合約報價單
+                 q.新增資料_bt.PerformClick()
+                 點選(q, "合約_dgv_CellClick", q.合約_dgv, "合約編號", 約)
+                 Assert.Equal("TORRIDOR", q.合約編號_cb.Text)
+                 Assert.Equal(1, q.第1期_dgv.Rows.Count)
                  開選單(Function(m) m.合約請款單_tsm)
                  Dim f = 畫面.合約請款單
                  f.關鍵字搜尋_tb.Text = "QTE"
@@ -318,7 +325,7 @@ Public Class 業務合約測試
                  ' Workbooks.Add goes.
                  Dim 新表 = IO.Directory.GetFiles(輸出).Except(之前).ToList()
                  Assert.Contains(新表, Function(x) x.EndsWith("_請款單.txt") AndAlso IO.File.ReadAllText(x).Contains("請款明細表"))
-                 Assert.Contains(新表, Function(x) x.EndsWith("_主頁.txt") AndAlso IO.File.ReadAllText(x).Contains(約))
+                 Assert.Contains(新表, Function(x) x.EndsWith("_主頁.txt") AndAlso IO.File.ReadAllText(x).Contains(約) AndAlso IO.File.ReadAllText(x).Contains("G.C.M. Smart Enterprise LTD."))
                  f.主頁_ch.Checked = False
                  之前 = IO.Directory.GetFiles(輸出)
                  f.列印_bt.PerformClick()
