@@ -225,7 +225,7 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_需求日期', N'English', N'Need Date');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_選擇', N'繁體中文', N'選擇');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_選擇', N'English', N'Select');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_群組碼', N'繁體中文', N'群組碼');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_群組碼', N'繁體中文', N'群組編碼');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_群組碼', N'English', N'Group Code');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_料號', N'繁體中文', N'料號');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H204', N'清單_dgv_料號', N'English', N'Part No');
@@ -387,7 +387,7 @@ INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) 
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_項次', N'English', N'Seq');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_單位', N'繁體中文', N'單位');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_單位', N'English', N'Unit');
-INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_群組碼', N'繁體中文', N'群組碼');
+INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_群組碼', N'繁體中文', N'群組編碼');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_群組碼', N'English', N'Group Code');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_料號原則', N'繁體中文', N'料號原則');
 INSERT INTO [dbo].[系統介面語言] ([編碼], [控件], [語言], [內容]) VALUES (N'H527', N'清單_dgv_料號原則', N'English', N'Part rule');

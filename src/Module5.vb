@@ -199,6 +199,7 @@ Partial Public Class 物料資料庫
         物料資料庫資料集.Clear()
         未指定表頭_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         未指定表頭_dgv.ColumnHeadersHeight = 25
+        未指定表頭_dgv.RowTemplate.Height = 25
         未指定表頭_dgv.AllowUserToAddRows = False '停止最後一列出現空白行
         SQL_物料資料庫_物料資訊控制表未新增()
         da.Fill(物料資料庫資料集)

@@ -226,6 +226,7 @@ Partial Public Class 物料資料庫
         ds.Clear()
         物料明細1_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         物料明細1_dgv.ColumnHeadersHeight = 25
+        物料明細1_dgv.RowTemplate.Height = 25
         物料明細1_dgv.AllowUserToAddRows = False
         ' Columns below are addressed by position, so this query's column order is fixed. 0 to 3
         ' are ids and names, 4 to 11 spec headers, 12 unit, 13 start date, 14 price, 15 sequence,
@@ -387,6 +388,7 @@ Partial Public Class 物料資料庫
         ds.Clear()
         物料明細3_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         物料明細3_dgv.ColumnHeadersHeight = 25
+        物料明細3_dgv.RowTemplate.Height = 25
         物料明細3_dgv.AllowUserToAddRows = False
         Call SQL_倉儲系統管理.SQL_物料規格表_物料清單()
         da.Fill(ds)

@@ -380,6 +380,7 @@ Partial Public Class 物料資料庫
         '調整表頭置中
         物料明細2_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         物料明細2_dgv.ColumnHeadersHeight = 25
+        物料明細2_dgv.RowTemplate.Height = 25
         '取消自動新增空白行
         物料明細2_dgv.AllowUserToAddRows = False
         '----------------------------------------------------------------------------------

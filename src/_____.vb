@@ -126,6 +126,11 @@ Partial Public Class 物料資料庫
         物料群組_語言3_dgv.ColumnHeadersHeight = 25
         物料群組_語言4_dgv.ColumnHeadersHeight = 25
         物料群組_語言5_dgv.ColumnHeadersHeight = 25
+        物料群組_語言_dgv.RowTemplate.Height = 25
+        物料群組_語言2_dgv.RowTemplate.Height = 25
+        物料群組_語言3_dgv.RowTemplate.Height = 25
+        物料群組_語言4_dgv.RowTemplate.Height = 25
+        物料群組_語言5_dgv.RowTemplate.Height = 25
 
         物料群組_語言_dgv.AllowUserToAddRows = False
         物料群組_語言1_dgv.AllowUserToAddRows = False
@@ -352,6 +357,7 @@ Partial Public Class 物料資料庫
 
         規格表頭_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         規格表頭_dgv.ColumnHeadersHeight = 25
+        規格表頭_dgv.RowTemplate.Height = 25
 
         規格表頭_dgv.AllowUserToAddRows = False
 

@@ -81,10 +81,23 @@ Public Class 倉儲測試
             f.群組碼_tb.Text = "W6" : f.類別1_tb.Text = "六號五金" : f.類別2_tb.Text = "Hw6" : f.類別3_tb.Text = "Pk6"
             觸發(f, "群組新增_bt_Click")
             Assert.Equal(3, CInt(查("SELECT COUNT(*) FROM 物料群組轉語言 WHERE 群組碼 = N'W6'")))
+            ' V6 comes before W6 by code but after it by name: the visible list keeps the code order
+            f.群組碼_tb.Text = "V6" : f.類別1_tb.Text = "六號雜項" : f.類別2_tb.Text = "Misc6" : f.類別3_tb.Text = "Lain6"
+            觸發(f, "群組新增_bt_Click")
+            Assert.Equal("一般物料,六號雜項,六號五金", String.Join(",", f.物料群組_語言_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value)))
             ' the group is chosen by its visible entry (the seeded group A is listed before it)
             觸發(f, "物料群組_語言_dgv_CellClick", New DataGridViewCellEventArgs(1, 列(f.物料群組_語言_dgv, 1, "六號五金")))
             Assert.Equal("W6", f.群組碼1_tb.Text)
             Assert.Equal("六號五金", f.類別1_tb.Text)
+            ' the names are drawn in their cells (rows too low for the font drew them blank)
+            Dim 有字 = Function(表 As DataGridView, 行 As Integer, 欄 As Integer)
+                         Using 畫 As New Bitmap(表.Width, 表.Height)
+                             表.DrawToBitmap(畫, New Rectangle(Point.Empty, 表.Size))
+                             Dim r = 表.GetCellDisplayRectangle(欄, 行, True)
+                             Return Enumerable.Range(r.Left + 2, r.Width - 4).Count(Function(x) Enumerable.Range(r.Top + 2, r.Height - 4).Any(Function(y) 畫.GetPixel(x, y).GetBrightness() < 0.3))
+                         End Using
+                     End Function
+            Assert.True(有字(f.物料群組_語言_dgv, 列(f.物料群組_語言_dgv, 1, "六號雜項"), 1) > 5)
             ' two rules, names translated
             For Each 原則 In {"W6B", "W6N"}
                 f.物料原則_tb.Text = 原則 : f.物料品名_tb.Text = 原則 & "螺" : f.品名2_tb.Text = ""
@@ -158,6 +171,9 @@ Public Class 倉儲測試
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料編碼庫 WHERE 料號原則 = N'W6B'")))
             觸發(f, "群組刪除_bt_Click")
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料群組 WHERE 群組碼 = N'W6'")))
+            觸發(f, "物料群組_語言_dgv_CellClick", New DataGridViewCellEventArgs(1, 列(f.物料群組_語言_dgv, 1, "六號雜項")))
+            觸發(f, "群組刪除_bt_Click")
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 物料群組 WHERE 群組碼 = N'V6'")))
             f.Hide()
         End Using
     End Sub
