@@ -530,7 +530,7 @@ Partial Class 合約報價單
         Me.Label56.Text = ""
         Me.Label56.AutoSize = True
         Me.CanceL4_bt.Name = "CanceL4_bt"
-        Me.CanceL4_bt.Text = "CanceL4"
+        Me.CanceL4_bt.Text = "關閉"
         Me.CanceL4_bt.Size = New System.Drawing.Size(110, 28)
         Me.錨點1.Name = "錨點1"
         Me.錨點1.Size = New System.Drawing.Size(120, 23)
@@ -637,7 +637,7 @@ Partial Class 合約報價單
         Me.報價明細表1_dgv.Name = "報價明細表1_dgv"
         Me.報價明細表1_dgv.Size = New System.Drawing.Size(560, 220)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = "計算機"
         Me.GroupBox1.Size = New System.Drawing.Size(200, 60)
         Me.等於_bt.Name = "等於_bt"
         Me.等於_bt.Text = "等於"
@@ -658,36 +658,36 @@ Partial Class 合約報價單
         Me.計算1_ch.Name = "計算1_ch"
         Me.計算1_ch.Size = New System.Drawing.Size(140, 23)
         Me.b0_bt.Name = "b0_bt"
-        Me.b0_bt.Text = "b0"
+        Me.b0_bt.Text = "0"
         Me.b0_bt.Size = New System.Drawing.Size(110, 28)
         Me.b9_bt.Name = "b9_bt"
-        Me.b9_bt.Text = "b9"
+        Me.b9_bt.Text = "9"
         Me.b9_bt.Size = New System.Drawing.Size(110, 28)
         Me.NUD_02.Name = "NUD_02"
         Me.NUD_02.Size = New System.Drawing.Size(70, 23)
         Me.b8_bt.Name = "b8_bt"
-        Me.b8_bt.Text = "b8"
+        Me.b8_bt.Text = "8"
         Me.b8_bt.Size = New System.Drawing.Size(110, 28)
         Me.b7_bt.Name = "b7_bt"
-        Me.b7_bt.Text = "b7"
+        Me.b7_bt.Text = "7"
         Me.b7_bt.Size = New System.Drawing.Size(110, 28)
         Me.b6_bt.Name = "b6_bt"
-        Me.b6_bt.Text = "b6"
+        Me.b6_bt.Text = "6"
         Me.b6_bt.Size = New System.Drawing.Size(110, 28)
         Me.b5_bt.Name = "b5_bt"
-        Me.b5_bt.Text = "b5"
+        Me.b5_bt.Text = "5"
         Me.b5_bt.Size = New System.Drawing.Size(110, 28)
         Me.b4_bt.Name = "b4_bt"
-        Me.b4_bt.Text = "b4"
+        Me.b4_bt.Text = "4"
         Me.b4_bt.Size = New System.Drawing.Size(110, 28)
         Me.b3_bt.Name = "b3_bt"
-        Me.b3_bt.Text = "b3"
+        Me.b3_bt.Text = "3"
         Me.b3_bt.Size = New System.Drawing.Size(110, 28)
         Me.b2_bt.Name = "b2_bt"
-        Me.b2_bt.Text = "b2"
+        Me.b2_bt.Text = "2"
         Me.b2_bt.Size = New System.Drawing.Size(110, 28)
         Me.b1_bt.Name = "b1_bt"
-        Me.b1_bt.Text = "b1"
+        Me.b1_bt.Text = "1"
         Me.b1_bt.Size = New System.Drawing.Size(110, 28)
         Me.除_bt.Name = "除_bt"
         Me.除_bt.Text = "除"
@@ -727,7 +727,7 @@ Partial Class 合約報價單
         Me.選擇項_tb.Name = "選擇項_tb"
         Me.選擇項_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = "總表文字資料"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.數量_tb.Name = "數量_tb"
         Me.數量_tb.Size = New System.Drawing.Size(120, 23)
@@ -769,7 +769,7 @@ Partial Class 合約報價單
         Me.Label16.Text = "內容"
         Me.Label16.AutoSize = True
         Me.CanceL2_bt.Name = "CanceL2_bt"
-        Me.CanceL2_bt.Text = "CanceL2"
+        Me.CanceL2_bt.Text = "關閉"
         Me.CanceL2_bt.Size = New System.Drawing.Size(110, 28)
         Me.空間3.Name = "空間3"
         Me.空間3.Size = New System.Drawing.Size(200, 60)
@@ -1145,7 +1145,7 @@ Partial Class 合約報價單
         Me.座標1_lb.Text = "座標1"
         Me.座標1_lb.AutoSize = True
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = "計算機"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.鍵盤鎖定2_ch.Name = "鍵盤鎖定2_ch"
         Me.鍵盤鎖定2_ch.Text = "鍵盤鎖定2"
@@ -1169,39 +1169,39 @@ Partial Class 合約報價單
         Me.計算2_ch.Name = "計算2_ch"
         Me.計算2_ch.Size = New System.Drawing.Size(140, 23)
         Me.A0_bt.Name = "A0_bt"
-        Me.A0_bt.Text = "A0"
+        Me.A0_bt.Text = "0"
         Me.A0_bt.Size = New System.Drawing.Size(110, 28)
         Me.A9_bt.Name = "A9_bt"
-        Me.A9_bt.Text = "A9"
+        Me.A9_bt.Text = "9"
         Me.A9_bt.Size = New System.Drawing.Size(110, 28)
         Me.NUD_05.Name = "NUD_05"
         Me.NUD_05.Size = New System.Drawing.Size(70, 23)
         Me.A8_bt.Name = "A8_bt"
-        Me.A8_bt.Text = "A8"
+        Me.A8_bt.Text = "8"
         Me.A8_bt.Size = New System.Drawing.Size(110, 28)
         Me.A7_bt.Name = "A7_bt"
-        Me.A7_bt.Text = "A7"
+        Me.A7_bt.Text = "7"
         Me.A7_bt.Size = New System.Drawing.Size(110, 28)
         Me.A6_bt.Name = "A6_bt"
-        Me.A6_bt.Text = "A6"
+        Me.A6_bt.Text = "6"
         Me.A6_bt.Size = New System.Drawing.Size(110, 28)
         Me.選擇1_lb.Name = "選擇1_lb"
         Me.選擇1_lb.Text = "選擇1"
         Me.選擇1_lb.AutoSize = True
         Me.A5_bt.Name = "A5_bt"
-        Me.A5_bt.Text = "A5"
+        Me.A5_bt.Text = "5"
         Me.A5_bt.Size = New System.Drawing.Size(110, 28)
         Me.A4_bt.Name = "A4_bt"
-        Me.A4_bt.Text = "A4"
+        Me.A4_bt.Text = "4"
         Me.A4_bt.Size = New System.Drawing.Size(110, 28)
         Me.A3_bt.Name = "A3_bt"
-        Me.A3_bt.Text = "A3"
+        Me.A3_bt.Text = "3"
         Me.A3_bt.Size = New System.Drawing.Size(110, 28)
         Me.A2_bt.Name = "A2_bt"
-        Me.A2_bt.Text = "A2"
+        Me.A2_bt.Text = "2"
         Me.A2_bt.Size = New System.Drawing.Size(110, 28)
         Me.A1_bt.Name = "A1_bt"
-        Me.A1_bt.Text = "A1"
+        Me.A1_bt.Text = "1"
         Me.A1_bt.Size = New System.Drawing.Size(110, 28)
         Me.除1_bt.Name = "除1_bt"
         Me.除1_bt.Text = "除1"
@@ -1224,7 +1224,7 @@ Partial Class 合約報價單
         Me.選擇項1_tb.Name = "選擇項1_tb"
         Me.選擇項1_tb.Size = New System.Drawing.Size(120, 23)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = "明細表文字資料"
         Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
         Me.Label14.Name = "Label14"
         Me.Label14.Text = "合計項"
@@ -1269,7 +1269,7 @@ Partial Class 合約報價單
         Me.Label38.Text = "內容"
         Me.Label38.AutoSize = True
         Me.CanceL3_bt.Name = "CanceL3_bt"
-        Me.CanceL3_bt.Text = "CanceL3"
+        Me.CanceL3_bt.Text = "關閉"
         Me.CanceL3_bt.Size = New System.Drawing.Size(110, 28)
         Me.視窗1_pl.Name = "視窗1_pl"
         Me.視窗1_pl.Size = New System.Drawing.Size(200, 60)
@@ -1303,7 +1303,7 @@ Partial Class 合約報價單
         Me.係數_nup.Name = "係數_nup"
         Me.係數_nup.Size = New System.Drawing.Size(70, 23)
         Me.Cancel1_bt.Name = "Cancel1_bt"
-        Me.Cancel1_bt.Text = "Cancel1"
+        Me.Cancel1_bt.Text = "關閉"
         Me.Cancel1_bt.Size = New System.Drawing.Size(110, 28)
         Me.合約_lb.Name = "合約_lb"
         Me.合約_lb.Text = "合約"
@@ -1813,7 +1813,7 @@ Partial Class 合約報價單
         Me.錨點1.Location = New System.Drawing.Point(244, 8)
         Me.錨點1.Size = New System.Drawing.Size(120, 23)
         Me.Controls.Add(Me.錨點1)
-        Me.空間2.Location = New System.Drawing.Point(372, 2059)
+        Me.空間2.Location = New System.Drawing.Point(372, 2750)
         Me.空間2.Size = New System.Drawing.Size(200, 60)
         Me.Controls.Add(Me.空間2)
         Me.物料_ch.Location = New System.Drawing.Point(372, 8)
@@ -1844,9 +1844,9 @@ Partial Class 合約報價單
         Me.TabControl1.Size = New System.Drawing.Size(1160, 1341)
         Me.Controls.Add(Me.TabControl1)
         Me.空間1.Location = New System.Drawing.Point(1176, 74)
-        Me.空間1.Size = New System.Drawing.Size(390, 1865)
+        Me.空間1.Size = New System.Drawing.Size(390, 2556)
         Me.Controls.Add(Me.空間1)
-        Me.TabControl3.Location = New System.Drawing.Point(8, 1945)
+        Me.TabControl3.Location = New System.Drawing.Point(8, 2636)
         Me.TabControl3.Size = New System.Drawing.Size(1564, 108)
         Me.Controls.Add(Me.TabControl3)
         Me.Panel6.Location = New System.Drawing.Point(8, 8)
@@ -2788,7 +2788,7 @@ Partial Class 合約報價單
         Me.BOM_p.Location = New System.Drawing.Point(8, 8)
         Me.BOM_p.Size = New System.Drawing.Size(380, 445)
         Me.空間1.Controls.Add(Me.BOM_p)
-        Me.Panel1.Location = New System.Drawing.Point(8, 8)
+        Me.Panel1.Location = New System.Drawing.Point(8, 699)
         Me.Panel1.Size = New System.Drawing.Size(380, 1847)
         Me.空間1.Controls.Add(Me.Panel1)
         Me.合約_p.Location = New System.Drawing.Point(8, 8)
@@ -3033,21 +3033,25 @@ Partial Class 合約報價單
         Me.視窗1_pl.Location = New System.Drawing.Point(300, 150)
         Me.視窗1_pl.Size = New System.Drawing.Size(560, 352)
         Me.視窗1_pl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.視窗1_pl.Visible = False
         Me.Controls.Add(Me.視窗1_pl)
         Me.視窗1_pl.BringToFront()
         Me.視窗4_pl.Location = New System.Drawing.Point(300, 150)
         Me.視窗4_pl.Size = New System.Drawing.Size(620, 170)
         Me.視窗4_pl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.視窗4_pl.Visible = False
         Me.Controls.Add(Me.視窗4_pl)
         Me.視窗4_pl.BringToFront()
         Me.視窗3_pl.Location = New System.Drawing.Point(300, 150)
         Me.視窗3_pl.Size = New System.Drawing.Size(760, 724)
         Me.視窗3_pl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.視窗3_pl.Visible = False
         Me.Controls.Add(Me.視窗3_pl)
         Me.視窗3_pl.BringToFront()
         Me.視窗2_pl.Location = New System.Drawing.Point(300, 150)
         Me.視窗2_pl.Size = New System.Drawing.Size(760, 762)
         Me.視窗2_pl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.視窗2_pl.Visible = False
         Me.Controls.Add(Me.視窗2_pl)
         Me.視窗2_pl.BringToFront()
         Me.AutoScroll = True

@@ -170,7 +170,7 @@ Public Class 業務合約測試
             For Each 頁 In f.TabControl1.TabPages.Cast(Of TabPage)()
                 f.TabControl1.SelectedTab = 頁
                 Application.DoEvents()
-                For Each 區 As Control In {f, 頁, f.空間3, f.Panel2, f.TabPage1}
+                For Each 區 As Control In {f, 頁, f.空間1, f.空間3, f.Panel2, f.TabPage1}
                     Dim 子 = 區.Controls.Cast(Of Control).Where(Function(c) c.Visible).ToList()
                     For i = 0 To 子.Count - 1
                         For j = i + 1 To 子.Count - 1
@@ -180,8 +180,46 @@ Public Class 業務合約測試
                 Next
             Next
             f.TabControl1.SelectedIndex = 0
+            ' The edit windows are drawn when opened, and the text of a summary or detail line typed in
+            ' them is saved.
+            f.總表編輯_bt.PerformClick()
+            Assert.True(畫在螢幕上(f.CanceL2_bt), "總表編輯 drew nothing")
+            Assert.Equal("關閉", f.CanceL2_bt.Text)
+            點選(f, "報價總表_dgv_CellClick", f.報價總表_dgv, "ITEM", "1")
+            控件(f, "內容_tb").Text = "鋼構工程"
+            f.文字資料輸入1_bt.PerformClick()
+            f.報價總表存檔_bt.PerformClick()
+            f.CanceL2_bt.PerformClick()
+            f.TabControl1.SelectedIndex = 1
+            f.明細表編輯_bt.PerformClick()
+            Assert.True(畫在螢幕上(f.CanceL3_bt), "明細表編輯 drew nothing")
+            點選(f, "報價明細表_dgv_CellClick", f.報價明細表_dgv, "ITEM", "2")
+            f.內容1_tb.Text = "鋼梁"
+            f.文字資料輸入2_bt.PerformClick()
+            f.報價明細表存檔_bt.PerformClick()
+            f.CanceL3_bt.PerformClick()
+            f.編輯係數_bt.PerformClick()
+            Assert.True(畫在螢幕上(f.Cancel1_bt), "編輯係數 drew nothing")
+            f.Cancel1_bt.PerformClick()
+            f.TabControl1.SelectedIndex = 0
+            Assert.Equal(1, 讀("SELECT * FROM 合約報價總表 WHERE 項目 = N'鋼構工程' AND 合約編號 = N'T-QTA 261215-71'").Rows.Count)
+            Assert.Equal(1, 讀("SELECT * FROM 合約報價明細表 WHERE 項目 = N'鋼梁' AND 合約編號 = N'T-QTA 261215-71'").Rows.Count)
              End Sub)
     End Sub
+
+    ' The control as it draws itself is what the screen shows where it stands.
+    Private Shared Function 畫在螢幕上(c As Control) As Boolean
+        For i = 1 To 3
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Next
+        Dim r = c.RectangleToScreen(c.ClientRectangle)
+        Using 螢幕 As New Bitmap(r.Width, r.Height), 自身 As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(螢幕)
+            g.CopyFromScreen(r.Location, Point.Empty, r.Size)
+            c.DrawToBitmap(自身, New Rectangle(Point.Empty, r.Size))
+            Return Enumerable.Range(0, r.Width).All(Function(x) 螢幕.GetPixel(x, r.Height \ 2) = 自身.GetPixel(x, r.Height \ 2))
+        End Using
+    End Function
     ' 合約改版_bt opens the copy panel; 改版_ch or 新建_ch picks the case, 複製轉移_bt copies to a new serial.
     Private Shared Sub 複製(攔截 As 訊息攔截, f As 合約報價單, 勾選 As CheckBox, 新序號 As String)
         攔截.回答 = DialogResult.OK
