@@ -457,6 +457,8 @@ Partial Public Class 採購單編輯
         請購單_dgv.Columns(7).Visible = False
         請購單_dgv.Columns(8).Visible = False
         請購單_dgv.Columns(9).Visible = False
+        ' Mono shares out a filled width again only on layout, not when a column is hidden.
+        請購單_dgv.PerformLayout()
 
     End Sub
     ''' <summary>
@@ -493,6 +495,8 @@ Partial Public Class 採購單編輯
         採購單_dgv.Columns(13).Visible = False
         採購單_dgv.Columns(14).Visible = False
         採購單_dgv.Columns(15).Visible = False
+        ' Mono shares out a filled width again only on layout, not when a column is hidden.
+        採購單_dgv.PerformLayout()
 
     End Sub
 

@@ -97,6 +97,8 @@ Partial Public Class 財務流水帳系統
             Label12.Text = "$" & Format(Val(CStr(Math.Round(N1 + R1 * ER, 2))), "#,##0.00")
             Label10.Text = "￥" & Format(Val(CStr(Math.Round((N1 / ER) + R1, 2))), "#,##0.00")
         ElseIf Label10.Text = "￥" And Label12.Text = "$" Then
+            N1 = 0
+            R1 = 0
             Label12.Text = "$ 0"
             Label10.Text = "￥0"
         End If
@@ -133,6 +135,8 @@ Partial Public Class 財務流水帳系統
             Label11.Text = "$" & Format(Val(CStr(Math.Round(N2 + R2 * ER, 2))), "#,##0.00")
             Label9.Text = "￥" & Format(Val(CStr(Math.Round((N2 / ER) + R2, 2))), "#,##0.00")
         ElseIf Label9.Text = "￥" And Label11.Text = "$" Then
+            N2 = 0
+            R2 = 0
             Label11.Text = "$ 0"
             Label9.Text = "￥0"
         End If
@@ -169,6 +173,8 @@ Partial Public Class 財務流水帳系統
             Label13.Text = "$" & Format(Val(CStr(Math.Round(N3 + R3 * ER, 2))), "#,##0.00")
             Label5.Text = "￥" & Format(Val(CStr(Math.Round((N3 / ER) + R3, 2))), "#,##0.00")
         ElseIf Label5.Text = "￥" And Label13.Text = "$" Then
+            N3 = 0
+            R3 = 0
             Label13.Text = "$ 0"
             Label5.Text = "￥0"
         End If

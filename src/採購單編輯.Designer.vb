@@ -128,6 +128,7 @@ Partial Class 採購單編輯
         Me.語言_dgv.Visible = False
         Me.Controls.Add(Me.語言_dgv)
         Me.請購單_dgv.Name = "請購單_dgv"
+        Me.請購單_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.請購單_dgv.Size = New System.Drawing.Size(380, 270)
         Me.請購單_dgv.Location = New System.Drawing.Point(8, 34)
         Me.Controls.Add(Me.請購單_dgv)
@@ -392,6 +393,7 @@ Partial Class 採購單編輯
         Me.Label2.Size = New System.Drawing.Size(60, 23)
         Me.Controls.Add(Me.Label2)
         Me.採購單_dgv.Name = "採購單_dgv"
+        Me.採購單_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.採購單_dgv.Size = New System.Drawing.Size(380, 290)
         Me.採購單_dgv.Location = New System.Drawing.Point(8, 337)
         Me.Controls.Add(Me.採購單_dgv)

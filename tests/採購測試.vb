@@ -310,6 +310,10 @@ Public Class 採購測試
             Assert.Equal(供應商, 查("SELECT 供應商編號 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
             Assert.Equal(12.5 * (2 + 3), CDbl(查("SELECT SUM(數量 * 單價) FROM 採購單明細表 WHERE 採購單號 = N'" & 採購 & "'")))
             Dim f = 畫面.採購單編輯
+            ' Both lists show a whole order or requisition number.
+            For Each 清單 In {f.請購單_dgv, f.採購單_dgv}
+                Assert.True(清單.Columns(0).Width > TextRenderer.MeasureText(直購, 清單.Font).Width)
+            Next
             Assert.Contains(f.重新整理_tsm, f.採購單_dgv.ContextMenuStrip.Items.Cast(Of ToolStripItem))
             觸發(f, "明細_dgv_CellClick", 格(0))
             觸發(f, "料號_bt_Click")

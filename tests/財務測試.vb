@@ -258,12 +258,14 @@ Public Class 財務測試
             Assert.Equal({"$0.00", "￥0.00", "￥0.00", "$0.00"}, {表.Label150.Text, 表.Label148.Text, 表.Label147.Text, 表.Label149.Text})
             收支資料("", "T9G")
             執行("INSERT INTO 財務流水帳 (流水號, 類別, 明細, 人員, 銀行, 匯率, 收入, 支出) VALUES ('T9F1', N'互沖帳', N'轉入款-王大明', N'王大明', N'台幣現金', 1, 20000, 0)")
+            ' The bank balances 私有財務 leaves in the shared N/R count for no partner without rows.
+            N2 = 30000 : R3 = 1000
             按(表.Button9)
             Assert.Equal("4.5", 表.Label2.Text)
             Assert.Equal("$26,700.00", 表.Label150.Text)
             Assert.Equal("￥3,000.00", 表.Label147.Text)
             Assert.Equal("$20,000.00", 表.Label12.Text)
-            Assert.Equal("100%", 表.Label7.Text)
+            Assert.Equal({"100%", "$20,000.00"}, {表.Label7.Text, 表.Label25.Text})
             表.Close()
         End Using
     End Sub
