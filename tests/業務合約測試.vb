@@ -207,6 +207,24 @@ Public Class 業務合約測試
              End Sub)
     End Sub
 
+    ' Choosing a prefix from the list fills the company and our address, and the company is stored;
+    ' the edit windows' calculator reads as one.
+    <Fact>
+    Public Sub 報價單選擇合約編號帶出公司並存檔()
+        執行(Sub(攔截)
+            開報價單("QTF", "79")
+            Dim f = 畫面.合約報價單
+            f.合約編號_cb.SelectedIndex = f.合約編號_cb.FindStringExact("TORRIDOR")
+            Assert.Equal("Contoso Trading Co., Ltd.", f.選擇公司_cb.Text)
+            Assert.Equal("範例縣示範鄉測試路1號", f.我司地址_tb.Text)
+            f.存檔_tb.PerformClick()
+            Assert.Equal("Contoso Trading Co., Ltd.", 讀("SELECT 選擇公司 FROM 合約控制表 WHERE 合約編號 = N'TORRIDOR-QTF 261215-79'").Rows(0)(0))
+            f.選擇公司_cb.SelectedIndex = f.選擇公司_cb.FindStringExact("PT. Fabrikam Asia")
+            Assert.Equal("LANTAVIA", f.合約編號_cb.Text)
+            Assert.Equal("= C . ← ÷ × − + 選擇 數字", String.Join(" ", {f.等於1_bt, f.清除1_bt, f.小數點1_bt, f.倒退1_bt, f.除1_bt, f.乘1_bt, f.減1_bt, f.加1_bt, f.選擇1_lb, f.數字2_ch}.Select(Function(c) c.Text)))
+             End Sub)
+    End Sub
+
     ' The control as it draws itself is what the screen shows where it stands.
     Private Shared Function 畫在螢幕上(c As Control) As Boolean
         For i = 1 To 3
