@@ -1651,7 +1651,6 @@ Partial Class 合約請款單
         Me.工程款6_nud.Name = "工程款6_nud"
         Me.工程款6_nud.Size = New System.Drawing.Size(40, 23)
         Me.工程款6_nud.TabIndex = 1817
-        Me.工程款6_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.工程款6_nud.ThousandsSeparator = True
         Me.工程款6_nud.Value = New Decimal(New Integer() {100, 0, 0, 0})
         '
@@ -1748,7 +1747,6 @@ Partial Class 合約請款單
         Me.工程款5_nud.Name = "工程款5_nud"
         Me.工程款5_nud.Size = New System.Drawing.Size(40, 23)
         Me.工程款5_nud.TabIndex = 1808
-        Me.工程款5_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.工程款5_nud.ThousandsSeparator = True
         Me.工程款5_nud.Value = New Decimal(New Integer() {5, 0, 0, 0})
         '
@@ -1758,7 +1756,6 @@ Partial Class 合約請款單
         Me.工程款4_nud.Name = "工程款4_nud"
         Me.工程款4_nud.Size = New System.Drawing.Size(40, 23)
         Me.工程款4_nud.TabIndex = 1807
-        Me.工程款4_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.工程款4_nud.ThousandsSeparator = True
         Me.工程款4_nud.Value = New Decimal(New Integer() {5, 0, 0, 0})
         '
@@ -1768,7 +1765,6 @@ Partial Class 合約請款單
         Me.工程款3_nud.Name = "工程款3_nud"
         Me.工程款3_nud.Size = New System.Drawing.Size(40, 23)
         Me.工程款3_nud.TabIndex = 1806
-        Me.工程款3_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.工程款3_nud.ThousandsSeparator = True
         Me.工程款3_nud.Value = New Decimal(New Integer() {20, 0, 0, 0})
         '
@@ -1778,7 +1774,6 @@ Partial Class 合約請款單
         Me.工程款1_nud.Name = "工程款1_nud"
         Me.工程款1_nud.Size = New System.Drawing.Size(40, 23)
         Me.工程款1_nud.TabIndex = 1804
-        Me.工程款1_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.工程款1_nud.ThousandsSeparator = True
         Me.工程款1_nud.Value = New Decimal(New Integer() {30, 0, 0, 0})
         '
@@ -1788,7 +1783,6 @@ Partial Class 合約請款單
         Me.工程款2_nud.Name = "工程款2_nud"
         Me.工程款2_nud.Size = New System.Drawing.Size(40, 23)
         Me.工程款2_nud.TabIndex = 1805
-        Me.工程款2_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.工程款2_nud.ThousandsSeparator = True
         Me.工程款2_nud.Value = New Decimal(New Integer() {40, 0, 0, 0})
         '

@@ -64,6 +64,9 @@ Partial Public Class 合約請款單
         Else
             合約_dgv.Columns("工程名稱_中").Visible = False
         End If
+        ' Mono shares the width among the Fill columns only when the grid is bound or laid out, not
+        ' when columns are hidden, so without this the two shown columns keep a 31st of it each.
+        合約_dgv.PerformLayout()
     End Sub
 
     Private Sub Set_附錄清單()

@@ -394,6 +394,7 @@ Partial Public Class 合約請款單
             放大 = True
             合約_dgv.Columns("工程名稱_中").Visible = True
         End If
+        合約_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
 
     Private Sub 視窗2_pl_MouseUp(sender As Object, e As MouseEventArgs) Handles 視窗2_pl.MouseUp

@@ -220,6 +220,19 @@ Public Class 業務合約測試
             Return Enumerable.Range(0, r.Width).All(Function(x) 螢幕.GetPixel(x, r.Height \ 2) = 自身.GetPixel(x, r.Height \ 2))
         End Using
     End Function
+    ' Pixel columns with dark (text) pixels that the screen shows in a NumericUpDown left of its buttons.
+    Private Shared Function 數字可見(n As NumericUpDown) As Integer
+        For i = 1 To 3
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Next
+        Dim 鈕 = n.Controls.Cast(Of Control).First(Function(c) TypeOf c IsNot TextBox)
+        Dim r = n.RectangleToScreen(New Rectangle(0, 0, 鈕.Left, n.ClientSize.Height))
+        Using 螢幕 As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(螢幕)
+            g.CopyFromScreen(r.Location, Point.Empty, r.Size)
+            Return Enumerable.Range(0, r.Width).Count(Function(x) Enumerable.Range(0, r.Height).Any(Function(y) 螢幕.GetPixel(x, y).GetBrightness() < 0.3))
+        End Using
+    End Function
     ' 合約改版_bt opens the copy panel; 改版_ch or 新建_ch picks the case, 複製轉移_bt copies to a new serial.
     Private Shared Sub 複製(攔截 As 訊息攔截, f As 合約報價單, 勾選 As CheckBox, 新序號 As String)
         攔截.回答 = DialogResult.OK
@@ -343,6 +356,14 @@ Public Class 業務合約測試
                  f.關鍵字搜尋_tb.Text = "QTE"
                  f.查詢_bt.PerformClick()
                  點選(f, "合約_dgv_CellClick", f.合約_dgv, "合約編號", 約)
+                 ' The list's columns hold whole contract numbers and dates, and each stage percentage
+                 ' is drawn left of its up/down buttons.
+                 For Each 欄 In {"合約編號", "立約日期"}
+                     Assert.True(f.合約_dgv.Columns(欄).Width > TextRenderer.MeasureText(f.合約_dgv(欄, 0).Value.ToString(), f.合約_dgv.RowsDefaultCellStyle.Font).Width, 欄)
+                 Next
+                 For Each n In {f.工程款1_nud, f.工程款2_nud, f.工程款3_nud, f.工程款4_nud, f.工程款5_nud}
+                     Assert.True(數字可見(n) > 3, n.Name)
+                 Next
                  f.開新的請款單_bt.PerformClick()
                  Dim 單號 = f.請款單號_tb.Text
                  f.請款期數_cb.Text = "一"
