@@ -618,25 +618,25 @@ Partial Public Class 物料資料庫
         Me.伺服器FTP文件夾_lb.Size = New System.Drawing.Size(132, 22)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.伺服器FTP文件夾_lb)
         Me.Label38.Name = "Label38"
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         Me.Label38.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label38.Location = New System.Drawing.Point(6, 1516)
         Me.Label38.Size = New System.Drawing.Size(104, 22)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.Label38)
         Me.Label39.Name = "Label39"
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         Me.Label39.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label39.Location = New System.Drawing.Point(6, 1542)
         Me.Label39.Size = New System.Drawing.Size(104, 22)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.Label39)
         Me.Label40.Name = "Label40"
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         Me.Label40.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label40.Location = New System.Drawing.Point(6, 1568)
         Me.Label40.Size = New System.Drawing.Size(104, 22)
         Me.物料群組_物料編碼_物料圖片_控制_tp.Controls.Add(Me.Label40)
         Me.Label20.Name = "Label20"
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label20.Location = New System.Drawing.Point(6, 1594)
         Me.Label20.Size = New System.Drawing.Size(104, 22)
@@ -1558,361 +1558,361 @@ Partial Public Class 物料資料庫
         Me.規格庫編號1_cb.Size = New System.Drawing.Size(160, 23)
         Me.物料檔案說明_tp.Controls.Add(Me.規格庫編號1_cb)
         Me.Label63.Name = "Label63"
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = "A8"
         Me.Label63.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label63.Location = New System.Drawing.Point(6, 64)
         Me.Label63.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label63)
         Me.Label64.Name = "Label64"
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = "A7"
         Me.Label64.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label64.Location = New System.Drawing.Point(6, 90)
         Me.Label64.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label64)
         Me.Label65.Name = "Label65"
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = "A6"
         Me.Label65.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label65.Location = New System.Drawing.Point(6, 116)
         Me.Label65.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label65)
         Me.Label66.Name = "Label66"
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = "A5"
         Me.Label66.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label66.Location = New System.Drawing.Point(6, 142)
         Me.Label66.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label66)
         Me.Label67.Name = "Label67"
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = "A4"
         Me.Label67.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label67.Location = New System.Drawing.Point(6, 168)
         Me.Label67.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label67)
         Me.Label68.Name = "Label68"
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = "A3"
         Me.Label68.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label68.Location = New System.Drawing.Point(6, 194)
         Me.Label68.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label68)
         Me.Label69.Name = "Label69"
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = "A2"
         Me.Label69.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label69.Location = New System.Drawing.Point(6, 220)
         Me.Label69.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label69)
         Me.Label70.Name = "Label70"
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = "A1"
         Me.Label70.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label70.Location = New System.Drawing.Point(6, 246)
         Me.Label70.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label70)
         Me.Label35.Name = "Label35"
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         Me.Label35.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label35.Location = New System.Drawing.Point(6, 272)
         Me.Label35.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label35)
         Me.Label34.Name = "Label34"
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         Me.Label34.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label34.Location = New System.Drawing.Point(6, 298)
         Me.Label34.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label34)
         Me.Label81.Name = "Label81"
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = ""
         Me.Label81.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label81.Location = New System.Drawing.Point(6, 324)
         Me.Label81.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label81)
         Me.Label26.Name = "Label26"
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         Me.Label26.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label26.Location = New System.Drawing.Point(6, 350)
         Me.Label26.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label26)
         Me.Label27.Name = "Label27"
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         Me.Label27.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label27.Location = New System.Drawing.Point(6, 376)
         Me.Label27.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label27)
         Me.Label44.Name = "Label44"
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         Me.Label44.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label44.Location = New System.Drawing.Point(6, 402)
         Me.Label44.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label44)
         Me.Label43.Name = "Label43"
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         Me.Label43.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label43.Location = New System.Drawing.Point(6, 428)
         Me.Label43.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label43)
         Me.Label19.Name = "Label19"
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label19.Location = New System.Drawing.Point(6, 454)
         Me.Label19.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label19)
         Me.Label18.Name = "Label18"
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label18.Location = New System.Drawing.Point(6, 480)
         Me.Label18.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label18)
         Me.Label17.Name = "Label17"
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label17.Location = New System.Drawing.Point(6, 506)
         Me.Label17.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label17)
         Me.Label96.Name = "Label96"
-        Me.Label96.Text = "Label96"
+        Me.Label96.Text = ""
         Me.Label96.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label96.Location = New System.Drawing.Point(6, 532)
         Me.Label96.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label96)
         Me.Label95.Name = "Label95"
-        Me.Label95.Text = "Label95"
+        Me.Label95.Text = ""
         Me.Label95.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label95.Location = New System.Drawing.Point(6, 558)
         Me.Label95.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label95)
         Me.Label94.Name = "Label94"
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = ""
         Me.Label94.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label94.Location = New System.Drawing.Point(6, 584)
         Me.Label94.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label94)
         Me.Label12.Name = "Label12"
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label12.Location = New System.Drawing.Point(6, 610)
         Me.Label12.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label12)
         Me.Label93.Name = "Label93"
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         Me.Label93.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label93.Location = New System.Drawing.Point(6, 636)
         Me.Label93.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label93)
         Me.Label92.Name = "Label92"
-        Me.Label92.Text = "Label92"
+        Me.Label92.Text = ""
         Me.Label92.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label92.Location = New System.Drawing.Point(6, 662)
         Me.Label92.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label92)
         Me.Label91.Name = "Label91"
-        Me.Label91.Text = "Label91"
+        Me.Label91.Text = ""
         Me.Label91.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label91.Location = New System.Drawing.Point(6, 688)
         Me.Label91.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label91)
         Me.Label90.Name = "Label90"
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         Me.Label90.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label90.Location = New System.Drawing.Point(6, 714)
         Me.Label90.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label90)
         Me.Label89.Name = "Label89"
-        Me.Label89.Text = "Label89"
+        Me.Label89.Text = ""
         Me.Label89.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label89.Location = New System.Drawing.Point(6, 740)
         Me.Label89.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label89)
         Me.Label88.Name = "Label88"
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = ""
         Me.Label88.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label88.Location = New System.Drawing.Point(6, 766)
         Me.Label88.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label88)
         Me.Label87.Name = "Label87"
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         Me.Label87.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label87.Location = New System.Drawing.Point(6, 792)
         Me.Label87.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label87)
         Me.Label85.Name = "Label85"
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = ""
         Me.Label85.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label85.Location = New System.Drawing.Point(6, 818)
         Me.Label85.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label85)
         Me.Label37.Name = "Label37"
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         Me.Label37.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label37.Location = New System.Drawing.Point(6, 844)
         Me.Label37.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label37)
         Me.Label86.Name = "Label86"
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         Me.Label86.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label86.Location = New System.Drawing.Point(6, 870)
         Me.Label86.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label86)
         Me.Label84.Name = "Label84"
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = ""
         Me.Label84.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label84.Location = New System.Drawing.Point(6, 896)
         Me.Label84.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label84)
         Me.Label83.Name = "Label83"
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = ""
         Me.Label83.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label83.Location = New System.Drawing.Point(6, 922)
         Me.Label83.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label83)
         Me.Label82.Name = "Label82"
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         Me.Label82.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label82.Location = New System.Drawing.Point(6, 948)
         Me.Label82.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label82)
         Me.Label58.Name = "Label58"
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         Me.Label58.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label58.Location = New System.Drawing.Point(6, 974)
         Me.Label58.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label58)
         Me.Label57.Name = "Label57"
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         Me.Label57.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label57.Location = New System.Drawing.Point(6, 1000)
         Me.Label57.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label57)
         Me.Label56.Name = "Label56"
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         Me.Label56.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label56.Location = New System.Drawing.Point(6, 1026)
         Me.Label56.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label56)
         Me.Label55.Name = "Label55"
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         Me.Label55.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label55.Location = New System.Drawing.Point(6, 1052)
         Me.Label55.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label55)
         Me.Label54.Name = "Label54"
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         Me.Label54.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label54.Location = New System.Drawing.Point(6, 1078)
         Me.Label54.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label54)
         Me.Label53.Name = "Label53"
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         Me.Label53.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label53.Location = New System.Drawing.Point(6, 1104)
         Me.Label53.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label53)
         Me.Label52.Name = "Label52"
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         Me.Label52.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label52.Location = New System.Drawing.Point(6, 1130)
         Me.Label52.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label52)
         Me.Label51.Name = "Label51"
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         Me.Label51.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label51.Location = New System.Drawing.Point(6, 1156)
         Me.Label51.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label51)
         Me.Label50.Name = "Label50"
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         Me.Label50.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label50.Location = New System.Drawing.Point(6, 1182)
         Me.Label50.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label50)
         Me.Label49.Name = "Label49"
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         Me.Label49.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label49.Location = New System.Drawing.Point(6, 1208)
         Me.Label49.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label49)
         Me.Label48.Name = "Label48"
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         Me.Label48.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label48.Location = New System.Drawing.Point(6, 1234)
         Me.Label48.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label48)
         Me.Label47.Name = "Label47"
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         Me.Label47.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label47.Location = New System.Drawing.Point(6, 1260)
         Me.Label47.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label47)
         Me.Label36.Name = "Label36"
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         Me.Label36.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label36.Location = New System.Drawing.Point(6, 1286)
         Me.Label36.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label36)
         Me.Label42.Name = "Label42"
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         Me.Label42.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label42.Location = New System.Drawing.Point(6, 1312)
         Me.Label42.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label42)
         Me.Label45.Name = "Label45"
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         Me.Label45.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label45.Location = New System.Drawing.Point(6, 1338)
         Me.Label45.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label45)
         Me.Label41.Name = "Label41"
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         Me.Label41.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label41.Location = New System.Drawing.Point(6, 1364)
         Me.Label41.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label41)
         Me.Label16.Name = "Label16"
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         Me.Label16.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label16.Location = New System.Drawing.Point(6, 1390)
         Me.Label16.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label16)
         Me.Label15.Name = "Label15"
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label15.Location = New System.Drawing.Point(6, 1416)
         Me.Label15.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label15)
         Me.Label14.Name = "Label14"
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label14.Location = New System.Drawing.Point(6, 1442)
         Me.Label14.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label14)
         Me.Label11.Name = "Label11"
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label11.Location = New System.Drawing.Point(6, 1468)
         Me.Label11.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label11)
         Me.Label10.Name = "Label10"
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label10.Location = New System.Drawing.Point(6, 1494)
         Me.Label10.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label10)
         Me.Label9.Name = "Label9"
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label9.Location = New System.Drawing.Point(6, 1520)
         Me.Label9.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label9)
         Me.Label8.Name = "Label8"
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label8.Location = New System.Drawing.Point(6, 1546)
         Me.Label8.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label8)
         Me.Label7.Name = "Label7"
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label7.Location = New System.Drawing.Point(6, 1572)
         Me.Label7.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label7)
         Me.Label6.Name = "Label6"
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label6.Location = New System.Drawing.Point(6, 1598)
         Me.Label6.Size = New System.Drawing.Size(90, 22)
@@ -1924,37 +1924,37 @@ Partial Public Class 物料資料庫
         Me.說明1_ld.Size = New System.Drawing.Size(48, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.說明1_ld)
         Me.Label5.Name = "Label5"
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label5.Location = New System.Drawing.Point(6, 1650)
         Me.Label5.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label5)
         Me.Label4.Name = "Label4"
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label4.Location = New System.Drawing.Point(6, 1676)
         Me.Label4.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label4)
         Me.Label2.Name = "Label2"
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label2.Location = New System.Drawing.Point(6, 1702)
         Me.Label2.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label2)
         Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label3.Location = New System.Drawing.Point(6, 1728)
         Me.Label3.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label3)
         Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label1.Location = New System.Drawing.Point(6, 1754)
         Me.Label1.Size = New System.Drawing.Size(90, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label1)
         Me.Label13.Name = "Label13"
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label13.Location = New System.Drawing.Point(6, 1780)
         Me.Label13.Size = New System.Drawing.Size(104, 22)
@@ -1972,49 +1972,49 @@ Partial Public Class 物料資料庫
         Me.物料原則1_lb.Size = New System.Drawing.Size(76, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.物料原則1_lb)
         Me.Label33.Name = "Label33"
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         Me.Label33.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label33.Location = New System.Drawing.Point(6, 1858)
         Me.Label33.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label33)
         Me.Label32.Name = "Label32"
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         Me.Label32.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label32.Location = New System.Drawing.Point(6, 1884)
         Me.Label32.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label32)
         Me.Label31.Name = "Label31"
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         Me.Label31.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label31.Location = New System.Drawing.Point(6, 1910)
         Me.Label31.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label31)
         Me.Label30.Name = "Label30"
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         Me.Label30.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label30.Location = New System.Drawing.Point(6, 1936)
         Me.Label30.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label30)
         Me.Label29.Name = "Label29"
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         Me.Label29.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label29.Location = New System.Drawing.Point(6, 1962)
         Me.Label29.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label29)
         Me.Label21.Name = "Label21"
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label21.Location = New System.Drawing.Point(6, 1988)
         Me.Label21.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label21)
         Me.Label28.Name = "Label28"
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         Me.Label28.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label28.Location = New System.Drawing.Point(6, 2014)
         Me.Label28.Size = New System.Drawing.Size(104, 22)
         Me.物料檔案說明_tp.Controls.Add(Me.Label28)
         Me.Label22.Name = "Label22"
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label22.Location = New System.Drawing.Point(6, 2040)
         Me.Label22.Size = New System.Drawing.Size(104, 22)
@@ -2036,7 +2036,7 @@ Partial Public Class 物料資料庫
         Me.舊的表頭_lb.Size = New System.Drawing.Size(62, 22)
         Me.SYSTEM_tp.Controls.Add(Me.舊的表頭_lb)
         Me.Label71.Name = "Label71"
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = ""
         Me.Label71.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label71.Location = New System.Drawing.Point(138, 6)
         Me.Label71.Size = New System.Drawing.Size(104, 22)

@@ -57,8 +57,11 @@ Public Class 倉儲測試
             f.Show()
             ' a button's Click with the button as sender (the screen stays hidden without its main window)
             Dim 按 = Sub(b As Button) GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+            ' every control within a control, nested ones too
+            Dim 各件 As Func(Of Control, IEnumerable(Of Control)) = Nothing
+            各件 = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(x) 各件(x).Prepend(x))
             ' every tab opens: each grid starts within its tab's view, is large enough to show rows and paints,
-            ' and the screen is still open afterwards
+            ' no label reads its own control name, and the screen is still open afterwards
             Dim 各頁可見 =
                 Sub()
                     For Each 頁 As TabPage In f.TabControl1.TabPages
@@ -69,6 +72,7 @@ Public Class 倉儲測試
                                 表.DrawToBitmap(畫, New Rectangle(Point.Empty, 表.Size))
                             End Using
                         Next
+                        Assert.Empty(各件(頁).OfType(Of Label)().Where(Function(l) l.Text = l.Name).Select(Function(l) l.Name))
                     Next
                     f.TabControl1.SelectedIndex = 0
                     Assert.False(f.IsDisposed)
