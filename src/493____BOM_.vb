@@ -24,6 +24,7 @@ Partial Public Class 工程項目BOM表
 
         BOM表明細_dgv.Columns(0).FillWeight = 30
         BOM表明細_dgv.Columns(0).Visible = False
+        BOM表明細_dgv.CurrentCell = Nothing '排序格隱藏後不留在編輯中, 否則重新排序後點一下又寫回舊排序
         BOM表明細_dgv.Columns(1).FillWeight = 30
         BOM表明細_dgv.Columns(2).FillWeight = 200
         BOM表明細_dgv.Columns(3).FillWeight = 30

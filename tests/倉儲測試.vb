@@ -443,10 +443,13 @@ Public Class 倉儲測試
                 f.BOM表明細_dgv("數量", i).Value = 5 + i
             Next
             f.主項目_tb.Text = "六號工程甲"
+            ' leaving the grid ends any edit, and the first line keeps its new key B00
+            f.BOM表明細_dgv.EndEdit()
             觸發(f, "存檔_bt_Click")
             Assert.Contains("存檔完成", 攔截.全部)
             Assert.Equal("六號工程甲", 查("SELECT 項目 FROM BOM表控制 WHERE 流水號 = N'" & 流水號 & "'"))
             Assert.Equal(6.0, CDbl(查("SELECT 數量 FROM BOM表明細 WHERE 流水號 = N'" & 流水號 & "' AND 項目 = N'六號管路1'")))
+            Assert.Equal("B00", 查("SELECT 排序 FROM BOM表明細 WHERE 流水號 = N'" & 流水號 & "' AND 項目 = N'六號管路0'"))
             f.Hide()
         End Using
     End Sub
