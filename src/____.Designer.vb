@@ -205,7 +205,6 @@ Partial Class 附錄合約
         Me.NUD1.Name = "NUD1"
         Me.NUD1.Size = New System.Drawing.Size(105, 23)
         Me.NUD1.TabIndex = 1738
-        Me.NUD1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD1.ThousandsSeparator = True
         '
         'NUD2
@@ -216,7 +215,6 @@ Partial Class 附錄合約
         Me.NUD2.Name = "NUD2"
         Me.NUD2.Size = New System.Drawing.Size(105, 23)
         Me.NUD2.TabIndex = 1736
-        Me.NUD2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD2.ThousandsSeparator = True
         '
         'NUD3
@@ -227,7 +225,6 @@ Partial Class 附錄合約
         Me.NUD3.Name = "NUD3"
         Me.NUD3.Size = New System.Drawing.Size(105, 23)
         Me.NUD3.TabIndex = 1734
-        Me.NUD3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD3.ThousandsSeparator = True
         '
         '客戶名稱_lb

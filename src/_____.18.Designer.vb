@@ -1087,7 +1087,6 @@ Partial Class 合約請款單
         Me.請款金額_nud.Name = "請款金額_nud"
         Me.請款金額_nud.Size = New System.Drawing.Size(142, 23)
         Me.請款金額_nud.TabIndex = 1890
-        Me.請款金額_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.請款金額_nud.ThousandsSeparator = True
         '
         'Label45
@@ -1110,7 +1109,6 @@ Partial Class 合約請款單
         Me.請款總額_nud.Name = "請款總額_nud"
         Me.請款總額_nud.Size = New System.Drawing.Size(142, 23)
         Me.請款總額_nud.TabIndex = 1888
-        Me.請款總額_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.請款總額_nud.ThousandsSeparator = True
         '
         'Label44
@@ -1131,7 +1129,6 @@ Partial Class 合約請款單
         Me.稅金_nud.Name = "稅金_nud"
         Me.稅金_nud.Size = New System.Drawing.Size(40, 23)
         Me.稅金_nud.TabIndex = 1887
-        Me.稅金_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.稅金_nud.ThousandsSeparator = True
         Me.稅金_nud.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
@@ -1185,7 +1182,6 @@ Partial Class 合約請款單
         Me.比例_nud.Name = "比例_nud"
         Me.比例_nud.Size = New System.Drawing.Size(55, 23)
         Me.比例_nud.TabIndex = 1879
-        Me.比例_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.比例_nud.ThousandsSeparator = True
         '
         'Label38
@@ -1640,7 +1636,6 @@ Partial Class 合約請款單
         Me.金額6_und.Name = "金額6_und"
         Me.金額6_und.Size = New System.Drawing.Size(105, 23)
         Me.金額6_und.TabIndex = 1818
-        Me.金額6_und.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.金額6_und.ThousandsSeparator = True
         '
         '工程款6_nud
@@ -1662,7 +1657,6 @@ Partial Class 合約請款單
         Me.NUD2.Name = "NUD2"
         Me.NUD2.Size = New System.Drawing.Size(105, 23)
         Me.NUD2.TabIndex = 1797
-        Me.NUD2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD2.ThousandsSeparator = True
         '
         'NUD1
@@ -1673,7 +1667,6 @@ Partial Class 合約請款單
         Me.NUD1.Name = "NUD1"
         Me.NUD1.Size = New System.Drawing.Size(105, 23)
         Me.NUD1.TabIndex = 1796
-        Me.NUD1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD1.ThousandsSeparator = True
         '
         'NUD3
@@ -1683,7 +1676,6 @@ Partial Class 合約請款單
         Me.NUD3.Name = "NUD3"
         Me.NUD3.Size = New System.Drawing.Size(103, 23)
         Me.NUD3.TabIndex = 1798
-        Me.NUD3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD3.ThousandsSeparator = True
         '
         '金額5_und
@@ -1694,7 +1686,6 @@ Partial Class 合約請款單
         Me.金額5_und.Name = "金額5_und"
         Me.金額5_und.Size = New System.Drawing.Size(105, 23)
         Me.金額5_und.TabIndex = 1813
-        Me.金額5_und.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.金額5_und.ThousandsSeparator = True
         '
         '金額4_und
@@ -1705,7 +1696,6 @@ Partial Class 合約請款單
         Me.金額4_und.Name = "金額4_und"
         Me.金額4_und.Size = New System.Drawing.Size(105, 23)
         Me.金額4_und.TabIndex = 1812
-        Me.金額4_und.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.金額4_und.ThousandsSeparator = True
         '
         '金額3_und
@@ -1716,7 +1706,6 @@ Partial Class 合約請款單
         Me.金額3_und.Name = "金額3_und"
         Me.金額3_und.Size = New System.Drawing.Size(105, 23)
         Me.金額3_und.TabIndex = 1811
-        Me.金額3_und.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.金額3_und.ThousandsSeparator = True
         '
         '金額2_und
@@ -1727,7 +1716,6 @@ Partial Class 合約請款單
         Me.金額2_und.Name = "金額2_und"
         Me.金額2_und.Size = New System.Drawing.Size(105, 23)
         Me.金額2_und.TabIndex = 1810
-        Me.金額2_und.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.金額2_und.ThousandsSeparator = True
         '
         '金額1_und
@@ -1738,7 +1726,6 @@ Partial Class 合約請款單
         Me.金額1_und.Name = "金額1_und"
         Me.金額1_und.Size = New System.Drawing.Size(105, 23)
         Me.金額1_und.TabIndex = 1809
-        Me.金額1_und.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.金額1_und.ThousandsSeparator = True
         '
         '工程款5_nud
@@ -1992,7 +1979,6 @@ Partial Class 合約請款單
         Me.BNUD5.Name = "BNUD5"
         Me.BNUD5.Size = New System.Drawing.Size(105, 23)
         Me.BNUD5.TabIndex = 1870
-        Me.BNUD5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.BNUD5.ThousandsSeparator = True
         '
         'BNUD4
@@ -2004,7 +1990,6 @@ Partial Class 合約請款單
         Me.BNUD4.Name = "BNUD4"
         Me.BNUD4.Size = New System.Drawing.Size(105, 23)
         Me.BNUD4.TabIndex = 1868
-        Me.BNUD4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.BNUD4.ThousandsSeparator = True
         '
         'Label31
@@ -2039,7 +2024,6 @@ Partial Class 合約請款單
         Me.BNUD3.Name = "BNUD3"
         Me.BNUD3.Size = New System.Drawing.Size(105, 23)
         Me.BNUD3.TabIndex = 1866
-        Me.BNUD3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.BNUD3.ThousandsSeparator = True
         '
         'BNUD2
@@ -2051,7 +2035,6 @@ Partial Class 合約請款單
         Me.BNUD2.Name = "BNUD2"
         Me.BNUD2.Size = New System.Drawing.Size(105, 23)
         Me.BNUD2.TabIndex = 1864
-        Me.BNUD2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.BNUD2.ThousandsSeparator = True
         '
         'BNUD1
@@ -2063,7 +2046,6 @@ Partial Class 合約請款單
         Me.BNUD1.Name = "BNUD1"
         Me.BNUD1.Size = New System.Drawing.Size(105, 23)
         Me.BNUD1.TabIndex = 1862
-        Me.BNUD1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.BNUD1.ThousandsSeparator = True
         '
         'Label33
@@ -2086,7 +2068,6 @@ Partial Class 合約請款單
         Me.ANUD5.Name = "ANUD5"
         Me.ANUD5.Size = New System.Drawing.Size(105, 23)
         Me.ANUD5.TabIndex = 1860
-        Me.ANUD5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ANUD5.ThousandsSeparator = True
         '
         'ANUD4
@@ -2098,7 +2079,6 @@ Partial Class 合約請款單
         Me.ANUD4.Name = "ANUD4"
         Me.ANUD4.Size = New System.Drawing.Size(105, 23)
         Me.ANUD4.TabIndex = 1858
-        Me.ANUD4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ANUD4.ThousandsSeparator = True
         '
         'Label29
@@ -2132,7 +2112,6 @@ Partial Class 合約請款單
         Me.ANUD3.Name = "ANUD3"
         Me.ANUD3.Size = New System.Drawing.Size(105, 23)
         Me.ANUD3.TabIndex = 1856
-        Me.ANUD3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ANUD3.ThousandsSeparator = True
         '
         'ANUD2
@@ -2144,7 +2123,6 @@ Partial Class 合約請款單
         Me.ANUD2.Name = "ANUD2"
         Me.ANUD2.Size = New System.Drawing.Size(105, 23)
         Me.ANUD2.TabIndex = 1854
-        Me.ANUD2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ANUD2.ThousandsSeparator = True
         '
         'ANUD1
@@ -2156,7 +2134,6 @@ Partial Class 合約請款單
         Me.ANUD1.Name = "ANUD1"
         Me.ANUD1.Size = New System.Drawing.Size(105, 23)
         Me.ANUD1.TabIndex = 1852
-        Me.ANUD1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ANUD1.ThousandsSeparator = True
         '
         'Label26
@@ -2328,7 +2305,6 @@ Partial Class 合約請款單
         Me.NUD6.Name = "NUD6"
         Me.NUD6.Size = New System.Drawing.Size(106, 23)
         Me.NUD6.TabIndex = 1832
-        Me.NUD6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD6.ThousandsSeparator = True
         '
         'NUD5
@@ -2340,7 +2316,6 @@ Partial Class 合約請款單
         Me.NUD5.Name = "NUD5"
         Me.NUD5.Size = New System.Drawing.Size(106, 23)
         Me.NUD5.TabIndex = 1830
-        Me.NUD5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD5.ThousandsSeparator = True
         '
         'NUD4
@@ -2352,7 +2327,6 @@ Partial Class 合約請款單
         Me.NUD4.Name = "NUD4"
         Me.NUD4.Size = New System.Drawing.Size(106, 23)
         Me.NUD4.TabIndex = 1828
-        Me.NUD4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD4.ThousandsSeparator = True
         '
         'Label6

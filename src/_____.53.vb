@@ -381,7 +381,8 @@ Partial Public Class 合約請款單
         甲方條件下拉清單讀取()
 
         ' This runs after the dropdown is filled, and it reads the dropdown and term texts as they
-        ' stand when the form loads.
+        ' stand when the form loads, and the keyword box, which is empty then.
+        PA = 關鍵字搜尋_tb.Text
         Set_合約清單()
 
         合約報價單_Siz() '清單寬度

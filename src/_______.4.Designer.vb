@@ -229,7 +229,6 @@ Partial Class 合約驗收控制表
         Me.合約工期_nud.Name = "合約工期_nud"
         Me.合約工期_nud.Size = New System.Drawing.Size(65, 23)
         Me.合約工期_nud.TabIndex = 1766
-        Me.合約工期_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.合約工期_nud.ThousandsSeparator = True
         '
         'Label4
@@ -265,7 +264,6 @@ Partial Class 合約驗收控制表
         Me.日期差異_nud.Name = "日期差異_nud"
         Me.日期差異_nud.Size = New System.Drawing.Size(65, 23)
         Me.日期差異_nud.TabIndex = 1762
-        Me.日期差異_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.日期差異_nud.ThousandsSeparator = True
         '
         'Label1
@@ -445,7 +443,6 @@ Partial Class 合約驗收控制表
         Me.工程天數_nud.Name = "工程天數_nud"
         Me.工程天數_nud.Size = New System.Drawing.Size(87, 23)
         Me.工程天數_nud.TabIndex = 1764
-        Me.工程天數_nud.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.工程天數_nud.ThousandsSeparator = True
         '
         '合約驗收控制表

@@ -104,6 +104,10 @@ Public Class 合約控制測試
         Using 攔截 As New 訊息攔截() With {.回答 = DialogResult.OK}
             系統分區控制 = True
             Dim f = 畫面.合約驗收控制表
+            ' The main window is shown here so that the day counts can be read off the screen; those
+            ' cut off by their buttons are checked once it is hidden again.
+            Dim 看不全 As New List(Of String)
+            畫面.TORRIDOR_ERP_SYS.Show()
             f.Show()
             f.合約編號1_cb.SelectedItem = "PGB"
             Assert.Equal(2, f.驗收單_dgv.Rows.Count)
@@ -111,6 +115,7 @@ Public Class 合約控制測試
             Assert.Contains("請先選擇要完成驗收的合約", 攔截.全部)
             For Each 序 In {"1", "2"}
                 呼叫(f, "驗收單_dgv_CellClick", f.驗收單_dgv, New DataGridViewCellEventArgs(0, 列(f.驗收單_dgv, "合約編號", "PGS-PGB 261101-" & 序)))
+                看不全.AddRange({f.合約工期_nud, f.工程天數_nud, f.日期差異_nud}.Where(Function(n) Not 業務合約測試.數字可見(n)).Select(Function(n) n.Name))
                 f.保固_cb.Text = "12"
                 f.驗收完成_dtp.Value = New Date(2026, 12, 10)
                 f.備註_tb.Text = "驗收備註" & 序
@@ -126,7 +131,9 @@ Public Class 合約控制測試
             Assert.True(f.驗收單_dgv.Columns.OfType(Of DataGridViewComboBoxColumn)().Single().Visible)
             Assert.Equal({"工地驗收備註", "工程主管", "簽回檔圖庫"}, f.驗收單_dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not c.Visible).Select(Function(c) c.Name))
             f.Close()
+            畫面.TORRIDOR_ERP_SYS.Hide()
             Application.DoEvents()
+            Assert.Empty(看不全)
         End Using
         Assert.Equal("True", 讀欄("PGS-PGB 261101-2", "驗收結果"))
         Assert.Equal("2026/12/10", 讀欄("PGS-PGB 261101-1", "驗收完成日期"))

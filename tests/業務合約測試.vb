@@ -238,17 +238,19 @@ Public Class 業務合約測試
             Return Enumerable.Range(0, r.Width).All(Function(x) 螢幕.GetPixel(x, r.Height \ 2) = 自身.GetPixel(x, r.Height \ 2))
         End Using
     End Function
-    ' Pixel columns with dark (text) pixels that the screen shows in a NumericUpDown left of its buttons.
-    Private Shared Function 數字可見(n As NumericUpDown) As Integer
+    ' Whether the screen shows a NumericUpDown's whole text left of its buttons: it has dark (text)
+    ' pixels there, and they end before the buttons, not cut off by them.
+    Friend Shared Function 數字可見(n As NumericUpDown) As Boolean
         For i = 1 To 3
             Application.DoEvents()
             Threading.Thread.Sleep(100)
         Next
         Dim 鈕 = n.Controls.Cast(Of Control).First(Function(c) TypeOf c IsNot TextBox)
-        Dim r = n.RectangleToScreen(New Rectangle(0, 0, 鈕.Left, n.ClientSize.Height))
+        Dim r = n.RectangleToScreen(New Rectangle(2, 2, 鈕.Left - 4, n.ClientSize.Height - 4))
         Using 螢幕 As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(螢幕)
             g.CopyFromScreen(r.Location, Point.Empty, r.Size)
-            Return Enumerable.Range(0, r.Width).Count(Function(x) Enumerable.Range(0, r.Height).Any(Function(y) 螢幕.GetPixel(x, y).GetBrightness() < 0.3))
+            Dim 字 = Enumerable.Range(0, r.Width).Where(Function(x) Enumerable.Range(0, r.Height).Any(Function(y) 螢幕.GetPixel(x, y).GetBrightness() < 0.7)).ToList()
+            Return 字.Count > 0 AndAlso 字.Last() < r.Width - 2
         End Using
     End Function
     ' 合約改版_bt opens the copy panel; 改版_ch or 新建_ch picks the case, 複製轉移_bt copies to a new serial.
@@ -341,6 +343,7 @@ Public Class 業務合約測試
                                f.NUD2.Value = 5000
                                f.其他內容_tb.Text = "追加照明"
                                f.存檔_bt.PerformClick()
+                               Assert.All({f.NUD1, f.NUD2, f.NUD3}, Sub(n) Assert.True(數字可見(n), n.Name))
                                Assert.Equal(105000.0, CDbl(讀("SELECT 總金額 FROM 附錄合約 WHERE 附錄編號 = N'" & 附錄號 & "'").Rows(0)(0)))
                                f.NUD2.Value = -2000
                                f.存檔_bt.PerformClick()
@@ -360,6 +363,8 @@ Public Class 業務合約測試
     <Fact>
     Public Sub 請款單第一期新增存檔列印()
         執行(Sub(攔截)
+                 開報價單("QTF", "78", "TORRIDOR")
+                 畫面.合約報價單.存檔_tb.PerformClick()
                  建立報價("QTE", "77", "TORRIDOR")
                  Const 約 = "TORRIDOR-QTE 261215-77"
                  ' A stage line of period 1; chosen again from the list, the contract keeps its
@@ -369,22 +374,27 @@ Public Class 業務合約測試
                  點選(q, "合約_dgv_CellClick", q.合約_dgv, "合約編號", 約)
                  Assert.Equal("TORRIDOR", q.合約編號_cb.Text)
                  Assert.Equal(1, q.第1期_dgv.Rows.Count)
+                 ' A search left in 合約報價單 does not filter the list 合約請款單 opens with.
+                 q.關鍵字搜尋_tb.Text = "QTE"
+                 q.查詢_bt.PerformClick()
                  開選單(Function(m) m.合約請款單_tsm)
                  Dim f = 畫面.合約請款單
+                 Assert.Contains("TORRIDOR-QTF 261215-78", f.合約_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("合約編號").Value)))
                  f.關鍵字搜尋_tb.Text = "QTE"
                  f.查詢_bt.PerformClick()
                  點選(f, "合約_dgv_CellClick", f.合約_dgv, "合約編號", 約)
-                 ' The list's columns hold whole contract numbers and dates, and each stage percentage
-                 ' is drawn left of its up/down buttons.
+                 ' The list's columns hold whole contract numbers and dates.
                  For Each 欄 In {"合約編號", "立約日期"}
                      Assert.True(f.合約_dgv.Columns(欄).Width > TextRenderer.MeasureText(f.合約_dgv(欄, 0).Value.ToString(), f.合約_dgv.RowsDefaultCellStyle.Font).Width, 欄)
-                 Next
-                 For Each n In {f.工程款1_nud, f.工程款2_nud, f.工程款3_nud, f.工程款4_nud, f.工程款5_nud}
-                     Assert.True(數字可見(n) > 3, n.Name)
                  Next
                  f.開新的請款單_bt.PerformClick()
                  Dim 單號 = f.請款單號_tb.Text
                  f.請款期數_cb.Text = "一"
+                 ' Every amount and percentage is drawn whole left of its up/down buttons (the stages'
+                 ' total 工程款6_nud is narrower than its 100).
+                 For Each n In 全部控件(f).OfType(Of NumericUpDown)().Where(Function(x) x.Visible AndAlso x IsNot f.工程款6_nud)
+                     Assert.True(數字可見(n), n.Name)
+                 Next
                  f.付款期限_cb.Text = "7 DAY (天)"
                  f.存檔_bt.PerformClick()
                  Dim 列 = 讀("SELECT 期數, 比例, 請款金額 FROM 請款單 WHERE 請款編號 = N'" & 單號 & "' AND 合約編號 = N'" & 約 & "'")
