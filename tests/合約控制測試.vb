@@ -105,7 +105,7 @@ Public Class 合約控制測試
             系統分區控制 = True
             Dim f = 畫面.合約驗收控制表
             ' The main window is shown here so that the day counts can be read off the screen; those
-            ' cut off by their buttons are checked once it is hidden again.
+            ' cut off by their buttons are checked once it is gone again.
             Dim 看不全 As New List(Of String)
             畫面.TORRIDOR_ERP_SYS.Show()
             f.Show()
@@ -131,7 +131,8 @@ Public Class 合約控制測試
             Assert.True(f.驗收單_dgv.Columns.OfType(Of DataGridViewComboBoxColumn)().Single().Visible)
             Assert.Equal({"工地驗收備註", "工程主管", "簽回檔圖庫"}, f.驗收單_dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not c.Visible).Select(Function(c) c.Name))
             f.Close()
-            畫面.TORRIDOR_ERP_SYS.Hide()
+            ' the shown main window goes now; Mono's finalizers at exit would fail on it
+            畫面.TORRIDOR_ERP_SYS.Dispose()
             Application.DoEvents()
             Assert.Empty(看不全)
         End Using
