@@ -75,6 +75,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月5_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月5_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月5_dgv.Columns(9).ReadOnly = True
+        月5_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         ''//////////////////////////////////////////////////////////////////////////////////
 
@@ -208,6 +209,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月6_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月6_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月6_dgv.Columns(9).ReadOnly = True
+        月6_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         ''//////////////////////////////////////////////////////////////////////////////////
 
@@ -331,6 +333,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月7_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月7_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月7_dgv.Columns(9).ReadOnly = True
+        月7_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         ''//////////////////////////////////////////////////////////////////////////////////
 

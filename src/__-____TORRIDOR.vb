@@ -85,6 +85,7 @@ Partial Public Class 財務_決算表_TORRIDOR
             .Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns(9).ReadOnly = True
+            .PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         End With
 
         結存11_tb.Text = 0
@@ -219,6 +220,7 @@ Partial Public Class 財務_決算表_TORRIDOR
             .Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns(9).ReadOnly = True
+            .PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         End With
 
         結存12_tb.Text = 0

@@ -82,6 +82,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月8_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月8_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月8_dgv.Columns(9).ReadOnly = True
+        月8_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         結存8_tb.Text = "0"
         月結8_tb.Text = "0"
         支出8_tb.Text = "0"
@@ -201,6 +202,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月9_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月9_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月9_dgv.Columns(9).ReadOnly = True
+        月9_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         結存9_tb.Text = "0"
         月結9_tb.Text = "0"
         支出9_tb.Text = "0"
@@ -304,6 +306,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月10_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月10_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月10_dgv.Columns(9).ReadOnly = True
+        月10_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         結存10_tb.Text = "0"
         月結10_tb.Text = "0"
         支出10_tb.Text = "0"

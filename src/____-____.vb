@@ -293,6 +293,7 @@ Partial Public Class 附錄合約
                 合約_dgv.Columns("Project").Visible = True
             End If
         End If
+        合約_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
 
 

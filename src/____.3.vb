@@ -70,6 +70,7 @@ Partial Public Class 附錄合約
                 合約_dgv.Columns("Project").Visible = False
             End If
         End If
+        合約_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
 
 
@@ -98,6 +99,7 @@ Partial Public Class 附錄合約
         合約附錄_dgv.Columns(5).Visible = False
         合約附錄_dgv.Columns(6).Visible = False
         合約附錄_dgv.Columns(7).FillWeight = 70
+        合約附錄_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
 
     End Sub

@@ -91,6 +91,7 @@ Partial Public Class 合約請款單
         合約附錄_dgv.Columns(5).Visible = False '隱藏
         合約附錄_dgv.Columns(6).Visible = False '隱藏 
         合約附錄_dgv.Columns(7).FillWeight = 70
+        合約附錄_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
     End Sub
     ''' <summary>

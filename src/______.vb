@@ -271,6 +271,7 @@ Public Class 合約執行進度
         合約清單_dgv.Columns("SOP6/驗收").FillWeight = 20
         合約清單_dgv.Columns("SOP7/保固").FillWeight = 20
         合約清單_dgv.Columns("SOP8/結案").FillWeight = 20
+        合約清單_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         ' These casts need the query to return the eight SOP columns with a type the grid shows as
         ' image columns. Any other column type throws here.

@@ -118,6 +118,7 @@ Public Class 合約結案控制表
             合約控制表_dgv.Columns(I).Visible = False
         Next
         合約控制表_dgv.Columns("客戶名稱").Visible = False
+        合約控制表_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         ' Blank 追加減 and 已請款 are set to 0 first so the sums below get numbers. 結算金額 = 工程總價 + 追加減,
         ' and 剩餘款 = 結算金額 − 已請款, floored at 0. Example: 1,000,000 + 50,000 − 1,100,000 = −50,000,
         ' shown as 0.

@@ -82,6 +82,7 @@ Public Class 合約驗收控制表
             驗收單_dgv.Columns("工地驗收備註").FillWeight = 200
             驗收單_dgv.Columns("驗收備註").Visible = False
         End If
+        驗收單_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     Private Sub Set_清單_dgv_下拉式清單1()
         Dim dc1 As New DataGridViewComboBoxColumn With {.FillWeight = 100, .DataPropertyName = "工程主管"}

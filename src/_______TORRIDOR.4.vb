@@ -37,6 +37,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         主表_dgv.Columns(6).ReadOnly = True
         主表_dgv.Columns(7).ReadOnly = True
         主表_dgv.Columns(8).ReadOnly = True
+        主表_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         總資本_tb.Text = "0"
         總收入_tb.Text = "0"
@@ -236,6 +237,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月1_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
 
         月1_dgv.Columns(9).ReadOnly = True
+        月1_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         資本1_tb.Text = "0"
         收入1_tb.Text = "0"
         支出1_tb.Text = "0"

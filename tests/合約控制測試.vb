@@ -73,6 +73,7 @@ Public Class 合約控制測試
             Application.DoEvents()
             f.甲方_cb.SelectedItem = "PGA"
             Assert.Equal(2, f.合約清單_dgv.Rows.Count)
+            Assert.True(看得全(f.合約清單_dgv, 表頭(134)) AndAlso 看得全(f.合約清單_dgv, 表頭(116)))
             Dim i = 列(f.合約清單_dgv, 表頭(134), "PGS-PGA 261201-1")
             Assert.True(i >= 0)
             呼叫(f, "合約清單_dgv_CellClick", f.合約清單_dgv, New DataGridViewCellEventArgs(0, i))
@@ -105,12 +106,14 @@ Public Class 合約控制測試
             系統分區控制 = True
             Dim f = 畫面.合約驗收控制表
             ' The main window is shown here so that the day counts can be read off the screen; those
-            ' cut off by their buttons are checked once it is gone again.
+            ' cut off by their buttons, and a contract number cut off in the list, are checked once it
+            ' is gone again.
             Dim 看不全 As New List(Of String)
             畫面.TORRIDOR_ERP_SYS.Show()
             f.Show()
             f.合約編號1_cb.SelectedItem = "PGB"
             Assert.Equal(2, f.驗收單_dgv.Rows.Count)
+            If Not 看得全(f.驗收單_dgv, "合約編號") Then 看不全.Add("合約編號")
             按(f, f.驗收完成_bt)
             Assert.Contains("請先選擇要完成驗收的合約", 攔截.全部)
             For Each 序 In {"1", "2"}
@@ -159,6 +162,7 @@ Public Class 合約控制測試
             Assert.Equal(2, f.合約控制表_dgv.Rows.Count)
             Dim i = 列(f.合約控制表_dgv, "合約編號", "PGS-PGC 261001-1")
             Assert.Equal("2027/10/20", f.合約控制表_dgv("保固到期日", i).Value.ToString)
+            Assert.True({"合約編號", "立約日期", "保固到期日"}.All(Function(欄) 看得全(f.合約控制表_dgv, 欄, i)))
             呼叫(f, "合約控制表_dgv_CellClick", f.合約控制表_dgv, New DataGridViewCellEventArgs(0, i))
             f.備註_tb.Text = "保固款已請"
             按(f, f.備註存檔_bt)

@@ -338,6 +338,11 @@ Public Class 業務合約測試
                                f.查詢_bt.PerformClick()
                                點選(f, "合約_dgv_CellClick", f.合約_dgv, 表頭(134), 約)
                                Assert.Equal(100000D, f.NUD3.Value)
+                               ' Contract numbers and, with the list widened, project names show whole.
+                               Assert.True(看得全(f.合約_dgv, 表頭(134)))
+                               f.縮放2_bt.PerformClick()
+                               Assert.True(看得全(f.合約_dgv, "工程"))
+                               f.縮放2_bt.PerformClick()
                                f.新增資料_bt.PerformClick()
                                附錄號 = f.附錄編號_tb.Text
                                f.NUD2.Value = 5000
@@ -351,6 +356,7 @@ Public Class 業務合約測試
                                Assert.Equal(1, 列.Rows.Count)
                                Assert.Equal(98000.0, CDbl(列.Rows(0)("總金額")))
                                Assert.Equal(1, f.合約附錄_dgv.Rows.Count)
+                               Assert.True(看得全(f.合約附錄_dgv, 1))
                                Assert.Equal("停用", f.合約附錄_dgv.Columns(7).HeaderText)
                                f.列印_bt.PerformClick()
                                Assert.Contains("追加照明", 新檔內容(開始))
@@ -382,11 +388,13 @@ Public Class 業務合約測試
                  Assert.Contains("TORRIDOR-QTF 261215-78", f.合約_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("合約編號").Value)))
                  f.關鍵字搜尋_tb.Text = "QTE"
                  f.查詢_bt.PerformClick()
+                 讀("INSERT INTO 附錄合約 (附錄編號, 合約編號, 立約日期, 原金額, 追加減, 總金額, 停用) VALUES ('HP000000077', N'" & 約 & "', '2026/12/16', 742, 10, 752, 0)")
                  點選(f, "合約_dgv_CellClick", f.合約_dgv, "合約編號", 約)
-                 ' The list's columns hold whole contract numbers and dates.
+                 ' The lists' columns hold whole contract numbers, dates and addendum numbers.
                  For Each 欄 In {"合約編號", "立約日期"}
-                     Assert.True(f.合約_dgv.Columns(欄).Width > TextRenderer.MeasureText(f.合約_dgv(欄, 0).Value.ToString(), f.合約_dgv.RowsDefaultCellStyle.Font).Width, 欄)
+                     Assert.True(看得全(f.合約_dgv, 欄), 欄)
                  Next
+                 Assert.True(看得全(f.合約附錄_dgv, 1))
                  f.開新的請款單_bt.PerformClick()
                  Dim 單號 = f.請款單號_tb.Text
                  f.請款期數_cb.Text = "一"
