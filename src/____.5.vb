@@ -25,6 +25,7 @@ Public Class 加班核准
         月清單_DGV.Columns(9).FillWeight = 80
         月清單_DGV.Columns(10).FillWeight = 90
         月清單_DGV.Columns(11).FillWeight = 60
+        月清單_DGV.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         '色彩背景
         For i As Integer = 0 To 月清單_DGV.Rows.Count - 1
             If 月清單_DGV.Rows(i).Cells("星期").Value.ToString = "星期六" Then

@@ -171,6 +171,7 @@ Partial Public Class 合約請款單
         請款單_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         請款單_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         請款單_dgv.Columns(8).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        請款單_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     ''' <summary>
     ''' All five period grids use the same query call. Each fills its own DataSet, so reloading one
@@ -206,6 +207,7 @@ Partial Public Class 合約請款單
         第1期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第1期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第1期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第1期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
     End Sub
     ''' <summary>
@@ -239,6 +241,7 @@ Partial Public Class 合約請款單
         第2期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第2期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第2期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第2期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
     End Sub
     ''' <summary>
@@ -272,6 +275,7 @@ Partial Public Class 合約請款單
         第3期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第3期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第3期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第3期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
     End Sub
     ''' <summary>
@@ -305,6 +309,7 @@ Partial Public Class 合約請款單
         第4期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第4期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第4期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第4期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     ''' <summary>
     ''' This binds ds11 to the period 5 grid with the same column layout as the other periods.
@@ -335,6 +340,7 @@ Partial Public Class 合約請款單
         第5期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第5期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第5期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第5期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     ''' <summary>
     ''' The reader is read to the end before conn is closed. Each row is added as it comes, so a

@@ -65,6 +65,7 @@ Public Class 人事請假核准
         明細_DGV.Columns(15).FillWeight = 70
         明細_DGV.Columns(16).FillWeight = 262
         明細_DGV.Columns(17).Visible = False
+        明細_DGV.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
 
         Dim day1 As Integer

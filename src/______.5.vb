@@ -29,6 +29,7 @@ Public Class 加班申請資料
         月清單_DGV.Columns(9).FillWeight = 70
         月清單_DGV.Columns(10).FillWeight = 80
         月清單_DGV.Columns(11).FillWeight = 50
+        月清單_DGV.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         ' The FillWeight lines above address columns by position, so the query must return at
         ' least 12 columns in this order.

@@ -162,7 +162,7 @@ Public Class 合約控制測試
             Assert.Equal(2, f.合約控制表_dgv.Rows.Count)
             Dim i = 列(f.合約控制表_dgv, "合約編號", "PGS-PGC 261001-1")
             Assert.Equal("2027/10/20", f.合約控制表_dgv("保固到期日", i).Value.ToString)
-            Assert.True({"合約編號", "立約日期", "保固到期日"}.All(Function(欄) 看得全(f.合約控制表_dgv, 欄, i)))
+            Assert.True({"合約編號", "立約日期", "保固到期日"}.All(Function(欄) 看得全(f.合約控制表_dgv, 欄)))
             呼叫(f, "合約控制表_dgv_CellClick", f.合約控制表_dgv, New DataGridViewCellEventArgs(0, i))
             f.備註_tb.Text = "保固款已請"
             按(f, f.備註存檔_bt)

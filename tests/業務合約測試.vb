@@ -389,12 +389,13 @@ Public Class 業務合約測試
                  f.關鍵字搜尋_tb.Text = "QTE"
                  f.查詢_bt.PerformClick()
                  讀("INSERT INTO 附錄合約 (附錄編號, 合約編號, 立約日期, 原金額, 追加減, 總金額, 停用) VALUES ('HP000000077', N'" & 約 & "', '2026/12/16', 742, 10, 752, 0)")
+                 讀("UPDATE 合約明細 SET 內容 = N'訂金 Down payment for lighting fixtures' WHERE 合約編號 = N'" & 約 & "' AND 期數 = '1'")
                  點選(f, "合約_dgv_CellClick", f.合約_dgv, "合約編號", 約)
-                 ' The lists' columns hold whole contract numbers, dates and addendum numbers.
+                 ' The lists' columns hold whole contract numbers, dates, addendum numbers and stage lines.
                  For Each 欄 In {"合約編號", "立約日期"}
                      Assert.True(看得全(f.合約_dgv, 欄), 欄)
                  Next
-                 Assert.True(看得全(f.合約附錄_dgv, 1))
+                 Assert.True(看得全(f.合約附錄_dgv, 1) AndAlso 看得全(f.第1期_dgv, "內容"))
                  f.開新的請款單_bt.PerformClick()
                  Dim 單號 = f.請款單號_tb.Text
                  f.請款期數_cb.Text = "一"
@@ -405,6 +406,7 @@ Public Class 業務合約測試
                  Next
                  f.付款期限_cb.Text = "7 DAY (天)"
                  f.存檔_bt.PerformClick()
+                 Assert.True(看得全(f.請款單_dgv, "付款期限"))
                  Dim 列 = 讀("SELECT 期數, 比例, 請款金額 FROM 請款單 WHERE 請款編號 = N'" & 單號 & "' AND 合約編號 = N'" & 約 & "'")
                  Assert.Equal(1, 列.Rows.Count)
                  Assert.Equal(30.0, CDbl(列.Rows(0)("比例")))

@@ -69,9 +69,8 @@ Public Module 測試工具
         Return 結果
     End Function
 
-    ''' <summary>Whether column 欄 of 格 is wider than the value it shows in row 列, drawn in that cell's font.</summary>
-    Public Function 看得全(格 As DataGridView, 欄 As Object, Optional 列 As Integer = 0) As Boolean
-        Dim 格子 = 格(欄, 列)
-        Return 格.Columns(欄).Width > TextRenderer.MeasureText(格子.FormattedValue.ToString(), 格子.InheritedStyle.Font).Width
+    ''' <summary>Whether column 欄 of 格 is wider than the value it shows in each row, drawn in that cell's font.</summary>
+    Public Function 看得全(格 As DataGridView, 欄 As Object) As Boolean
+        Return 格.Rows.Cast(Of DataGridViewRow)().All(Function(r) 格.Columns(欄).Width > TextRenderer.MeasureText(r.Cells(欄).FormattedValue.ToString(), r.Cells(欄).InheritedStyle.Font).Width)
     End Function
 End Module

@@ -207,7 +207,7 @@ Public Class 財務測試
         Dim 表 = 畫面.財務_決算表_TORRIDOR
         ' The amounts of each month's list show whole.
         Dim 月表 = Enumerable.Range(1, 12).Select(Function(m) CType(表.Controls.Find("月" & m & "_dgv", True)(0), DataGridView))
-        決算表(表, "", "T9G", Sub() Assert.All(月表, Sub(格) Assert.All(Enumerable.Range(0, 格.Rows.Count), Sub(i) Assert.True(看得全(格, "金額", i), 格.Name & " " & i))))
+        決算表(表, "", "T9G", Sub() Assert.All(月表, Sub(格) Assert.True(看得全(格, "金額"), 格.Name)))
     End Sub
 
     <Fact>
