@@ -37,7 +37,7 @@ Public Class 合約驗收控制表
         驗收單_dgv.DataSource = ds2.Tables(0)
         conn.Close()
 
-        驗收單_dgv.Columns(0).FillWeight = 120
+        驗收單_dgv.Columns(0).FillWeight = 150 'Mono 的替代字型較寬，合約編號需要約 170 像素
         驗收單_dgv.Columns(1).FillWeight = 350
         驗收單_dgv.Columns(2).FillWeight = 50
         驗收單_dgv.Columns(3).FillWeight = 100
