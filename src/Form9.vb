@@ -48,6 +48,7 @@ Partial Public Class 合約報價單
             合約_dgv.Columns("審核通過").Visible = False
             合約_dgv.Columns("停止").Visible = False
         End If
+        合約_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     Private Sub Set_合約試算控制表_查詢()
         Dim ds As New DataSet
@@ -447,6 +448,7 @@ Partial Public Class 合約報價單
         第1期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第1期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第1期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第1期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     ''' <summary>
     ''' This method makes the same SQL_合約明細讀取 call as the other three period grids. Nothing in this
@@ -482,6 +484,7 @@ Partial Public Class 合約報價單
         第2期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第2期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第2期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第2期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     Private Sub Set_合約明細3()
         第3期_dgv.DataSource = Nothing
@@ -512,6 +515,7 @@ Partial Public Class 合約報價單
         第3期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第3期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第3期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第3期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
     Private Sub Set_合約明細4()
         第4期_dgv.DataSource = Nothing
@@ -544,5 +548,6 @@ Partial Public Class 合約報價單
         第4期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         第4期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第4期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第4期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
     End Sub
 End Class

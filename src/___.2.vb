@@ -74,6 +74,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月2_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月2_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月2_dgv.Columns(9).ReadOnly = True
+        月2_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         資本2_tb.Text = "0"
         收入2_tb.Text = "0"
@@ -195,6 +196,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月3_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月3_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月3_dgv.Columns(9).ReadOnly = True
+        月3_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         資本3_tb.Text = "0"
         收入3_tb.Text = "0"
@@ -300,6 +302,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月4_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月4_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月4_dgv.Columns(9).ReadOnly = True
+        月4_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         資本4_tb.Text = "0"
         收入4_tb.Text = "0"

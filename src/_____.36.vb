@@ -31,6 +31,7 @@ Partial Public Class 合約報價單
         第5期_dgv.Columns(5).DefaultCellStyle.Format() = "#,##0"
         第5期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         第5期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        第5期_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
     End Sub
     Private Sub 係數表下拉清單1()
@@ -307,6 +308,7 @@ Partial Public Class 合約報價單
         ' The form is attached to the main window before it is maximized inside it.
         MdiParent = TORRIDOR_ERP_SYS
         WindowState = FormWindowState.Maximized
+        先建視窗(第2期_dgv, 第3期_dgv, 第4期_dgv, 第5期_dgv)
         Me.AutoScroll = True
         介面 = "H401"
         語言轉換讀取()

@@ -363,6 +363,7 @@ Partial Public Class 合約請款單
         ' than on the desktop.
         Me.MdiParent = TORRIDOR_ERP_SYS
         Me.WindowState = FormWindowState.Maximized
+        先建視窗(第2期_dgv, 第3期_dgv, 第4期_dgv, 第5期_dgv)
         ' The default instalment percentages add up to 100: 30 + 40 + 20 + 5 + 5.
         Me.AutoScroll = True
         工程款1_nud.Value = 30

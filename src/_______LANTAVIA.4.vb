@@ -286,6 +286,7 @@ Partial Public Class 財務_決算表_LANTAVIA
 
         '以下是欄位不能更動
         月1_dgv.Columns(9).ReadOnly = True
+        月1_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         資本1_tb.Text = "0"
         收入1_tb.Text = "0"

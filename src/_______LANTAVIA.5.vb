@@ -57,6 +57,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月5_dgv.Columns.Item(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月5_dgv.Columns.Item(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月5_dgv.Columns.Item(9).ReadOnly = True
+        月5_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         資本5_tb.Text = "0" '匯整
         收入5_tb.Text = "0"
@@ -164,6 +165,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月6_dgv.Columns.Item(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月6_dgv.Columns.Item(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月6_dgv.Columns.Item(9).ReadOnly = True
+        月6_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         資本6_tb.Text = "0" '匯整
         收入6_tb.Text = "0"
@@ -260,6 +262,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月7_dgv.Columns.Item(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月7_dgv.Columns.Item(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月7_dgv.Columns.Item(9).ReadOnly = True
+        月7_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         結存7_tb.Text = "0" '匯整
         月結7_tb.Text = "0"

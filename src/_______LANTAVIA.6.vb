@@ -59,6 +59,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月8_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight '內容向右對齊
         月8_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight '第一欄標題向右對齊
         月8_dgv.Columns(9).ReadOnly = 1
+        月8_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         結存8_tb.Text = "0"
         月結8_tb.Text = "0"
@@ -159,6 +160,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月9_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight '內容向右對齊
         月9_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight '第一欄標題向右對齊
         月9_dgv.Columns(9).ReadOnly = 1
+        月9_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         結存9_tb.Text = "0"
         月結9_tb.Text = "0"
@@ -243,6 +245,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月10_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight '內容向右對齊
         月10_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight '第一欄標題向右對齊
         月10_dgv.Columns(9).ReadOnly = 1
+        月10_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
 
         結存10_tb.Text = "0"
         月結10_tb.Text = "0"

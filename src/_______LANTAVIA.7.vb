@@ -64,6 +64,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月11_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月11_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月11_dgv.Columns(9).ReadOnly = True
+        月11_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         結存11_tb.Text = "0"
         月結11_tb.Text = "0"
         支出11_tb.Text = "0"
@@ -206,6 +207,7 @@ Partial Public Class 財務_決算表_LANTAVIA
         月12_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         月12_dgv.Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
         月12_dgv.Columns(9).ReadOnly = True
+        月12_dgv.PerformLayout() 'Mono 隱藏欄後重新分配 Fill 寬度
         結存12_tb.Text = "0"
         月結12_tb.Text = "0"
         支出12_tb.Text = "0"

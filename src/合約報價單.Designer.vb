@@ -576,6 +576,7 @@ Partial Class 合約報價單
         Me.縮放2_bt.Size = New System.Drawing.Size(110, 28)
         Me.合約_dgv.Name = "合約_dgv"
         Me.合約_dgv.Size = New System.Drawing.Size(560, 220)
+        Me.合約_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.總表範例_bt.Name = "總表範例_bt"
         Me.總表範例_bt.Text = "總表範例"
         Me.總表範例_bt.Size = New System.Drawing.Size(110, 28)
@@ -1060,22 +1061,27 @@ Partial Class 合約報價單
         Me.TabControl2.Size = New System.Drawing.Size(560, 260)
         Me.第1期_dgv.Name = "第1期_dgv"
         Me.第1期_dgv.Size = New System.Drawing.Size(560, 220)
+        Me.第1期_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.第1期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabPage5.Controls.Add(Me.第1期_dgv)
         Me.第2期_dgv.Name = "第2期_dgv"
         Me.第2期_dgv.Size = New System.Drawing.Size(560, 220)
+        Me.第2期_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.第2期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabPage6.Controls.Add(Me.第2期_dgv)
         Me.第3期_dgv.Name = "第3期_dgv"
         Me.第3期_dgv.Size = New System.Drawing.Size(560, 220)
+        Me.第3期_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.第3期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabPage7.Controls.Add(Me.第3期_dgv)
         Me.第4期_dgv.Name = "第4期_dgv"
         Me.第4期_dgv.Size = New System.Drawing.Size(560, 220)
+        Me.第4期_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.第4期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabPage8.Controls.Add(Me.第4期_dgv)
         Me.第5期_dgv.Name = "第5期_dgv"
         Me.第5期_dgv.Size = New System.Drawing.Size(560, 220)
+        Me.第5期_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.第5期_dgv.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabPage9.Controls.Add(Me.第5期_dgv)
         Me.Label388.Name = "Label388"

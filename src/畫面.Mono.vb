@@ -49,3 +49,14 @@ Partial Public Class 機構件零件BOM表
         MyBase.WndProc(m)
     End Sub
 End Class
+
+' Mono's DataGridView makes its bound columns anew when its window is made, so a grid bound on a tab
+' page that has not been shown yet loses the column settings made after binding when the page first
+' shows. The stage grids of 合約報價單 and 合約請款單 get their windows when the screen loads.
+Friend Module 分頁表格
+    Friend Sub 先建視窗(ParamArray 清單 As DataGridView())
+        For Each g In 清單
+            Dim 視窗 = g.Handle
+        Next
+    End Sub
+End Module

@@ -377,9 +377,22 @@ Public Class 業務合約測試
                  ' TORRIDOR prefix and its stage lines load.
                  Dim q = 畫面.合約報價單
                  q.新增資料_bt.PerformClick()
+                 讀("UPDATE 合約明細 SET 內容 = N'訂金 Down payment for lighting fixtures' WHERE 合約編號 = N'" & 約 & "' AND 期數 = '1'")
+                 讀("INSERT INTO 合約明細 (合約編號, 期數, 細項, 內容, 比例, 金額) VALUES (N'" & 約 & "', '2', 1, N'TORRIDOR材料款 Materials for lighting fixtures', 40, 296.8)")
                  點選(q, "合約_dgv_CellClick", q.合約_dgv, "合約編號", 約)
                  Assert.Equal("TORRIDOR", q.合約編號_cb.Text)
                  Assert.Equal(1, q.第1期_dgv.Rows.Count)
+                 Assert.True(看得全(q.合約_dgv, "合約編號") AndAlso 看得全(q.第1期_dgv, "內容"))
+                 ' A stage tab shown for the first time shows its whole line as 第一期 does.
+                 Dim 第二期 = Sub(頁 As TabControl, 格 As DataGridView)
+                                 頁.SelectedIndex = 1
+                                 Application.DoEvents()
+                                 Assert.Equal("細項 內容 比例 金額", String.Join(" ", 格.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name)))
+                                 Assert.Equal("40.00", 格.Rows(0).Cells("比例").FormattedValue)
+                                 Assert.True(看得全(格, "內容"))
+                                 頁.SelectedIndex = 0
+                             End Sub
+                 第二期(q.TabControl2, q.第2期_dgv)
                  ' A search left in 合約報價單 does not filter the list 合約請款單 opens with.
                  q.關鍵字搜尋_tb.Text = "QTE"
                  q.查詢_bt.PerformClick()
@@ -389,8 +402,8 @@ Public Class 業務合約測試
                  f.關鍵字搜尋_tb.Text = "QTE"
                  f.查詢_bt.PerformClick()
                  讀("INSERT INTO 附錄合約 (附錄編號, 合約編號, 立約日期, 原金額, 追加減, 總金額, 停用) VALUES ('HP000000077', N'" & 約 & "', '2026/12/16', 742, 10, 752, 0)")
-                 讀("UPDATE 合約明細 SET 內容 = N'訂金 Down payment for lighting fixtures' WHERE 合約編號 = N'" & 約 & "' AND 期數 = '1'")
                  點選(f, "合約_dgv_CellClick", f.合約_dgv, "合約編號", 約)
+                 第二期(f.TabControl2, f.第2期_dgv)
                  ' The lists' columns hold whole contract numbers, dates, addendum numbers and stage lines.
                  For Each 欄 In {"合約編號", "立約日期"}
                      Assert.True(看得全(f.合約_dgv, 欄), 欄)

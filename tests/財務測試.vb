@@ -181,7 +181,7 @@ Public Class 財務測試
         End Using
     End Sub
 
-    Private Shared Sub 決算表(表 As Form, 後綴 As String, 編 As String, Optional 檢查 As Action = Nothing)
+    Private Shared Sub 決算表(表 As Form, 後綴 As String, 編 As String)
         收支資料(後綴, 編)
         If 讀值("SELECT COUNT(*) FROM 年份清單 WHERE 年份 = '2031'") = "0" Then 執行("INSERT INTO 年份清單 (年份) VALUES ('2031')")
         Using New 訊息攔截()
@@ -193,7 +193,8 @@ Public Class 財務測試
             Assert.Equal("2,500", 值("支出3_tb"))
             Assert.Equal("13,500", 值("收入4_tb"))
             Assert.Equal("12,700", 值("損益_tb4"))
-            檢查?.Invoke()
+            ' The amounts of each month's list show whole.
+            Assert.All(Enumerable.Range(1, 12), Sub(m) Assert.True(看得全(表.Controls.Find("月" & m & "_dgv", True)(0), "金額"), "月" & m))
             按(表.Controls.Find("彙總資料存檔_bt", True)(0))
             表.Close()
         End Using
@@ -204,10 +205,7 @@ Public Class 財務測試
 
     <Fact>
     Public Sub 決算表_TORRIDOR_建立存檔讀回()
-        Dim 表 = 畫面.財務_決算表_TORRIDOR
-        ' The amounts of each month's list show whole.
-        Dim 月表 = Enumerable.Range(1, 12).Select(Function(m) CType(表.Controls.Find("月" & m & "_dgv", True)(0), DataGridView))
-        決算表(表, "", "T9G", Sub() Assert.All(月表, Sub(格) Assert.True(看得全(格, "金額"), 格.Name)))
+        決算表(畫面.財務_決算表_TORRIDOR, "", "T9G")
     End Sub
 
     <Fact>
