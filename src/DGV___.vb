@@ -15,7 +15,7 @@ Module DGV進度條
         Inherits DataGridViewImageCell
 
         Sub New()
-            Me.ValueType = System.Type.GetType("Integer")
+            Me.ValueType = GetType(Integer)
         End Sub
 
         Protected Overrides Function GetFormattedValue(ByVal value As Object, _
@@ -45,7 +45,7 @@ Module DGV進度條
                                              paintParts As System.Windows.Forms.DataGridViewPaintParts)
 
 
-            Dim maxIntValue As Double = CDbl(value)
+            Dim maxIntValue As Double = If(IsDBNull(value), 0.0, CDbl(value))
             ' Share of the configured total, e.g. 250 / 1000 gives 0.25. A NaN share fails every
             ' test and falls to the text-only branch.
             Dim pct As Single = CSng(maxIntValue / 分母)
@@ -64,25 +64,30 @@ Module DGV進度條
             ' no bar, only text.
             If (pct > 0) And (pct < 分段1) Then
                 ' Bar width is share × cell width − 8, e.g. 0.5 × 100 − 8 = 42 px.
-                g.FillRectangle(New SolidBrush(Color.LightBlue), cellBounds.X + 2, cellBounds.Y + 2, Convert.ToInt32((pct * cellBounds.Width - 8)), cellBounds.Height - 8)
+                g.FillRectangle(Brushes.LightBlue, cellBounds.X + 2, cellBounds.Y + 2, Convert.ToInt32((pct * cellBounds.Width - 8)), cellBounds.Height - 8)
                 g.DrawString(Format(maxIntValue, "#,##0.00") + 進度條後墜, cellStyle.Font, fr, cellBounds.X + 6, cellBounds.Y + 2)
             ElseIf (pct > 分段2) And (pct < 分段3) Then
-                g.FillRectangle(New SolidBrush(Color.LightGreen), cellBounds.X + 2, cellBounds.Y + 2, Convert.ToInt32((pct * cellBounds.Width - 8)), cellBounds.Height - 8)
+                g.FillRectangle(Brushes.LightGreen, cellBounds.X + 2, cellBounds.Y + 2, Convert.ToInt32((pct * cellBounds.Width - 8)), cellBounds.Height - 8)
                 g.DrawString(Format(maxIntValue, "#,##0.00") + 進度條後墜, cellStyle.Font, fr, cellBounds.X + 6, cellBounds.Y + 2)
             ElseIf (pct > 分段4) Then
-                g.FillRectangle(New SolidBrush(Color.LightPink), cellBounds.X + 2, cellBounds.Y + 2, Convert.ToInt32((pct * cellBounds.Width - 8)), cellBounds.Height - 8)
+                g.FillRectangle(Brushes.LightPink, cellBounds.X + 2, cellBounds.Y + 2, Convert.ToInt32((pct * cellBounds.Width - 8)), cellBounds.Height - 8)
                 g.DrawString(Format(maxIntValue, "#,##0.00") + 進度條後墜, cellStyle.Font, fr, cellBounds.X + 6, cellBounds.Y + 2)
             Else
                 ' Only the text-only branch switches to SelectionForeColor on the current row. The
                 ' bar branches always use ForeColor.
                 If Me.DataGridView.CurrentCell IsNot Nothing AndAlso
            Me.DataGridView.CurrentCell.RowIndex = rowIndex Then
-                    g.DrawString(Format(maxIntValue, "#,##0.00") + 進度條後墜, cellStyle.Font, New SolidBrush(cellStyle.SelectionForeColor), cellBounds.X + 6, cellBounds.Y + 2)
+                    Using sb As New SolidBrush(cellStyle.SelectionForeColor)
+                        g.DrawString(Format(maxIntValue, "#,##0.00") + 進度條後墜, cellStyle.Font, sb, cellBounds.X + 6, cellBounds.Y + 2)
+                    End Using
                 Else
                     g.DrawString(Format(maxIntValue, "#,##0.00") + 進度條後墜, cellStyle.Font, fr, cellBounds.X + 6, cellBounds.Y + 2)
                 End If
 
             End If
+
+            br.Dispose()
+            fr.Dispose()
 
         End Sub
 
