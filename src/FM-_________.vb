@@ -14,8 +14,11 @@ Partial Public Class 財務_收支單一覽表
         End If
 
         If 彙總_dgv.SelectedCells.Count > 0 Then
-            ' Only columns 4 to 7 are summed, and only the first selected cell's column is tested.
+            ' Only columns 4 to 7 are summed. A selection that reaches any other column sets the flag.
             If (彙總_dgv.SelectedCells(0).ColumnIndex >= 4) And (彙總_dgv.SelectedCells(0).ColumnIndex <= 7) Then
+                For i As Integer = 0 To 彙總_dgv.SelectedCells.Count - 1
+                    If (彙總_dgv.SelectedCells(i).ColumnIndex < 4) Or (彙總_dgv.SelectedCells(i).ColumnIndex > 7) Then 已超出 = True
+                Next
                 ' Once the flag is set, the total stays 0 until the selection shrinks back to one
                 ' cell.
                 If Not 已超出 Then
@@ -52,11 +55,9 @@ Partial Public Class 財務_收支單一覽表
 
 
     Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv.RowPostPaint
-        Dim pBlue As New Pen(Color.Blue, 2)
-        Dim pRed As New Pen(Color.Red, 2)
-        Dim pGreen As New Pen(Color.Green, 2)
         ' The last row has no next row to compare with, so it gets no separator line.
         If e.RowIndex = 彙總_dgv.Rows.Count - 1 Then Return
+        Using pBlue As New Pen(Color.Blue, 2), pRed As New Pen(Color.Red, 2), pGreen As New Pen(Color.Green, 2)
 
 
 
@@ -90,6 +91,7 @@ Partial Public Class 財務_收支單一覽表
             End If
 
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -325,6 +327,7 @@ Partial Public Class 財務_收支單一覽表
         Dim bytes As Byte()
 
         ConnOpen()
+        Try
         ' LIKE with a parameter still treats % and _ in TextBox14 as wildcards. If several rows
         ' match, the last one read sets the image. If none match, the previous image stays.
         SQL1 = "SELECT 簽名檔圖片 FROM GCM主管簽名檔管理 WHERE 圖片流水號 LIKE @圖片流水號"
@@ -341,10 +344,15 @@ Partial Public Class 財務_收支單一覽表
             ' Image.FromStream needs its stream to stay open for as long as the image is used, so
             ' this MemoryStream must not be disposed while PictureBox1 shows the image.
             Dim stream As New MemoryStream(bytes)
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = System.Drawing.Image.FromStream(stream)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Loop
-        conn.Close()
-        cmd.Parameters.Clear()
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            conn.Close()
+            cmd.Parameters.Clear()
+        End Try
         PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
 
