@@ -33,6 +33,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月5_dgv.RowTemplate.Height = DD ' 自訂列高
 
         ConnOpen()
+        Try
 
         ' The filter is set only when exactly one box is checked. Any other combination leaves
         ' SQL2 to SQL4 as the previous call set them. The untaxed filter also takes NULL 含稅 rows.
@@ -57,7 +58,9 @@ Partial Public Class 財務_決算表_TORRIDOR
         da.Fill(ds5)
         月5_dgv.DataSource = ds5.Tables(0)
 
+        Finally
         conn.Close()
+        End Try
 
         月5_dgv.Columns(0).FillWeight = 20
 
@@ -169,6 +172,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月6_dgv.RowTemplate.Height = DD ' 自訂列高
 
         ConnOpen()
+        Try
 
         If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
             SQL2 = ""
@@ -191,7 +195,9 @@ Partial Public Class 財務_決算表_TORRIDOR
         da.Fill(ds6)
         月6_dgv.DataSource = ds6.Tables(0)
 
+        Finally
         conn.Close()
+        End Try
 
         月6_dgv.Columns(0).FillWeight = 20
 
@@ -293,6 +299,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月7_dgv.RowTemplate.Height = DD ' 自訂列高
 
         ConnOpen()
+        Try
 
         If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
             SQL2 = ""
@@ -315,7 +322,9 @@ Partial Public Class 財務_決算表_TORRIDOR
         da.Fill(ds7)
         月7_dgv.DataSource = ds7.Tables(0)
 
+        Finally
         conn.Close()
+        End Try
 
         月7_dgv.Columns(0).FillWeight = 20
 
