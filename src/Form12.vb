@@ -4,14 +4,13 @@ Partial Public Class 物料資料庫
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Only rows whose eight flag columns (16 to 23) are all True are changed. A row with any flag
-    ''' already off is left as is, so once a row has one flag cleared, later S6, S7 or S8 changes
-    ''' skip it.
+    ''' Only rows whose other seven flag columns of 16 to 23 are all True are changed, so ticking
+    ''' S6, S7 or S8 again restores the rows it cleared.
     ''' </summary>
     Private Sub S6_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S6_ch.CheckedChanged
         For I = 0 To 物料明細5_dgv.Rows.Count - 1
 
-            If 物料明細5_dgv.Item(16, I).Value = True And 物料明細5_dgv.Item(17, I).Value = True And 物料明細5_dgv.Item(18, I).Value = True And 物料明細5_dgv.Item(19, I).Value = True And 物料明細5_dgv.Item(20, I).Value = True And 物料明細5_dgv.Item(21, I).Value = True And 物料明細5_dgv.Item(22, I).Value = True And 物料明細5_dgv.Item(23, I).Value = True Then
+            If 物料明細5_dgv.Item(16, I).Value = True And 物料明細5_dgv.Item(17, I).Value = True And 物料明細5_dgv.Item(18, I).Value = True And 物料明細5_dgv.Item(19, I).Value = True And 物料明細5_dgv.Item(20, I).Value = True And 物料明細5_dgv.Item(22, I).Value = True And 物料明細5_dgv.Item(23, I).Value = True Then
                 物料明細5_dgv.Item(21, I).Value = S6_ch.Checked
             End If
         Next
@@ -22,7 +21,7 @@ Partial Public Class 物料資料庫
     ''' </summary>
     Private Sub S7_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S7_ch.CheckedChanged
         For I = 0 To 物料明細5_dgv.Rows.Count - 1
-            If 物料明細5_dgv.Item(16, I).Value = True And 物料明細5_dgv.Item(17, I).Value = True And 物料明細5_dgv.Item(18, I).Value = True And 物料明細5_dgv.Item(19, I).Value = True And 物料明細5_dgv.Item(20, I).Value = True And 物料明細5_dgv.Item(21, I).Value = True And 物料明細5_dgv.Item(22, I).Value = True And 物料明細5_dgv.Item(23, I).Value = True Then
+            If 物料明細5_dgv.Item(16, I).Value = True And 物料明細5_dgv.Item(17, I).Value = True And 物料明細5_dgv.Item(18, I).Value = True And 物料明細5_dgv.Item(19, I).Value = True And 物料明細5_dgv.Item(20, I).Value = True And 物料明細5_dgv.Item(21, I).Value = True And 物料明細5_dgv.Item(23, I).Value = True Then
                 物料明細5_dgv.Item(22, I).Value = S7_ch.Checked
             End If
         Next
@@ -33,7 +32,7 @@ Partial Public Class 物料資料庫
     ''' </summary>
     Private Sub S8_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S8_ch.CheckedChanged
         For I = 0 To 物料明細5_dgv.Rows.Count - 1
-            If 物料明細5_dgv.Item(16, I).Value = True And 物料明細5_dgv.Item(17, I).Value = True And 物料明細5_dgv.Item(18, I).Value = True And 物料明細5_dgv.Item(19, I).Value = True And 物料明細5_dgv.Item(20, I).Value = True And 物料明細5_dgv.Item(21, I).Value = True And 物料明細5_dgv.Item(22, I).Value = True And 物料明細5_dgv.Item(23, I).Value = True Then
+            If 物料明細5_dgv.Item(16, I).Value = True And 物料明細5_dgv.Item(17, I).Value = True And 物料明細5_dgv.Item(18, I).Value = True And 物料明細5_dgv.Item(19, I).Value = True And 物料明細5_dgv.Item(20, I).Value = True And 物料明細5_dgv.Item(21, I).Value = True And 物料明細5_dgv.Item(22, I).Value = True Then
                 物料明細5_dgv.Item(23, I).Value = S8_ch.Checked
             End If
         Next
@@ -111,18 +110,18 @@ Partial Public Class 物料資料庫
         ' repeat the reads.
         If System.IO.File.Exists("ch.txt") = True Then
             等待翻譯_tim.Enabled = False
-            Dim objReader As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(strPath & "\ch.txt")
+            Dim objReader As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("ch.txt")
             Dim strInput As String
             strInput = objReader.ReadLine()
             品名1_tb.Text = strInput
             objReader.Close()
 
-            objReader = My.Computer.FileSystem.OpenTextFileReader(strPath & "\en.txt")
+            objReader = My.Computer.FileSystem.OpenTextFileReader("en.txt")
             strInput = objReader.ReadLine()
             品名2_tb.Text = strInput
             objReader.Close()
 
-            objReader = My.Computer.FileSystem.OpenTextFileReader(strPath & "\in.txt")
+            objReader = My.Computer.FileSystem.OpenTextFileReader("in.txt")
             strInput = objReader.ReadLine()
             品名3_tb.Text = strInput
             objReader.Close()
