@@ -96,7 +96,7 @@ Module SQL_考勤系統
     ''讀取編號
     Friend Sub SQL_考勤明細表_讀取編號()
         ConnOpen_AM()
-        SQL1 = "SELECT DIN FROM ras_Users WHERE (UserName LIKE N'" & gUserName & "')"
+        SQL1 = "SELECT DIN FROM ras_Users WHERE (UserName LIKE N'" & Replace(CStr(gUserName), "'", "''") & "')"
         CmdSet_For_dr()
     End Sub
     ''讀取日期
@@ -110,13 +110,13 @@ Module SQL_考勤系統
         ConnOpen_AM()
         SQL1 = "INSERT INTO ras_AttRecord (DN, DIN, Clock, VerifyMode, Action, AttTypeId, CollectDate, JobCode, Antipassback, LastUpdatedUID, 
                             LastUpdatedDate, Remark) 
-                VALUES ('1', '" & PA4 & "', '" & PA3 & "', '0', '1', 'H01', '" & Today() & "', 0, 0, 0, '" & Today() & "', '')"
+                VALUES ('1', '" & Replace(CStr(PA4), "'", "''") & "', '" & Replace(CStr(PA3), "'", "''") & "', '0', '1', 'H01', '" & Today() & "', 0, 0, 0, '" & Today() & "', '')"
         CmdSet_For_dr()
     End Sub
     ''時間修改
     Friend Sub SQL_時間修改()
         ConnOpen_AM()
-        SQL1 = "UPDATE ras_AttRecord SET Clock = N'" & PA3 & "' WHERE ID = " & PA4 & ""
+        SQL1 = "UPDATE ras_AttRecord SET Clock = N'" & Replace(CStr(PA3), "'", "''") & "' WHERE ID = " & PA4 & ""
         CmdSet_For_dr()
     End Sub
     ''時間刪除
