@@ -13,7 +13,7 @@ Module SQL_跨介面共用
     End Sub
     Friend Sub SQL_倉儲明細表_備註修改_使用位置1()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & PA & "' WHERE (資料流水號 = N'" & PA1 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & Replace(PA, "'", "''") & "' WHERE (資料流水號 = N'" & PA1 & "')"
         Call CmdSet_For_dr()
     End Sub
 
@@ -118,7 +118,7 @@ Module SQL_跨介面共用
 
     Friend Sub SQL_供應商資料表_公司名_下拉用()
         Call ConnOpen_ERP()
-        SQL1 = "SELECT 公司名 FROM 我的資料庫.dbo.供應商資料表 WHERE 供應商 LIKE N'%" & PA & "%' ORDER BY 公司名"
+        SQL1 = "SELECT 公司名 FROM 我的資料庫.dbo.供應商資料表 WHERE 供應商 LIKE N'%" & Replace(PA, "'", "''") & "%' ORDER BY 公司名"
         Call CmdSet_For_dr()
     End Sub
 
@@ -155,7 +155,7 @@ Module SQL_跨介面共用
     End Sub
 
     Friend Sub SQL_倉儲明細執行單號_刪除()
-        Call ConnOpen()
+        Call ConnOpen_ERP()
         SQL1 = "DELETE FROM 倉儲明細執行單號 WHERE (執行單號 LIKE N'" & PA1 & "')"
         Call CmdSet_For_dr()
     End Sub
@@ -203,7 +203,7 @@ Module SQL_跨介面共用
     End Sub
     Friend Sub SQL_倉儲明細表_備註修改()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & PA10 & "' WHERE (資料流水號 LIKE N'" & PA11 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & Replace(PA10, "'", "''") & "' WHERE (資料流水號 = N'" & PA11 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲明細表_確認單據是否申請()
@@ -345,10 +345,10 @@ Module SQL_跨介面共用
         Call ConnOpen_ERP()
         SQL1 = "SELECT   樣品請購單控制表.請購單號 AS [" & 表頭(18) & "], 樣品請購單控制表.申請人 AS [" & 表頭(19) & "], LEFT(樣品請購單控制表.申請日期, 10) AS [" & 表頭(20) & "], 
                          樣品請購單控制表.核准人 AS [" & 表頭(21) & "], LEFT(樣品請購單控制表.核准日期, 10) AS [" & 表頭(22) & "] 
-                FROM     樣品請購單控制表 INNER JOIN 使用者權限管理表 ON 樣品請購單控制表.申請人 = 使用者權限管理表.姓名 INNER JOIN
+                FROM     樣品請購單控制表 INNER JOIN 我的資料庫.dbo.使用者權限管理表 ON 樣品請購單控制表.申請人 = 我的資料庫.dbo.使用者權限管理表.姓名 INNER JOIN
                                 (SELECT  姓名, 帳號, 職稱, 時效, 授權
-                                  FROM   系統跨部門權限表
-                                  WHERE (姓名 LIKE N'" & gUserName & "') AND (授權 = 1)) AS QQQ ON 使用者權限管理表.職稱 = QQQ.職稱 
+                                  FROM   我的資料庫.dbo.系統跨部門權限表
+                                  WHERE (姓名 LIKE N'" & gUserName & "') AND (授權 = 1)) AS QQQ ON 我的資料庫.dbo.使用者權限管理表.職稱 = QQQ.職稱 
                 WHERE   (樣品請購單控制表.核准人 LIKE N'') 
                 ORDER BY 樣品請購單控制表.請購單號 DESC"
         Call CmdSet_For_DGV()
@@ -358,17 +358,17 @@ Module SQL_跨介面共用
         Call ConnOpen_ERP()
         SQL1 = "SELECT   樣品請購單控制表.請購單號 AS [" & 表頭(18) & "], 樣品請購單控制表.申請人 AS [" & 表頭(19) & "], LEFT(樣品請購單控制表.申請日期, 10) AS [" & 表頭(20) & "], 
                          樣品請購單控制表.核准人 AS [" & 表頭(21) & "], LEFT(樣品請購單控制表.核准日期, 10) AS [" & 表頭(22) & "] 
-                FROM     樣品請購單控制表 INNER JOIN 使用者權限管理表 ON 樣品請購單控制表.申請人 = 使用者權限管理表.姓名 INNER JOIN
+                FROM     樣品請購單控制表 INNER JOIN 我的資料庫.dbo.使用者權限管理表 ON 樣品請購單控制表.申請人 = 我的資料庫.dbo.使用者權限管理表.姓名 INNER JOIN
                                 (SELECT  姓名, 帳號, 職稱, 時效, 授權
-                                  FROM   系統跨部門權限表
-                                  WHERE (姓名 LIKE N'" & gUserName & "') AND (授權 = 1)) AS QQQ ON 使用者權限管理表.職稱 = QQQ.職稱 
+                                  FROM   我的資料庫.dbo.系統跨部門權限表
+                                  WHERE (姓名 LIKE N'" & gUserName & "') AND (授權 = 1)) AS QQQ ON 我的資料庫.dbo.使用者權限管理表.職稱 = QQQ.職稱 
                 WHERE   (樣品請購單控制表.核准人 LIKE N'作廢%') 
                 ORDER BY 樣品請購單控制表.請購單號 DESC"
         Call CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_樣品請購單明細表_修改()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 樣品請購單明細表 SET  品名 = N'" & PA1 & "', 規格 = N'" & PA2 & "', 備註 = N'" & PA3 & "', 數量 = N'" & NU1 & "', 單位 = N'" & PA4 & "', 用途 = N'" & PA5 & "' 
+        SQL1 = "UPDATE 樣品請購單明細表 SET  品名 = N'" & Replace(PA1, "'", "''") & "', 規格 = N'" & Replace(PA2, "'", "''") & "', 備註 = N'" & Replace(PA3, "'", "''") & "', 數量 = N'" & NU1 & "', 單位 = N'" & Replace(PA4, "'", "''") & "', 用途 = N'" & Replace(PA5, "'", "''") & "' 
                 WHERE (請購單號 LIKE N'" & PA6 & "' AND 項次 LIKE N'" & PA7 & "')"
         Call CmdSet_For_dr()
     End Sub
@@ -617,7 +617,7 @@ Module SQL_跨介面共用
         SQL1 = "SELECT    物料編碼庫.群組碼 AS No, 物料編碼庫.料號原則 AS PN_Bagian, 物料編碼庫.原則說明 AS Pernyataan_Prinsip, 物料編碼庫.群組碼, 
                           物料編碼庫.料號原則, 物料編碼庫.單位 AS [" & 表頭(16) & "] " & 低網 & "
                 FROM      物料編碼庫 INNER JOIN 物料圖庫 ON 物料編碼庫.群組碼 = 物料圖庫.群組碼 AND 物料編碼庫.料號原則 = 物料圖庫.料號原則
-                WHERE     物料編碼庫.群組碼 LIKE N'%" & PA & "%' OR 物料編碼庫.料號原則 LIKE N'%" & PA & "%' OR 物料編碼庫.原則說明 LIKE N'%" & PA & "%'
+                WHERE     物料編碼庫.群組碼 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 物料編碼庫.料號原則 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 物料編碼庫.原則說明 LIKE N'%" & Replace(PA, "'", "''") & "%'
                 ORDER BY  Pernyataan_Prinsip, PN_Bagian"
     End Sub
     Friend Sub SQL_建築物料請購單申請_物料規格讀取()
