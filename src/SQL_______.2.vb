@@ -194,7 +194,7 @@ Module SQL_工程系統管理
 
         SQL1 = "INSERT INTO 合約文檔 (合約號, 文件號, 版次, 文檔) 
                 SELECT N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "', N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "', N'" & SQL文字(合約文件圖庫管理.版本_tb.Text) & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & SQL文字(FTP物理位置 & AA(2) & "\" & 合約文件圖庫管理.檔案名稱_tb.Text & 合約文件圖庫管理.副檔名_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & SQL文字(FTP物理位置 & AA(2) & "\" & System.IO.Path.GetFileName(Replace(合約文件圖庫管理.檔案名稱_tb.Text & 合約文件圖庫管理.副檔名_tb.Text, "\", "/"))) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
 
