@@ -1,4 +1,10 @@
 Module SQL_倉儲系統管理
+    Private Function 轉義文字(s As String) As String
+        Return s.Replace("'", "''")
+    End Function
+    Private Function 轉義LIKE(s As String) As String
+        Return s.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
+    End Function
 #Region "物料編碼庫 群組轉語言"
     '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
     'SQL 物料編碼庫 群組轉語言
@@ -11,11 +17,11 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_物料資料庫語言選定()
         ConnOpen_ERP()
-        SQL1 = "SELECT 語言, 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' ORDER BY 語言"
+        SQL1 = "SELECT 語言, 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 轉義LIKE(物料資料庫.群組碼_tb.Text) & "' ORDER BY 語言"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫_新增群組碼_語轉1()
-        SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 物料資料庫.群組碼_tb.Text & "', '繁體中文', N'" & 物料資料庫.類別1_tb.Text & "')"
+        SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "', '繁體中文', N'" & 轉義文字(物料資料庫.類別1_tb.Text) & "')"
     End Sub
     Friend Sub SQL_物料資料庫_新增群組碼_語轉2()
         SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 物料資料庫.群組碼_tb.Text & "', 'Indonesian', N'" & 物料資料庫.類別3_tb.Text & "')"
@@ -25,7 +31,7 @@ Module SQL_倉儲系統管理
     End Sub
 
     Friend Sub SQL_物料資料庫_群組碼刪除_語轉()
-        SQL1 = "DELETE FROM 物料群組轉語言 WHERE (群組碼 = N'" & 物料資料庫.群組碼_tb.Text & "')"
+        SQL1 = "DELETE FROM 物料群組轉語言 WHERE (群組碼 = N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "')"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改0_1()
         SQL1 = "UPDATE 物料群組轉語言 SET 群組碼 = N'" & PA & "', 群組 = N'" & 物料資料庫.類別1_tb.Text & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'繁體中文'"
@@ -132,7 +138,7 @@ Module SQL_倉儲系統管理
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫_物料資訊控制表刪除()
-        SQL1 = "DELETE FROM 物料資訊控制表 WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼2_tb.Text & "' AND 料號原則 LIKE N'" & 物料資料庫.物料原則2_tb.Text & "' AND 品名  LIKE N'" & 物料資料庫.原則說明_tb.Text & "'"
+        SQL1 = "DELETE FROM 物料資訊控制表 WHERE 群組碼 LIKE N'" & 轉義LIKE(物料資料庫.群組碼2_tb.Text) & "' AND 料號原則 LIKE N'" & 轉義LIKE(物料資料庫.物料原則2_tb.Text) & "' AND 品名  LIKE N'" & 轉義LIKE(物料資料庫.原則說明_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_物料資訊控制表新增()
         SQL1 = "INSERT INTO 物料資訊控制表 (品名, 群組碼, 料號原則, 規格庫編號, 規格庫抬頭指定)" & " VALUES (N'" & PA6 & "', N'" & PA7 & "', N'" & PA8 & "', N'" & PA9 & "', N'" & PA10 & "')"
@@ -144,20 +150,20 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_物料資料庫_規格庫抬頭指定刪除()
         ConnOpen_ERP()
-        SQL1 = "DELETE FROM 規格庫抬頭 WHERE 規格庫抬頭指定 LIKE N'" & 物料資料庫.規格庫抬頭指定_tb.Text & "'"
+        SQL1 = "DELETE FROM 規格庫抬頭 WHERE 規格庫抬頭指定 LIKE N'" & 轉義LIKE(物料資料庫.規格庫抬頭指定_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫_規格庫抬頭指定修改()
         ConnOpen_ERP()
-        SQL1 = "UPDATE 規格庫抬頭 SET A1 = N'" & 物料資料庫.A1_tb.Text & "', A2 = N'" & 物料資料庫.A2_tb.Text & "', A3 = N'" & 物料資料庫.A3_tb.Text & "', A4 = N'" &
-            物料資料庫.A4_tb.Text & "', A5 = N'" & 物料資料庫.A5_tb.Text & "', A6 = N'" & 物料資料庫.A6_tb.Text & "', A7 = N'" & 物料資料庫.A7_tb.Text & "', A8 = N'" & 物料資料庫.A8_tb.Text & "' 
-               WHERE 規格庫抬頭指定 LIKE N'" & 物料資料庫.規格庫抬頭指定_tb.Text & "' AND 語言 LIKE N'" & 物料資料庫.系統語言_cb.Text & "'"
+        SQL1 = "UPDATE 規格庫抬頭 SET A1 = N'" & 轉義文字(物料資料庫.A1_tb.Text) & "', A2 = N'" & 轉義文字(物料資料庫.A2_tb.Text) & "', A3 = N'" & 轉義文字(物料資料庫.A3_tb.Text) & "', A4 = N'" &
+            轉義文字(物料資料庫.A4_tb.Text) & "', A5 = N'" & 轉義文字(物料資料庫.A5_tb.Text) & "', A6 = N'" & 轉義文字(物料資料庫.A6_tb.Text) & "', A7 = N'" & 轉義文字(物料資料庫.A7_tb.Text) & "', A8 = N'" & 轉義文字(物料資料庫.A8_tb.Text) & "' 
+               WHERE 規格庫抬頭指定 LIKE N'" & 轉義LIKE(物料資料庫.規格庫抬頭指定_tb.Text) & "' AND 語言 LIKE N'" & 轉義LIKE(物料資料庫.系統語言_cb.Text) & "'"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫_規格庫抬頭指定新增()
         ConnOpen_ERP()
         SQL1 = "INSERT INTO 規格庫抬頭 (規格庫抬頭指定, A1, A2, A3, A4, A5, A6, A7, A8, 語言)" &
-            " VALUES (N'" & 物料資料庫.規格庫抬頭指定_tb.Text & "', N'" & 物料資料庫.A1_tb.Text & "', N'" & 物料資料庫.A2_tb.Text & "', N'" & 物料資料庫.A3_tb.Text & "', N'" & 物料資料庫.A4_tb.Text & "', N'" & 物料資料庫.A5_tb.Text & "', N'" & 物料資料庫.A6_tb.Text & "', N'" & 物料資料庫.A7_tb.Text & "', N'" & 物料資料庫.A8_tb.Text & "' , '" & PA & "')"
+            " VALUES (N'" & 轉義文字(物料資料庫.規格庫抬頭指定_tb.Text) & "', N'" & 轉義文字(物料資料庫.A1_tb.Text) & "', N'" & 轉義文字(物料資料庫.A2_tb.Text) & "', N'" & 轉義文字(物料資料庫.A3_tb.Text) & "', N'" & 轉義文字(物料資料庫.A4_tb.Text) & "', N'" & 轉義文字(物料資料庫.A5_tb.Text) & "', N'" & 轉義文字(物料資料庫.A6_tb.Text) & "', N'" & 轉義文字(物料資料庫.A7_tb.Text) & "', N'" & 轉義文字(物料資料庫.A8_tb.Text) & "' , '" & PA & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -168,14 +174,14 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_物料資料庫_物料圖庫()
         ConnOpen_ERP()
-        SQL1 = "DELETE FROM 物料圖庫 WHERE (圖片流水號 = N'" & 物料資料庫.圖檔編號_tb.Text & "')"
+        SQL1 = "DELETE FROM 物料圖庫 WHERE (圖片流水號 = N'" & 轉義文字(物料資料庫.圖檔編號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫_圖檔入系統()
         ConnOpen_ERP()
         SQL1 = "INSERT INTO 物料圖庫 (圖片流水號, 群組碼, 料號原則, 圖檔) 
-                SELECT '" & 物料資料庫.圖檔編號_tb.Text & "', '" & 物料資料庫.群組碼1_tb.Text & "', '" & 物料資料庫.物料原則_tb.Text & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(1) & "\" & 物料資料庫.檔案名稱_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                SELECT '" & 轉義文字(物料資料庫.圖檔編號_tb.Text) & "', '" & 轉義文字(物料資料庫.群組碼1_tb.Text) & "', '" & 轉義文字(物料資料庫.物料原則_tb.Text) & "', 
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(1) & "\" & 轉義文字(System.IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫_複製圖檔()
@@ -457,15 +463,15 @@ Module SQL_倉儲系統管理
 
     Friend Sub SQL_物料圖庫_圖片修改()
         ConnOpen_ERP()
-        SQL1 = "UPDATE 物料圖庫 SET 圖檔 = BULKCOLUMN FROM OPENROWSET (BULK '" & FTP物理位置 & AA(1) & "\" & 物料資料庫.檔案名稱_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE 
-                WHERE (圖片流水號 = '" & 物料資料庫.圖檔編號_tb.Text & "')"
+        SQL1 = "UPDATE 物料圖庫 SET 圖檔 = BULKCOLUMN FROM OPENROWSET (BULK '" & FTP物理位置 & AA(1) & "\" & 轉義文字(System.IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE 
+                WHERE (圖片流水號 = '" & 轉義文字(物料資料庫.圖檔編號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_物料資訊控制表_資訊修改()
         ConnOpen_ERP()
-        SQL1 = "UPDATE 物料資訊控制表 SET 規格庫編號 = N'" & 物料資料庫.規格庫編號1_cb.Text & "', 規格庫抬頭指定 = N'" & 物料資料庫.規格庫抬頭指定1_cb.Text & "' 
-                WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼2_tb.Text & "' AND 料號原則 LIKE N'" & 物料資料庫.物料原則2_tb.Text & "'"
+        SQL1 = "UPDATE 物料資訊控制表 SET 規格庫編號 = N'" & 轉義文字(物料資料庫.規格庫編號1_cb.Text) & "', 規格庫抬頭指定 = N'" & 轉義文字(物料資料庫.規格庫抬頭指定1_cb.Text) & "' 
+                WHERE 群組碼 LIKE N'" & 轉義LIKE(物料資料庫.群組碼2_tb.Text) & "' AND 料號原則 LIKE N'" & 轉義LIKE(物料資料庫.物料原則2_tb.Text) & "'"
         CmdSet_For_dr()
 
         ConnOpen_ERP()
@@ -620,7 +626,7 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_倉儲分區控制表_新增()
         ConnOpen_ERP()
         SQL1 = "INSERT INTO 倉儲分區控制表 (倉級, 倉名編號, 倉名, CXL) 
-                VALUES (N'" & 倉儲分區控制表.倉級_tb.Text & "',N'" & 倉儲分區控制表.倉名編號_tb.Text & "',N'" & 倉儲分區控制表.倉名_tb.Text & "', '0')"
+                VALUES (N'" & 轉義文字(倉儲分區控制表.倉級_tb.Text) & "',N'" & 轉義文字(倉儲分區控制表.倉名編號_tb.Text) & "',N'" & 轉義文字(倉儲分區控制表.倉名_tb.Text) & "', '0')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲分區控制表_修改()
@@ -633,7 +639,7 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_倉儲分區控制表_刪除()
         ConnOpen_ERP()
         SQL1 = "DELETE FROM 倉儲分區控制表 
-                WHERE 倉級 LIKE N'" & 倉儲分區控制表.倉級_tb.Text & "' AND 倉名編號 LIKE N'" & 倉儲分區控制表.倉名編號_tb.Text & "' AND 倉名 LIKE N'" & 倉儲分區控制表.倉名_tb.Text & "'"
+                WHERE 倉級 LIKE N'" & 轉義LIKE(倉儲分區控制表.倉級_tb.Text) & "' AND 倉名編號 LIKE N'" & 轉義LIKE(倉儲分區控制表.倉名編號_tb.Text) & "' AND 倉名 LIKE N'" & 轉義LIKE(倉儲分區控制表.倉名_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 #End Region
