@@ -50,11 +50,15 @@ Module SQL_人事系統管理
 
         Call SQL_系統組織結_級別讀取()
 
-        ' Only the first matching row is read. If none matches, PA46 keeps whatever value it held
-        ' before.
+        ' Only the first matching row is read. If none matches, PA46 is set to 0 so the list
+        ' below comes back empty.
         If dr.Read Then
 
             PA46 = dr("級別")
+
+        Else
+
+            PA46 = "0"
 
         End If
 
