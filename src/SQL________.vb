@@ -2,6 +2,16 @@ Imports System.Data.SqlClient
 
 Module SQL_請採購系統管理
 
+    '字串常值中的單引號處理
+    Private Function SQL引號(ByVal 文字 As String) As String
+        Return 文字.Replace("'", "''")
+    End Function
+
+    'LIKE 比對用：萬用字元視為一般字元並處理單引號
+    Private Function SQL比對(ByVal 文字 As String) As String
+        Return 文字.Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]").Replace("'", "''")
+    End Function
+
 #Region "請購單 ########################################################################################"
 #Region "請購單申請  ##########################################"
 
@@ -46,7 +56,7 @@ Module SQL_請採購系統管理
                             倉儲分區控制表 ON 請購單明細表.用途 = 倉儲分區控制表.倉名編號 INNER JOIN
                             物料編碼庫轉語言 ON 物料編碼庫.料號原則 = 物料編碼庫轉語言.料號原則 AND 
                             物料編碼庫.群組碼 = 物料編碼庫轉語言.群組碼
-                 WHERE  (請購單明細表.請購單號 LIKE N'" & 請購單申請.請購單號_tb.Text & "') AND (物料資訊控制表.規格庫編號 IS NOT NULL) AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
+                 WHERE  (請購單明細表.請購單號 LIKE N'" & SQL比對(請購單申請.請購單號_tb.Text) & "') AND (物料資訊控制表.規格庫編號 IS NOT NULL) AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
                  ORDER BY   [" & 表頭(11) & "]"
         Call CmdSet_For_DGV()
     End Sub
@@ -120,7 +130,7 @@ Module SQL_請採購系統管理
     '請購單審核_申請人資料
     Friend Sub SQL_請購單審核_申請人資料()
         Call ConnOpen_ERP()
-        SQL1 = "SELECT 部門, 課別, 組別, 級別 FROM 我的資料庫.dbo.使用者權限管理表 WHERE (帳號 = '" & 請購單核准.申請人_tb.Text & "')"
+        SQL1 = "SELECT 部門, 課別, 組別, 級別 FROM 我的資料庫.dbo.使用者權限管理表 WHERE (帳號 = '" & SQL引號(請購單核准.申請人_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 
@@ -149,7 +159,7 @@ Module SQL_請採購系統管理
                             倉儲分區控制表 ON 請購單明細表.用途 = 倉儲分區控制表.倉名編號 INNER JOIN
                             物料編碼庫轉語言 ON 物料編碼庫.料號原則 = 物料編碼庫轉語言.料號原則 AND 
                             物料編碼庫.群組碼 = 物料編碼庫轉語言.群組碼
-                WHERE      (請購單明細表.請購單號 LIKE N'" & 請購單核准.請購單號_tb.Text & "') AND (物料資訊控制表.規格庫編號 IS NOT NULL) AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
+                WHERE      (請購單明細表.請購單號 LIKE N'" & SQL引號(請購單核准.請購單號_tb.Text) & "') AND (物料資訊控制表.規格庫編號 IS NOT NULL) AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
                 ORDER BY   [" & 表頭(11) & "]"
         Call CmdSet_For_DGV()
     End Sub
@@ -176,12 +186,12 @@ Module SQL_請採購系統管理
     Friend Sub SQL_建築物料請購單一覽表_請購單清單()
         Call ConnOpen_ERP()
         If 請購單歷史檔案.依請購單_ch.Checked = True Then
-            SQL2 = "WHERE  (請購單明細表.請購單號 LIKE N'" & 請購單歷史檔案.請購單號_tb.Text & "') AND 
+            SQL2 = "WHERE  (請購單明細表.請購單號 LIKE N'" & SQL引號(請購單歷史檔案.請購單號_tb.Text) & "') AND 
                            (物料資訊控制表.規格庫編號 IS NOT NULL) AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')"
         Else
-            SQL2 = "WHERE  (請購單明細表.請購單號 LIKE N'" & 請購單歷史檔案.請購單號_tb.Text & "') AND 
+            SQL2 = "WHERE  (請購單明細表.請購單號 LIKE N'" & SQL引號(請購單歷史檔案.請購單號_tb.Text) & "') AND 
                            (物料資訊控制表.規格庫編號 IS NOT NULL) AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')  AND 
-                           (QQQ.採購單號 LIKE N'" & 請購單歷史檔案.採購單號_tb.Text & "')"
+                           (QQQ.採購單號 LIKE N'" & SQL引號(請購單歷史檔案.採購單號_tb.Text) & "')"
         End If
         If 低網速模式 = False Then
             低網 = ", 物料圖庫.圖檔"
@@ -204,7 +214,7 @@ Module SQL_請採購系統管理
                                   FROM           採購單控制表 INNER JOIN
                                                  採購單明細表 ON 
                                                  採購單控制表.採購單號 = 採購單明細表.採購單號
-                                  WHERE         (採購單明細表.請購單號 LIKE N'" & 請購單歷史檔案.請購單號_tb.Text & "')) AS QQQ ON 
+                                  WHERE         (採購單明細表.請購單號 LIKE N'" & SQL引號(請購單歷史檔案.請購單號_tb.Text) & "')) AS QQQ ON 
                             請購單明細表.料號 = QQQ.料號 ON 請購單明細表.群組碼 = 物料圖庫.群組碼 AND 
                             請購單明細表.群組原則 = 物料圖庫.料號原則 LEFT OUTER JOIN
                             物料編碼庫 ON 請購單明細表.群組碼 = 物料編碼庫.群組碼 AND 
@@ -555,7 +565,7 @@ Module SQL_請採購系統管理
     Friend Sub SQL_採購單供應商_清空()
         Call ConnOpen_ERP()
         SQL1 = "UPDATE 採購單控制表 SET  供應商編號 = '' 
-                WHERE (採購單號 LIKE N'" & 採購單編輯.採購單號_tb.Text & "')  "
+                WHERE (採購單號 LIKE N'" & SQL比對(採購單編輯.採購單號_tb.Text) & "')  "
         Call CmdSet_For_dr()
     End Sub
 
@@ -660,39 +670,39 @@ Module SQL_請採購系統管理
         Call ConnOpen_ERP()
         SQL1 = "INSERT INTO 我的資料庫.dbo.供應商資料表 (流水碼, 供應商, 公司名, 公司地址, 公司電話1, 公司電話2, 公司電話3, 公司傳真1, 公司傳真2, 公司傳真3, 聯繫人1, 聯繫人2, 聯繫人3, 聯繫人1職稱, 
                                           聯繫人2職稱, 聯繫人3職稱, 聯繫人1電話, 聯繫人2電話, 聯繫人3電話, 聯繫人1郵箱, 聯繫人2郵箱, 聯繫人3郵箱) 
-                VALUES (N'" & 供應商管理.供應商編號_tb.Text & "',N'" & 供應商管理.供應商簡稱_tb.Text & "',N'" & 供應商管理.公司名_tb.Text & "',
-                        N'" & 供應商管理.地址_tb.Text & "',N'" & 供應商管理.電話1_tb.Text & "',N'" & 供應商管理.電話2_tb.Text & "',
-                        N'" & 供應商管理.電話3_tb.Text & "', N'" & 供應商管理.傳真1_tb.Text & "',N'" & 供應商管理.傳真2_tb.Text & "',
-                        N'" & 供應商管理.傳真3_tb.Text & "',N'" & 供應商管理.聯繫人1_tb.Text & "', N'" & 供應商管理.聯繫人2_tb.Text & "',
-                        N'" & 供應商管理.聯繫人3_tb.Text & "',N'" & 供應商管理.職稱1_tb.Text & "',N'" & 供應商管理.職稱2_tb.Text & "',
-                        N'" & 供應商管理.職稱3_tb.Text & "',N'" & 供應商管理.聯繫電話1_tb.Text & "',N'" & 供應商管理.聯繫電話2_tb.Text & "',
-                        N'" & 供應商管理.聯繫電話3_tb.Text & "',N'" & 供應商管理.信箱1_tb.Text & "',N'" & 供應商管理.信箱2_tb.Text & "',
-                        N'" & 供應商管理.信箱3_tb.Text & "')"
+                VALUES (N'" & SQL引號(供應商管理.供應商編號_tb.Text) & "',N'" & SQL引號(供應商管理.供應商簡稱_tb.Text) & "',N'" & SQL引號(供應商管理.公司名_tb.Text) & "',
+                        N'" & SQL引號(供應商管理.地址_tb.Text) & "',N'" & SQL引號(供應商管理.電話1_tb.Text) & "',N'" & SQL引號(供應商管理.電話2_tb.Text) & "',
+                        N'" & SQL引號(供應商管理.電話3_tb.Text) & "', N'" & SQL引號(供應商管理.傳真1_tb.Text) & "',N'" & SQL引號(供應商管理.傳真2_tb.Text) & "',
+                        N'" & SQL引號(供應商管理.傳真3_tb.Text) & "',N'" & SQL引號(供應商管理.聯繫人1_tb.Text) & "', N'" & SQL引號(供應商管理.聯繫人2_tb.Text) & "',
+                        N'" & SQL引號(供應商管理.聯繫人3_tb.Text) & "',N'" & SQL引號(供應商管理.職稱1_tb.Text) & "',N'" & SQL引號(供應商管理.職稱2_tb.Text) & "',
+                        N'" & SQL引號(供應商管理.職稱3_tb.Text) & "',N'" & SQL引號(供應商管理.聯繫電話1_tb.Text) & "',N'" & SQL引號(供應商管理.聯繫電話2_tb.Text) & "',
+                        N'" & SQL引號(供應商管理.聯繫電話3_tb.Text) & "',N'" & SQL引號(供應商管理.信箱1_tb.Text) & "',N'" & SQL引號(供應商管理.信箱2_tb.Text) & "',
+                        N'" & SQL引號(供應商管理.信箱3_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 
     '供應商資料表_修改
     Friend Sub SQL_供應商資料表_修改()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 我的資料庫.dbo.供應商資料表 SET 供應商 = N'" & 供應商管理.供應商簡稱_tb.Text & "', 公司名 = N'" & 供應商管理.公司名_tb.Text & "', 
-                                        公司地址 = N'" & 供應商管理.地址_tb.Text & "', 公司電話1 = N'" & 供應商管理.電話1_tb.Text & "', 
-                                        公司電話2 = N'" & 供應商管理.電話2_tb.Text & "', 公司電話3 = N'" & 供應商管理.電話3_tb.Text & "', 
-                                        公司傳真1 = N'" & 供應商管理.傳真1_tb.Text & "', 公司傳真2 = N'" & 供應商管理.傳真2_tb.Text & "', 
-                                        公司傳真3 = N'" & 供應商管理.傳真3_tb.Text & "', 聯繫人1 = N'" & 供應商管理.聯繫人1_tb.Text & "', 
-                                        聯繫人2 = N'" & 供應商管理.聯繫人2_tb.Text & "', 聯繫人3 = N'" & 供應商管理.聯繫人3_tb.Text & "', 
-                                        聯繫人1職稱 = N'" & 供應商管理.職稱1_tb.Text & "', 聯繫人2職稱 = N'" & 供應商管理.職稱2_tb.Text & "', 
-                                        聯繫人3職稱 = N'" & 供應商管理.職稱3_tb.Text & "', 聯繫人1電話 = N'" & 供應商管理.聯繫電話1_tb.Text & "', 
-                                        聯繫人2電話 = N'" & 供應商管理.聯繫電話2_tb.Text & "', 聯繫人3電話 = N'" & 供應商管理.聯繫電話3_tb.Text & "', 
-                                        聯繫人1郵箱 = N'" & 供應商管理.信箱1_tb.Text & "', 聯繫人2郵箱 = N'" & 供應商管理.信箱2_tb.Text & "', 
-                                        聯繫人3郵箱 = N'" & 供應商管理.信箱3_tb.Text & "' 
-                 WHERE (流水碼 = '" & 供應商管理.供應商編號_tb.Text & "')"
+        SQL1 = "UPDATE 我的資料庫.dbo.供應商資料表 SET 供應商 = N'" & SQL引號(供應商管理.供應商簡稱_tb.Text) & "', 公司名 = N'" & SQL引號(供應商管理.公司名_tb.Text) & "', 
+                                        公司地址 = N'" & SQL引號(供應商管理.地址_tb.Text) & "', 公司電話1 = N'" & SQL引號(供應商管理.電話1_tb.Text) & "', 
+                                        公司電話2 = N'" & SQL引號(供應商管理.電話2_tb.Text) & "', 公司電話3 = N'" & SQL引號(供應商管理.電話3_tb.Text) & "', 
+                                        公司傳真1 = N'" & SQL引號(供應商管理.傳真1_tb.Text) & "', 公司傳真2 = N'" & SQL引號(供應商管理.傳真2_tb.Text) & "', 
+                                        公司傳真3 = N'" & SQL引號(供應商管理.傳真3_tb.Text) & "', 聯繫人1 = N'" & SQL引號(供應商管理.聯繫人1_tb.Text) & "', 
+                                        聯繫人2 = N'" & SQL引號(供應商管理.聯繫人2_tb.Text) & "', 聯繫人3 = N'" & SQL引號(供應商管理.聯繫人3_tb.Text) & "', 
+                                        聯繫人1職稱 = N'" & SQL引號(供應商管理.職稱1_tb.Text) & "', 聯繫人2職稱 = N'" & SQL引號(供應商管理.職稱2_tb.Text) & "', 
+                                        聯繫人3職稱 = N'" & SQL引號(供應商管理.職稱3_tb.Text) & "', 聯繫人1電話 = N'" & SQL引號(供應商管理.聯繫電話1_tb.Text) & "', 
+                                        聯繫人2電話 = N'" & SQL引號(供應商管理.聯繫電話2_tb.Text) & "', 聯繫人3電話 = N'" & SQL引號(供應商管理.聯繫電話3_tb.Text) & "', 
+                                        聯繫人1郵箱 = N'" & SQL引號(供應商管理.信箱1_tb.Text) & "', 聯繫人2郵箱 = N'" & SQL引號(供應商管理.信箱2_tb.Text) & "', 
+                                        聯繫人3郵箱 = N'" & SQL引號(供應商管理.信箱3_tb.Text) & "' 
+                 WHERE (流水碼 = '" & SQL引號(供應商管理.供應商編號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 
     '供應商資料表_刪除
     Friend Sub SQL_供應商資料表_刪除()
         Call ConnOpen_ERP()
-        SQL1 = "DELETE FROM 我的資料庫.dbo.供應商資料表 WHERE (流水碼 = '" & 供應商管理.供應商編號_tb.Text & "')"
+        SQL1 = "DELETE FROM 我的資料庫.dbo.供應商資料表 WHERE (流水碼 = '" & SQL引號(供應商管理.供應商編號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 
@@ -734,18 +744,18 @@ Module SQL_請採購系統管理
     '建築物料採購單一級核准_不需二級
     Friend Sub SQL_建築物料採購單一級核准_不需二級()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 採購單控制表 SET  一級核准 = N'" & gUserName & "', 一級核准核准日期 = N'" & DTP & "',一級核准簽名檔編號 = N'" & 採購單一級核准.圖片編碼_tb.Text & "',
-                                                     核准 = N'" & gUserName & "', 核准日期 = N'" & DTP & "', 簽名檔編號 = N'" & 採購單一級核准.圖片編碼_tb.Text & "', 
+        SQL1 = "UPDATE 採購單控制表 SET  一級核准 = N'" & gUserName & "', 一級核准核准日期 = N'" & DTP & "',一級核准簽名檔編號 = N'" & SQL引號(採購單一級核准.圖片編碼_tb.Text) & "',
+                                                     核准 = N'" & gUserName & "', 核准日期 = N'" & DTP & "', 簽名檔編號 = N'" & SQL引號(採購單一級核准.圖片編碼_tb.Text) & "', 
                                                    驗證碼 = N'" & 採購單一級核准.驗證碼_tb.Text & "' 
-                WHERE (採購單號 LIKE N'" & 採購單一級核准.採購單號_tb.Text & "')"
+                WHERE (採購單號 LIKE N'" & SQL比對(採購單一級核准.採購單號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 
     '建築物料採購單一級核准_需二級
     Friend Sub SQL_建築物料採購單一級核准_需二級()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 採購單控制表 SET  一級核准 = N'" & gUserName & "', 一級核准核准日期 = N'" & DTP & "',一級核准簽名檔編號 = N'" & 採購單一級核准.圖片編碼_tb.Text & "' 
-                WHERE (採購單號 LIKE N'" & 採購單一級核准.採購單號_tb.Text & "')"
+        SQL1 = "UPDATE 採購單控制表 SET  一級核准 = N'" & gUserName & "', 一級核准核准日期 = N'" & DTP & "',一級核准簽名檔編號 = N'" & SQL引號(採購單一級核准.圖片編碼_tb.Text) & "' 
+                WHERE (採購單號 LIKE N'" & SQL比對(採購單一級核准.採購單號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 
@@ -771,9 +781,9 @@ Module SQL_請採購系統管理
     '建築物料採購單二級核准_核准
     Friend Sub SQL_建築物料採購單二級核准_核准()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 採購單控制表 SET  核准 = N'" & gUserName & "', 核准日期 = N'" & DTP & "', 簽名檔編號 = N'" & 採購單二級核准.圖片編碼_tb.Text & "', 
+        SQL1 = "UPDATE 採購單控制表 SET  核准 = N'" & gUserName & "', 核准日期 = N'" & DTP & "', 簽名檔編號 = N'" & SQL引號(採購單二級核准.圖片編碼_tb.Text) & "', 
                        驗證碼 = N'" & 採購單二級核准.驗證碼_tb.Text & "' 
-                WHERE (採購單號 LIKE N'" & 採購單二級核准.採購單號_tb.Text & "')"
+                WHERE (採購單號 LIKE N'" & SQL比對(採購單二級核准.採購單號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 
@@ -884,7 +894,7 @@ Module SQL_請採購系統管理
                             物料規格表 ON 採購單明細表.料號 = 物料規格表.料號 INNER JOIN
                             物料編碼庫轉語言 ON 物料編碼庫.料號原則 = 物料編碼庫轉語言.料號原則 AND 
                             物料編碼庫.群組碼 = 物料編碼庫轉語言.群組碼
-                 WHERE     (採購單明細表.採購單號 LIKE N'" & 採購單歷史檔案.採購單號_tb.Text & "') AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
+                 WHERE     (採購單明細表.採購單號 LIKE N'" & SQL引號(採購單歷史檔案.採購單號_tb.Text) & "') AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
                  ORDER BY   [" & 表頭(11) & "]"
         Call CmdSet_For_DGV()
     End Sub
@@ -918,7 +928,7 @@ Module SQL_請採購系統管理
     Friend Sub SQL_物料採購單_首次列印()
         Call ConnOpen_ERP()
 
-        SQL1 = "UPDATE 採購單控制表 SET  採購員 = N'" & gUserName & "', 採購日期 = N'" & Today & "' WHERE (採購單號 LIKE N'" & 採購單歷史檔案.採購單號_tb.Text & "')"
+        SQL1 = "UPDATE 採購單控制表 SET  採購員 = N'" & gUserName & "', 採購日期 = N'" & Today & "' WHERE (採購單號 LIKE N'" & SQL比對(採購單歷史檔案.採購單號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 #End Region
@@ -994,7 +1004,7 @@ Module SQL_請採購系統管理
                             物料規格表 ON 採購單明細表.料號 = 物料規格表.料號 INNER JOIN
                             物料編碼庫轉語言 ON 物料編碼庫.料號原則 = 物料編碼庫轉語言.料號原則 AND 
                             物料編碼庫.群組碼 = 物料編碼庫轉語言.群組碼
-                 WHERE     (採購單明細表.採購單號 LIKE N'" & 採購單驗收.採購單號_tb.Text & "') AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
+                 WHERE     (採購單明細表.採購單號 LIKE N'" & SQL引號(採購單驗收.採購單號_tb.Text) & "') AND (物料編碼庫轉語言.語言 LIKE N'" & 系統語言 & "')
                  ORDER BY   [" & 表頭(11) & "]"
         Call CmdSet_For_DGV()
     End Sub
