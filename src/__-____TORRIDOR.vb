@@ -451,8 +451,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         重新整理_bt.PerformClick()
     End Sub
     Private Sub 主表_dgv_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles 主表_dgv.RowPostPaint
-        Dim bluePen As New Pen(Color.Blue, 2)
-        Dim redPen As New Pen(Color.Red, 2)
+        Using bluePen As New Pen(Color.Blue, 2), redPen As New Pen(Color.Red, 2)
         ' The last row has no following row to compare with, so no separator is drawn under it.
         If e.RowIndex = 主表_dgv.Rows.Count - 1 Then Exit Sub
         ' A blue line marks a change in column 1 between this row and the next. A red line marks a
@@ -500,6 +499,7 @@ Partial Public Class 財務_決算表_TORRIDOR
             Next
 
         End If
+        End Using
     End Sub
 #End Region
 
