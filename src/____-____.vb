@@ -161,6 +161,7 @@ Partial Public Class 附錄合約
     End Sub
 
     Private Sub 合約附錄_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 合約附錄_dgv.CellClick
+        If e.RowIndex = -1 Then Exit Sub
         NUD3.Value = 合約附錄_dgv.Item("原金額", e.RowIndex).Value
         NUD2.Value = 合約附錄_dgv.Item("追加減", e.RowIndex).Value
         附錄編號_tb.Text = 合約附錄_dgv.Item(表頭(99), e.RowIndex).Value.ToString
