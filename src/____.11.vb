@@ -489,9 +489,14 @@ Partial Public Class 月份查詢
 
         ' The combined column converts group two with the rate in TextBox59 and adds group one.
         ' For example, 1000 salary in group two at a rate of 4.5, plus 2000 in group one, gives
-        ' 1000 × 4.5 + 2000 = 6500. TextBox59 is first parsed here, after every query has run. An
-        ' empty or non-numeric rate throws FormatException at this line, leaving both group
+        ' 1000 × 4.5 + 2000 = 6500. TextBox59 is first checked here, after every query has run. An
+        ' empty or non-numeric rate shows a message and stops here, leaving both group
         ' sections filled and the combined boxes untouched.
+        Dim rate As Double
+        If Not Double.TryParse(TextBox59.Text, rate) Then
+            System.Windows.Forms.MessageBox.Show("匯率必須是數字。")
+            Exit Sub
+        End If
         TextBox86.Text = CStr(Math.Round(Double.Parse(TextBox56.Text) * Double.Parse(TextBox59.Text) + Double.Parse(TextBox26.Text), 2))
         TextBox87.Text = CStr(Math.Round(Double.Parse(TextBox57.Text) * Double.Parse(TextBox59.Text) + Double.Parse(TextBox27.Text), 2))
         TextBox88.Text = CStr(Math.Round(Double.Parse(TextBox58.Text) * Double.Parse(TextBox59.Text) + Double.Parse(TextBox28.Text), 2))
