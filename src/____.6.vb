@@ -12,10 +12,13 @@ Public Class 庫存管理
         ConnOpen()
     End Sub
     Private Sub DGV2讀取後設定()
-        CmdSet_For_DGV()
-        da.Fill(ds1)
-        DataGridView2.DataSource = ds1.Tables(0)
-        conn.Close()
+        Try
+            CmdSet_For_DGV()
+            da.Fill(ds1)
+            DataGridView2.DataSource = ds1.Tables(0)
+        Finally
+            conn.Close()
+        End Try
     End Sub
     Private Sub 讀取庫存資料表()
         If PA = "" Then
