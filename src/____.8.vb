@@ -6,8 +6,8 @@ Partial Public Class 私有財務
     Friend WithEvents 月份查詢_bt As Button
 
     Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
-        ' Value includes the time of day, so any time after midnight today also unticks it.
-        If DateTimePicker1.Value <> Today Then
+        ' Value includes the time of day, so only its date part is compared with today.
+        If DateTimePicker1.Value.Date <> Today Then
             CheckBox3.Checked = False
         End If
     End Sub
