@@ -360,11 +360,11 @@ Partial Public Class 工程項目BOM表
         Dim ReadString As String
         If System.IO.File.Exists("ch.txt") Then
             等待翻譯1_tim.Enabled = False
-            reader = My.Computer.FileSystem.OpenTextFileReader(path & "\ch.txt")
+            reader = My.Computer.FileSystem.OpenTextFileReader("ch.txt")
             ReadString = reader.ReadLine
             主項目_tb.Text = ReadString
             reader.Close()
-            reader = My.Computer.FileSystem.OpenTextFileReader(path & "\en.txt")
+            reader = My.Computer.FileSystem.OpenTextFileReader("en.txt")
             ReadString = reader.ReadLine
             主項目_tb.Text = 主項目_tb.Text & " - " & ReadString
             reader.Close()
@@ -426,11 +426,11 @@ Partial Public Class 工程項目BOM表
         Dim ReadString As String
         If System.IO.File.Exists("ch.txt") Then
             等待翻譯_tim.Enabled = False
-            reader = My.Computer.FileSystem.OpenTextFileReader(path & "\ch.txt")
+            reader = My.Computer.FileSystem.OpenTextFileReader("ch.txt")
             ReadString = reader.ReadLine
             項目_tb.Text = ReadString
             reader.Close()
-            reader = My.Computer.FileSystem.OpenTextFileReader(path & "\en.txt")
+            reader = My.Computer.FileSystem.OpenTextFileReader("en.txt")
             ReadString = reader.ReadLine
             項目_tb.Text = 項目_tb.Text & vbNewLine & ReadString
             reader.Close()
@@ -472,20 +472,20 @@ Partial Public Class 工程項目BOM表
 
     ''' <summary>
     ''' This runs on Click, not on CheckedChanged, and forces the two boxes to exclude each other.
-    ''' TW and EN take the boxes' Visible values, not their Checked values.
+    ''' TW and EN take the boxes' Checked values.
     ''' </summary>
     Private Sub TW_ch_CheckedChanged(sender As Object, e As EventArgs) Handles TW_ch.Click
         TW_ch.Checked = True
         IN_ch.Checked = False
-        TW = TW_ch.Visible
-        EN = IN_ch.Visible
+        TW = TW_ch.Checked
+        EN = IN_ch.Checked
     End Sub
 
     Private Sub IN_ch_CheckedChanged(sender As Object, e As EventArgs) Handles IN_ch.Click
         TW_ch.Checked = False
         IN_ch.Checked = True
-        TW = TW_ch.Visible
-        EN = IN_ch.Visible
+        TW = TW_ch.Checked
+        EN = IN_ch.Checked
     End Sub
     Private Sub 詳細資料2_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 詳細資料2_ch.Click
         ' Tab 0 reloads the BOM detail grid; any other tab reloads the contract quote detail grid.
