@@ -249,8 +249,8 @@ Partial Public Class 機台零件BOM表
         TextBox6.Text = Math.Round(Double.Parse(加總1) + Double.Parse(加總2) + Double.Parse(加總3) + Double.Parse(加總4), 2)
         If TextBox6.Text <> "" Or TextBox6.Text <> "0" Or TextBox6.Text <> "0.0" Or TextBox6.Text <> "0.00" Then
             ' With no decimal point, the integer digits get commas and ".00" is added. For
-            ' example, "12345" becomes "12,345.00" and "1234567" becomes "1,234,567.00". Only
-            ' lengths up to 7 digits are covered; longer text leaves TextBox9 as it was.
+            ' example, "12345" becomes "12,345.00" and "1234567" becomes "1,234,567.00". Longer
+            ' text is formatted the same way with a "#,##0.00" pattern.
             If InStr(TextBox6.Text, ".") = 0 Then
                 If Len(TextBox6.Text) <= 3 Then
                     TextBox9.Text = TextBox6.Text & ".00"
@@ -262,6 +262,8 @@ Partial Public Class 機台零件BOM表
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 3) & "," & Microsoft.VisualBasic.Mid(TextBox6.Text, 4, 10) & ".00"
                 ElseIf Len(TextBox6.Text) <= 7 Then
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 1) & "," & Microsoft.VisualBasic.Mid(TextBox6.Text, 2, 3) & "," & Microsoft.VisualBasic.Mid(TextBox6.Text, 5, 10) & ".00"
+                Else
+                    TextBox9.Text = Double.Parse(TextBox6.Text).ToString("#,##0.00")
                 End If
             Else
                 ' The position of "." gives the count of integer digits plus one. For example,
@@ -278,6 +280,8 @@ Partial Public Class 機台零件BOM表
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 3) & "," & Microsoft.VisualBasic.Mid(TextBox6.Text, 4, 10)
                 ElseIf InStr(TextBox6.Text, ".") = 8 Then
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 1) & "," & Microsoft.VisualBasic.Mid(TextBox6.Text, 2, 3) & "," & Microsoft.VisualBasic.Mid(TextBox6.Text, 5, 10)
+                Else
+                    TextBox9.Text = Double.Parse(TextBox6.Text).ToString("#,##0.##")
                 End If
             End If
         End If
