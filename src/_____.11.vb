@@ -46,6 +46,7 @@ Partial Public Class 採購單編輯
         ' 2,147,483,647 throws.
         Dim TOTAL2 As Integer
         TOTAL2 = 0
+        N1 = 10
         ' Item rows start at sheet row 11, directly under the header row 10.
         For i = 0 To 明細_dgv.Rows.Count - 1
             xlSheet.Cells(i + 11, 1) = 明細_dgv.Rows(i).Cells(表頭(11)).Value
@@ -58,8 +59,8 @@ Partial Public Class 採購單編輯
             xlSheet.Cells(i + 11, 7) = 明細_dgv.Rows(i).Cells(表頭(26)).Value
             xlSheet.Cells(i + 11, 8) = 明細_dgv.Rows(i).Cells(表頭(27)).Value
             TOTAL2 += 明細_dgv.Rows(i).Cells(表頭(27)).Value
-            ' N1 is a form field and is not reset here, so with an empty grid the totals are
-            ' placed from its previous value, or from 0 on first use.
+            ' N1 starts at the header row 10 before the loop, so with an empty grid the totals
+            ' are placed below the header.
             N1 = i + 11
         Next
 
