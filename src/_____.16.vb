@@ -64,8 +64,16 @@ Partial Public Class 採購單詢價
                 ' The language chosen in 系統語言_cb decides which language the headings come back in.
                 PA20 = 系統語言_cb.Text
                 SQL_規格庫抬頭讀取_列印用()
-                ' When no heading row matches the key and language, AAA1 to AAA8 keep their old
-                ' values, so labels from the previous heading set or an earlier call stay in use.
+                ' When no heading row matches the key and language, AAA1 to AAA8 are left empty,
+                ' so labels from the previous heading set or an earlier call are not used.
+                AAA1 = ""
+                AAA2 = ""
+                AAA3 = ""
+                AAA4 = ""
+                AAA5 = ""
+                AAA6 = ""
+                AAA7 = ""
+                AAA8 = ""
                 If dr.Read Then
                     AAA1 = dr("A1")
                     AAA2 = dr("A2")
@@ -85,6 +93,14 @@ Partial Public Class 採購單詢價
                     PA3 = 明細1_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                     PA20 = 系統語言_cb.Text
                     SQL_規格庫抬頭讀取_列印用()
+                    AAA1 = ""
+                    AAA2 = ""
+                    AAA3 = ""
+                    AAA4 = ""
+                    AAA5 = ""
+                    AAA6 = ""
+                    AAA7 = ""
+                    AAA8 = ""
                     If dr.Read Then
                         AAA1 = dr("A1")
                         AAA2 = dr("A2")
@@ -236,6 +252,7 @@ Partial Public Class 採購單詢價
             ' A3, SQLB05 uses A1 to A5, SQLB08 all eight. A SQLB03 row with three filled parts
             ' reads "H1=v1 - H2=v2 - H3=v3".
             If 明細1_dgv.Rows(i).Cells("規格庫編號").Value = "SQLB03" Then
+                物料規格 = ""
                 If 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
                     Dim AAA1_物料規格 As String = AAA1 & "=" & 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = AAA1_物料規格
@@ -257,6 +274,7 @@ Partial Public Class 採購單詢價
                     End If
                 End If
             ElseIf 明細1_dgv.Rows(i).Cells("規格庫編號").Value = "SQLB04" Then
+                物料規格 = ""
                 If 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
                     Dim AAA1_物料規格 As String = AAA1 & "=" & 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = AAA1_物料規格
@@ -286,6 +304,7 @@ Partial Public Class 採購單詢價
                     End If
                 End If
             ElseIf 明細1_dgv.Rows(i).Cells("規格庫編號").Value = "SQLB05" Then
+                物料規格 = ""
                 If 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
                     Dim AAA1_物料規格 As String = AAA1 & "=" & 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = AAA1_物料規格
@@ -323,6 +342,7 @@ Partial Public Class 採購單詢價
                     End If
                 End If
             ElseIf 明細1_dgv.Rows(i).Cells("規格庫編號").Value = "SQLB06" Then
+                物料規格 = ""
                 If 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
                     Dim AAA1_物料規格 As String = AAA1 & "=" & 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = AAA1_物料規格
@@ -368,6 +388,7 @@ Partial Public Class 採購單詢價
                     End If
                 End If
             ElseIf 明細1_dgv.Rows(i).Cells("規格庫編號").Value = "SQLB07" Then
+                物料規格 = ""
                 If 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
                     Dim AAA1_物料規格 As String = AAA1 & "=" & 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = AAA1_物料規格
@@ -421,6 +442,7 @@ Partial Public Class 採購單詢價
                     End If
                 End If
             ElseIf 明細1_dgv.Rows(i).Cells("規格庫編號").Value = "SQLB08" Then
+                物料規格 = ""
                 If 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString <> "" Then
                     Dim AAA1_物料規格 As String = AAA1 & "=" & 明細1_dgv.Rows(i).Cells(表頭(13)).Value.ToString
                     物料規格 = AAA1_物料規格
