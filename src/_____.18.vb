@@ -24,6 +24,7 @@ Partial Public Class 採購單詢價
             photo_aray = dr("圖檔")
 
             Dim mstream As New System.IO.MemoryStream(photo_aray)
+            If 物料圖_pb.Image IsNot Nothing Then 物料圖_pb.Image.Dispose()
             物料圖_pb.Image = System.Drawing.Image.FromStream(mstream)
         Loop
         conn.Close()
@@ -86,6 +87,7 @@ Partial Public Class 採購單詢價
                 photo_aray = dr("圖檔")
 
                 Dim mstream As New System.IO.MemoryStream(photo_aray)
+                If 物料圖_pb.Image IsNot Nothing Then 物料圖_pb.Image.Dispose()
                 物料圖_pb.Image = System.Drawing.Image.FromStream(mstream)
             Loop
             conn.Close()
@@ -96,12 +98,12 @@ Partial Public Class 採購單詢價
             If 倉庫編號_tb.Text = "" Then
                 MsgBox(對話框(2))
             Else
-                Call 讀取最小需求日期()
                 If 請購_dgv.Item(表頭(44), e.RowIndex).Value = True Then
                     請購_dgv.Item(表頭(44), e.RowIndex).Value = False
                 Else
                     請購_dgv.Item(表頭(44), e.RowIndex).Value = True
                 End If
+                Call 讀取最小需求日期()
                 If 請購_dgv.Item(表頭(44), e.RowIndex).Value = True Then
                     請購_dgv.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.LightGreen
                 Else
@@ -131,11 +133,11 @@ Partial Public Class 採購單詢價
             End If
         End If
 
-        生成採購單_bt.Enabled = True
+        生成採購單_bt.Enabled = Not (倉庫編號_tb.Text = "" Or 選擇公司_cb.Text = "")
     End Sub
 
     Private Sub 請購_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 請購_dgv.RowPostPaint
-        Dim SL As New System.Drawing.Pen(Color.Blue, 2)
+        Using SL As New System.Drawing.Pen(Color.Blue, 2)
 
         ' Every row is recolored on each paint so colors follow the check column after bulk select
         ' or clear.
@@ -163,6 +165,7 @@ Partial Public Class 採購單詢價
 
             End If
         End If
+        End Using
     End Sub
 
     Private Sub 物料圖_pb_Click(sender As Object, e As EventArgs) Handles 物料圖_pb.Click
@@ -277,6 +280,7 @@ Partial Public Class 採購單詢價
         請購_dgv.Visible = True : 文字_lb.Visible = True : 文字2_lb.Visible = False : 刪除請購單上點選資料_bt.Enabled = False
         存檔_bt.Enabled = False : 刪除_bt.Enabled = False : 列印成詢價單_bt.Enabled = False : 退回請購單_bt.Enabled = False
         料號_bt.Visible = False : 料號_dgv.Visible = False : 料號1_tb.Visible = False
+        全部選擇_bt.Enabled = True : 全部取消_bt.Enabled = True
     End Sub
 
     ''' <summary>
