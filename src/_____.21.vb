@@ -133,7 +133,7 @@ Partial Public Class 採購單驗收
 
             If NUM1 < 10 Then
                 新項次 = "0" & NUM1
-            ElseIf NUM1 > 9 And NUM1 < 100 Then
+            ElseIf NUM1 > 9 Then
                 新項次 = NUM1
             End If
             明細_dgv.Rows(i).Cells(表頭(11)).Value = 新項次
