@@ -327,7 +327,7 @@ Partial Public Class 採購單驗收
 
     Private Sub 未入庫_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 未入庫_dgv.RowPostPaint
 
-        Dim myPen As New Pen(Color.Blue, 2)
+        Using myPen As New Pen(Color.Blue, 2)
 
         '非結尾行 且 當前行的Status與下一行的Status不同 才劃線
 
@@ -354,6 +354,7 @@ Partial Public Class 採購單驗收
         Else
 
         End If
+        End Using
 
 
     End Sub
