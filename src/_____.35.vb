@@ -497,10 +497,12 @@ Partial Public Class 合約報價單
                 報價明細表1_dgv.Columns(i).Visible = False
             Next
 
-            ' This runs after the profit toggle and hides 18–58 regardless of what that toggle
-            ' set. Column 59 and the inserted 係數 column are left as they are.
+            ' This runs after the profit toggle and hides 18–58, except 33 while the profit view
+            ' is ticked. Column 59 and the inserted 係數 column are left as they are.
             For i As Integer = 18 To 58
-                報價明細表_dgv.Columns(i).Visible = False
+                If i <> 33 OrElse 利潤表_ch.Checked = False Then
+                    報價明細表_dgv.Columns(i).Visible = False
+                End If
             Next
             '開啟所有的標題與詳細文本
 
