@@ -268,7 +268,7 @@ Partial Public Class 合約報價單
             印尼匯率 = dr("印尼匯率").ToString
             conn.Close()
             dr.Close()
-            ' The Taiwan-dollar and rupiah boxes both give 1 / 印尼匯率. If no currency box is
+            ' The Taiwan-dollar box gives 1 / 印尼匯率 and the rupiah box gives 1. If no currency box is
             ' checked, 匯率1 keeps whatever value it held before. Example: 美金匯率 = 30 and 印尼匯率 =
             ' 0.002 give 匯率1 = 15000.
             If 台幣_ch.Checked = True Then
@@ -278,7 +278,7 @@ Partial Public Class 合約報價單
             ElseIf 美金_ch.Checked = True Then
                 匯率1 = 美金匯率 / 印尼匯率
             ElseIf 印尼盾_ch.Checked = True Then
-                匯率1 = 1 / 印尼匯率
+                匯率1 = 1
             End If
         Else
             conn.Close()
