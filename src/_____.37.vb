@@ -206,8 +206,8 @@ Partial Public Class 合約報價單
                         Me.ActiveControl = 等於_bt
                         等於_bt.Focus()
                     Case Keys.Enter
-                        Me.ActiveControl = 倒退_bt
-                        倒退_bt.PerformClick()
+                        Me.ActiveControl = 等於_bt
+                        等於_bt.PerformClick()
                         Me.ActiveControl = 等於_bt
                         等於_bt.Focus()
                     ' Escape presses the clear button.
@@ -382,8 +382,8 @@ Partial Public Class 合約報價單
                         Me.ActiveControl = 等於1_bt
                         等於1_bt.Focus()
                     Case Keys.Enter
-                        Me.ActiveControl = 倒退1_bt
-                        倒退1_bt.PerformClick()
+                        Me.ActiveControl = 等於1_bt
+                        等於1_bt.PerformClick()
                         Me.ActiveControl = 等於1_bt
                         等於1_bt.Focus()
                     Case Keys.Escape
