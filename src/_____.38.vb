@@ -286,7 +286,7 @@ Partial Public Class 合約報價單
             data = dr("圖檔")
             Dim MS As New MemoryStream(data)
             物料圖_pb.Image = Image.FromStream(MS)
-            物料圖1_pb.Image = Image.FromStream(MS)
+            物料圖1_pb.Image = Image.FromStream(New MemoryStream(data))
 
 
         Loop
