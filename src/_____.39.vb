@@ -36,6 +36,7 @@ Partial Public Class 合約報價單
         料號_tb.Text = 報價明細表_dgv.Rows(e.RowIndex).Cells("料號").Value.ToString
         申請數_nud.Value = CDec(報價明細表_dgv.Rows(e.RowIndex).Cells("QTY").Value.ToString)
         單位2_tb.Text = 報價明細表_dgv.Rows(e.RowIndex).Cells("UNIT").Value.ToString
+        If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
         物料圖1_pb.Image = Nothing
         ' Rows without a 料號原則 keep the picture box empty.
         If 報價明細表_dgv.Rows(e.RowIndex).Cells("料號原則").Value.ToString = "" Then '如果料號為空則不讀取圖檔
@@ -48,6 +49,7 @@ Partial Public Class 合約報價單
                 Dim PicBy2() As Byte = New Byte() {}
                 PicBy2 = dr("圖檔")
                 Dim ms As New MemoryStream(PicBy2)
+                If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
                 物料圖1_pb.Image = Image.FromStream(ms)
             Loop
             conn.Close()
