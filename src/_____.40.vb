@@ -43,9 +43,9 @@ Partial Public Class 合約報價單
                     Me.報價總表_dgv.Rows(i).Cells("UNIT PRICE" & 幣別).Value = 0
                 End If
 
-                ' CLng rounds each factor half-to-even before multiplying, e.g. qty 3 × price
-                ' 1,250.6 gives 3 × 1,251 = 3,753.
-                Me.報價總表_dgv.Rows(i).Cells("AMOUNT" & 幣別).Value = CLng(Me.報價總表_dgv.Rows(i).Cells("QTY").Value) * CLng(Me.報價總表_dgv.Rows(i).Cells("UNIT PRICE" & 幣別).Value)
+                ' CLng rounds the product half-to-even after multiplying, e.g. qty 3 × price
+                ' 1,250.6 gives 3,751.8, which becomes 3,752.
+                Me.報價總表_dgv.Rows(i).Cells("AMOUNT" & 幣別).Value = CLng(CDbl(Me.報價總表_dgv.Rows(i).Cells("QTY").Value) * CDbl(Me.報價總表_dgv.Rows(i).Cells("UNIT PRICE" & 幣別).Value))
             End If
 
             ' This base skips *, @ and ^ rows and discount rows, so fees are never charged on a
