@@ -75,10 +75,10 @@ Partial Public Class 合約報價單
 
 #Region "第1期_dgv"
     ''' <summary>
-    ''' This runs on CellEnter, so the check fires when a cell gets focus. On failure only the
-    ''' entered row's ratio and amount are reset to 0.
+    ''' This runs on CellEnter and CellEndEdit, so the check fires when a cell gets focus and when
+    ''' an edit ends. On failure only the entered or edited row's ratio and amount are reset to 0.
     ''' </summary>
-    Private Sub 第1期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellEnter
+    Private Sub 第1期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellEnter, 第1期_dgv.CellEndEdit
 
         If Not IsNumeric(第1期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then MsgBox("欄位輸入必須為數值") Else MsgBox("Field input must be numeric!!")
@@ -87,8 +87,8 @@ Partial Public Class 合約報價單
             Exit Sub
         End If
 
-        ' The total is kept as an Integer, so fractional ratios are rounded as they are added.
-        Dim sum As Integer
+        ' The total is kept as a Decimal, so fractional ratios are added without rounding.
+        Dim sum As Decimal
         For I As Integer = 0 To 第1期_dgv.Rows.Count - 1
             sum += 第1期_dgv.Rows(I).Cells("比例").Value
         Next
@@ -111,11 +111,11 @@ Partial Public Class 合約報價單
         ' Each row's amount is its slice of the phase amount. For example, with a 30% share, a
         ' phase amount of 300,000 and a row ratio of 10, the row gets 100,000.
         For I As Integer = 0 To 第1期_dgv.Rows.Count - 1
-            第1期_dgv.Rows(I).Cells("金額").Value = 第1期_dgv.Rows(I).Cells("比例").Value * 金額1_und.Value / 工程款1_nud.Value
+            第1期_dgv.Rows(I).Cells("金額").Value = If(工程款1_nud.Value = 0, 0, 第1期_dgv.Rows(I).Cells("比例").Value * 金額1_und.Value / 工程款1_nud.Value)
         Next
 
     End Sub
-    Private Sub 第2期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第2期_dgv.CellEnter
+    Private Sub 第2期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第2期_dgv.CellEnter, 第2期_dgv.CellEndEdit
 
         If Not IsNumeric(第2期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then MsgBox("欄位輸入必須為數值") Else MsgBox("Field input must be numeric!!")
@@ -124,7 +124,7 @@ Partial Public Class 合約報價單
             Exit Sub
         End If
 
-        Dim sum As Integer
+        Dim sum As Decimal
         For I As Integer = 0 To 第2期_dgv.Rows.Count - 1
             sum += 第2期_dgv.Rows(I).Cells("比例").Value
         Next
@@ -143,11 +143,11 @@ Partial Public Class 合約報價單
         End If
 
         For I As Integer = 0 To 第2期_dgv.Rows.Count - 1
-            第2期_dgv.Rows(I).Cells("金額").Value = 第2期_dgv.Rows(I).Cells("比例").Value * 金額2_und.Value / 工程款2_nud.Value
+            第2期_dgv.Rows(I).Cells("金額").Value = If(工程款2_nud.Value = 0, 0, 第2期_dgv.Rows(I).Cells("比例").Value * 金額2_und.Value / 工程款2_nud.Value)
         Next
 
     End Sub
-    Private Sub 第3期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellEnter
+    Private Sub 第3期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellEnter, 第3期_dgv.CellEndEdit
 
         If Not IsNumeric(第3期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then MsgBox("欄位輸入必須為數值") Else MsgBox("Field input must be numeric!!")
@@ -156,7 +156,7 @@ Partial Public Class 合約報價單
             Exit Sub
         End If
 
-        Dim sum As Integer
+        Dim sum As Decimal
         For I As Integer = 0 To 第3期_dgv.Rows.Count - 1
             sum += 第3期_dgv.Rows(I).Cells("比例").Value
         Next
@@ -175,11 +175,11 @@ Partial Public Class 合約報價單
         End If
 
         For I As Integer = 0 To 第3期_dgv.Rows.Count - 1
-            第3期_dgv.Rows(I).Cells("金額").Value = 第3期_dgv.Rows(I).Cells("比例").Value * 金額3_und.Value / 工程款3_nud.Value
+            第3期_dgv.Rows(I).Cells("金額").Value = If(工程款3_nud.Value = 0, 0, 第3期_dgv.Rows(I).Cells("比例").Value * 金額3_und.Value / 工程款3_nud.Value)
         Next
 
     End Sub
-    Private Sub 第4期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellEnter
+    Private Sub 第4期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellEnter, 第4期_dgv.CellEndEdit
 
         If Not IsNumeric(第4期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then MsgBox("欄位輸入必須為數值") Else MsgBox("Field input must be numeric!!")
@@ -188,7 +188,7 @@ Partial Public Class 合約報價單
             Exit Sub
         End If
 
-        Dim sum As Integer
+        Dim sum As Decimal
         For I As Integer = 0 To 第4期_dgv.Rows.Count - 1
             sum += 第4期_dgv.Rows(I).Cells("比例").Value
         Next
@@ -207,11 +207,11 @@ Partial Public Class 合約報價單
         End If
 
         For I As Integer = 0 To 第4期_dgv.Rows.Count - 1
-            第4期_dgv.Rows(I).Cells("金額").Value = 第4期_dgv.Rows(I).Cells("比例").Value * 金額4_und.Value / 工程款4_nud.Value
+            第4期_dgv.Rows(I).Cells("金額").Value = If(工程款4_nud.Value = 0, 0, 第4期_dgv.Rows(I).Cells("比例").Value * 金額4_und.Value / 工程款4_nud.Value)
         Next
 
     End Sub
-    Private Sub 第5期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellEnter
+    Private Sub 第5期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellEnter, 第5期_dgv.CellEndEdit
 
         If Not IsNumeric(第5期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then MsgBox("欄位輸入必須為數值") Else MsgBox("Field input must be numeric!!")
@@ -220,7 +220,7 @@ Partial Public Class 合約報價單
             Exit Sub
         End If
 
-        Dim sum As Integer
+        Dim sum As Decimal
         For I As Integer = 0 To 第5期_dgv.Rows.Count - 1
             sum += 第5期_dgv.Rows(I).Cells("比例").Value
         Next
@@ -239,7 +239,7 @@ Partial Public Class 合約報價單
         End If
 
         For I As Integer = 0 To 第5期_dgv.Rows.Count - 1
-            第5期_dgv.Rows(I).Cells("金額").Value = 第5期_dgv.Rows(I).Cells("比例").Value * 金額5_und.Value / 工程款5_nud.Value
+            第5期_dgv.Rows(I).Cells("金額").Value = If(工程款5_nud.Value = 0, 0, 第5期_dgv.Rows(I).Cells("比例").Value * 金額5_und.Value / 工程款5_nud.Value)
         Next
 
     End Sub
