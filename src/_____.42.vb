@@ -60,10 +60,12 @@ Partial Public Class 合約報價單
             Else
                 EDR = Microsoft.VisualBasic.Right(dr("合約編號").ToString, 1)
             End If
+        Else
+            EDR = 0
         End If
         conn.Close()
         ' The next serial is one above the last one read. When no earlier contract is found, EDR
-        ' keeps its existing value before the increment.
+        ' starts from 0 before the increment.
         EDR += 1
         合約編號2_tb.Text = PA
         合約編號3_tb.Text = EDR
