@@ -81,6 +81,7 @@ Partial Public Class 合約報價單
                     ' so a period with 3 rows gets item 4.
                     If 第1期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
+                        Exit Sub
                     Else
                         PA1 = "1"
                         PA2 = 第1期_dgv.Rows.Count + 1
@@ -89,6 +90,7 @@ Partial Public Class 合約報價單
                 ElseIf TabControl2.SelectedIndex = 1 Then
                     If 第2期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
+                        Exit Sub
                     Else
                         PA1 = "2"
                         PA2 = 第2期_dgv.Rows.Count + 1
@@ -97,6 +99,7 @@ Partial Public Class 合約報價單
                 ElseIf TabControl2.SelectedIndex = 2 Then
                     If 第3期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
+                        Exit Sub
                     Else
                         PA1 = "3"
                         PA2 = 第3期_dgv.Rows.Count + 1
@@ -105,6 +108,7 @@ Partial Public Class 合約報價單
                 ElseIf TabControl2.SelectedIndex = 3 Then
                     If 第4期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
+                        Exit Sub
                     Else
                         PA1 = "4"
                         PA2 = 第4期_dgv.Rows.Count + 1
@@ -113,6 +117,7 @@ Partial Public Class 合約報價單
                 ElseIf TabControl2.SelectedIndex = 4 Then
                     If 第5期_dgv.Rows.Count = 10 Then
                         MsgBox(MS1)
+                        Exit Sub
                     Else
                         PA1 = "5"
                         PA2 = 第5期_dgv.Rows.Count + 1
@@ -365,6 +370,11 @@ Partial Public Class 合約報價單
                 If i = 1 Then
                     PA2 = ""
                     PA3 = ""
+                    PA4 = ""
+                    PA5 = "0"
+                    PA6 = "0"
+                    PA7 = "0"
+                    PA8 = ""
                 ElseIf i = 2 Then
                     PA2 = "^"
                     PA3 = "管理費 7%"
