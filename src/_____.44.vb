@@ -504,13 +504,14 @@ Partial Public Class 合約報價單
     End Sub
 
     ''' <summary>
-    ''' The last digit is dropped by dividing by ten, e.g. 1234 becomes 123. A single digit leaves
-    ''' "0", not an empty box. When 數值2 is empty, the last character of 數值1 is trimmed instead.
+    ''' The last character is dropped, e.g. 1234 becomes 123 and 1.25 becomes 1.2. A single character
+    ''' leaves "0", not an empty box. When 數值2 is empty, the last character of 數值1 is trimmed instead.
     ''' </summary>
     Private Sub 倒退_bt_Click(sender As Object, e As EventArgs) Handles 倒退_bt.Click
         If 數值2_tb.Text <> "" Then
-            '字串暫時變成數值，以便運算，然後再重新變成字串
-            數值2_tb.Text = Int(Val(數值2_tb.Text) / 10)
+            '字串從右邊清除1個字，只剩1個字時變成0
+            Dim 剩下 As String = Microsoft.VisualBasic.Left(數值2_tb.Text, Len(數值2_tb.Text) - 1)
+            數值2_tb.Text = If(IsNumeric(剩下), 剩下, "0")
         ElseIf 數值2_tb.Text = "" And 數值1_tb.Text <> "" Then
             Dim 清除數 As Integer
             清除數 = Len(數值1_tb.Text)
