@@ -10,8 +10,8 @@ Partial Public Class 合約報價單
 
     Private Sub 數值1_tb_TextChanged(sender As Object, e As EventArgs) Handles 數值1_tb.TextChanged
         結果_tb.Text = 數值1_tb.Text
-        If 數值1_tb.Text <> "" Then
-            ' The text is assigned to NUD_01 directly, and empty text maps to 0.
+        If IsNumeric(數值1_tb.Text) Then
+            ' Numeric text is assigned to NUD_01 directly, and other text maps to 0.
             NUD_01.Value = 數值1_tb.Text
         Else
             NUD_01.Value = 0
@@ -64,7 +64,7 @@ Partial Public Class 合約報價單
                 數值2_tb.Text = ""
             End If
             '開始進行除計
-            If 計算式_tb.Text = "/" Then
+            If 計算式_tb.Text = "/" And Val(數值2_tb.Text) <> 0 Then
                 數值1_tb.Text = Val(數值1_tb.Text) / Val(數值2_tb.Text)
                 數值2_tb.Text = ""
             End If
@@ -429,6 +429,7 @@ Partial Public Class 合約報價單
         PA10 = ""
         PA11 = ""
         PA12 = ""
+        PA13 = ""
         PA14 = ""
         PA15 = ""
         PA16 = ""
@@ -514,7 +515,7 @@ Partial Public Class 合約報價單
             MyModule1.計算顯示2()
             MyModule1.進度條1()
             If i < 10 Then
-                報價明細表_dgv.Rows(i).Cells("排序").Value = "000" & i
+                報價明細表_dgv.Rows(i).Cells("排序").Value = "00" & i
             ElseIf i > 9 And i < 100 Then
                 報價明細表_dgv.Rows(i).Cells("排序").Value = "0" & i
             ElseIf i > 99 Then
