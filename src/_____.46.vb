@@ -43,13 +43,13 @@ Partial Public Class 合約報價單
                     PA16 = 報價明細表2_dgv.Rows(i2).Cells("材料係數").Value.ToString
                     BL = 報價明細表2_dgv.Rows(i2).Cells("不計").Value
                     BL1 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
-                    BL2 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
-                    BL3 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
-                    BL4 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
-                    BL5 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
-                    BL6 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
-                    BL7 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
-                    BL8 = 報價明細表2_dgv.Rows(i2).Cells("D1").Value
+                    BL2 = 報價明細表2_dgv.Rows(i2).Cells("D2").Value
+                    BL3 = 報價明細表2_dgv.Rows(i2).Cells("D3").Value
+                    BL4 = 報價明細表2_dgv.Rows(i2).Cells("D4").Value
+                    BL5 = 報價明細表2_dgv.Rows(i2).Cells("D5").Value
+                    BL6 = 報價明細表2_dgv.Rows(i2).Cells("D6").Value
+                    BL7 = 報價明細表2_dgv.Rows(i2).Cells("D7").Value
+                    BL8 = 報價明細表2_dgv.Rows(i2).Cells("D8").Value
                     BL9 = 報價明細表2_dgv.Rows(i2).Cells("預設").Value
                     合約報價明細表_最後一筆資料()
                     ' With 選擇項1_tb empty the new row goes to the end with the next sort number;
