@@ -74,6 +74,7 @@ Partial Public Class 合約報價單
     End Sub
     Private Sub 存檔_bt_Click(sender As Object, e As EventArgs) Handles 存檔_bt.Click
         存檔()
+        If 合約編號_tb.Text = "" Or 表號_tb.Text = "" Then Exit Sub
         If 系統語言 = "繁體中文" Then
             MsgBox("存檔完成!!")
         Else
