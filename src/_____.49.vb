@@ -244,9 +244,9 @@ Partial Public Class 合約報價單
                 ElseIf 新建_ch.Checked Then
 
                 End If
-                ' Indexes 0–20 allow at most 21 summary rows that carry a detail link.
-                Dim T3(20), T4(20) As Integer
-                Dim T5(20) As String
+                ' One slot per summary row, enough for every row that carries a detail link.
+                Dim T3(報價總表_dgv.Rows.Count), T4(報價總表_dgv.Rows.Count) As Integer
+                Dim T5(報價總表_dgv.Rows.Count) As String
                 Dim AA As Integer = 0
                 Dim PAA, PAB As String
                 ' PAA keeps the new number and PAB the old one. PA is switched to the new number
@@ -266,6 +266,7 @@ Partial Public Class 合約報價單
 
                     If 報價總表_dgv.Rows(X).Cells("明細連動").Value.ToString <> "" Then
                         T3(AA) = X
+                        T4(AA) = -1
                         For Y = 0 To 報價明細表_dgv.Rows.Count - 1
                             If 報價總表_dgv.Rows(X).Cells("明細連動").Value.ToString = 報價明細表_dgv.Rows(Y).Cells("流水號").Value.ToString Then
                                 T4(AA) = Y
@@ -343,6 +344,7 @@ Partial Public Class 合約報價單
 
                 ' T5 pairs each linked summary row with the new 流水號 of its detail row.
                 For X = 0 To AA - 1
+                    T5(X) = ""
                     For Y = 0 To 報價明細表_dgv.Rows.Count - 1
                         If Y = T4(X) Then
                             T5(X) = 報價明細表_dgv.Rows(Y).Cells("流水號").Value.ToString
