@@ -7,6 +7,7 @@ Partial Public Class 物料資料庫
 
     Private Sub 物料資訊4_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 物料資訊4_dgv.CellClick
         ' PA2 takes the same value as KKK1 before the two reads run.
+        If e.RowIndex = -1 Then Exit Sub
         KKK1 = 物料資訊4_dgv.Item(表頭(63), e.RowIndex).Value.ToString
         PA2 = KKK1
         讀取料號規格_01()
@@ -236,7 +237,6 @@ Partial Public Class 物料資料庫
     ''' final row is skipped because it has no next row to compare.
     ''' </summary>
     Private Sub 規格表頭_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 規格表頭_dgv.RowPostPaint
-        Dim p1 As New Pen(Color.Blue, 2)
         If e.RowIndex = 規格表頭_dgv.Rows.Count - 1 Then Exit Sub
         If 規格表頭_dgv(0, e.RowIndex).Value.ToString <> 規格表頭_dgv(0, e.RowIndex + 1).Value.ToString Then
             Dim initX As Integer
@@ -247,7 +247,9 @@ Partial Public Class 物料資料庫
             ' The line spans only the visible columns and moves with horizontal scrolling, so it
             ' stays under the cells.
             eX1 = initX + 規格表頭_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 規格表頭_dgv.HorizontalScrollingOffset
-            e.Graphics.DrawLine(p1, initX, eY1, eX1, eY1)
+            Using p1 As New Pen(Color.Blue, 2)
+                e.Graphics.DrawLine(p1, initX, eY1, eX1, eY1)
+            End Using
         End If
     End Sub
 
@@ -267,7 +269,6 @@ Partial Public Class 物料資料庫
     ''' Same grouping line as the header grid, split on column 1 (the rule).
     ''' </summary>
     Private Sub 控制表_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 物料品名_語轉_dgv.RowPostPaint
-        Dim p1 As New Pen(Color.Blue, 2)
         If e.RowIndex = 物料品名_語轉_dgv.Rows.Count - 1 Then Exit Sub
         If 物料品名_語轉_dgv(1, e.RowIndex).Value.ToString <> 物料品名_語轉_dgv(1, e.RowIndex + 1).Value.ToString Then
             Dim initX As Integer
@@ -276,7 +277,9 @@ Partial Public Class 物料資料庫
             initX = IIf(物料品名_語轉_dgv.RowHeadersVisible, 物料品名_語轉_dgv.RowHeadersWidth, 0)
             eY1 = e.RowBounds.Top + e.RowBounds.Height - 1
             eX1 = initX + 物料品名_語轉_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 物料品名_語轉_dgv.HorizontalScrollingOffset
-            e.Graphics.DrawLine(p1, initX, eY1, eX1, eY1)
+            Using p1 As New Pen(Color.Blue, 2)
+                e.Graphics.DrawLine(p1, initX, eY1, eX1, eY1)
+            End Using
         End If
     End Sub
 
@@ -590,6 +593,7 @@ Partial Public Class 物料資料庫
         物料資訊控制表1()
         物料資訊控制表2()
         物料資訊控制表3()
+        物料資訊控制表4()
         Set_物料資訊控制表未新增()
         群組碼_cb_語轉_下拉表單資料載入()
         群組碼_cb_下拉表單資料載入()
