@@ -216,7 +216,7 @@ Partial Public Class 合約報價單
         Else
             ' XN1 is reset on every export, but XN2 is not. If the detail grid is empty, XN2 keeps
             ' the value from the previous export.
-            XN1 = 0
+            XN1 = 7
             ' Each click starts a new Excel instance and overwrites xlApp. The instance is left
             ' open for the user and is never quit here.
             xlApp = CreateObject("Excel.Application")
@@ -386,7 +386,7 @@ Partial Public Class 合約報價單
                 XN1 = 7 + I + 1
             Next
 
-            ' With an empty summary grid XN1 stays 0. The footer then lands on rows 1 to 6, over
+            ' With an empty summary grid XN1 stays 7. The footer then begins at row 8, below
             ' the header block.
             xlSheet.Cells(XN1 + 1, 1) = "報價說明Offer descriptions："
             xlSheet.Cells(XN1 + 2, 1) = 報價說明_tb.Text
@@ -396,7 +396,7 @@ Partial Public Class 合約報價單
 
             xlSheet.Cells(XN1 + 4, 1) = "Customer confirmation ( signature ) : "
             xlSheet.Cells(XN1 + 4, 3) = "Approved : "
-            xlSheet.Cells(XN1 + 4, 7) = "報價說明Offer descriptions："
+            xlSheet.Cells(XN1 + 4, 7) = "Handler : "
             xlSheet.Cells(XN1 + 5, 7) = gUserName
 
             xlSheet.Cells(XN1 + 6, 1) = "_________________________________"
