@@ -334,6 +334,7 @@ Partial Public Class 合約請款單
         第5期_dgv.Columns(5).FillWeight = 50
         第5期_dgv.Columns(2).ReadOnly = True
         第5期_dgv.Columns(5).ReadOnly = True
+        第5期_dgv.EditMode = DataGridViewEditMode.EditOnEnter
 
         第5期_dgv.Columns(2).DefaultCellStyle.Format = "#,##0"
         第5期_dgv.Columns(4).DefaultCellStyle.Format = "#,##0.00"
