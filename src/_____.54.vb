@@ -259,17 +259,21 @@ Partial Public Class 合約請款單
             B24_tb.Text = ""
             B25_tb.Text = ""
             B26_tb.Text = ""
+            B44_tb.Text = ""
+            B27_tb.Text = ""
+            B28_tb.Text = ""
+            B29_tb.Text = ""
             Dim C5445 As String
 
             If 合約_dgv("驗收完成日期", e.RowIndex).Value.ToString <> "" Then
                 DTP1.Value = 合約_dgv("驗收完成日期", e.RowIndex).Value.ToString
 
-                ' B44 and B27 to B29 are only written inside this branch, so a contract without an
-                ' acceptance date keeps the previous contract's values there.
+                ' B44 and B27 to B29 are only written inside this branch; for a contract without an
+                ' acceptance date they stay cleared from above.
                 B44_tb.Text = 合約_dgv.Rows(e.RowIndex).Cells("保固期限").Value.ToString
                 ' C5445 is the warranty end: the acceptance date moved forward by the 保固期限 month
                 ' count, then sliced the same way as the acceptance date.
-                C5445 = Format(DTP1.Value.AddMonths(合約_dgv.Rows(e.RowIndex).Cells("保固期限").Value.ToString), "")
+                C5445 = Format(DTP1.Value.AddMonths(合約_dgv.Rows(e.RowIndex).Cells("保固期限").Value.ToString), "yyyy/MM/dd")
 
                 B24_tb.Text = Microsoft.VisualBasic.Right(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 2)
                 B26_tb.Text = Microsoft.VisualBasic.Left(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 4)
@@ -286,7 +290,7 @@ Partial Public Class 合約請款單
 
                 ElseIf Microsoft.VisualBasic.Mid(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 6, 2) = "03" Then
 
-                    B25_tb.Text = "Ber"
+                    B25_tb.Text = "Mar"
 
                 ElseIf Microsoft.VisualBasic.Mid(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 6, 2) = "04" Then
 
@@ -295,7 +299,7 @@ Partial Public Class 合約請款單
 
                 ElseIf Microsoft.VisualBasic.Mid(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 6, 2) = "05" Then
 
-                    B25_tb.Text = "Mun"
+                    B25_tb.Text = "Mei"
 
                 ElseIf Microsoft.VisualBasic.Mid(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 6, 2) = "06" Then
 
@@ -340,7 +344,7 @@ Partial Public Class 合約請款單
 
                 ElseIf Microsoft.VisualBasic.Mid(C5445, 6, 2) = "03" Then
 
-                    B28_tb.Text = "Ber"
+                    B28_tb.Text = "Mar"
 
                 ElseIf Microsoft.VisualBasic.Mid(C5445, 6, 2) = "04" Then
 
@@ -349,7 +353,7 @@ Partial Public Class 合約請款單
 
                 ElseIf Microsoft.VisualBasic.Mid(C5445, 6, 2) = "05" Then
 
-                    B28_tb.Text = "Mun"
+                    B28_tb.Text = "Mei"
 
                 ElseIf Microsoft.VisualBasic.Mid(C5445, 6, 2) = "06" Then
 
@@ -496,11 +500,10 @@ Partial Public Class 合約請款單
             End If
 
 
-            Dim G11 As Integer
+            Dim G11 As Decimal
 
             For i = 0 To 第1期_dgv.Rows.Count - 1
-                ' G11 is an Integer, so each addition rounds to a whole number: 2.5 then 2.5 gives
-                ' 2, then 4, not 5.
+                ' G11 is a Decimal, so fractional percentages add exactly: 2.5 then 2.5 gives 5.
                 G11 += .Rows(i).Cells("比例").Value
 
             Next
@@ -551,7 +554,7 @@ Partial Public Class 合約請款單
             End If
 
 
-            Dim G11 As Integer
+            Dim G11 As Decimal
             For i = 0 To 第2期_dgv.Rows.Count - 1
                 G11 += .Rows(i).Cells("比例").Value
 
