@@ -7,12 +7,12 @@ Partial Public Class 合約請款單
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs on CellEnter, so the check happens whenever a cell in this grid gets focus. Only the
-    ''' row being entered is tested for a number, but all rows are summed and recalculated.
+    ''' Runs on CellEnter, so the check happens whenever a cell in this grid gets focus. Every
+    ''' row's 比例 is tested for a number before all rows are summed and recalculated.
     ''' </summary>
     Private Sub 第3期_dgv_CellContentCl(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellEnter
         '檢查欄位數值運算
-        Dim T As Integer
+        Dim T As Decimal
         If IsNumeric(第3期_dgv.Rows(e.RowIndex).Cells("比例").Value) = False Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -26,7 +26,17 @@ Partial Public Class 合約請款單
 
         '比例總和數據統計
         For I = 0 To 第3期_dgv.Rows.Count - 1
-            ' T is an Integer, so the sum of detail percentages is held as a whole number before
+            If IsNumeric(第3期_dgv.Rows(I).Cells("比例").Value) = False Then
+                If 系統語言 = "繁體中文" Then
+                    MsgBox("欄位輸入必須為數值!!")
+                Else
+                    MsgBox("Field input must be numeric!!")
+                End If
+                第3期_dgv.Rows(I).Cells("比例").Value = "0"
+                第3期_dgv.Rows(I).Cells("金額").Value = "0"
+                Exit Sub
+            End If
+            ' T is a Decimal, so the sum of detail percentages keeps its fractions before
             ' it is compared with the stage percentage.
             T += 第3期_dgv.Rows(I).Cells("比例").Value
         Next
@@ -53,7 +63,7 @@ Partial Public Class 合約請款單
     ''' </summary>
     Private Sub 第4期_dgv_CellContentCl(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellEnter
         '檢查欄位數值運算
-        Dim T As Integer
+        Dim T As Decimal
         If IsNumeric(第4期_dgv.Rows(e.RowIndex).Cells("比例").Value) = False Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -67,6 +77,16 @@ Partial Public Class 合約請款單
 
         '比例總和數據統計
         For I = 0 To 第4期_dgv.Rows.Count - 1
+            If IsNumeric(第4期_dgv.Rows(I).Cells("比例").Value) = False Then
+                If 系統語言 = "繁體中文" Then
+                    MsgBox("欄位輸入必須為數值!!")
+                Else
+                    MsgBox("Field input must be numeric!!")
+                End If
+                第4期_dgv.Rows(I).Cells("比例").Value = "0"
+                第4期_dgv.Rows(I).Cells("金額").Value = "0"
+                Exit Sub
+            End If
             T += 第4期_dgv.Rows(I).Cells("比例").Value
         Next
 
@@ -92,7 +112,7 @@ Partial Public Class 合約請款單
     ''' </summary>
     Private Sub 第5期_dgv_CellContentCl(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellEnter
         '檢查欄位數值運算
-        Dim T As Integer
+        Dim T As Decimal
         If IsNumeric(第5期_dgv.Rows(e.RowIndex).Cells("比例").Value) = False Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -106,6 +126,16 @@ Partial Public Class 合約請款單
 
         '比例總和數據統計
         For I = 0 To 第5期_dgv.Rows.Count - 1
+            If IsNumeric(第5期_dgv.Rows(I).Cells("比例").Value) = False Then
+                If 系統語言 = "繁體中文" Then
+                    MsgBox("欄位輸入必須為數值!!")
+                Else
+                    MsgBox("Field input must be numeric!!")
+                End If
+                第5期_dgv.Rows(I).Cells("比例").Value = "0"
+                第5期_dgv.Rows(I).Cells("金額").Value = "0"
+                Exit Sub
+            End If
             T += 第5期_dgv.Rows(I).Cells("比例").Value
         Next
 
@@ -199,9 +229,17 @@ Partial Public Class 合約請款單
     Private Sub NUD1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NUD1.ValueChanged
         ' Only in net-entry mode, for the same reason as the check in NUD3_ValueChanged.
         If CH1.Checked = True Then
-            ' The rate here is 10% whatever 稅額顯示_lb shows, e.g. 100,000 net gives 10,000 tax and
+            ' The rate follows 稅額顯示_lb, e.g. 100,000 net at 10% gives 10,000 tax and
             ' 110,000 gross.
-            NUD2.Value = (NUD1.Value / 100) * 10
+            If 稅額顯示_lb.Text = "PPN 10%稅額 = Rp. " Then
+                NUD2.Value = (NUD1.Value / 100) * 10
+            ElseIf 稅額顯示_lb.Text = "PPN 11%稅額 = Rp. " Then
+                NUD2.Value = (NUD1.Value / 100) * 11
+            ElseIf 稅額顯示_lb.Text = "PPN 5%稅額 = Rp. " Then
+                NUD2.Value = (NUD1.Value / 100) * 5
+            ElseIf 稅額顯示_lb.Text = "PPN 0%稅額 = Rp. " Then
+                NUD2.Value = 0
+            End If
             NUD3.Value = NUD1.Value + NUD2.Value
             '其他項目
             金額1_und.Value = (NUD3.Value / 100) * 工程款1_nud.Value
@@ -281,7 +319,9 @@ Partial Public Class 合約請款單
     ''' </summary>
     Private Sub 請款金額_nud_ValueChanged(sender As System.Object, e As System.EventArgs) Handles 請款金額_nud.ValueChanged
         '請款金額不得超過請款款項中的價金%
-        If (請款金額_nud.Value / NUD1.Value * 100) > 100 Then
+        If NUD1.Value = 0 Then
+            '淨價為零時不換算比例
+        ElseIf (請款金額_nud.Value / NUD1.Value * 100) > 100 Then
             比例_nud.Value = 100
         Else
             比例_nud.Value = 請款金額_nud.Value / NUD1.Value * 100
@@ -370,6 +410,7 @@ Partial Public Class 合約請款單
             ' Each stage may hold at most 10 detail lines.
             If 第1期_dgv.Rows.Count = 10 Then
                 MsgBox(T)
+                Exit Sub
             Else
                 PA1 = "1"
                 ' The new detail number is the next one after the current row count, e.g. 3 rows
@@ -380,6 +421,7 @@ Partial Public Class 合約請款單
         ElseIf TabControl2.SelectedIndex = 1 Then
             If 第2期_dgv.Rows.Count = 10 Then
                 MsgBox(T)
+                Exit Sub
             Else
                 PA1 = "2"
                 PA2 = 第2期_dgv.Rows.Count + 1
@@ -388,6 +430,7 @@ Partial Public Class 合約請款單
         ElseIf TabControl2.SelectedIndex = 2 Then
             If 第3期_dgv.Rows.Count = 10 Then
                 MsgBox(T)
+                Exit Sub
             Else
                 PA1 = "3"
                 PA2 = 第3期_dgv.Rows.Count + 1
@@ -396,6 +439,7 @@ Partial Public Class 合約請款單
         ElseIf TabControl2.SelectedIndex = 3 Then
             If 第4期_dgv.Rows.Count = 10 Then
                 MsgBox(T)
+                Exit Sub
             Else
                 PA1 = "4"
                 PA2 = 第4期_dgv.Rows.Count + 1
@@ -404,6 +448,7 @@ Partial Public Class 合約請款單
         ElseIf TabControl2.SelectedIndex = 4 Then
             If 第5期_dgv.Rows.Count = 10 Then
                 MsgBox(T)
+                Exit Sub
             Else
                 PA1 = "5"
                 PA2 = 第5期_dgv.Rows.Count + 1
