@@ -174,14 +174,15 @@ Partial Public Class 合約請款單
         If dr.Read Then
             SQL_請款單_修改()
         Else
-            ' A new request larger than the remaining amount is not inserted. The list is still
-            ' refreshed and the completion message still shows.
+            ' A new request larger than the remaining amount is not inserted, and the save stops
+            ' there without the completion message.
             If 請款金額_nud.Value > ANUD5.Value Then
                 If 系統語言 = "繁體中文" Then
                     MsgBox("請款單大於剩餘款，無法新增請款單!!")
                 Else
                     MsgBox("The payment request is larger than the remaining amount, and the payment request cannot be added!!")
                 End If
+                Exit Sub
             Else
                 SQL_請款單_新增()
             End If
@@ -236,11 +237,11 @@ Partial Public Class 合約請款單
         ElseIf Microsoft.VisualBasic.Mid(Format(Today(), "yyyy/MM/dd"), 6, 2) = "02" Then
             B03_tb.Text = "Feb"
         ElseIf Microsoft.VisualBasic.Mid(Format(Today(), "yyyy/MM/dd"), 6, 2) = "03" Then
-            B03_tb.Text = "Ber"
+            B03_tb.Text = "Mar"
         ElseIf Microsoft.VisualBasic.Mid(Format(Today(), "yyyy/MM/dd"), 6, 2) = "04" Then
             B03_tb.Text = "Apr"
         ElseIf Microsoft.VisualBasic.Mid(Format(Today(), "yyyy/MM/dd"), 6, 2) = "05" Then
-            B03_tb.Text = "Mun"
+            B03_tb.Text = "Mei"
         ElseIf Microsoft.VisualBasic.Mid(Format(Today(), "yyyy/MM/dd"), 6, 2) = "06" Then
             B03_tb.Text = "Jun"
         ElseIf Microsoft.VisualBasic.Mid(Format(Today(), "yyyy/MM/dd"), 6, 2) = "07" Then
