@@ -505,13 +505,13 @@ Partial Public Class 物料資料庫
     End Sub
 
     ''' <summary>
-    ''' Column 16 is written only on rows where columns 16 to 23 are all True. Once S1 clears a row,
-    ''' ticking S1 again leaves that row unchanged. S2 to S5 follow the same rule for columns 17 to
-    ''' 20.
+    ''' Column 16 is written only on rows where columns 17 to 23 are all True, so ticking S1 again
+    ''' restores the rows it cleared. S2 to S5 write columns 17 to 20 the same way, each on rows
+    ''' where the other seven of columns 16 to 23 are all True.
     ''' </summary>
     Private Sub S1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S1_ch.CheckedChanged
         For K = 0 To 物料明細5_dgv.Rows.Count - 1
-            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
+            If 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
                 物料明細5_dgv(16, K).Value = S1_ch.Checked
             End If
         Next
@@ -519,7 +519,7 @@ Partial Public Class 物料資料庫
 
     Private Sub S2_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S2_ch.CheckedChanged
         For K = 0 To 物料明細5_dgv.Rows.Count - 1
-            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
+            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
                 物料明細5_dgv(17, K).Value = S2_ch.Checked
             End If
         Next
@@ -527,7 +527,7 @@ Partial Public Class 物料資料庫
 
     Private Sub S3_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S3_ch.CheckedChanged
         For K = 0 To 物料明細5_dgv.Rows.Count - 1
-            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
+            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
                 物料明細5_dgv(18, K).Value = S3_ch.Checked
             End If
         Next
@@ -535,7 +535,7 @@ Partial Public Class 物料資料庫
 
     Private Sub S4_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S4_ch.CheckedChanged
         For K = 0 To 物料明細5_dgv.Rows.Count - 1
-            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
+            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
                 物料明細5_dgv(19, K).Value = S4_ch.Checked
             End If
         Next
@@ -543,7 +543,7 @@ Partial Public Class 物料資料庫
 
     Private Sub S5_ch_CheckedChanged(sender As Object, e As EventArgs) Handles S5_ch.CheckedChanged
         For K = 0 To 物料明細5_dgv.Rows.Count - 1
-            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(20, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
+            If 物料明細5_dgv(16, K).Value = True And 物料明細5_dgv(17, K).Value = True And 物料明細5_dgv(18, K).Value = True And 物料明細5_dgv(19, K).Value = True And 物料明細5_dgv(21, K).Value = True And 物料明細5_dgv(22, K).Value = True And 物料明細5_dgv(23, K).Value = True Then
                 物料明細5_dgv(20, K).Value = S5_ch.Checked
             End If
         Next
