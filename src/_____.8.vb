@@ -119,12 +119,12 @@ Partial Public Class 採購單編輯
         For I = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Columns("OUP").DefaultCellStyle.Format = "#,0"
 
-            ' The item number is two digits: 1 becomes "01" and 12 stays "12".
+            ' The item number has at least two digits: 1 becomes "01" and 12 stays "12".
             NUM1 = Double.Parse(新項次) + 1
 
             If NUM1 < 10 Then
                 新項次 = "0" & NUM1
-            ElseIf NUM1 > 9 And NUM1 < 100 Then
+            ElseIf NUM1 > 9 Then
                 新項次 = NUM1
             End If
             明細_dgv.Rows(I).Cells(表頭(11)).Value = 新項次
@@ -359,8 +359,7 @@ Partial Public Class 採購單編輯
 
         總金額_tb.Text = "0"
 
-        ' An empty 採購選擇 is sent to the query as "B", but it matches neither branch here. QQ then
-        ' stays 0, and so do the discount, tax and total.
+        ' An empty 採購選擇 is sent to the query as "B", so it is handled as "B" here as well.
         If 採購選擇 = "A" Then
 
             ' "A" sets every unit price to 0, so every line total and QQ are 0, and every row is
@@ -374,7 +373,7 @@ Partial Public Class 採購單編輯
                 明細_dgv.Rows(I).Cells(表頭(28)).Value = False
             Next
 
-        ElseIf 採購選擇 = "B" Then
+        ElseIf 採購選擇 = "B" Or 採購選擇 = "" Then
 
             ' "B" keeps the loaded unit prices. Each line total is unit price times the 表頭(15)
             ' column, and each row is checked.
@@ -390,15 +389,15 @@ Partial Public Class 採購單編輯
 
         End If
 
-        折扣金額_tb.Text = CLng(折扣比_tb.Text) * QQ / 100
+        折扣金額_tb.Text = CDbl(折扣比_tb.Text) * QQ / 100
 
         If 稅金計算_ch.Checked = True Then
             ' Tax is charged on the amount after discount. For example, QQ 20000, discount 1000
             ' and tax 5 give 950, so the total is 20000 - 1000 + 950 = 19950.
             If 折扣比_tb.Text = "0" Then
-                稅金金額_tb.Text = QQ * CLng(稅金比_tb.Text) / 100
+                稅金金額_tb.Text = QQ * CDbl(稅金比_tb.Text) / 100
             Else
-                稅金金額_tb.Text = (QQ - 折扣金額_tb.Text) * CLng(稅金比_tb.Text) / 100
+                稅金金額_tb.Text = (QQ - 折扣金額_tb.Text) * CDbl(稅金比_tb.Text) / 100
             End If
         Else
             稅金金額_tb.Text = "0"
