@@ -414,7 +414,7 @@ Partial Public Class 採購單編輯
 
                     For X = 0 To 明細_dgv.SelectedCells.Count - 1
                         Dim B As String = ""
-                        Dim 數字 As String = 明細_dgv.Rows(明細_dgv.SelectedCells(X).RowIndex).Cells(明細_dgv.SelectedCells(X).ColumnIndex).Value
+                        Dim 數字 As String = Convert.ToString(明細_dgv.Rows(明細_dgv.SelectedCells(X).RowIndex).Cells(明細_dgv.SelectedCells(X).ColumnIndex).Value)
                         ' Drops commas after the first character, so "1,234" becomes "1234". The
                         ' first character is kept as is, which keeps a leading minus sign.
                         For Z As Integer = 1 To Len(數字)
@@ -424,7 +424,7 @@ Partial Public Class 採購單編輯
                             Else : B &= Mid(數字, Z, 1)
                             End If
                         Next
-                        A += CLng(B)
+                        If B <> "" Then A += CDbl(B)
                     Next
 
                     TORRIDOR_ERP_SYS.合計_TSSL.Text = "Total : " & Format(A, "#,##0")
