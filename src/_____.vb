@@ -294,7 +294,7 @@ Partial Public Class 物料資料庫
         物料編碼_dgv.Columns.Item(0).ReadOnly = True
         物料編碼_dgv.Columns.Item(1).ReadOnly = True
         物料編碼_dgv.Columns.Item(2).ReadOnly = True
-        物料編碼_dgv.Columns.Item(4).ReadOnly = True
+        物料編碼_dgv.Columns.Item(3).ReadOnly = True
         物料編碼_dgv.Columns.Item(4).ReadOnly = True
         物料編碼_dgv.Columns.Item(5).ReadOnly = True
         物料編碼_dgv.EditMode = DataGridViewEditMode.EditOnEnter
