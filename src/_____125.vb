@@ -283,8 +283,9 @@ Partial Public Class 合約報價單
                 MsgBox("No option contract!!")
             End If
         Else
-            係數範本_tb.PerformClick()
-            ' The toggle above left PA empty for the template, so it is set back to the target
+            PA = ""
+            Set_合約報價係數()
+            ' The template load above left PA empty, so it is set back to the target
             ' contract before any insert.
             PA = 合約編號_tb.Text
             For R = 0 To 報價係數_dgv.Rows.Count - 1
