@@ -3,6 +3,18 @@ Public Class 文件查閱視窗
     ''' Index of the row whose picture is shown; read by the loader below.
     ''' </summary>
     Dim DGVX As Integer
+    ' Stream behind the image shown in 圖片1_pb; kept open for as long as that image is shown.
+    Dim 圖片1_ms As System.IO.MemoryStream
+
+    ' Releases the image shown in 圖片1_pb and its stream.
+    Private Sub 釋放圖片1()
+        Dim 舊圖片 As System.Drawing.Image = 圖片1_pb.Image
+        圖片1_pb.Image = Nothing
+        If 舊圖片 IsNot Nothing Then 舊圖片.Dispose()
+        If 圖片1_ms IsNot Nothing Then 圖片1_ms.Dispose()
+        圖片1_ms = Nothing
+    End Sub
+
     '讀取設定工程日報檔案列表1
     Private Sub Set_工程日報圖片1()
 
@@ -28,7 +40,7 @@ Public Class 文件查閱視窗
             DGVX = 0
             圖片清單讀取1()
         Else
-            圖片1_pb.Image = Nothing
+            釋放圖片1()
         End If
 
         ' Throws if the result has no IMG column or it is not an image column.
@@ -38,7 +50,7 @@ Public Class 文件查閱視窗
 
     '圖片清單讀取1
     Private Sub 圖片清單讀取1()
-        圖片1_pb.Image = Nothing
+        釋放圖片1()
 
         PA3 = 圖片清單1_dgv.Item("Item", DGVX).Value.ToString
         SQL_業務系統管理.SQL_合約清單_簽回存檔_圖片讀取()
@@ -50,7 +62,10 @@ Public Class 文件查閱視窗
             ' The stream stays open: an image made by FromStream needs its stream for as long as
             ' the image is used.
             Dim ms As New System.IO.MemoryStream(bytes)
-            圖片1_pb.Image = System.Drawing.Image.FromStream(ms)
+            Dim 新圖片 As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+            釋放圖片1()
+            圖片1_pb.Image = 新圖片
+            圖片1_ms = ms
         End While
         conn.Close()
         圖片1_pb.SizeMode = PictureBoxSizeMode.Zoom
@@ -74,24 +89,28 @@ Public Class 文件查閱視窗
     End Sub
 
     Private Sub 順時鐘90度旋轉_bt_Click(sender As Object, e As EventArgs) Handles 順時鐘90度旋轉_bt.Click
+        If 圖片1_pb.Image Is Nothing Then Exit Sub
         圖片1_pb.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
         圖片1_pb.Refresh()
         圖片1_pb.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
 
     Private Sub 逆時鐘90度旋轉_bt_Click(sender As Object, e As EventArgs) Handles 逆時鐘90度旋轉_bt.Click
+        If 圖片1_pb.Image Is Nothing Then Exit Sub
         圖片1_pb.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
         圖片1_pb.Refresh()
         圖片1_pb.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
 
     Private Sub 水平翻轉_bt_Click(sender As Object, e As EventArgs) Handles 水平翻轉_bt.Click
+        If 圖片1_pb.Image Is Nothing Then Exit Sub
         圖片1_pb.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
         圖片1_pb.Refresh()
         圖片1_pb.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
 
     Private Sub 垂直翻轉_bt_Click(sender As Object, e As EventArgs) Handles 垂直翻轉_bt.Click
+        If 圖片1_pb.Image Is Nothing Then Exit Sub
         圖片1_pb.Image.RotateFlip(RotateFlipType.Rotate180FlipX)
         圖片1_pb.Refresh()
         圖片1_pb.SizeMode = PictureBoxSizeMode.Zoom
