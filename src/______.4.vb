@@ -296,6 +296,10 @@ Public Class 人事請假核准
         'YYYY/MM/DD 轉換成西元    
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If Not (CC(49) = True Or gUserName = "王大明") Then
+            MsgBox("您沒有核准權限")
+            Exit Sub
+        End If
 
         ' Approval needs an applicant, date, reason and category.
         If TextBox1.Text = "" Or TextBox4.Text = "" Or TextBox5.Text = "" Or 請假類別_CB.Text = "" Then
