@@ -74,7 +74,7 @@ Public Class 加班申請資料
     ''' </summary>
     Private Sub 月清單_DGV_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月清單_DGV.RowPostPaint
         '定義一隻筆（顏色，粗細）
-        Dim greenPen As New Pen(Color.Blue, 2)
+        Using greenPen As New Pen(Color.Blue, 2)
 
         '當繪製到資料列<最後一筆>時,跳開（總合計那行）
         If e.RowIndex = 月清單_DGV.Rows.Count - 1 Then Exit Sub
@@ -102,5 +102,6 @@ Public Class 加班申請資料
                 End If
             Next
         End If
+        End Using
     End Sub
 End Class
