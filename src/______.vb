@@ -309,8 +309,8 @@ Public Class 合約執行進度
         甲方_cb.Items.Clear()
         甲方_cb.Items.Add("")
 
-        ' ch16 holds 200 names, so more than 200 merged names stop the load with an index error.
-        Dim ch16(199) As String, i, j, k, int6 As Integer, bool6, bool7, bool8 As Boolean
+        ' ch16 is sized to hold every name from both client grids.
+        Dim ch16(甲方1_dgv.Rows.Count + 甲方2_dgv.Rows.Count) As String, i, j, k, int6 As Integer, bool6, bool7, bool8 As Boolean
 
         ' Index 0 of the combo is the empty entry added above. The list replaces the stage items
         ' set in the designer.
@@ -510,9 +510,8 @@ Public Class 合約執行進度
             PA21 = 合約清單_dgv.Rows(e.RowIndex).Cells(16).Value.ToString
         End If
 
-        ' The same rules as in Set_清單 decide the header pictures, so keep both in step. There is
-        ' no case here for a zero ratio with a nonzero amount. In that case, and whenever no
-        ' branch matches, the picture keeps the image from the previously clicked row.
+        ' The same rules as in Set_清單 decide the header pictures, so keep both in step. Whenever
+        ' no branch matches, the picture keeps the image from the previously clicked row.
         If Me.合約清單_dgv.Rows(e.RowIndex).Cells("報價").Value.ToString = "" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString = "" Then
             SOP1_P.Image = My.Resources._1_124
             SOP2_P.Image = My.Resources._1_124
@@ -539,6 +538,8 @@ Public Class 合約執行進度
             SOP3_P.Image = My.Resources._1_123
         ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第一期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP3_P.Image = My.Resources._1_124
+        ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第一期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString <> "0.0000" Then
+            SOP3_P.Image = My.Resources._1_122
         End If
 
         If Me.合約清單_dgv.Rows(e.RowIndex).Cells("第二期比例").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
@@ -547,6 +548,8 @@ Public Class 合約執行進度
             SOP4_P.Image = My.Resources._1_123
         ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第二期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP4_P.Image = My.Resources._1_124
+        ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第二期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString <> "0.0000" Then
+            SOP4_P.Image = My.Resources._1_122
         End If
 
         If Me.合約清單_dgv.Rows(e.RowIndex).Cells("第三期比例").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
@@ -555,6 +558,8 @@ Public Class 合約執行進度
             SOP5_P.Image = My.Resources._1_123
         ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第三期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP5_P.Image = My.Resources._1_124
+        ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第三期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString <> "0.0000" Then
+            SOP5_P.Image = My.Resources._1_122
         End If
 
         If Me.合約清單_dgv.Rows(e.RowIndex).Cells("第四期比例").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
@@ -563,6 +568,8 @@ Public Class 合約執行進度
             SOP6_P.Image = My.Resources._1_123
         ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第四期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP6_P.Image = My.Resources._1_124
+        ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第四期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString <> "0.0000" Then
+            SOP6_P.Image = My.Resources._1_122
         End If
 
         If Me.合約清單_dgv.Rows(e.RowIndex).Cells("第五期比例").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString <> "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
@@ -571,6 +578,8 @@ Public Class 合約執行進度
             SOP7_P.Image = My.Resources._1_123
         ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第五期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP7_P.Image = My.Resources._1_124
+        ElseIf Me.合約清單_dgv.Rows(e.RowIndex).Cells("第五期比例").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString <> "0.0000" Then
+            SOP7_P.Image = My.Resources._1_122
         End If
 
         If Me.合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString = "0.0000" And Me.合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
