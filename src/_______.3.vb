@@ -90,7 +90,7 @@ Partial Public Class 採購單歷史檔案
 
             If NUM1 < 10 Then
                 新項次 = "0" & NUM1
-            ElseIf NUM1 > 9 And NUM1 < 100 Then
+            ElseIf NUM1 > 9 Then
                 新項次 = CStr(NUM1)
             End If
             明細_dgv.Rows(i).Cells(表頭(11)).Value = 新項次
@@ -98,6 +98,14 @@ Partial Public Class 採購單歷史檔案
 
             ' The first row always loads the label set for its specification template.
             If i = 0 Then
+                AAA1 = ""
+                AAA2 = ""
+                AAA3 = ""
+                AAA4 = ""
+                AAA5 = ""
+                AAA6 = ""
+                AAA7 = ""
+                AAA8 = ""
                 PA3 = 明細_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                 SQL_規格庫抬頭讀取()
                 If dr.Read Then
