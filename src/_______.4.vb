@@ -2,7 +2,7 @@ Partial Public Class 採購單歷史檔案
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills the detail grid and rewrites two columns per row: the item number as two digits ("01",
+    ''' Fills the detail grid and rewrites two columns per row: the item number as at least two digits ("01",
     ''' "02" … "99") and the specification text composed from the A1..A8 values. Cells are addressed
     ''' by the translated names in 表頭, so 語言轉換讀取 must run first.
     ''' </summary>
@@ -48,7 +48,7 @@ Partial Public Class 採購單歷史檔案
             NUM1 = Double.Parse(新項次) + 1
             If NUM1 < 10 Then
                 新項次 = "0" & NUM1
-            ElseIf NUM1 > 9 And NUM1 < 100 Then
+            ElseIf NUM1 > 9 Then
                 新項次 = NUM1
             End If
 
