@@ -193,6 +193,8 @@ Partial Public Class 採購單歷史檔案
             QRCODE.Type = DotNetBarcode.Types.QRCode
             QRCODE.QRQuitZone = 0
             QRCODE.QRWriteBar(驗證碼1_tb.Text, 1, 1, 4, g_m2)
+            g_m.Dispose()
+            g_m2.Dispose()
             QRCode_pb.SizeMode = PictureBoxSizeMode.Zoom
             QRCode2_pb.SizeMode = PictureBoxSizeMode.Zoom
 
@@ -228,7 +230,7 @@ Partial Public Class 採購單歷史檔案
 
             供應商編碼_tb.Text = 已作廢_dgv(1, e.RowIndex).Value.ToString
             conn.Close()
-            PA = 供應商編碼_tb.Text
+            PA1 = 供應商編碼_tb.Text
             SQL_建築物料採購單生成_供應商資料一()
             If dr.Read = True Then
                 廠商_cb.Text = dr("公司名")
@@ -383,7 +385,7 @@ Partial Public Class 採購單歷史檔案
         ''---------------------------------------寫入明細
 
 
-        Dim a As Integer = 0
+        Dim a As Double = 0
 
         ' Detail rows start at row 11, directly under the column titles in row 10.
         For i As Integer = 0 To 明細1_dgv.Rows.Count - 1 Step 1
@@ -397,8 +399,7 @@ Partial Public Class 採購單歷史檔案
 
 
             xlSheet.Cells(i + 11, 8) = 明細1_dgv.Rows(i).Cells(表頭(27)).Value
-            ' a is an Integer, so each line total is rounded to a whole number as it is added, and
-            ' a sum above 2,147,483,647 raises an overflow.
+            ' a is a Double, so each line total is added with its decimals kept.
             a += 明細1_dgv.Rows(i).Cells(表頭(27)).Value
 
             ' N1 ends as the last detail row, and the totals block starts two rows below it. With
