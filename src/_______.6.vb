@@ -134,7 +134,7 @@ Public Class 合約結案控制表
             If 合約控制表_dgv.Rows(i).Cells("剩餘款").Value < 0 Then
                 合約控制表_dgv.Rows(i).Cells("剩餘款").Value = 0
             End If
-            If 合約控制表_dgv.Rows(i).Cells("驗收完成日期").Value.ToString = "" Then
+            If 合約控制表_dgv.Rows(i).Cells("驗收完成日期").Value.ToString = "" Or 合約控制表_dgv.Rows(i).Cells("保固期限(月)").Value.ToString = "" Then
             Else
                 ' DTP1 only serves to parse the date text. Expiry = acceptance date plus 保固期限(月)
                 ' months, where AddMonths clamps to the month's last day when that day does not
@@ -419,7 +419,7 @@ Public Class 合約結案控制表
 
             AA(xlApp, xlSheet)
 
-            If Microsoft.VisualBasic.Left(合約編號_tb.Text, 2) = "MIVETRO" Then
+            If Microsoft.VisualBasic.Left(合約編號_tb.Text, 2) = "HX" Then
                 CC(xlApp, xlSheet)
             Else
                 DD(xlApp, xlSheet)
