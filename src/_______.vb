@@ -45,7 +45,7 @@ Public Class 供應商類別管理
     End Sub
 
     Private Sub 類別清單_dgv_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles 類別清單_dgv.RowPostPaint
-        Dim p = New Pen(Color.Blue, 2)
+        Using p As New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with.
         If e.RowIndex = 類別清單_dgv.Rows.Count - 1 Then
             Return
@@ -64,7 +64,7 @@ Public Class 供應商類別管理
         Else
             Return
         End If
-
+        End Using
 
     End Sub
 
