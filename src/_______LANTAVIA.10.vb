@@ -125,9 +125,9 @@ Partial Public Class 財務_決算表_LANTAVIA
     Private Sub 彙總資料存檔_bt_Click(sender As Object, e As EventArgs) Handles 彙總資料存檔_bt.Click
         ConnOpen()
         ' The year's records are matched by text prefix and deleted before the months are written
-        ' again. Running the save twice therefore replaces the year rather than duplicating it. A
-        ' shorter year text would match every 日期 that starts with it.
-        SQL1 = "DELETE 財務彙總紀錄_LANTAVIA WHERE 日期 LIKE '" & Replace(年份_cb.Text, "'", "''") & "%'"
+        ' again. Running the save twice therefore replaces the year rather than duplicating it. Only
+        ' 日期 values of exactly the year text, a slash and two characters are matched.
+        SQL1 = "DELETE 財務彙總紀錄_LANTAVIA WHERE 日期 LIKE '" & Replace(Replace(Replace(Replace(年份_cb.Text, "'", "''"), "[", "[[]"), "%", "[%]"), "_", "[_]") & "/__'"
         CmdSet_For_dr()
 
         資料數 = 主表_dgv.Rows.Count * 12
