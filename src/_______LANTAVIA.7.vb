@@ -428,9 +428,7 @@ Partial Public Class 財務_決算表_LANTAVIA
     End Sub
 
     Private Sub 主表_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 主表_dgv.RowPostPaint
-        Dim 美化層級 As New Pen(Color.Blue, 2)
-
-        Dim 美化第二階 As New Pen(Color.Red, 2)
+        Using 美化層級 As New Pen(Color.Blue, 2), 美化第二階 As New Pen(Color.Red, 2)
 
         ' Each row is compared with the next one. The last row has none, so RowIndex + 1 would be
         ' out of range.
@@ -483,6 +481,7 @@ Partial Public Class 財務_決算表_LANTAVIA
             Next
 
         End If
+        End Using
     End Sub
 
 
