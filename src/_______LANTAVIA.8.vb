@@ -12,8 +12,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     Private Sub 月1_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月1_dgv.RowPostPaint
         ' Both pens are 2 pixels wide. Blue marks the end of a top-level group and red the end of
         ' a sub-group.
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' A divider compares this row with the row below it, so the last row has no neighbour and
         ' is skipped. This keeps e.RowIndex + 1 inside the grid. Painting the last row also never
@@ -86,8 +86,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' index 1, index 2, 層級 and 第一階.
     ''' </summary>
     Private Sub 月2_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月2_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' The last row has no next row to compare with, so it gets no divider and does not run the
         ' styling loop.
@@ -133,8 +133,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' Same logic as 月1_dgv_RowPostPaint, applied to 月3_dgv. It relies on the same column layout.
     ''' </summary>
     Private Sub 月3_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月3_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' The last row has no next row to compare with, so it gets no divider and does not run the
         ' styling loop.
@@ -180,8 +180,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' Same logic as 月1_dgv_RowPostPaint, applied to 月4_dgv. It relies on the same column layout.
     ''' </summary>
     Private Sub 月4_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月4_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' The last row has no next row to compare with, so it gets no divider and does not run the
         ' styling loop.
@@ -227,8 +227,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' Same logic as 月1_dgv_RowPostPaint, applied to 月5_dgv. It relies on the same column layout.
     ''' </summary>
     Private Sub 月5_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月5_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' The last row has no next row to compare with, so it gets no divider and does not run the
         ' styling loop.
@@ -274,8 +274,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' Same logic as 月1_dgv_RowPostPaint, applied to 月6_dgv. It relies on the same column layout.
     ''' </summary>
     Private Sub 月6_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月6_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' The last row has no next row to compare with, so it gets no divider and does not run the
         ' styling loop.
@@ -321,8 +321,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' Same logic as 月1_dgv_RowPostPaint, applied to 月7_dgv. It relies on the same column layout.
     ''' </summary>
     Private Sub 月7_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月7_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' The last row has no next row to compare with, so it gets no divider and does not run the
         ' styling loop.
@@ -368,8 +368,8 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' Same logic as 月1_dgv_RowPostPaint, applied to 月8_dgv. It relies on the same column layout.
     ''' </summary>
     Private Sub 月8_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月8_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
-        Dim LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
+        Static LinePen As New Pen(Color.Blue, 2)   '设置笔刷  
+        Static LinePen2 As New Pen(Color.Red, 2)   '设置笔刷 
         Dim LeftOfRowHeader As Integer
         ' The last row has no next row to compare with, so it gets no divider and does not run the
         ' styling loop.
