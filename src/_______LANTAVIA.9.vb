@@ -11,8 +11,7 @@ Partial Public Class 財務_決算表_LANTAVIA
     Private Sub 月9_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月9_dgv.RowPostPaint
         ' Blue marks a change in column 1 and red a change in column 2. Both pens are built on
         ' every call, whichever branch runs.
-        Dim Linecolor1 As New Pen(Color.Blue, 2)
-        Dim Linecolor2 As New Pen(Color.Red, 2)
+        Using Linecolor1 As New Pen(Color.Blue, 2), Linecolor2 As New Pen(Color.Red, 2)
         ' The last row has no row below it to compare with, so it gets neither a line nor a
         ' restyle. Without this exit, Item(..., e.RowIndex + 1) would be out of range.
         If e.RowIndex = 月9_dgv.Rows.Count - 1 Then Exit Sub
@@ -66,6 +65,7 @@ Partial Public Class 財務_決算表_LANTAVIA
             Next
 
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -73,8 +73,7 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' changes, a red line where only column 2 changes, and otherwise a restyle of every row.
     ''' </summary>
     Private Sub 月10_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月10_dgv.RowPostPaint
-        Dim Linecolor1 As New Pen(Color.Blue, 2)
-        Dim Linecolor2 As New Pen(Color.Red, 2)
+        Using Linecolor1 As New Pen(Color.Blue, 2), Linecolor2 As New Pen(Color.Red, 2)
         ' The last row is skipped because there is no next row to compare.
         If e.RowIndex = 月10_dgv.Rows.Count - 1 Then Exit Sub
 
@@ -111,6 +110,7 @@ Partial Public Class 財務_決算表_LANTAVIA
             Next
 
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -118,8 +118,7 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' change taking precedence over red for a column 2 change.
     ''' </summary>
     Private Sub 月11_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月11_dgv.RowPostPaint
-        Dim Linecolor1 As New Pen(Color.Blue, 2)
-        Dim Linecolor2 As New Pen(Color.Red, 2)
+        Using Linecolor1 As New Pen(Color.Blue, 2), Linecolor2 As New Pen(Color.Red, 2)
         ' The last row is skipped because there is no next row to compare.
         If e.RowIndex = 月11_dgv.Rows.Count - 1 Then Exit Sub
 
@@ -157,6 +156,7 @@ Partial Public Class 財務_決算表_LANTAVIA
             Next
 
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -164,8 +164,7 @@ Partial Public Class 財務_決算表_LANTAVIA
     ''' not be Nothing, because they are compared through ToString.
     ''' </summary>
     Private Sub 月12_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月12_dgv.RowPostPaint
-        Dim Linecolor1 As New Pen(Color.Blue, 2)
-        Dim Linecolor2 As New Pen(Color.Red, 2)
+        Using Linecolor1 As New Pen(Color.Blue, 2), Linecolor2 As New Pen(Color.Red, 2)
         ' The last row is skipped because there is no next row to compare.
         If e.RowIndex = 月12_dgv.Rows.Count - 1 Then Exit Sub
 
@@ -202,6 +201,7 @@ Partial Public Class 財務_決算表_LANTAVIA
             Next
 
         End If
+        End Using
     End Sub
 
     '捲動--主表
