@@ -11,8 +11,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     Private Sub 月1_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月1_dgv.RowPostPaint
         ' thickRedPen draws the blue group-end line and thickRedPen2 draws the red sub-group line.
         ' Both are 2 pixels wide.
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月1_dgv.Rows.Count - 1 Then Return
@@ -90,8 +90,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' to be made in all of them.
     ''' </summary>
     Private Sub 月2_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月2_dgv.RowPostPaint
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月2_dgv.Rows.Count - 1 Then Return
@@ -150,8 +150,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' to be made in all of them.
     ''' </summary>
     Private Sub 月3_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月3_dgv.RowPostPaint
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月3_dgv.Rows.Count - 1 Then Return
@@ -210,8 +210,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' to be made in all of them.
     ''' </summary>
     Private Sub 月4_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月4_dgv.RowPostPaint
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月4_dgv.Rows.Count - 1 Then Return
@@ -271,8 +271,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' to be made in all of them.
     ''' </summary>
     Private Sub 月5_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月5_dgv.RowPostPaint
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月5_dgv.Rows.Count - 1 Then Return
@@ -332,8 +332,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' to be made in all of them.
     ''' </summary>
     Private Sub 月6_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月6_dgv.RowPostPaint
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月6_dgv.Rows.Count - 1 Then Return
@@ -393,8 +393,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' to be made in all of them.
     ''' </summary>
     Private Sub 月7_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月7_dgv.RowPostPaint
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月7_dgv.Rows.Count - 1 Then Return
@@ -454,8 +454,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' to be made in all of them.
     ''' </summary>
     Private Sub 月8_dgv_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 月8_dgv.RowPostPaint
-        Dim thickRedPen As New Pen(Color.Blue, 2)
-        Dim thickRedPen2 As New Pen(Color.Red, 2)
+        Static thickRedPen As New Pen(Color.Blue, 2)
+        Static thickRedPen2 As New Pen(Color.Red, 2)
 
         ' 檢查該行是否為最後一行，若是最後一行則不做處理
         If e.RowIndex = 月8_dgv.Rows.Count - 1 Then Return
