@@ -7,8 +7,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' line, so any change here must be made in all four.
     ''' </summary>
     Private Sub 月9_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月9_dgv.RowPostPaint
-        Dim blue_pen As New Pen(Color.Blue, 2)
-        Dim red_pen As New Pen(Color.Red, 2)
+        Static blue_pen As New Pen(Color.Blue, 2)
+        Static red_pen As New Pen(Color.Red, 2)
 
         ' The last row has no row below it to compare with, so it gets no separator. Returning
         ' here stops Item(..., e.RowIndex + 1) from indexing past the end.
@@ -86,8 +86,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' handlers identical.
     ''' </summary>
     Private Sub 月10_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月10_dgv.RowPostPaint
-        Dim blue_pen As New Pen(Color.Blue, 2)
-        Dim red_pen As New Pen(Color.Red, 2)
+        Static blue_pen As New Pen(Color.Blue, 2)
+        Static red_pen As New Pen(Color.Red, 2)
 
         If e.RowIndex = 月10_dgv.Rows.Count - 1 Then Return
         If 月10_dgv.Item(1, e.RowIndex).Value.ToString <> 月10_dgv.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -138,8 +138,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' handlers identical.
     ''' </summary>
     Private Sub 月11_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月11_dgv.RowPostPaint
-        Dim blue_pen As New Pen(Color.Blue, 2)
-        Dim red_pen As New Pen(Color.Red, 2)
+        Static blue_pen As New Pen(Color.Blue, 2)
+        Static red_pen As New Pen(Color.Red, 2)
 
         If e.RowIndex = 月11_dgv.Rows.Count - 1 Then Return
         If 月11_dgv.Item(1, e.RowIndex).Value.ToString <> 月11_dgv.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -190,8 +190,8 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' handlers identical.
     ''' </summary>
     Private Sub 月12_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月12_dgv.RowPostPaint
-        Dim blue_pen As New Pen(Color.Blue, 2)
-        Dim red_pen As New Pen(Color.Red, 2)
+        Static blue_pen As New Pen(Color.Blue, 2)
+        Static red_pen As New Pen(Color.Red, 2)
 
         If e.RowIndex = 月12_dgv.Rows.Count - 1 Then Return
         If 月12_dgv.Item(1, e.RowIndex).Value.ToString <> 月12_dgv.Item(1, e.RowIndex + 1).Value.ToString Then
