@@ -117,10 +117,10 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' </summary>
     Private Sub 彙總資料存檔_bt_Click(sender As Object, e As EventArgs) Handles 彙總資料存檔_bt.Click
         ConnOpen()
-        ' This deletes every record whose 日期 text starts with the chosen year. It runs before any
+        ' This deletes every record whose 日期 text starts with the chosen year followed by a slash. It runs before any
         ' insert, so saving the same year again replaces its records instead of adding a second
         ' copy. Single quotes are doubled so the year text stays inside its SQL literal.
-        SQL1 = "DELETE 財務彙總紀錄 WHERE 日期 LIKE '" & 年份_cb.Text.Replace("'", "''") & "%'"
+        SQL1 = "DELETE 財務彙總紀錄 WHERE 日期 LIKE '" & 年份_cb.Text.Replace("'", "''") & "/%'"
         CmdSet_For_dr()
 
         資料數 = 主表_dgv.Rows.Count * 12
