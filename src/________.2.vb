@@ -121,7 +121,11 @@ Partial Public Class 合約文件簽回存檔
         圖片1_pb.Image = Nothing
         PA1 = 合約編號_tb.Text
         PA2 = "報價"
-        圖片庫 = 簽回檔圖庫_tb.Text
+        If 簽回檔圖庫_tb.Text = "" Then
+            圖片庫 = 圖片資料庫指定
+        Else
+            圖片庫 = 簽回檔圖庫_tb.Text
+        End If
         SQL_連線字串.SQL_連線字串_圖片資料庫()
         ' DGVX must be a valid row index of 圖片清單1_dgv, and the grid must have an "Item" column.
         PA3 = 圖片清單1_dgv.Item("Item", DGVX).Value.ToString
