@@ -19,7 +19,11 @@ Partial Public Class 合約文件簽回存檔
         PA1 = 合約編號_tb.Text
         PA2 = "合約"
 
-        圖片庫 = 簽回檔圖庫_tb.Text
+        If 簽回檔圖庫_tb.Text = "" Then
+            圖片庫 = 圖片資料庫指定
+        Else
+            圖片庫 = 簽回檔圖庫_tb.Text
+        End If
 
         '開啟連線
         Call SQL_連線字串_圖片資料庫()
@@ -112,7 +116,11 @@ Partial Public Class 合約文件簽回存檔
         PA1 = 合約編號_tb.Text
         PA2 = "請款"
 
-        圖片庫 = 簽回檔圖庫_tb.Text
+        If 簽回檔圖庫_tb.Text = "" Then
+            圖片庫 = 圖片資料庫指定
+        Else
+            圖片庫 = 簽回檔圖庫_tb.Text
+        End If
 
         '開啟連線
         Call SQL_連線字串_圖片資料庫()
@@ -193,7 +201,11 @@ Partial Public Class 合約文件簽回存檔
         PA1 = 合約編號_tb.Text
         PA2 = "驗收"
 
-        圖片庫 = 簽回檔圖庫_tb.Text
+        If 簽回檔圖庫_tb.Text = "" Then
+            圖片庫 = 圖片資料庫指定
+        Else
+            圖片庫 = 簽回檔圖庫_tb.Text
+        End If
 
         '開啟連線
         Call SQL_連線字串_圖片資料庫()
@@ -274,7 +286,11 @@ Partial Public Class 合約文件簽回存檔
         PA1 = 合約編號_tb.Text
         PA2 = "保固"
 
-        圖片庫 = 簽回檔圖庫_tb.Text
+        If 簽回檔圖庫_tb.Text = "" Then
+            圖片庫 = 圖片資料庫指定
+        Else
+            圖片庫 = 簽回檔圖庫_tb.Text
+        End If
 
         '開啟連線
         Call SQL_連線字串_圖片資料庫()
@@ -355,7 +371,11 @@ Partial Public Class 合約文件簽回存檔
         PA1 = 合約編號_tb.Text
         PA2 = "其他"
 
-        圖片庫 = 簽回檔圖庫_tb.Text
+        If 簽回檔圖庫_tb.Text = "" Then
+            圖片庫 = 圖片資料庫指定
+        Else
+            圖片庫 = 簽回檔圖庫_tb.Text
+        End If
 
         '開啟連線
         Call SQL_連線字串_圖片資料庫()
@@ -612,8 +632,8 @@ Partial Public Class 合約文件簽回存檔
                     oRead = response.GetResponseStream.Read(oByte, 0, oByte.Length)
                     Dim str As String = String.Empty
                     Do Until oRead = 0
+                        str &= Encoding.UTF8.GetString(oByte, 0, oRead)
                         oRead = response.GetResponseStream.Read(oByte, 0, oByte.Length)
-                        str &= Encoding.UTF8.GetString(oByte)
                     Loop
                     response.Close()
                     ' The directory listing must contain the full file name after its first
