@@ -13,18 +13,22 @@ Public Class 國定假日設定_舊
                  FROM 萬年曆 LEFT OUTER JOIN
                       (SELECT 員工編號, 日期, 請假類別, 事由, 是否生效, 核准人, 核准日期
                        FROM 人事請假單
-                       WHERE (員工編號 LIKE '" & 編號 & "') AND (日期 LIKE '" & ComboBox1.Text & "/" & ComboBox2.Text & "%')) AS AA ON 萬年曆.日期 = AA.日期 
+                       WHERE (員工編號 LIKE @id) AND (日期 LIKE @ym + '%')) AS AA ON 萬年曆.日期 = AA.日期 
                              LEFT OUTER JOIN
                       (SELECT 員工編號, 日期, 請假類別, 上午上班, 下午下班
                        FROM 人事考勤明細表
-                       WHERE (員工編號 LIKE '" & 編號 & "') AND (日期 LIKE '" & ComboBox1.Text & "/" & ComboBox2.Text & "%')) AS QQ ON 萬年曆.日期 = QQ.日期
+                       WHERE (員工編號 LIKE @id) AND (日期 LIKE @ym + '%')) AS QQ ON 萬年曆.日期 = QQ.日期
                                                     LEFT OUTER JOIN
                       (SELECT 員工編號, 日期, 上午補登, 下午補登, 公出事由
                        FROM 人事漏打卡補登紀錄
-                       WHERE (員工編號 LIKE '" & 編號 & "') AND (日期 LIKE '" & ComboBox1.Text & "/" & ComboBox2.Text & "%')) AS BB ON 萬年曆.日期 = BB.日期
-                                       WHERE (萬年曆.日期 LIKE '" & ComboBox1.Text & "/" & ComboBox2.Text & "%') ORDER BY 萬年曆.日期"
+                       WHERE (員工編號 LIKE @id) AND (日期 LIKE @ym + '%')) AS BB ON 萬年曆.日期 = BB.日期
+                                       WHERE (萬年曆.日期 LIKE @ym + '%') ORDER BY 萬年曆.日期"
         CmdSet_For_DGV()
+        da.SelectCommand.Parameters.Clear()
+        da.SelectCommand.Parameters.AddWithValue("@id", If(編號, ""))
+        da.SelectCommand.Parameters.AddWithValue("@ym", ComboBox1.Text & "/" & ComboBox2.Text)
         da.Fill(ds)
+        da.SelectCommand.Parameters.Clear()
         明細_DGV.DataSource = ds.Tables(0)
         conn.Close()
         Set_grid()
