@@ -389,6 +389,10 @@ Public Class 考勤打卡資料補登
         If 申請人_tb.Text = "" Or 請假日期_tb.Text = "" Or 員工編號_tb.Text = "" Then
             Exit Sub
         End If
+        ' A slot and a kind must both be chosen, or nothing is written.
+        If (補登上午_bt.Enabled AndAlso 補登下午_bt.Enabled) OrElse (公事出差_bt.Enabled AndAlso 漏打卡_bt.Enabled) Then
+            Exit Sub
+        End If
         Dim 員工編號_人事漏打卡補登紀錄 As String = ""
         Dim 員工編號_考勤明細 As String = ""
         PA = ""
