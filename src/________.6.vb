@@ -233,10 +233,14 @@ Public Class 人事系統變數設定
             MsgBox("沒有選擇修改內容")
         Else
             PA = InputBox("請輸入要修改的內容")
-            SQL_系統設定.SQL_工作修改()
-            Call Set_工作職務()
-            conn.Close()
-            Dim n As MsgBoxResult = MsgBox("修改完成")
+            If PA = "" Then
+                MsgBox("沒有輸入修改內容")
+            Else
+                SQL_系統設定.SQL_工作修改()
+                Call Set_工作職務()
+                conn.Close()
+                Dim n As MsgBoxResult = MsgBox("修改完成")
+            End If
         End If
     End Sub
     Private Sub 職務刪除_bt_Click(sender As Object, e As EventArgs) Handles 職務刪除_bt.Click
