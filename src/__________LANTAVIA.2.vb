@@ -279,6 +279,7 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
             xlSheet.Cells(2, 8) = "現金餘額"
             xlSheet.Cells(2, 9) = "票期"
             '放置Excel每一列
+            N1 = 2
             For k = 0 To 明細_dgv.Rows.Count - 1
                 ' Every row gets the same date, taken from 申請日期_dtp.
                 xlSheet.Cells(k + 3, 1) = 申請日期_dtp.Value  '匯入收款日期
@@ -301,7 +302,7 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
                     .Font.Bold = True
                 End With
                 ' N1 ends as the last data row. If the grid is empty the loop never runs and N1
-                ' keeps its earlier value.
+                ' stays at the header row.
                 N1 = k + 3
                 N2 = k + 3
             Next
@@ -333,6 +334,7 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
             xlSheet.Cells(2, 9) = "現金餘額"
 
             '放置Excel每一列
+            N1 = 2
             For k = 0 To 彙總_dgv.Rows.Count - 1
                 xlSheet.Cells(k + 3, 1) = 彙總_dgv.Rows(k).Cells("日期").Value
                 xlSheet.Cells(k + 3, 2) = 彙總_dgv.Rows(k).Cells("主項").Value '匯入項目
