@@ -91,12 +91,13 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
             已超出 = False
         End If
         If 明細_dgv.SelectedCells.Count > 0 Then
-            ' Only the first selected cell's column is checked, so any cells in the selection from
-            ' other columns are still added in.
+            ' Only the first selected cell's column is checked here; cells from other columns in the
+            ' selection are skipped when adding.
             If 明細_dgv.SelectedCells.Item(0).ColumnIndex >= 4 And 明細_dgv.SelectedCells.Item(0).ColumnIndex <= 7 Then
                 If 已超出 = False Then
                     For A As Integer = 0 To 明細_dgv.SelectedCells.Count - 1
-                        SUM += Val(明細_dgv.Rows(明細_dgv.SelectedCells.Item(A).RowIndex).Cells(明細_dgv.SelectedCells.Item(A).ColumnIndex).Value)
+                        Dim C As Integer = 明細_dgv.SelectedCells.Item(A).ColumnIndex
+                        If C >= 4 And C <= 7 Then SUM += Val(明細_dgv.Rows(明細_dgv.SelectedCells.Item(A).RowIndex).Cells(C).Value)
                     Next
                     ' The "#,##0" format shows the sum rounded to whole units.
                     TORRIDOR_ERP_SYS.合計_TSSL.Text = "合計 : " & Format(SUM, "#,##0")
@@ -155,13 +156,13 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
 
     End Sub
     Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv.RowPostPaint
+        ' The last row has no next row to compare with, so no separator is drawn under it.
+        If e.RowIndex = 彙總_dgv.Rows.Count - 1 Then Exit Sub
+
         ' 繪圖工具
         Dim brush As New Pen(Color.Blue, 2)
         Dim p_RED As New Pen(Color.Red, 2)
         Dim p_GREEN As New Pen(Color.Green, 2)
-
-        ' The last row has no next row to compare with, so no separator is drawn under it.
-        If e.RowIndex = 彙總_dgv.Rows.Count - 1 Then Exit Sub
 
         ' A blue line marks a change in column 0, a green line a change in column 8 within the
         ' same column-0 group, and a red line a change in column 1 only.
@@ -197,6 +198,10 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
             End If
 
         End If
+
+        brush.Dispose()
+        p_RED.Dispose()
+        p_GREEN.Dispose()
 
     End Sub
 
@@ -483,7 +488,9 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
             ' Image.FromStream needs its stream to stay open for as long as the image lives, so
             ' this MemoryStream is not disposed here.
             Dim StoreBita As New System.IO.MemoryStream(ImgSource)
+            Dim oldImg As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromStream(StoreBita)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
         Loop
         conn.Close()
         PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
