@@ -34,6 +34,8 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
             xlSheet.Cells(2, 8) = "現金餘額"
             xlSheet.Cells(2, 9) = "票期"
 
+            N1 = 2
+            N2 = 2
             For i As Integer = 0 To (明細_dgv.Rows.Count - 1)
                 ' Every detail row gets the same date from the picker, not a date of its own.
                 xlSheet.Cells(i + 3, 1) = 申請日期_dtp.Value
@@ -91,6 +93,8 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
             xlSheet.Cells(2, 7) = "收入"
             xlSheet.Cells(2, 8) = "支出"
             xlSheet.Cells(2, 9) = "現金餘額"
+            N1 = 2
+            N2 = 2
             For i As Integer = 0 To (彙總_dgv.Rows.Count - 1)
                 xlSheet.Cells(i + 3, 1) = 彙總_dgv.Rows(i).Cells("日期").Value
                 xlSheet.Cells(i + 3, 2) = 彙總_dgv.Rows(i).Cells("主項").Value
