@@ -82,6 +82,8 @@ Friend Class Session
         Db.CreateFunction(Of Object, Object)("sq_year", Function(a) DatePart(a, "y"), True)
         Db.CreateFunction(Of Object, Object)("sq_month", Function(a) DatePart(a, "m"), True)
         Db.CreateFunction(Of Object, Object)("sq_day", Function(a) DatePart(a, "d"), True)
+        ' x LIKE p calls like(p, x): T-SQL's [abc], [a-z] and [^a] classes besides % and _.
+        Db.CreateFunction(Of Object, Object, Object)("like", Function(p, a) If(Nul(p) OrElse Nul(a), Nothing, CObj(TLike(S(p), S(a)))), True)
         Db.CreateFunction(Of Object, Object, Object)("CHARINDEX", Function(a, b) CharIndex(a, b, 1L), True)
         Db.CreateFunction(Of Object, Object, Object, Object)("CHARINDEX", Function(a, b, c) CharIndex(a, b, c), True)
         Db.CreateFunction(Of Object)("DB_NAME", Function() Catalog)
@@ -105,6 +107,27 @@ Friend Class Session
         Dim d = TSql.ParseDate(If(Nul(a), Nothing, S(a)))
         If d Is Nothing Then Return Nothing
         Return CLng(If(part = "y", d.Value.Year, If(part = "m", d.Value.Month, d.Value.Day)))
+    End Function
+
+    Private Shared Function TLike(pattern As String, value As String) As Boolean
+        Dim r As New Text.StringBuilder("^")
+        Dim i = 0
+        While i < pattern.Length
+            Dim c = pattern(i), close = If(c = "["c, pattern.IndexOf("]"c, i + 2), -1)
+            If c = "%"c Then
+                r.Append(".*")
+            ElseIf c = "_"c Then
+                r.Append(".")
+            ElseIf close > 0 Then
+                Dim cls = pattern.Substring(i + 1, close - i - 1), neg = cls.StartsWith("^")
+                r.Append(If(neg, "[^", "[")).Append(Text.RegularExpressions.Regex.Escape(If(neg, cls.Substring(1), cls))).Append("]")
+                i = close
+            Else
+                r.Append(Text.RegularExpressions.Regex.Escape(c))
+            End If
+            i += 1
+        End While
+        Return Text.RegularExpressions.Regex.IsMatch(value, r.Append("$").ToString(), Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
     End Function
 
     Private Shared Function CharIndex(find As Object, within As Object, start As Object) As Object
