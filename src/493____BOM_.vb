@@ -269,10 +269,13 @@ Partial Public Class 工程項目BOM表
     End Sub
     Private Sub Set_DG1載入後設定()
         '1.CmdSet_For_DGV()執行語法＆帶入參數  DS面板填充器    FOR抓資料集位置
-        CmdSet_For_DGV()
-        da.Fill(ds4)
-        物料清單_dgv.DataSource = ds4.Tables(0)
-        conn.Close()
+        Try
+            CmdSet_For_DGV()
+            da.Fill(ds4)
+            物料清單_dgv.DataSource = ds4.Tables(0)
+        Finally
+            conn.Close()
+        End Try
         物料清單_dgv.Columns(0).Visible = False
         物料清單_dgv.Columns(1).FillWeight = 80
         物料清單_dgv.Columns(2).FillWeight = 175
