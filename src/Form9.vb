@@ -154,11 +154,19 @@ Partial Public Class 合約報價單
         ' The spec-library header is queried only for the first row and whenever 規格庫抬頭指定 differs
         ' from the previous row's value. Consecutive rows with the same value reuse AAA1–AAA8, so
         ' the number of lookups depends on how the detail rows are ordered. If a lookup finds no
-        ' record, AAA1–AAA8 keep the labels from the last successful lookup.
+        ' record, AAA1–AAA8 are left empty rather than kept from the last successful lookup.
         For i = 0 To 試算表_dgv.Rows.Count - 1
             If i = 0 Then
                 PA3 = 試算表_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                 Call SQL_跨介面共用.SQL_規格庫抬頭讀取()
+                AAA1 = ""
+                AAA2 = ""
+                AAA3 = ""
+                AAA4 = ""
+                AAA5 = ""
+                AAA6 = ""
+                AAA7 = ""
+                AAA8 = ""
                 If dr.Read = True Then
                     AAA1 = dr("A1")
                     AAA2 = dr("A2")
@@ -176,6 +184,14 @@ Partial Public Class 合約報價單
                 If 試算表_dgv.Rows(i).Cells("規格庫抬頭指定").Value.ToString <> 試算表_dgv.Rows(i - 1).Cells("規格庫抬頭指定").Value.ToString Then
                     PA3 = 試算表_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                     Call SQL_跨介面共用.SQL_規格庫抬頭讀取()
+                    AAA1 = ""
+                    AAA2 = ""
+                    AAA3 = ""
+                    AAA4 = ""
+                    AAA5 = ""
+                    AAA6 = ""
+                    AAA7 = ""
+                    AAA8 = ""
                     If dr.Read = True Then
                         AAA1 = dr("A1")
                         AAA2 = dr("A2")
