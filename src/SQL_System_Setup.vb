@@ -4,7 +4,7 @@ Module SQL_系統設定
         SQL1 = "SELECT      ras_Enroll.Password
                 FROM        ras_Enroll INNER JOIN ras_Users ON ras_Enroll.DIN = ras_Users.DIN LEFT OUTER JOIN
                             使用者權限管理表 ON ras_Users.DIN = 使用者權限管理表.DIN
-                WHERE      (ras_Enroll.BackupNumber = 10) AND (ras_Users.UserName LIKE N'" & 系統使用者權限設定.姓名_tb.Text & "')
+                WHERE      (ras_Enroll.BackupNumber = 10) AND (ras_Users.UserName LIKE N'" & Replace(系統使用者權限設定.姓名_tb.Text, "'", "''") & "')
                 ORDER BY    ras_Users.UserName"
         CmdSet_For_dr()
     End Sub
@@ -84,18 +84,18 @@ Module SQL_系統設定
     End Sub
     Friend Sub SQL_工作新增()
         ConnOpen_AM()
-        SQL1 = "INSERT INTO 工作職務 (職務) VALUES (N'" & PA & "')"
+        SQL1 = "INSERT INTO 工作職務 (職務) VALUES (N'" & Replace(PA, "'", "''") & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_工作修改()
         ConnOpen_AM()
-        SQL1 = "UPDATE 工作職務 SET 職務 = N'" & PA & "' WHERE 職務 LIKE '" & 人事系統變數設定.職務_tb.Text & "'"
+        SQL1 = "UPDATE 工作職務 SET 職務 = N'" & Replace(PA, "'", "''") & "' WHERE 職務 LIKE '" & Replace(人事系統變數設定.職務_tb.Text, "'", "''") & "'"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_工作刪除()
         ConnOpen_AM()
-        SQL1 = "DELETE FROM 工作職務   WHERE 職務 LIKE '" & 人事系統變數設定.職務_tb.Text & "'"
+        SQL1 = "DELETE FROM 工作職務   WHERE 職務 LIKE '" & Replace(人事系統變數設定.職務_tb.Text, "'", "''") & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -156,14 +156,14 @@ Module SQL_系統設定
 
     Friend Sub SQL_系統ID存檔()
         ConnOpen()
-        SQL1 = "UPDATE 使用者權限管理表 SET ID卡號 = N'" & 人員ID卡系統配置設定.ID卡號_tb.Text & "' 
-                WHERE (帳號 = N'" & 人員ID卡系統配置設定.帳號_tb.Text & "') AND (姓名 = N'" & 人員ID卡系統配置設定.姓名_tb.Text & "')"
+        SQL1 = "UPDATE 使用者權限管理表 SET ID卡號 = N'" & Replace(人員ID卡系統配置設定.ID卡號_tb.Text, "'", "''") & "' 
+                WHERE (帳號 = N'" & Replace(人員ID卡系統配置設定.帳號_tb.Text, "'", "''") & "') AND (姓名 = N'" & Replace(人員ID卡系統配置設定.姓名_tb.Text, "'", "''") & "')"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_SQL_考勤ID存檔()
         ConnOpen_AM()
-        SQL1 = "UPDATE 使用者權限管理表 SET ID卡號 = N'" & 人員ID卡系統配置設定.ID卡號_tb.Text & "' WHERE DIN LIKE N'" & 人員ID卡系統配置設定.編號_tb.Text & "'"
+        SQL1 = "UPDATE 使用者權限管理表 SET ID卡號 = N'" & Replace(人員ID卡系統配置設定.ID卡號_tb.Text, "'", "''") & "' WHERE DIN LIKE N'" & Replace(人員ID卡系統配置設定.編號_tb.Text, "'", "''") & "'"
         CmdSet_For_dr()
     End Sub
 
