@@ -213,12 +213,12 @@ Module SQL_跨介面共用
     End Sub
     Friend Sub SQL_倉儲明細表_審核確認()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 倉儲明細表 SET 審核人 = N'" & gUserName & "', 審核日期 = N'" & DTP & "' WHERE (執行單號 = N'" & PA10 & "') AND (倉級 LIKE N'" & PA11 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET 審核人 = N'" & Replace(gUserName, "'", "''") & "', 審核日期 = N'" & DTP & "' WHERE (執行單號 = N'" & PA10 & "') AND (倉級 LIKE N'" & PA11 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲明細表_審核作廢()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 倉儲明細表 SET 審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "' WHERE (執行單號 = N'" & PA10 & "') AND (倉級 LIKE N'" & PA11 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET 審核人 = N'作廢-" & Replace(gUserName, "'", "''") & "', 審核日期 = N'" & DTP & "' WHERE (執行單號 = N'" & PA10 & "') AND (倉級 LIKE N'" & PA11 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉庫資料查詢一()
@@ -285,7 +285,7 @@ Module SQL_跨介面共用
         If Val(登入人級別) = 0 Then
             SQL1 = "SELECT 圖片流水號 AS [" & 表頭(87) & "], 簽名檔人名 FROM 我的資料庫.dbo.GCM主管簽名檔管理 ORDER BY 圖片流水號 DESC"
         Else
-            SQL1 = "SELECT 圖片流水號 AS [" & 表頭(87) & "], 簽名檔人名 FROM 我的資料庫.dbo.GCM主管簽名檔管理 WHERE 簽名檔人名 LIKE N'" & gUserName & "' ORDER BY 圖片流水號"
+            SQL1 = "SELECT 圖片流水號 AS [" & 表頭(87) & "], 簽名檔人名 FROM 我的資料庫.dbo.GCM主管簽名檔管理 WHERE 簽名檔人名 LIKE N'" & Replace(gUserName, "'", "''") & "' ORDER BY 圖片流水號"
         End If
         Call CmdSet_For_DGV()
     End Sub
@@ -301,7 +301,7 @@ Module SQL_跨介面共用
                             我的資料庫.dbo.使用者權限管理表 ON 請購單控制表.申請人 = 我的資料庫.dbo.使用者權限管理表.姓名 INNER JOIN
                                 (SELECT          姓名, 帳號, 職稱, 時效, 授權
                                   FROM            我的資料庫.dbo.系統跨部門權限表
-                                  WHERE         (姓名 LIKE N'" & gUserName & "') AND (授權 = 1)) AS QQQ ON 
+                                  WHERE         (姓名 LIKE N'" & Replace(gUserName, "'", "''") & "') AND (授權 = 1)) AS QQQ ON 
                             我的資料庫.dbo.使用者權限管理表.職稱 = QQQ.職稱
                 WHERE      (請購單控制表.核准人 LIKE N'')  ORDER BY 請購單控制表.請購單號 DESC"
         Call CmdSet_For_DGV()
@@ -324,7 +324,7 @@ Module SQL_跨介面共用
     End Sub
     Friend Sub SQL_建築物料請購單申請_存檔()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 請購單明細表 SET 備註 = N'" & PA1 & "', 數量 = N'" & NU1 & "', 單位 = N'" & PA2 & "', 用途 = N'" & PA3 & "'
+        SQL1 = "UPDATE 請購單明細表 SET 備註 = N'" & Replace(PA1, "'", "''") & "', 數量 = N'" & NU1 & "', 單位 = N'" & Replace(PA2, "'", "''") & "', 用途 = N'" & Replace(PA3, "'", "''") & "'
                    WHERE (請購單號 LIKE N'" & PA4 & "' AND 項次 LIKE N'" & PA5 & "')"
         Call CmdSet_For_dr()
     End Sub
@@ -408,7 +408,7 @@ Module SQL_跨介面共用
     End Sub
     Friend Sub SQL_樣品採購單明細表_修改()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 樣品採購單明細表 SET  品名 = N'" & PA11 & "', 規格 = N'" & PA12 & "', 備註 = N'" & PA6 & "', 單價 = N'" & PA7 & "', 數量 = N'" & PA8 & "', 單位 = N'" & PA9 & "' 
+        SQL1 = "UPDATE 樣品採購單明細表 SET  品名 = N'" & Replace(PA11, "'", "''") & "', 規格 = N'" & Replace(PA12, "'", "''") & "', 備註 = N'" & Replace(PA6, "'", "''") & "', 單價 = N'" & PA7 & "', 數量 = N'" & PA8 & "', 單位 = N'" & PA9 & "' 
                 WHERE (行政物料請購單號 LIKE N'" & PA5 & "') AND (項次 LIKE N'" & PA10 & "')"
         Call CmdSet_For_dr()
     End Sub
@@ -489,7 +489,7 @@ Module SQL_跨介面共用
     '採購單明細表
     Friend Sub SQL_採購單明細表_修改二()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 採購單明細表 SET  品名 = N'" & PA11 & "', 規格 = N'" & PA12 & "', 備註 = N'" & PA6 & "', 單價 = N'" & PA7 & "', 數量 = N'" & PA8 & "', 單位 = N'" & PA9 & "' 
+        SQL1 = "UPDATE 採購單明細表 SET  品名 = N'" & Replace(PA11, "'", "''") & "', 規格 = N'" & Replace(PA12, "'", "''") & "', 備註 = N'" & Replace(PA6, "'", "''") & "', 單價 = N'" & PA7 & "', 數量 = N'" & PA8 & "', 單位 = N'" & PA9 & "' 
                 WHERE (採購單號 LIKE N'" & PA5 & "') AND (請購單號 LIKE N'" & PA4 & "') AND (項次 LIKE N'" & PA10 & "')"
         Call CmdSet_For_dr()
     End Sub
