@@ -63,8 +63,8 @@ Module SQL_休假與加班
     Friend Sub SQL_國定假日申請()
         ConnOpen_AM()
         SQL1 = "INSERT INTO 人事請假單 (員工編號, 日期, 請假類別, 事由, 是否生效) 
-                SELECT N'" & PA & "',N'" & 國定假日設定.請假日期_tb.Text & "',N'" & 國定假日設定.請假類別_cb.Text & "','" &
-                       國定假日設定.TextBox5.Text & "','申請中'"
+                SELECT N'" & PA & "',N'" & Replace(國定假日設定.請假日期_tb.Text, "'", "''") & "',N'" & 國定假日設定.請假類別_cb.Text & "','" &
+                       Replace(國定假日設定.TextBox5.Text, "'", "''") & "','申請中'"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_國定假日核准()
@@ -105,14 +105,14 @@ Module SQL_休假與加班
     End Sub
     Friend Sub SQL_加班申請刪除()
         ConnOpen_AM()
-        SQL1 = "DELETE FROM  加班申請單  WHERE 日期 LIKE '" & 加班申請.特假日期_tb.Text & "' AND 員工編號 = " & 加班申請.員工編號_tb.Text & ""
+        SQL1 = "DELETE FROM  加班申請單  WHERE 日期 LIKE '" & Replace(加班申請.特假日期_tb.Text, "'", "''") & "' AND 員工編號 = " & 加班申請.員工編號_tb.Text & ""
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_加班申請新增()
         ConnOpen_AM()
         SQL1 = "INSERT INTO 加班申請單  (員工編號, 日期, 加班狀態, 事由紀錄, 是否生效, 核准人1, 核准人2)
                 VALUES (N'" & 加班申請.員工編號_tb.Text & "',N'" & 加班申請.特假日期_tb.Text & "',
-                 N'" & 加班申請.請假類別_cb.Text & "' , N'" & 加班申請.事由_tb.Text & "','申請中', '', '')"
+                 N'" & 加班申請.請假類別_cb.Text & "' , N'" & Replace(加班申請.事由_tb.Text, "'", "''") & "','申請中', '', '')"
         CmdSet_For_dr()
     End Sub
     '=== 加班審核 ========================================================================
@@ -168,7 +168,7 @@ Module SQL_休假與加班
         ConnOpen_AM()
         SQL1 = "INSERT INTO 人事請假單  ( 員工編號, 日期, 請假類別,事由,是否生效)
                 VALUES (N'" & 休假申請.員工編號_tb.Text & "',N'" & 休假申請.特假日期_tb.Text & "',
-                 N'" & 休假申請.請假類別_cb.Text & "' , N'" & 休假申請.事由_tb.Text & "','申請中')"
+                 N'" & 休假申請.請假類別_cb.Text & "' , N'" & Replace(休假申請.事由_tb.Text, "'", "''") & "','申請中')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_申請刪除()
@@ -186,8 +186,8 @@ Module SQL_休假與加班
     Friend Sub SQL_申請新增1()
         ConnOpen()
         SQL1 = "INSERT INTO 人事請假單  ( 員工編號, 日期, 請假類別,事由,是否生效)
-                VALUES (N'" & 到離職管理.員工編號_tb.Text & "',N'" & 到離職管理.特假日期_tb.Text & "',
-                 N'" & 到離職管理.請假類別_cb.Text & "' , N'" & 到離職管理.事由_tb.Text & "','申請中')"
+                VALUES (N'" & 到離職管理.員工編號_tb.Text & "',N'" & Replace(到離職管理.特假日期_tb.Text, "'", "''") & "',
+                 N'" & 到離職管理.請假類別_cb.Text & "' , N'" & Replace(到離職管理.事由_tb.Text, "'", "''") & "','申請中')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_申請刪除1()
