@@ -24,41 +24,41 @@ Module SQL_倉儲系統管理
         SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "', '繁體中文', N'" & 轉義文字(物料資料庫.類別1_tb.Text) & "')"
     End Sub
     Friend Sub SQL_物料資料庫_新增群組碼_語轉2()
-        SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 物料資料庫.群組碼_tb.Text & "', 'Indonesian', N'" & 物料資料庫.類別3_tb.Text & "')"
+        SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "', 'Indonesian', N'" & 轉義文字(物料資料庫.類別3_tb.Text) & "')"
     End Sub
     Friend Sub SQL_物料資料庫_新增群組碼_語轉3()
-        SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 物料資料庫.群組碼_tb.Text & "', 'English', N'" & 物料資料庫.類別2_tb.Text & "')"
+        SQL1 = "INSERT INTO 物料群組轉語言 (群組碼, 語言, 群組) VALUES" & " (N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "', 'English', N'" & 轉義文字(物料資料庫.類別2_tb.Text) & "')"
     End Sub
 
     Friend Sub SQL_物料資料庫_群組碼刪除_語轉()
         SQL1 = "DELETE FROM 物料群組轉語言 WHERE (群組碼 = N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "')"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改0_1()
-        SQL1 = "UPDATE 物料群組轉語言 SET 群組碼 = N'" & PA & "', 群組 = N'" & 物料資料庫.類別1_tb.Text & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'繁體中文'"
+        SQL1 = "UPDATE 物料群組轉語言 SET 群組碼 = N'" & 轉義文字(PA) & "', 群組 = N'" & 轉義文字(物料資料庫.類別1_tb.Text) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'繁體中文'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改0_2()
-        SQL1 = "UPDATE 物料群組轉語言 SET 群組碼 = N'" & PA & "', 群組 = N'" & 物料資料庫.類別3_tb.Text & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'Indonesian'"
+        SQL1 = "UPDATE 物料群組轉語言 SET 群組碼 = N'" & 轉義文字(PA) & "', 群組 = N'" & 轉義文字(物料資料庫.類別3_tb.Text) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'Indonesian'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改0_3()
-        SQL1 = "UPDATE 物料群組轉語言 SET 群組碼 = N'" & PA & "', 群組 = N'" & 物料資料庫.類別2_tb.Text & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'English'"
+        SQL1 = "UPDATE 物料群組轉語言 SET 群組碼 = N'" & 轉義文字(PA) & "', 群組 = N'" & 轉義文字(物料資料庫.類別2_tb.Text) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'English'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼重複查詢_語轉1()
-        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'繁體中文' AND 群組 = N'" & 物料資料庫.類別1_tb.Text & "'"
+        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'繁體中文' AND 群組 = N'" & 轉義文字(物料資料庫.類別1_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼重複查詢_語轉2()
-        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'Indonesian' AND 群組 = N'" & 物料資料庫.類別3_tb.Text & "'"
+        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'Indonesian' AND 群組 = N'" & 轉義文字(物料資料庫.類別3_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼重複查詢_語轉3()
-        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'English' AND 群組 = N'" & 物料資料庫.類別2_tb.Text & "'"
+        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'English' AND 群組 = N'" & 轉義文字(物料資料庫.類別2_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼重複查詢_語轉反1()
-        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 NOT LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'繁體中文' AND 群組 = N'" & 物料資料庫.類別1_tb.Text & "'"
+        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 NOT LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'繁體中文' AND 群組 = N'" & 轉義文字(物料資料庫.類別1_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼重複查詢_語轉反2()
-        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 NOT LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'Indonesian' AND 群組 = N'" & 物料資料庫.類別3_tb.Text & "'"
+        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 NOT LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'Indonesian' AND 群組 = N'" & 轉義文字(物料資料庫.類別3_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼重複查詢_語轉反3()
-        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 NOT LIKE N'" & 物料資料庫.群組碼_tb.Text & "' AND 語言 LIKE N'English' AND 群組 = N'" & 物料資料庫.類別2_tb.Text & "'"
+        SQL1 = "SELECT 群組 FROM 物料群組轉語言 WHERE 群組碼 NOT LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "' AND 語言 LIKE N'English' AND 群組 = N'" & 轉義文字(物料資料庫.類別2_tb.Text) & "'"
     End Sub
 
     Friend Sub SQL_群組碼_語轉_下拉清單()
@@ -264,28 +264,28 @@ Module SQL_倉儲系統管理
     End Sub
 
     Friend Sub SQL_物料資料庫_群組碼刪除()
-        SQL1 = "DELETE FROM 物料群組 WHERE (群組碼 = N'" & 物料資料庫.群組碼_tb.Text & "')"
+        SQL1 = "DELETE FROM 物料群組 WHERE (群組碼 = N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "')"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改1()
-        SQL1 = "UPDATE 物料群組 SET 群組碼 = N'" & PA & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "UPDATE 物料群組 SET 群組碼 = N'" & 轉義文字(PA) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改2()
-        SQL1 = "UPDATE 請購單明細表 SET 群組碼 = N'" & PA & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "UPDATE 請購單明細表 SET 群組碼 = N'" & 轉義文字(PA) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改3()
-        SQL1 = "UPDATE 物料編碼庫 SET 群組碼 = N'" & PA & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "UPDATE 物料編碼庫 SET 群組碼 = N'" & 轉義文字(PA) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改4()
-        SQL1 = "UPDATE 物料圖庫 SET 群組碼 = N'" & PA & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "UPDATE 物料圖庫 SET 群組碼 = N'" & 轉義文字(PA) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改5()
-        SQL1 = "UPDATE 物料資訊控制表 SET 群組碼 = N'" & PA & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "UPDATE 物料資訊控制表 SET 群組碼 = N'" & 轉義文字(PA) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改6()
-        SQL1 = "UPDATE 物料規格表 SET 群組碼 = N'" & PA & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "UPDATE 物料規格表 SET 群組碼 = N'" & 轉義文字(PA) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼修改7()
-        SQL1 = "UPDATE 採購單明細表 SET 群組碼 = N'" & PA & "' WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "UPDATE 採購單明細表 SET 群組碼 = N'" & 轉義文字(PA) & "' WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
     Friend Sub SQL_物料資料庫_群組碼批量修改1()
         ConnOpen_ERP()
@@ -318,11 +318,11 @@ Module SQL_倉儲系統管理
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫_群組碼重複查詢()
-        SQL1 = "SELECT 群組碼 FROM 物料群組 WHERE 群組碼 LIKE N'" & 物料資料庫.群組碼_tb.Text & "'"
+        SQL1 = "SELECT 群組碼 FROM 物料群組 WHERE 群組碼 LIKE N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "'"
     End Sub
 
     Friend Sub SQL_物料資料庫_新增群組碼()
-        SQL1 = "INSERT INTO 物料群組 (群組碼) VALUES (N'" & 物料資料庫.群組碼_tb.Text & "')"
+        SQL1 = "INSERT INTO 物料群組 (群組碼) VALUES (N'" & 轉義文字(物料資料庫.群組碼_tb.Text) & "')"
     End Sub
 
     Friend Sub SQL_物料資料庫_物料資訊控制表()
@@ -611,15 +611,15 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_倉儲分區控制表_倉名查詢()
         ConnOpen_ERP()
-        SQL1 = "SELECT 倉名編號 FROM 倉儲分區控制表 WHERE 倉名 LIKE N'" & 倉儲分區控制表.倉名_tb.Text & "' AND CXL =  N'" & 倉儲分區控制表.CXL_ch.Checked & "'"
+        SQL1 = "SELECT 倉名編號 FROM 倉儲分區控制表 WHERE 倉名 LIKE N'" & 轉義文字(倉儲分區控制表.倉名_tb.Text) & "' AND CXL =  N'" & 倉儲分區控制表.CXL_ch.Checked & "'"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_倉儲分區控制表_不重複查詢()
         ConnOpen_ERP()
         SQL1 = "SELECT 倉名編號 FROM 倉儲分區控制表 
-                WHERE 倉級 LIKE N'" & 倉儲分區控制表.倉級_tb.Text & "' AND 倉名編號 LIKE N'" & 倉儲分區控制表.倉名編號_tb.Text & "' AND 
-                      倉名 LIKE N'" & 倉儲分區控制表.倉名_tb.Text & "' AND CXL =  N'" & 倉儲分區控制表.CXL_ch.Checked & "'"
+                WHERE 倉級 LIKE N'" & 轉義文字(倉儲分區控制表.倉級_tb.Text) & "' AND 倉名編號 LIKE N'" & 轉義文字(倉儲分區控制表.倉名編號_tb.Text) & "' AND 
+                      倉名 LIKE N'" & 轉義文字(倉儲分區控制表.倉名_tb.Text) & "' AND CXL =  N'" & 倉儲分區控制表.CXL_ch.Checked & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -631,8 +631,8 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_倉儲分區控制表_修改()
         ConnOpen_ERP()
-        SQL1 = "UPDATE 倉儲分區控制表 SET 倉名 = N'" & 倉儲分區控制表.倉名_tb.Text & "', CXL =  N'" & 倉儲分區控制表.CXL_ch.Checked & "'
-                WHERE (倉級 LIKE N'" & 倉儲分區控制表.倉級_tb.Text & "' AND 倉名編號 LIKE N'" & 倉儲分區控制表.倉名編號_tb.Text & "')"
+        SQL1 = "UPDATE 倉儲分區控制表 SET 倉名 = N'" & 轉義文字(倉儲分區控制表.倉名_tb.Text) & "', CXL =  N'" & 倉儲分區控制表.CXL_ch.Checked & "'
+                WHERE (倉級 LIKE N'" & 轉義文字(倉儲分區控制表.倉級_tb.Text) & "' AND 倉名編號 LIKE N'" & 轉義文字(倉儲分區控制表.倉名編號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
