@@ -548,7 +548,7 @@ Module SQL_請採購系統管理
     '採購單明細表_修改
     Friend Sub SQL_採購單明細表_修改()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 採購單明細表 SET  備註 = N'" & PA6 & "', 單價 = N'" & PA7 & "', 數量 = N'" & PA8 & "', 單位 = N'" & PA9 & "' 
+        SQL1 = "UPDATE 採購單明細表 SET  備註 = N'" & SQL引號(PA6) & "', 單價 = N'" & PA7 & "', 數量 = N'" & PA8 & "', 單位 = N'" & PA9 & "' 
                 WHERE (採購單號 LIKE N'" & PA5 & "') AND (請購單號 LIKE N'" & PA4 & "') AND (項次 LIKE N'" & PA10 & "')"
         Call CmdSet_For_dr()
     End Sub
@@ -556,7 +556,7 @@ Module SQL_請採購系統管理
     '採購單明細表_修改備註
     Friend Sub SQL_採購單明細表_修改備註()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 採購單明細表 SET  備註 = N'" & PA6 & "' 
+        SQL1 = "UPDATE 採購單明細表 SET  備註 = N'" & SQL引號(PA6) & "' 
                 WHERE (採購單號 LIKE N'" & PA5 & "') AND (請購單號 LIKE N'" & PA4 & "') AND (項次 LIKE N'" & PA10 & "')"
         Call CmdSet_For_dr()
     End Sub
@@ -851,7 +851,7 @@ Module SQL_請採購系統管理
     '供應商商品_採購清單_修改1
     Friend Sub SQL_供應商商品_採購清單_修改1()
         Call ConnOpen_ERP()
-        SQL1 = "UPDATE 供應商產品清單 SET 單價 = N'" & PA3 & "', 備註 = N'" & PA4 & "' WHERE 流水碼 LIKE N'" & PA1 & "' AND 料號 LIKE N'" & PA2 & "'"
+        SQL1 = "UPDATE 供應商產品清單 SET 單價 = N'" & PA3 & "', 備註 = N'" & SQL引號(PA4) & "' WHERE 流水碼 LIKE N'" & PA1 & "' AND 料號 LIKE N'" & PA2 & "'"
         Call CmdSet_For_dr()
     End Sub
 
