@@ -1359,7 +1359,7 @@ Module SQL_業務系統管理
     Friend Sub SQL_合約清單_簽回存檔_圖片入系統()
         Call ConnOpen_工程SQL()
         SQL1 = "INSERT INTO 合約簽回圖庫 (合約編號, 文件類別, 文件號, 圖片)
-                SELECT @PA1, @PA2, @PA3, BULKCOLUMN FROM OPENROWSET ( BULK '" & SQL字串(FTP物理位置 & AA(1) & "\" & 合約文件簽回存檔.檔案名稱_tb.Text & 合約文件簽回存檔.副檔名_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                SELECT @PA1, @PA2, @PA3, BULKCOLUMN FROM OPENROWSET ( BULK '" & SQL字串(FTP物理位置 & AA(1) & "\" & System.IO.Path.GetFileName(Replace(合約文件簽回存檔.檔案名稱_tb.Text & 合約文件簽回存檔.副檔名_tb.Text, "\", "/"))) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         參數組("@PA1", PA1, "@PA2", PA2, "@PA3", PA3)
         Call CmdSet_For_dr()
         cmd.Parameters.Clear()
