@@ -23,6 +23,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月2_dgv.RowTemplate.Height = DD
 
         ConnOpen()
+        Try
         ' Each filter fragment targets one alias of 財務流水帳. Untaxed also takes rows whose 含稅 is
         ' NULL. Any other mix of the three boxes leaves SQL2–SQL4 as the previous call set them.
         If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
@@ -49,9 +50,11 @@ Partial Public Class 財務_決算表_TORRIDOR
         ' after the fill shows them in 月2_dgv.
         da.Fill(ds1)
         月2_dgv.DataSource = ds1.Tables(0)
+        Finally
         ' The connection opened by ConnOpen() is closed once the fill is done, before the grid
         ' work begins.
         conn.Close()
+        End Try
         月2_dgv.Columns(0).FillWeight = 20
         月2_dgv.Columns(1).Visible = False
         月2_dgv.Columns(2).Visible = False
@@ -159,6 +162,7 @@ Partial Public Class 財務_決算表_TORRIDOR
 
         ' ConnOpen() opens the connection here, and it is closed once the fill is done.
         ConnOpen()
+        Try
         ' The filter rules are the same as in Set_清單2.
         If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
             SQL2 = ""
@@ -181,7 +185,9 @@ Partial Public Class 財務_決算表_TORRIDOR
         CmdSet_For_DGV()
         da.Fill(ds3)
         月3_dgv.DataSource = ds3.Tables(0)
+        Finally
         conn.Close()
+        End Try
         月3_dgv.Columns(0).FillWeight = 20
         月3_dgv.Columns(1).Visible = False
         月3_dgv.Columns(2).Visible = False
@@ -276,6 +282,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月4_dgv.RowTemplate.Height = DD
 
         ConnOpen()
+        Try
         If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
             SQL2 = ""
             SQL3 = ""
@@ -297,7 +304,9 @@ Partial Public Class 財務_決算表_TORRIDOR
         CmdSet_For_DGV()
         da.Fill(ds4)
         月4_dgv.DataSource = ds4.Tables(0)
+        Finally
         conn.Close()
+        End Try
         月4_dgv.Columns(0).FillWeight = 20
         月4_dgv.Columns(1).Visible = False
         月4_dgv.Columns(2).Visible = False
