@@ -41,6 +41,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月8_dgv.AllowUserToAddRows = False
         月8_dgv.RowTemplate.Height = DD
         ConnOpen()
+        Try
         ' Only these three exact checkbox combinations set the filter. With any other combination,
         ' SQL2, SQL3 and SQL4 keep whatever the last call left in them. Each fragment limits one
         ' of the 財務流水帳_1/_2/_3 aliases, and rows with 含稅 NULL count as untaxed.
@@ -66,8 +67,10 @@ Partial Public Class 財務_決算表_TORRIDOR
         ' fixed.
         da.Fill(ds8)
         月8_dgv.DataSource = ds8.Tables(0)
+        Finally
         ' Fill leaves an already open connection open, so it is closed here explicitly.
         conn.Close()
+        End Try
         月8_dgv.Columns(0).FillWeight = 20
         月8_dgv.Columns(1).Visible = False
         月8_dgv.Columns(2).Visible = False
@@ -168,6 +171,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月9_dgv.AllowUserToAddRows = False
         月9_dgv.RowTemplate.Height = DD
         ConnOpen()
+        Try
         ' Any other checkbox combination leaves the previous fragments in place, as in Set_清單8.
         If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
             SQL2 = ""
@@ -187,7 +191,9 @@ Partial Public Class 財務_決算表_TORRIDOR
         CmdSet_For_DGV()
         da.Fill(ds9)
         月9_dgv.DataSource = ds9.Tables(0)
+        Finally
         conn.Close()
+        End Try
         月9_dgv.Columns(0).FillWeight = 20
         月9_dgv.Columns(1).Visible = False
         月9_dgv.Columns(2).Visible = False
@@ -272,6 +278,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         月10_dgv.AllowUserToAddRows = False
         月10_dgv.RowTemplate.Height = DD
         ConnOpen()
+        Try
         ' Any other checkbox combination leaves the previous fragments in place, as in Set_清單8.
         If 全部_ch.Checked = True And 含稅_ch.Checked = False And 非稅_ch.Checked = False Then
             SQL2 = ""
@@ -291,7 +298,9 @@ Partial Public Class 財務_決算表_TORRIDOR
         CmdSet_For_DGV()
         da.Fill(ds10)
         月10_dgv.DataSource = ds10.Tables(0)
+        Finally
         conn.Close()
+        End Try
         月10_dgv.Columns(0).FillWeight = 20
         月10_dgv.Columns(1).Visible = False
         月10_dgv.Columns(2).Visible = False
