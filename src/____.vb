@@ -58,8 +58,8 @@ Partial Public Class 請購單核准
                 PA3 = 請購明細1_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                 PA20 = 系統語言_cb.Text
                 SQL_跨介面共用.SQL_規格庫抬頭讀取_列印用()
-                ' If no header row comes back, AAA1 to AAA8 keep the labels from the previous
-                ' group.
+                ' If no header row comes back, AAA1 to AAA8 are left empty, not kept from the
+                ' previous group.
                 If dr.Read Then
                     AAA1 = dr.Item("A1")
                     AAA2 = dr.Item("A2")
@@ -77,6 +77,14 @@ Partial Public Class 請購單核准
                     PA3 = 請購明細1_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                     PA20 = 系統語言_cb.Text
                     SQL_跨介面共用.SQL_規格庫抬頭讀取_列印用()
+                    AAA1 = ""
+                    AAA2 = ""
+                    AAA3 = ""
+                    AAA4 = ""
+                    AAA5 = ""
+                    AAA6 = ""
+                    AAA7 = ""
+                    AAA8 = ""
                     If dr.Read Then
                         AAA1 = dr.Item("A1")
                         AAA2 = dr.Item("A2")
