@@ -18,6 +18,7 @@ Partial Public Class 工程項目BOM表
             data = New Byte() {}
             imageBytes = CType(dr("圖檔"), Byte())
             ms = New IO.MemoryStream(imageBytes)
+            If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
             物料圖1_pb.Image = Image.FromStream(ms)
         End While
         conn.Close()
@@ -212,6 +213,7 @@ Partial Public Class 工程項目BOM表
                 報價明細表_dgv.Rows(e.RowIndex).Cells("選擇").Value = True
             End If
         End If
+        If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
         物料圖1_pb.Image = Nothing
         ' The picture was cleared above, so a row without 料號原則 shows no image.
         If 報價明細表_dgv.Rows(e.RowIndex).Cells("料號原則").Value.ToString <> "" Then
@@ -224,6 +226,7 @@ Partial Public Class 工程項目BOM表
                 data = New Byte() {}
                 imageBytes = CType(dr("圖檔"), Byte())
                 ms = New IO.MemoryStream(imageBytes)
+                If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
                 物料圖1_pb.Image = Image.FromStream(ms)
             End While
             conn.Close()
@@ -308,6 +311,7 @@ Partial Public Class 工程項目BOM表
         選擇項1_tb.Text = CStr(e.RowIndex)
         選擇項2_tb.Text = BOM表明細_dgv.Rows(e.RowIndex).Cells("排序").Value.ToString
         明細流水_tb.Text = BOM表明細_dgv.Rows(e.RowIndex).Cells("明細流水").Value.ToString
+        If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
         物料圖1_pb.Image = Nothing
         ' A row without 料號原則 stops here with the picture left cleared.
         If BOM表明細_dgv.Rows(e.RowIndex).Cells("料號原則").Value.ToString = "" Then Exit Sub
@@ -320,6 +324,7 @@ Partial Public Class 工程項目BOM表
             data = New Byte() {}
             imageBytes = CType(dr("圖檔"), Byte())
             ms = New IO.MemoryStream(imageBytes)
+            If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
             物料圖1_pb.Image = Image.FromStream(ms)
         Loop
         conn.Close()
