@@ -42,9 +42,8 @@ Partial Public Class 採購單編輯
         xlSheet.Cells(9, 5) = "TEMPAT PEMAKAIAN : "
         xlSheet.Cells(9, 7) = 使用地點_tb.Text
 
-        ' Integer sum: fractional line totals are rounded on each addition, and a sum past
-        ' 2,147,483,647 throws.
-        Dim TOTAL2 As Integer
+        ' Double sum, so each line total is added with its decimals kept.
+        Dim TOTAL2 As Double
         TOTAL2 = 0
         N1 = 10
         ' Item rows start at sheet row 11, directly under the header row 10.
