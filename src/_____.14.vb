@@ -158,6 +158,14 @@ Partial Public Class 採購單詢價
                 ' The first row always loads the eight header labels AAA1 to AAA8 for its 規格庫抬頭指定.
                 PA3 = 請購_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                 SQL_跨介面共用.SQL_規格庫抬頭讀取()
+                AAA1 = ""
+                AAA2 = ""
+                AAA3 = ""
+                AAA4 = ""
+                AAA5 = ""
+                AAA6 = ""
+                AAA7 = ""
+                AAA8 = ""
                 If dr.Read Then
                     AAA1 = dr("A1")
                     AAA2 = dr("A2")
@@ -178,6 +186,14 @@ Partial Public Class 採購單詢價
                 If 請購_dgv.Rows(i).Cells("規格庫抬頭指定").Value.ToString <> 請購_dgv.Rows(i - 1).Cells("規格庫抬頭指定").Value.ToString Then
                     PA3 = 請購_dgv.Rows(i).Cells("規格庫抬頭指定").Value
                     SQL_跨介面共用.SQL_規格庫抬頭讀取()
+                    AAA1 = ""
+                    AAA2 = ""
+                    AAA3 = ""
+                    AAA4 = ""
+                    AAA5 = ""
+                    AAA6 = ""
+                    AAA7 = ""
+                    AAA8 = ""
                     If dr.Read Then
                         AAA1 = dr("A1")
                         AAA2 = dr("A2")
