@@ -109,19 +109,27 @@ Partial Public Class 採購單詢價
             明細_dgv.Columns("OUP").DefaultCellStyle.Format = "#,0"
 
             ' The item number is kept as text and re-parsed on each row, so "00" becomes 1 → "01",
-            ' and "09" becomes 10 → "10". Only 1 to 99 are written. From the 100th row on, 新項次
-            ' stays "99" and those rows repeat it.
+            ' and "09" becomes 10 → "10". From the 100th row on, 新項次 goes on as "100", "101" and
+            ' so on.
             NUM1 = Double.Parse(新項次) + 1
             If NUM1 < 10 Then
                 新項次 = "0" & NUM1
             Else
-                If NUM1 > 9 And NUM1 < 100 Then
+                If NUM1 > 9 Then
                     新項次 = NUM1
                 End If
             End If
             明細_dgv.Rows(i).Cells(表頭(11)).Value = 新項次
 
             If i = 0 Then
+                AAA1 = ""
+                AAA2 = ""
+                AAA3 = ""
+                AAA4 = ""
+                AAA5 = ""
+                AAA6 = ""
+                AAA7 = ""
+                AAA8 = ""
                 ' PA3 selects the header set whose names A1–A8 label the attribute columns in the
                 ' specification text.
                 PA3 = 明細_dgv.Rows(i).Cells("規格庫抬頭指定").Value
