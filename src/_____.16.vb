@@ -2,7 +2,7 @@ Partial Public Class 採購單詢價
     Inherits Form
 
     ''' <summary>
-    ''' Loads the lines of the order in 採購單號_tb into 明細1_dgv. Each row gets a two-digit item number
+    ''' Loads the lines of the order in 採購單號_tb into 明細1_dgv. Each row gets an at least two-digit item number
     ''' in 表頭(11), and its 表頭(13) cell is replaced by specification text built from that cell and
     ''' columns A2 to A8.
     ''' </summary>
@@ -44,14 +44,13 @@ Partial Public Class 採購單詢價
         End If
 
         新項次 = "00"
-        ' Item numbers are two-digit text. "00" parses to 0, plus 1 gives 1, written "01"; "09"
-        ' gives 10, written "10". From the 100th row on neither branch assigns, so 新項次 stays "99"
-        ' and that row and every later one get "99".
+        ' Item numbers are at least two-digit text. "00" parses to 0, plus 1 gives 1, written "01";
+        ' "09" gives 10, written "10"; from the 100th row on they go on as "100", "101" and so on.
         For i = 0 To 明細1_dgv.Rows.Count - 1
             NUM1 = (Double.Parse(新項次) + 1)
             If NUM1 < 10 Then
                 新項次 = "0" & NUM1
-            ElseIf NUM1 > 9 And NUM1 < 100 Then
+            ElseIf NUM1 > 9 Then
                 新項次 = NUM1
             End If
             明細1_dgv.Rows(i).Cells(表頭(11)).Value = 新項次
