@@ -281,8 +281,8 @@ Partial Public Class 採購單詢價
             已超出 = False
         End If
         If 明細_dgv.SelectedCells.Count > 0 Then  '計算數量合計
-            ' The sum applies only when the first selected cell is in column 8. Other selected
-            ' cells are added whatever their column.
+            ' The sum applies only when the first selected cell is in column 8. Selected cells
+            ' from other columns are skipped when adding.
             If 明細_dgv.SelectedCells(0).ColumnIndex = 8 Then
                 If 已超出 = False Then
                     Dim total As Double = 0
@@ -291,7 +291,7 @@ Partial Public Class 採購單詢價
                         Dim Contents As String = ""
                         ' Commas after the first character are dropped before Val, so "1,234"
                         ' becomes "1234" and adds 1234. Val reads only the leading numeric part.
-                        Value = 明細_dgv.Rows(明細_dgv.SelectedCells(i).RowIndex).Cells(明細_dgv.SelectedCells(i).ColumnIndex).Value
+                        Value = Convert.ToString(明細_dgv.Rows(明細_dgv.SelectedCells(i).RowIndex).Cells(明細_dgv.SelectedCells(i).ColumnIndex).Value)
                         For j As Integer = 1 To Len(Value)
                             If j = 1 Then
                                 Contents = Strings.Left(Value, j)
@@ -301,7 +301,7 @@ Partial Public Class 採購單詢價
                                 End If
                             End If
                         Next
-                        total += Val(Contents)
+                        If 明細_dgv.SelectedCells(i).ColumnIndex = 8 Then total += Val(Contents)
                     Next
                     ' The total shows thousands separators and no decimals.
                     TORRIDOR_ERP_SYS.合計_TSSL.Text = "Total : " & Format(total, "#,##0")
