@@ -259,7 +259,8 @@ Partial Public Class 採購單詢價
                 xlSheet.Cells(8, 7) = 需求日期_dtp.Value
                 xlSheet.Cells(9, 5) = "TEMPAT PEMAKAIAN : "
                 ' The sheet total is summed again from 明細1_dgv, not from 明細_dgv.
-                Dim A As Integer = 0
+                Dim A As Double = 0
+                N1 = 10
                 For j = 0 To 明細1_dgv.Rows.Count - 1
                     xlSheet.Cells(j + 11, 1) = 明細1_dgv.Rows(j).Cells(表頭(11)).Value
                     xlSheet.Cells(j + 11, 2) = 明細1_dgv.Rows(j).Cells(表頭(12)).Value
@@ -272,7 +273,7 @@ Partial Public Class 採購單詢價
                     A = A + 明細1_dgv.Rows(j).Cells(表頭(27)).Value
                     ' Data starts at row 11, under the headers in row 10. For example, three rows
                     ' fill rows 11–13, N1 becomes 13, and TOTAL goes on row 15. With no rows, N1
-                    ' keeps its earlier value, which is 0 the first time.
+                    ' stays at the header row 10.
                     N1 = j + 11
                 Next
 
