@@ -240,6 +240,7 @@ Partial Public Class 採購單驗收
     Private Sub 圖片編碼_tb_TextChanged(sender As Object, e As EventArgs) Handles 圖片編碼_tb.TextChanged
         PA1 = 圖片編碼_tb.Text
         SQL_跨介面共用.SQL_主管簽名檔管理_圖片流水號()
+        If 簽名檔_pb.Image IsNot Nothing Then 簽名檔_pb.Image.Dispose()
         簽名檔_pb.Image = Nothing
 
         ' With several rows, the image from the last row read stays. When no row is found, the box
@@ -248,6 +249,7 @@ Partial Public Class 採購單驗收
             Dim bit(-1) As Byte
             bit = dr("簽名檔圖片")
             Dim ms As New MemoryStream(bit)
+            If 簽名檔_pb.Image IsNot Nothing Then 簽名檔_pb.Image.Dispose()
             簽名檔_pb.Image = Image.FromStream(ms)
         End While
         conn.Close()
