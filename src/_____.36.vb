@@ -25,6 +25,7 @@ Partial Public Class 合約報價單
 
         第5期_dgv.Columns(2).ReadOnly = True
         第5期_dgv.Columns(5).ReadOnly = True
+        第5期_dgv.EditMode = DataGridViewEditMode.EditOnEnter
 
         第5期_dgv.Columns(2).DefaultCellStyle.Format() = "#,##0"
         第5期_dgv.Columns(4).DefaultCellStyle.Format() = "#,##0.00"
