@@ -409,6 +409,7 @@ Partial Public Class 合約報價單
                 報價明細表2_dgv.Rows(e.RowIndex).Cells("選擇").Value = True
             End If
             '排除無料號被繪圖
+            If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
             物料圖1_pb.Image = Nothing
             ' Rows whose 料號原則 is empty skip the picture lookup, so the picture box stays blank for
             ' them.
@@ -426,6 +427,7 @@ Partial Public Class 合約報價單
                     ' its stream for as long as the image is in use, so disposing it here would
                     ' break the picture later.
                     Dim ms = New System.IO.MemoryStream(buf)
+                    If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
                     物料圖1_pb.Image = System.Drawing.Image.FromStream(ms)
                 Loop
                 ' The shared reader and connection are closed only after every row has been read.
@@ -496,6 +498,7 @@ Partial Public Class 合約報價單
         If e.RowIndex = -1 Then
         Else
             '排除無料號被繪圖
+            If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
             物料圖1_pb.Image = Nothing
             ' Rows whose 料號原則 is empty leave the picture box blank.
             If BOM表明細_dgv.Rows(e.RowIndex).Cells("料號原則").Value.ToString = "" Then
@@ -508,6 +511,7 @@ Partial Public Class 合約報價單
                     ' The stream stays open for the image's lifetime, as in the quote detail
                     ' handler.
                     Dim ms = New System.IO.MemoryStream(buf)
+                    If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
                     物料圖1_pb.Image = System.Drawing.Image.FromStream(ms)
                 Loop
                 ' Close only after the read loop has finished.
