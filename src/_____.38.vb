@@ -256,6 +256,7 @@ Partial Public Class 合約報價單
             ' Image.FromStream needs its stream to stay open for as long as the image is used, so
             ' MS is kept rather than closed here.
             Dim MS As New MemoryStream(data)
+            If 物料圖_pb.Image IsNot Nothing Then 物料圖_pb.Image.Dispose()
             物料圖_pb.Image = Image.FromStream(MS)
 
         Loop
@@ -285,7 +286,9 @@ Partial Public Class 合約報價單
             Dim data() As Byte = New Byte() {}
             data = dr("圖檔")
             Dim MS As New MemoryStream(data)
+            If 物料圖_pb.Image IsNot Nothing Then 物料圖_pb.Image.Dispose()
             物料圖_pb.Image = Image.FromStream(MS)
+            If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
             物料圖1_pb.Image = Image.FromStream(New MemoryStream(data))
 
 
