@@ -531,7 +531,7 @@ Partial Public Class 合約報價單
             數值1_tb.Text = 數值2_tb.Text
             數值2_tb.Text = ""
         End If
-        If 數值2_tb.Text <> "" And 數值1_tb.Text <> "" Then
+        If 數值2_tb.Text <> "" And 數值1_tb.Text <> "" And Val(數值2_tb.Text) <> 0 Then
             數值1_tb.Text = Val(數值1_tb.Text) / Val(數值2_tb.Text)
             數值2_tb.Text = ""
         End If
