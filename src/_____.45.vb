@@ -31,7 +31,7 @@ Partial Public Class 合約報價單
     End Sub
 
     Private Sub 數值2_tb_TextChanged(sender As Object, e As EventArgs) Handles 數值2_tb.TextChanged
-        If 數值2_tb.Text <> "" Then
+        If IsNumeric(數值2_tb.Text) Then
             NUD_02.Value = 數值2_tb.Text
         Else
             NUD_02.Value = 0
