@@ -86,13 +86,13 @@ Partial Public Class 合約報價單
                 End If
             Next
             ' The detail grid is reloaded so the new rows appear before renumbering. Numbering is
-            ' zero-based: 5 gives "0005", 42 gives "042", 150 gives "150".
+            ' zero-based: 5 gives "005", 42 gives "042", 150 gives "150".
             Set_合約報價明細表()
             For i As Integer = 0 To 報價明細表_dgv.Rows.Count - 1 Step 1
                 SQL_Module.MyModule1.計算顯示2()
                 SQL_Module.MyModule1.進度條1()
                 If i < 10 Then
-                    報價明細表_dgv.Rows(i).Cells("排序").Value = "000" & i
+                    報價明細表_dgv.Rows(i).Cells("排序").Value = "00" & i
                 ElseIf i > 9 And i < 100 Then
                     報價明細表_dgv.Rows(i).Cells("排序").Value = "0" & i
                 ElseIf i > 99 Then
@@ -460,10 +460,11 @@ Partial Public Class 合約報價單
     End Sub
 
     Private Sub 倒退1_bt_Click(sender As Object, e As EventArgs) Handles 倒退1_bt.Click
-        ' Backspace is arithmetic, not a character delete. "123" gives 12 and "5" gives "0".
-        ' "12.5" gives 1, so the whole fraction is dropped.
+        ' Backspace drops the last character. "123" gives "12" and "5" gives "0".
+        ' "12.5" gives "12.", so only the last digit of the fraction is dropped.
         If 數值4_tb.Text <> "" Then
-            數值4_tb.Text = Int(Val(數值4_tb.Text) / 10)
+            Dim 剩下 As String = Microsoft.VisualBasic.Left(數值4_tb.Text, Len(數值4_tb.Text) - 1)
+            數值4_tb.Text = If(IsNumeric(剩下), 剩下, "0")
         ElseIf 數值4_tb.Text = "" And 數值3_tb.Text <> "" Then
             ' The ElseIf guarantees at least one character here.
             Dim 計數 As Integer = Strings.Len(數值3_tb.Text)
@@ -484,7 +485,7 @@ Partial Public Class 合約報價單
             數值4_tb.Text = ""
         End If
         ' 數值3_tb is the dividend: 12, "/", 4 leaves 3.
-        If 數值4_tb.Text <> "" And 數值3_tb.Text <> "" Then
+        If 數值4_tb.Text <> "" And 數值3_tb.Text <> "" And Val(數值4_tb.Text) <> 0 Then
             數值3_tb.Text = Val(數值3_tb.Text) / Val(數值4_tb.Text)
             數值4_tb.Text = ""
         End If
@@ -538,7 +539,7 @@ Partial Public Class 合約報價單
     End Sub
     Private Sub 數值3_tb_TextChanged(sender As Object, e As EventArgs) Handles 數值3_tb.TextChanged
         結果1_tb.Text = 數值3_tb.Text
-        If 數值3_tb.Text <> "" Then
+        If IsNumeric(數值3_tb.Text) Then
             ' NUD_04 must accept the value. A NumericUpDown throws when a value falls outside its
             ' Minimum and Maximum.
             NUD_04.Value = 數值3_tb.Text
@@ -561,7 +562,7 @@ Partial Public Class 合約報價單
     End Sub
 
     Private Sub 數值4_tb_TextChanged(sender As Object, e As EventArgs) Handles 數值4_tb.TextChanged
-        If 數值4_tb.Text <> "" Then
+        If IsNumeric(數值4_tb.Text) Then
             NUD_05.Value = 數值4_tb.Text
         Else
             NUD_05.Value = 0
