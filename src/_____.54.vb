@@ -272,8 +272,9 @@ Partial Public Class 合約請款單
                 ' acceptance date they stay cleared from above.
                 B44_tb.Text = 合約_dgv.Rows(e.RowIndex).Cells("保固期限").Value.ToString
                 ' C5445 is the warranty end: the acceptance date moved forward by the 保固期限 month
-                ' count, then sliced the same way as the acceptance date.
-                C5445 = Format(DTP1.Value.AddMonths(合約_dgv.Rows(e.RowIndex).Cells("保固期限").Value.ToString), "yyyy/MM/dd")
+                ' count, then sliced the same way as the acceptance date. With an empty 保固期限 it
+                ' stays empty and B27 to B29 stay cleared.
+                If 合約_dgv.Rows(e.RowIndex).Cells("保固期限").Value.ToString <> "" Then C5445 = Format(DTP1.Value.AddMonths(合約_dgv.Rows(e.RowIndex).Cells("保固期限").Value.ToString), "yyyy/MM/dd")
 
                 B24_tb.Text = Microsoft.VisualBasic.Right(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 2)
                 B26_tb.Text = Microsoft.VisualBasic.Left(Format(合約_dgv("驗收完成日期", e.RowIndex).Value.ToString, ""), 4)
@@ -484,8 +485,8 @@ Partial Public Class 合約請款單
     Private Sub 第1期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellEnter
         With 第1期_dgv
 
-            ' This runs on CellEnter, so it checks the row being entered. A non-numeric 比例 resets
-            ' that row and skips the amount recalculation.
+            ' This runs on CellEnter, so it checks the row being entered and then every row before
+            ' summing. A non-numeric 比例 resets that row and skips the amount recalculation.
             If IsNumeric(.Rows(e.RowIndex).Cells("比例").Value) = False Then
                 If 系統語言 = "繁體中文" Then
                     MsgBox("欄位輸入必須為數值!!")
@@ -503,6 +504,18 @@ Partial Public Class 合約請款單
             Dim G11 As Decimal
 
             For i = 0 To 第1期_dgv.Rows.Count - 1
+                If IsNumeric(.Rows(i).Cells("比例").Value) = False Then
+                    If 系統語言 = "繁體中文" Then
+                        MsgBox("欄位輸入必須為數值!!")
+
+                    Else
+                        MsgBox("Field input must be numeric!!")
+                    End If
+                    .Rows(i).Cells("比例").Value = "0"
+                    .Rows(i).Cells("金額").Value = "0"
+
+                    Exit Sub
+                End If
                 ' G11 is a Decimal, so fractional percentages add exactly: 2.5 then 2.5 gives 5.
                 G11 += .Rows(i).Cells("比例").Value
 
@@ -528,7 +541,7 @@ Partial Public Class 合約請款單
                 ' Each row's amount is its share of the stage amount, scaled by the stage
                 ' percentage. With stage share 20, stage amount 1,000,000 and row 比例 5, the row
                 ' gets 250,000.
-                .Rows(i).Cells("金額").Value = .Rows(i).Cells("比例").Value * 金額1_und.Value / 工程款1_nud.Value
+                .Rows(i).Cells("金額").Value = If(工程款1_nud.Value = 0, 0, .Rows(i).Cells("比例").Value * 金額1_und.Value / 工程款1_nud.Value)
 
             Next
 
@@ -556,6 +569,18 @@ Partial Public Class 合約請款單
 
             Dim G11 As Decimal
             For i = 0 To 第2期_dgv.Rows.Count - 1
+                If IsNumeric(.Rows(i).Cells("比例").Value) = False Then
+                    If 系統語言 = "繁體中文" Then
+                        MsgBox("欄位輸入必須為數值!!")
+
+                    Else
+                        MsgBox("Field input must be numeric!!")
+                    End If
+                    .Rows(i).Cells("比例").Value = "0"
+                    .Rows(i).Cells("金額").Value = "0"
+
+                    Exit Sub
+                End If
                 G11 += .Rows(i).Cells("比例").Value
 
             Next
@@ -576,7 +601,7 @@ Partial Public Class 合約請款單
                 Exit Sub
             End If
             For i = 0 To 第2期_dgv.Rows.Count - 1
-                .Rows(i).Cells("金額").Value = .Rows(i).Cells("比例").Value * 金額2_und.Value / 工程款2_nud.Value
+                .Rows(i).Cells("金額").Value = If(工程款2_nud.Value = 0, 0, .Rows(i).Cells("比例").Value * 金額2_und.Value / 工程款2_nud.Value)
 
             Next
 
