@@ -55,7 +55,7 @@ Partial Public Class 合約請款單
 
         '第三期比例換算成金額
         For I = 0 To 第3期_dgv.Rows.Count - 1
-            第3期_dgv.Rows(I).Cells("金額").Value = 第3期_dgv.Rows(I).Cells("比例").Value * 金額3_und.Value / 工程款3_nud.Value
+            第3期_dgv.Rows(I).Cells("金額").Value = If(工程款3_nud.Value = 0, 0, 第3期_dgv.Rows(I).Cells("比例").Value * 金額3_und.Value / 工程款3_nud.Value)
         Next
     End Sub
     ''' <summary>
@@ -104,7 +104,7 @@ Partial Public Class 合約請款單
 
         '第四期比例換算成金額
         For I = 0 To 第4期_dgv.Rows.Count - 1
-            第4期_dgv.Rows(I).Cells("金額").Value = 第4期_dgv.Rows(I).Cells("比例").Value * 金額4_und.Value / 工程款4_nud.Value
+            第4期_dgv.Rows(I).Cells("金額").Value = If(工程款4_nud.Value = 0, 0, 第4期_dgv.Rows(I).Cells("比例").Value * 金額4_und.Value / 工程款4_nud.Value)
         Next
     End Sub
     ''' <summary>
@@ -153,7 +153,7 @@ Partial Public Class 合約請款單
 
         '第五期比例換算成金額
         For I = 0 To 第5期_dgv.Rows.Count - 1
-            第5期_dgv.Rows(I).Cells("金額").Value = 第5期_dgv.Rows(I).Cells("比例").Value * 金額5_und.Value / 工程款5_nud.Value
+            第5期_dgv.Rows(I).Cells("金額").Value = If(工程款5_nud.Value = 0, 0, 第5期_dgv.Rows(I).Cells("比例").Value * 金額5_und.Value / 工程款5_nud.Value)
         Next
     End Sub
     Private Sub 第1期_dgv_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 第1期_dgv.CellClick
