@@ -67,17 +67,17 @@ Partial Public Class 採購單編輯
             End If
         Next
 
-        ' An empty discount box is treated as 0 so the CLng below does not throw on an empty
+        ' An empty discount box is treated as 0 so the CDbl below does not throw on an empty
         ' string.
         If 折扣比_tb.Text = "" Then 折扣比_tb.Text = "0"
-        折扣金額_tb.Text = (CLng(折扣比_tb.Text) * 計算) / 100 '計算比例現金
+        折扣金額_tb.Text = (CDbl(折扣比_tb.Text) * 計算) / 100 '計算比例現金
         If 稅金計算_ch.Checked = True Then
             ' With a zero discount both branches give the same tax; the split only skips
             ' subtracting the discount.
             If 折扣比_tb.Text = "0" Then '不加總捨棄法
-                稅金金額_tb.Text = (計算 * CLng(稅金比_tb.Text)) / 100
+                稅金金額_tb.Text = (計算 * CDbl(稅金比_tb.Text)) / 100
             Else '計算比例現金
-                稅金金額_tb.Text = ((計算 - 折扣金額_tb.Text) * CLng(稅金比_tb.Text)) / 100
+                稅金金額_tb.Text = ((計算 - 折扣金額_tb.Text) * CDbl(稅金比_tb.Text)) / 100
             End If
         Else
             稅金金額_tb.Text = "0"
@@ -406,8 +406,8 @@ Partial Public Class 採購單編輯
         If 明細_dgv.SelectedCells.Count = 1 Then 已超出 = False
 
         If 明細_dgv.SelectedCells.Count > 0 Then
-            ' Only the first selected cell's column is checked; the other selected cells are
-            ' summed wherever they are.
+            ' Only the first selected cell's column is checked here; selected cells from other
+            ' columns are skipped when adding.
             If 明細_dgv.SelectedCells.Item(0).ColumnIndex = 9 Then
                 If 已超出 = False Then
                     Dim A As Double = 0
@@ -424,7 +424,7 @@ Partial Public Class 採購單編輯
                             Else : B &= Mid(數字, Z, 1)
                             End If
                         Next
-                        If B <> "" Then A += CDbl(B)
+                        If B <> "" And 明細_dgv.SelectedCells(X).ColumnIndex = 9 Then A += CDbl(B)
                     Next
 
                     TORRIDOR_ERP_SYS.合計_TSSL.Text = "Total : " & Format(A, "#,##0")
@@ -445,6 +445,7 @@ Partial Public Class 採購單編輯
         ' A header-row click (−1) loads no picture, but 價格 still runs below.
         If e.RowIndex <> -1 Then
             物料圖2_pb.Image = Nothing
+            If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
             物料圖1_pb.Image = Nothing
 
             PA2 = 明細_dgv.Rows(e.RowIndex).Cells("料號原則").Value
@@ -453,6 +454,7 @@ Partial Public Class 採購單編輯
             While dr.Read
                 Dim PictureBuffer(-1) As Byte : PictureBuffer = dr("圖檔")
                 Dim ImageBuffer As New MemoryStream(PictureBuffer) '將資料流放入記憶體流
+                If 物料圖1_pb.Image IsNot Nothing Then 物料圖1_pb.Image.Dispose()
                 物料圖1_pb.Image = Image.FromStream(ImageBuffer)
             End While
             conn.Close()
