@@ -19,9 +19,9 @@ Partial Public Class 合約報價單
 
             End If
 
-            ' Val returns 0 for non-numeric text, so a non-numeric divisor produces Infinity or
-            ' NaN in 數值3.
-            If 計算式1_tb.Text = "/" Then
+            ' Val returns 0 for non-numeric text, so a zero or non-numeric divisor skips the
+            ' division.
+            If 計算式1_tb.Text = "/" And Val(數值4_tb.Text) <> 0 Then
 
                 數值3_tb.Text = Val(數值3_tb.Text) / Val(數值4_tb.Text)
 
