@@ -23,7 +23,7 @@ Public Class 機構件零件BOM表
             DataGridView4.AllowUserToAddRows = False
             SQL_Module.ConnOpen()
             SQL_Module.SQL1 = "SELECT 品牌, 供應商, 科目, 類型 FROM 機構件成本紀錄表 " &
-                              "WHERE (科目 LIKE N'%" & ComboBox3.Text & "%') AND (品牌 NOT LIKE '統旺') GROUP BY " &
+                              "WHERE (科目 LIKE N'%" & Replace(ComboBox3.Text, "'", "''") & "%') AND (品牌 NOT LIKE '統旺') GROUP BY " &
                               "  品牌, 供應商, 科目, 類型 ORDER BY 類型"
             SQL_Module.CmdSet_For_DGV()
             da.Fill(ds3)
@@ -43,7 +43,7 @@ Public Class 機構件零件BOM表
             DataGridView5.AllowUserToAddRows = False
             SQL_Module.ConnOpen()
             SQL_Module.SQL1 = "SELECT 流水碼, 供應商, 品名 FROM 機構件成本紀錄表 " &
-                              "WHERE (類型 LIKE N'%" & ComboBox4.Text & "%') AND (品牌 NOT LIKE '統旺') ORDER BY 流水碼"
+                              "WHERE (類型 LIKE N'%" & Replace(ComboBox4.Text, "'", "''") & "%') AND (品牌 NOT LIKE '統旺') ORDER BY 流水碼"
             SQL_Module.CmdSet_For_DGV()
             da.Fill(ds4)
             DataGridView5.DataSource = ds4.Tables(0)
@@ -226,6 +226,8 @@ Public Class 機構件零件BOM表
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 3) & "," & Mid(TextBox6.Text, 4, 10) & ".00"
                 ElseIf Len(TextBox6.Text) <= 7 Then
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 1) & "," & Mid(TextBox6.Text, 2, 3) & "," & Mid(TextBox6.Text, 5, 10) & ".00"
+                Else
+                    TextBox9.Text = Double.Parse(TextBox6.Text).ToString("#,##0.00")
                 End If
             Else
                 If InStr(TextBox6.Text, ".") <= 4 Then
@@ -238,6 +240,8 @@ Public Class 機構件零件BOM表
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 3) & "," & Mid(TextBox6.Text, 4, 10)
                 ElseIf InStr(TextBox6.Text, ".") = 8 Then
                     TextBox9.Text = Microsoft.VisualBasic.Left(TextBox6.Text, 1) & "," & Mid(TextBox6.Text, 2, 3) & "," & Mid(TextBox6.Text, 5, 10)
+                Else
+                    TextBox9.Text = Double.Parse(TextBox6.Text).ToString("#,##0.##")
                 End If
             End If
         End If
@@ -273,7 +277,7 @@ Public Class 機構件零件BOM表
             SQL_Module.SQL1 = "SELECT  流水碼 FROM 機構件成本紀錄表 ORDER BY 流水碼 DESC"
         Else
             ConnOpen()
-            SQL_Module.SQL1 = "SELECT  流水碼 FROM 機構件成本紀錄表 WHERE 科目 like N'%" & ComboBox3.Text & "%' AND 類型 like N'%" & ComboBox4.Text & "%' ORDER BY 流水碼 DESC"
+            SQL_Module.SQL1 = "SELECT  流水碼 FROM 機構件成本紀錄表 WHERE 科目 like N'%" & Replace(ComboBox3.Text, "'", "''") & "%' AND 類型 like N'%" & Replace(ComboBox4.Text, "'", "''") & "%' ORDER BY 流水碼 DESC"
         End If
         cmd.CommandText = SQL1
         cmd.Connection = conn
@@ -473,13 +477,17 @@ Public Class 機構件零件BOM表
             dr.Close()
             If TextBox3.Text <> "" Then
                 KA = InputBox("請輸入修改數量")
-                ConnOpen()
-                SQL_Module.SQL1 = "UPDATE 機構件零件BOM表" &
-                                  " SET 機構碼 = '" & ComboBox1.Text & "', 數量 = '" & KA & "' WHERE (零件流水碼 = '" & TextBox1.Text & "') and (機構碼 = '" & ComboBox1.Text & "')"
-                cmd.Connection = conn
-                cmd.CommandText = SQL1
-                cmd.ExecuteNonQuery()
-                conn.Close()
+                If KA = "" Then
+                    MsgBox("沒有輸入修改數量")
+                Else
+                    ConnOpen()
+                    SQL_Module.SQL1 = "UPDATE 機構件零件BOM表" &
+                                      " SET 機構碼 = '" & ComboBox1.Text & "', 數量 = '" & KA & "' WHERE (零件流水碼 = '" & TextBox1.Text & "') and (機構碼 = '" & ComboBox1.Text & "')"
+                    cmd.Connection = conn
+                    cmd.CommandText = SQL1
+                    cmd.ExecuteNonQuery()
+                    conn.Close()
+                End If
             Else
                 MsgBox("請正確選擇")
             End If
