@@ -93,12 +93,11 @@ Public Class 合約執行進度
 
                     Me.合約清單_dgv.Rows(i).Cells(表頭(116)).Value = 對話框(1)
 
-                Else
+                ElseIf Me.合約清單_dgv.Rows(i).Cells("保固期限").Value.ToString <> "" Then
                     ' DTP1 sits on the hidden Panel1 and serves only as a date holder here. The
                     ' expiry is the acceptance date plus 保固期限 months. With 12 the date moves on
                     ' one year, and a day past the end of the target month falls back to that
-                    ' month's last day. A non-numeric 保固期限 fails the conversion to Integer and
-                    ' throws.
+                    ' month's last day. A row with an empty 保固期限 skips this step.
                     DTP1.Value = CDate(Me.合約清單_dgv.Rows(i).Cells("驗收完成日期").Value.ToString)
                     Me.合約清單_dgv.Rows(i).Cells(表頭(116)).Value = Format(DTP1.Value.AddMonths(Me.合約清單_dgv.Rows(i).Cells("保固期限").Value.ToString), "yyyy/MM/dd")
                 End If
