@@ -62,7 +62,7 @@ Partial Public Class 採購單歷史檔案
                         ' The commas are removed before Val reads the text, because Val stops at
                         ' the first comma and would count "1,250" as 1. Selecting "1,250" and
                         ' "300" shows Total : 1,550.
-                        Dim c As String = 明細_dgv.Rows(明細_dgv.SelectedCells(i).RowIndex).Cells(明細_dgv.SelectedCells(i).ColumnIndex).Value
+                        Dim c As String = Convert.ToString(明細_dgv.Rows(明細_dgv.SelectedCells(i).RowIndex).Cells(明細_dgv.SelectedCells(i).ColumnIndex).Value)
                         Dim b = Len(c)
                         For j As Integer = 1 To b Step 1
                             If j = 1 Then
@@ -386,6 +386,7 @@ Partial Public Class 採購單歷史檔案
 
 
         Dim a As Double = 0
+        N1 = 10
 
         ' Detail rows start at row 11, directly under the column titles in row 10.
         For i As Integer = 0 To 明細1_dgv.Rows.Count - 1 Step 1
@@ -403,8 +404,7 @@ Partial Public Class 採購單歷史檔案
             a += 明細1_dgv.Rows(i).Cells(表頭(27)).Value
 
             ' N1 ends as the last detail row, and the totals block starts two rows below it. With
-            ' no detail rows N1 keeps its earlier value (0 on the first export), so the totals
-            ' land in rows 2 to 6 over the header.
+            ' no detail rows N1 stays at the header row 10, so the totals go below the header.
             N1 = i + 11
 
         Next
