@@ -147,7 +147,7 @@ Public Class 合約驗收控制表
     End Sub
 
     Private Sub 驗收單_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 驗收單_dgv.RowPostPaint
-        Dim myPen As New Pen(Color.Blue, 2)
+        Using myPen As New Pen(Color.Blue, 2)
         If e.RowIndex = 驗收單_dgv.Rows.Count - 1 Then
             Exit Sub
         End If
@@ -159,6 +159,7 @@ Public Class 合約驗收控制表
         Else
             Exit Sub
         End If
+        End Using
     End Sub
 
     Private Sub 驗收單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 驗收單_dgv.CellClick
