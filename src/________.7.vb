@@ -30,10 +30,13 @@ Public Class 機台零件成本建檔
     End Sub
 
     Private Sub DGV1讀取後設定()
-        CmdSet_For_DGV()
-        da.Fill(ds)
-        DataGridView1.DataSource = ds.Tables(0)
-        conn.Close()
+        Try
+            CmdSet_For_DGV()
+            da.Fill(ds)
+            DataGridView1.DataSource = ds.Tables(0)
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
     ''' <summary>
@@ -153,12 +156,11 @@ Public Class 機台零件成本建檔
             TextBox3.Text = DataGridView1.Item(6, e.RowIndex).Value.ToString
             ComboBox5.Text = DataGridView1.Item(9, e.RowIndex).Value.ToString
             TEXT1 = DataGridView1.Item(7, e.RowIndex).Value.ToString
-            ' Shown with thousands separators and one decimal, so 12345.67 becomes 12,345.7.
-            ' Button1 and Button2 refuse text containing commas, so these values must be retyped
-            ' without separators before saving.
-            TextBox4.Text = Format(Val(TEXT1), "#,##0.0")
+            ' Shown with one decimal and no thousands separators, so 12345.67 becomes 12345.7,
+            ' which Button1 and Button2 accept as it stands.
+            TextBox4.Text = Format(Val(TEXT1), "0.0")
             TEXT1 = DataGridView1.Item(8, e.RowIndex).Value.ToString
-            TextBox5.Text = Format(Val(TEXT1), "#,##0.0")
+            TextBox5.Text = Format(Val(TEXT1), "0.0")
             If ComboBox5.Text = "RMB" Then
                 ' TEXT1 holds column 8 (進貨單價) here, not the supplier cost. It must parse as a
                 ' number, because Double.Parse rejects empty text. Example: 12.3 at rate 4.4 gives
@@ -188,10 +190,9 @@ Public Class 機台零件成本建檔
         CmdSet_For_dr()
         If dr.Read Then
             TextBox9.Text = dr("匯率").ToString
+            ' ER is the rate CellClick multiplies RMB costs by.
+            ER = CStr(Double.Parse(dr("匯率").ToString))
         End If
-        ' dr is read outside the If, so 匯率表 must hold the 人民幣兌台幣 row. Without it, reading a column
-        ' with no current row throws. ER is the rate CellClick multiplies RMB costs by.
-        ER = CStr(Double.Parse(dr("匯率").ToString))
         conn.Close()
         dr.Close()
     End Sub
