@@ -265,9 +265,11 @@ Partial Public Class 財務_收支單一覽表
         ' the total stays 0 until the user clicks a single cell again.
         If 明細_dgv.SelectedCells.Count = 1 Then 已超出 = False
         If 明細_dgv.SelectedCells.Count > 0 Then
-            ' Only the first selected cell's column is checked. Other selected cells are summed
-            ' whatever their column.
+            ' Only columns 4 to 7 are summed. A selection that reaches any other column sets the flag.
             If 明細_dgv.SelectedCells(0).ColumnIndex >= 4 And 明細_dgv.SelectedCells(0).ColumnIndex <= 7 Then
+                For i As Integer = 0 To 明細_dgv.SelectedCells.Count - 1
+                    If (明細_dgv.SelectedCells(i).ColumnIndex < 4) Or (明細_dgv.SelectedCells(i).ColumnIndex > 7) Then 已超出 = True
+                Next
 
                 If 已超出 = False Then
                     Dim 合計 As Double = 0
