@@ -33,6 +33,7 @@ Partial Public Class 財務_收支單一覽表
             xlSheet.Cells(2, 7) = "支出"
             xlSheet.Cells(2, 8) = "現金餘額"
             xlSheet.Cells(2, 9) = "票期"
+            N1 = 2
             For i As Integer = 0 To 明細_dgv.Rows.Count - 1
                 ' Every detail row gets the picker date, not a date from the grid.
                 xlSheet.Cells(i + 3, 1) = DateTimePicker1.Value                    '日期
@@ -89,6 +90,7 @@ Partial Public Class 財務_收支單一覽表
             xlSheet.Cells(2, 7) = "現金"
             xlSheet.Cells(2, 8) = "支出"
             xlSheet.Cells(2, 9) = "現金餘額"
+            N1 = 2
             For i As Integer = 0 To 彙總_dgv.Rows.Count - 1
                 xlSheet.Cells(i + 3, 1) = 彙總_dgv.Rows(i).Cells("日期").Value
                 xlSheet.Cells(i + 3, 2) = 彙總_dgv.Rows(i).Cells("主項").Value
