@@ -21,14 +21,17 @@ Public Class 機構件零件成本建檔
         ConnOpen()
     End Sub
     Private Sub DGV1讀取後設定()
-        '-----------設定SQL1字串給Da與Cmd------------
-        CmdSet_For_DGV()
-        '---------將ds資料填入資料表---------
-        da.Fill(ds)
-        '-------填入資料指定資料表到dataview-------
-        DataGridView1.DataSource = ds.Tables(0)
-        '------資料庫關閉------
-        conn.Close()
+        Try
+            '-----------設定SQL1字串給Da與Cmd------------
+            CmdSet_For_DGV()
+            '---------將ds資料填入資料表---------
+            da.Fill(ds)
+            '-------填入資料指定資料表到dataview-------
+            DataGridView1.DataSource = ds.Tables(0)
+        Finally
+            '------資料庫關閉------
+            conn.Close()
+        End Try
     End Sub
     '讀取成本資料
     Private Sub 讀取成本資料表()
