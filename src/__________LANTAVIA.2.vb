@@ -233,6 +233,7 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
     End Sub
     Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs) Handles TextBox14.TextChanged
         ConnOpen()
+        Try
         ' The box text is used as the LIKE pattern. If several rows match, the loop leaves the
         ' last image shown. If none match, the previous image stays.
         SQL1 = "SELECT 簽名檔圖片 FROM GCM主管簽名檔管理 WHERE 圖片流水號 LIKE @圖片流水號"
@@ -247,11 +248,15 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
             ' The stream is left open because Image.FromStream needs its stream for as long as the
             ' image is used.
             Dim mstream As New System.IO.MemoryStream(imgbit)
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End While
+        Finally
         ' Closing the connection also closes the open reader.
         conn.Close()
         cmd.Parameters.Clear()
+        End Try
         PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
