@@ -124,7 +124,8 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
             If 彙總_dgv.SelectedCells.Item(0).ColumnIndex >= 4 And 彙總_dgv.SelectedCells.Item(0).ColumnIndex <= 7 Then
                 If 已超出 = False Then
                     For A As Integer = 0 To 彙總_dgv.SelectedCells.Count - 1
-                        SUM += Val(彙總_dgv.Rows(彙總_dgv.SelectedCells.Item(A).RowIndex).Cells(彙總_dgv.SelectedCells.Item(A).ColumnIndex).Value)
+                        Dim C As Integer = 彙總_dgv.SelectedCells.Item(A).ColumnIndex
+                        If C >= 4 And C <= 7 Then SUM += Val(彙總_dgv.Rows(彙總_dgv.SelectedCells.Item(A).RowIndex).Cells(C).Value)
                     Next
                     TORRIDOR_ERP_SYS.合計_TSSL.Text = "合計 : " & Format(SUM, "#,##0")
                 Else
