@@ -12,8 +12,10 @@ Partial Public Class 私有財務
         Call ConnOpen()
         SQL1 = "SELECT 匯率 FROM 匯率表 WHERE (對應 = '人民幣兌台幣')"
         Call CmdSet_For_dr()
-        If dr.Read Then Label2.Text = dr("匯率").ToString
-        ER = Double.Parse(dr("匯率").ToString)
+        If dr.Read Then
+            Label2.Text = dr("匯率").ToString
+            ER = Double.Parse(dr("匯率").ToString)
+        End If
         ' TextBox60 shows the net of 互沖帳 rows whose 明細 contains 跟公司借款 or 與公司還款: 收入 minus 支出, so a
         ' positive figure means more came in than went out.
         SQL1 = "SELECT ROUND(SUM(CONVERT(FLOAT, 收入)) - SUM(CONVERT(FLOAT, 支出)), 2) AS 剩餘 From 流水帳 Where (類別 Like '互沖帳') AND (明細 LIKE '%跟公司借款%' OR 明細 Like '%與公司還款%')"
