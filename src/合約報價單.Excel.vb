@@ -94,8 +94,8 @@ Partial Public Class 合約報價單
     ''' footer from XN1 + 1 to XN1 + 6 (offer notes, then the three signature columns A, C and G).
     ''' </summary>
     Private Sub BB(ByVal myExcel As Excel.Application, ByVal xlSheet As Excel.Worksheet)
-        ' XN1 is one row past the last summary line; with an empty grid it is 0 and the footer
-        ' sits over the heading, so only the heading and the titles are laid out then.
+        ' XN1 is one row past the last summary line; with an empty grid it is 7, so no summary
+        ' lines are laid out and the footer starts at row 8, below the titles.
         Dim 末列 As Integer = Math.Max(XN1 - 1, 6)
 
         Excel字型(myExcel, xlSheet, "A:G", 11, False)
