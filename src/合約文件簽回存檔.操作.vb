@@ -127,7 +127,11 @@ Partial Public Class 合約文件簽回存檔
         End If
         If MsgBox(合約編號_tb.Text & " " & 階段_tb.Text & " " & 文件號_tb.Text & If(系統語言 = "繁體中文", " 確定刪除??", " Delete??"), vbOKCancel) <> MsgBoxResult.Ok Then Exit Sub
 
-        圖片庫 = 簽回檔圖庫_tb.Text
+        If 簽回檔圖庫_tb.Text = "" Then
+            圖片庫 = 圖片資料庫指定
+        Else
+            圖片庫 = 簽回檔圖庫_tb.Text
+        End If
         PA1 = 合約編號_tb.Text
         PA2 = 階段_tb.Text
         PA3 = 文件號_tb.Text
