@@ -150,7 +150,11 @@ Partial Public Class 機台零件BOM表
             MsgBox("請正確選擇")
         Else
             Dim KA As String = InputBox("請輸入修改數量")
-            清單執行("UPDATE 機台零件BOM表 SET 數量 = @P2 WHERE 機構碼 = @P0 AND 零件流水碼 = @P1", ComboBox1.Text, TextBox1.Text, Val(KA).ToString)
+            If KA = "" Then
+                MsgBox("沒有輸入修改數量")
+            Else
+                清單執行("UPDATE 機台零件BOM表 SET 數量 = @P2 WHERE 機構碼 = @P0 AND 零件流水碼 = @P1", ComboBox1.Text, TextBox1.Text, Val(KA).ToString)
+            End If
         End If
         TextBox1.Text = ""
         TextBox3.Text = ""
