@@ -219,11 +219,12 @@ Public Class 倉儲測試
             觸發(f, "新增_bt_Click")
             Assert.Contains("倉級及倉名不可空白", 攔截.全部)
             查("INSERT INTO 倉儲分區控制表 (倉名編號, 倉名, 倉級, CXL) VALUES (N'Z6007', N'六號舊倉', N'6', 0)")
-            For Each 名 In {"六號甲倉", "六號乙倉"}
+            For Each 名 In {"六號甲倉", "六號乙倉", "O'Neil六號倉"}
                 f.倉名編號_tb.Text = "" : f.倉名_tb.Text = 名
                 觸發(f, "新增_bt_Click")
             Next
             Assert.Equal("六號乙倉", 查("SELECT 倉名 FROM 倉儲分區控制表 WHERE 倉名編號 = N'Z6009'"))
+            Assert.Equal("O'Neil六號倉", 查("SELECT 倉名 FROM 倉儲分區控制表 WHERE 倉名編號 = N'Z6010'"))
             Assert.Equal(f.清單_dgv.Rows.Count, CInt(查("SELECT COUNT(*) FROM 倉儲分區控制表")))
             f.Hide()
         End Using

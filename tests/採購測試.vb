@@ -259,6 +259,9 @@ Public Class 採購測試
             f.地址_tb.Text = "二號路"
             觸發(f, "修改_bt_Click")
             Assert.Equal("二號路", 查("SELECT 公司地址 FROM 我的資料庫.dbo.供應商資料表 WHERE 流水碼 = N'" & 編號 & "'"))
+            f.地址_tb.Text = "King's Road 2"
+            觸發(f, "修改_bt_Click")
+            Assert.Equal("King's Road 2", 查("SELECT 公司地址 FROM 我的資料庫.dbo.供應商資料表 WHERE 流水碼 = N'" & 編號 & "'"))
             關閉(f)
         End Using
     End Sub

@@ -204,6 +204,11 @@ Public Class 業務合約測試
             f.TabControl1.SelectedIndex = 0
             Assert.Equal(1, 讀("SELECT * FROM 合約報價總表 WHERE 項目 = N'鋼構工程' AND 合約編號 = N'T-QTA 261215-71'").Rows.Count)
             Assert.Equal(1, 讀("SELECT * FROM 合約報價明細表 WHERE 項目 = N'鋼梁' AND 合約編號 = N'T-QTA 261215-71'").Rows.Count)
+            ' Half a unit of the 625 line costs 312: the product is rounded, not each factor.
+            f.報價總表_dgv.Rows(0).Cells("QTY").Value = 0.5
+            f.報價總表_dgv.CurrentCell = f.報價總表_dgv.Rows(0).Cells("ITEM")
+            f.報價總表_dgv.CurrentCell = f.報價總表_dgv.Rows(1).Cells("ITEM")
+            Assert.Equal(312L, CLng(f.報價總表_dgv.Rows(0).Cells(f.報價總表_dgv.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Name.StartsWith("AMOUNT")).Index).Value))
              End Sub)
     End Sub
 
