@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Finance: voucher lists, exchange rates, annual statements, private ledger (issue 9).</summary>
+''' <summary>Finance: voucher lists, exchange rates, annual statements, private ledger.</summary>
 Public Class 財務測試
 
     Shared Sub New()
