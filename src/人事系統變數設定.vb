@@ -174,7 +174,7 @@ Public Class 人事系統變數設定
     End Sub
 #End Region
 #Region "年份清單"
-    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles 年份_新增_bt.Click
+    Private Sub 年份_新增_bt_Click(sender As Object, e As EventArgs) Handles 年份_新增_bt.Click
         If 年份_tb.Text = "" Then
             MsgBox("資料有缺或有誤，請重新檢查")
         Else
@@ -193,7 +193,7 @@ Public Class 人事系統變數設定
         End If
         式共用1()
     End Sub
-    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles 年份_修改_bt.Click
+    Private Sub 年份_修改_bt_Click(sender As Object, e As EventArgs) Handles 年份_修改_bt.Click
         If 年份_tb.Text = "" Then
             MsgBox("資料有缺或有誤，請重新檢查")
         Else
@@ -211,7 +211,7 @@ Public Class 人事系統變數設定
         End If
         式共用1()
     End Sub
-    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles 年份_刪除_bt.Click
+    Private Sub 年份_刪除_bt_Click(sender As Object, e As EventArgs) Handles 年份_刪除_bt.Click
         PA = 年份_tb.Text
         SQL_系統設定.SQL_年份清單刪除()
         SET_刪除按鈕程式共用1()

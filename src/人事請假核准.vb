@@ -256,7 +256,7 @@ Public Class 人事請假核准
     ''' <summary>
     ''' Row index -1 is the header. Columns 0, 2 and 3 are 日期, 請假類別 and 事由 in the query order.
     ''' </summary>
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_DGV.CellClick
+    Private Sub 明細_DGV_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_DGV.CellClick
         If e.RowIndex = -1 Then Exit Sub
         TextBox4.Text = 明細_DGV(0, e.RowIndex).Value.ToString                        '文字盒 = 格子(欄,列)
         請假類別_CB.Text = 明細_DGV(2, e.RowIndex).Value.ToString

@@ -71,7 +71,7 @@ Public Class 人員ID卡系統配置設定
         TORRIDOR_ERP_SYS.Timer1.Enabled = True
     End Sub
 
-    Private Sub DataGridView2_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 主系統_dgv.CellClick
+    Private Sub 主系統_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 主系統_dgv.CellClick
         ' Row index -1 is the header row, which has no data cells.
         If e.RowIndex = -1 Then Exit Sub
 
@@ -92,7 +92,7 @@ Public Class 人員ID卡系統配置設定
         Next
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 卡片配對_bT.Click
+    Private Sub 卡片配對_bT_Click(sender As Object, e As EventArgs) Handles 卡片配對_bT.Click
         ' Only name, account and card number are checked; 編號_tb may be empty.
         If 姓名_tb.Text = "" Or 帳號_tb.Text = "" Or ID卡號_tb.Text = "" Then
             MsgBox("輸入資料有誤。")

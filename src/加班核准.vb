@@ -99,7 +99,7 @@ Public Class 加班核准
         MsgBox("審核完成")
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 加班未准_bt.Click
+    Private Sub 加班未准_bt_Click(sender As Object, e As EventArgs) Handles 加班未准_bt.Click
         If 特假日期_tb.Text = "" Then
             MsgBox("日期不能為空白")
             Exit Sub

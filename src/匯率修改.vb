@@ -178,7 +178,7 @@ Public Class 匯率修改
         Set_日期()
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles 人民幣買_tb.TextChanged
+    Private Sub 人民幣買_tb_TextChanged(sender As Object, e As EventArgs) Handles 人民幣買_tb.TextChanged
         ' The mid rate is the average of buy and sell, so 4.30 and 4.40 give 4.35. Val reads only
         ' the leading number, so non-numeric text counts as 0.
         If 人民幣買_tb.Text = "" Or 人民幣賣_tb.Text = "" Then
@@ -187,7 +187,7 @@ Public Class 匯率修改
         End If
     End Sub
 
-    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles 人民幣賣_tb.TextChanged
+    Private Sub 人民幣賣_tb_TextChanged(sender As Object, e As EventArgs) Handles 人民幣賣_tb.TextChanged
         If 人民幣買_tb.Text = "" Or 人民幣賣_tb.Text = "" Then
         Else
             人民幣中心_tb.Text = CStr((Val(人民幣買_tb.Text) + Val(人民幣賣_tb.Text)) / 2)

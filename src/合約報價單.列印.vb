@@ -72,7 +72,7 @@ Partial Public Class 合約報價單
             報價係數_dgv.Size = New Point(OX1, OY1)
         End If
     End Sub
-    Private Sub Cancel_bt_Click(sender As Object, e As EventArgs) Handles Cancel1_bt.Click
+    Private Sub Cancel1_bt_Click(sender As Object, e As EventArgs) Handles Cancel1_bt.Click
 
         OY2 = 報價明細表_dgv.Size.Height
         ' This handler mirrors 編輯係數_bt_Click but leaves the location alone. The grid resize must

@@ -430,7 +430,7 @@ Partial Public Class 合約報價單
         轉移_ch.ForeColor = Color.Red
     End Sub
 
-    Private Sub 啟用批量出貨_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 啟用批量選擇_ch.Click
+    Private Sub 啟用批量選擇_ch_Click(sender As Object, e As EventArgs) Handles 啟用批量選擇_ch.Click
         ' Every click clears all S ticks and resets the text colour, whatever the checkbox state.
         For i As Integer = 0 To 報價明細表_dgv.Rows.Count - 1 Step 1
             報價明細表_dgv.Rows(i).Cells("S").Value = False

@@ -229,7 +229,7 @@ Public Class 國定假日設定_舊
         TORRIDOR_ERP_SYS.Timer1.Enabled = True
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_DGV.CellClick
+    Private Sub 明細_DGV_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_DGV.CellClick
         If e.RowIndex = -1 Then
 
         Else
@@ -237,7 +237,7 @@ Public Class 國定假日設定_舊
         End If
     End Sub
     Dim 編號 As String
-    Private Sub DataGridView2_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 人員_dgv.CellClick
+    Private Sub 人員_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 人員_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
             編號 = 人員_dgv.Item(0, e.RowIndex).Value.ToString

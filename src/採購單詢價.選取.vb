@@ -287,7 +287,7 @@ Partial Public Class 採購單詢價
     ''' Switches to the inquiry-order view, where selection actions are off and save, delete, print
     ''' and return are on.
     ''' </summary>
-    Private Sub 未指定廠商採購單_bt_Click(sender As Object, e As EventArgs) Handles 詢價中的採購單_bt.Click
+    Private Sub 詢價中的採購單_bt_Click(sender As Object, e As EventArgs) Handles 詢價中的採購單_bt.Click
         未受理請購單_bt.Enabled = True : 詢價中的採購單_bt.Enabled = False : 採購單_dgv.Visible = True : 明細_dgv.Visible = True
         請購_dgv.Visible = False : 文字2_lb.Visible = True : 文字_lb.Visible = False : 全部取消_bt.Enabled = False
         刪除請購單上點選資料_bt.Enabled = True : 存檔_bt.Enabled = True : 刪除_bt.Enabled = True : 列印成詢價單_bt.Enabled = True

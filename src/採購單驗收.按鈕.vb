@@ -542,39 +542,39 @@ Partial Public Class 採購單驗收
         End If
     End Sub
 
-    Private Sub AAAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 料來料驗收_tsm.Click
+    Private Sub 料來料驗收_tsm_Click(sender As Object, e As EventArgs) Handles 料來料驗收_tsm.Click
         TabControl1.SelectedTab = 建築物料來料驗收單_tp
     End Sub
 
-    Private Sub AAAToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 料來料驗收1_tsm.Click
+    Private Sub 料來料驗收1_tsm_Click(sender As Object, e As EventArgs) Handles 料來料驗收1_tsm.Click
         TabControl1.SelectedTab = 建築物料來料驗收單_tp
     End Sub
 
 
-    Private Sub BBBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 指定入庫申請_tsm.Click
+    Private Sub 指定入庫申請_tsm_Click(sender As Object, e As EventArgs) Handles 指定入庫申請_tsm.Click
         TabControl1.SelectedTab = 物料驗收後指定入庫申請_tp
     End Sub
 
-    Private Sub BBBToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 指定入庫申請1_tsm.Click
+    Private Sub 指定入庫申請1_tsm_Click(sender As Object, e As EventArgs) Handles 指定入庫申請1_tsm.Click
         TabControl1.SelectedTab = 物料驗收後指定入庫申請_tp
     End Sub
-    Private Sub DDDSegarkanToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
+    Private Sub 重新整理_tsm_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
         Set_核准採購清單()
         Set_準備指定入庫清單()
     End Sub
 
-    Private Sub DDDToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 重新整理1_tsm.Click
+    Private Sub 重新整理1_tsm_Click(sender As Object, e As EventArgs) Handles 重新整理1_tsm.Click
         Set_核准採購清單()
         Set_準備指定入庫清單()
     End Sub
 
-    Private Sub 全部選擇PilihSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全部選擇_tsm.Click
+    Private Sub 全部選擇_tsm_Click(sender As Object, e As EventArgs) Handles 全部選擇_tsm.Click
         For I = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(I).Cells(If(表頭(25), "")).Value = True
         Next
     End Sub
 
-    Private Sub 全部取消BatalkanSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全部取消_tsm.Click
+    Private Sub 全部取消_tsm_Click(sender As Object, e As EventArgs) Handles 全部取消_tsm.Click
         For I = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(I).Cells(If(表頭(25), "")).Value = False
         Next
@@ -583,7 +583,7 @@ Partial Public Class 採購單驗收
     ''' <summary>
     ''' Reuses the button handler, so the menu and the button share the same checks.
     ''' </summary>
-    Private Sub 確定收貨BertekadUntukMenerimaBarangToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 確定收貨_tsm.Click
+    Private Sub 確定收貨_tsm_Click(sender As Object, e As EventArgs) Handles 確定收貨_tsm.Click
         確定收貨_bt.PerformClick()
     End Sub
 

@@ -268,7 +268,7 @@ Partial Public Class 物料資料庫
     ''' <summary>
     ''' Same grouping line as the header grid, split on column 1 (the rule).
     ''' </summary>
-    Private Sub 控制表_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 物料品名_語轉_dgv.RowPostPaint
+    Private Sub 物料品名_語轉_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 物料品名_語轉_dgv.RowPostPaint
         If e.RowIndex = 物料品名_語轉_dgv.Rows.Count - 1 Then Exit Sub
         If 物料品名_語轉_dgv(1, e.RowIndex).Value.ToString <> 物料品名_語轉_dgv(1, e.RowIndex + 1).Value.ToString Then
             Dim initX As Integer

@@ -310,7 +310,7 @@ Public Class 考勤打卡資料補登
     ''' Wired to CellClick, so any cell counts. Column 0 is the calendar date that becomes the
     ''' target day.
     ''' </summary>
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_DGV.CellClick
+    Private Sub 明細_DGV_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_DGV.CellClick
         If e.RowIndex = -1 Then Exit Sub
 
         請假日期_tb.Text = 明細_DGV.Item(0, e.RowIndex).Value.ToString
@@ -335,7 +335,7 @@ Public Class 考勤打卡資料補登
     ''' The disabled button marks the chosen slot, and Button6 reads these Enabled flags as its only
     ''' record of the choice.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 補登上午_bt.Click
+    Private Sub 補登上午_bt_Click(sender As Object, e As EventArgs) Handles 補登上午_bt.Click
         補登上午_bt.Enabled = False
         補登下午_bt.Enabled = True
         Label8.Text = "選擇補登考勤時段 : 上午上班"
@@ -353,7 +353,7 @@ Public Class 考勤打卡資料補登
 
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles 補登下午_bt.Click
+    Private Sub 補登下午_bt_Click(sender As Object, e As EventArgs) Handles 補登下午_bt.Click
         補登上午_bt.Enabled = True
         補登下午_bt.Enabled = False
         Label8.Text = "選擇補登考勤時段 : 下午下班"
@@ -373,13 +373,13 @@ Public Class 考勤打卡資料補登
     ''' <summary>
     ''' Same convention: the disabled button is the chosen kind, trip or forgotten punch.
     ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles 公事出差_bt.Click
+    Private Sub 公事出差_bt_Click(sender As Object, e As EventArgs) Handles 公事出差_bt.Click
         Label9.Text = "選擇補登考勤特性 : 公事出差,考勤表會取消該次漏打卡紀錄"
         漏打卡_bt.Enabled = True
         公事出差_bt.Enabled = False
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles 漏打卡_bt.Click
+    Private Sub 漏打卡_bt_Click(sender As Object, e As EventArgs) Handles 漏打卡_bt.Click
         Label9.Text = "選擇補登考勤特性 : 漏打卡,考勤表不會取消該次漏打卡紀錄"
         漏打卡_bt.Enabled = False
         公事出差_bt.Enabled = True

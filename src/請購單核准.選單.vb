@@ -24,7 +24,7 @@ Partial Public Class 請購單核准
             My.Forms.圖片放大視窗.ShowDialog()
         End If
     End Sub
-    Private Sub 重新整理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
+    Private Sub 重新整理_tsm_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
         Set_清單1()
         Set_清單3()
 
@@ -33,16 +33,16 @@ Partial Public Class 請購單核准
     ''' PerformClick raises the button's Click only when the button is enabled and visible, so each
     ''' menu entry follows its button's state.
     ''' </summary>
-    Private Sub 請購單核准SetujuiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 請購單核准_tsm.Click
+    Private Sub 請購單核准_tsm_Click(sender As Object, e As EventArgs) Handles 請購單核准_tsm.Click
         請購單核准_bt.PerformClick()
     End Sub
-    Private Sub 請購單作廢BatalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 請購單作廢_tsm.Click
+    Private Sub 請購單作廢_tsm_Click(sender As Object, e As EventArgs) Handles 請購單作廢_tsm.Click
         請購單作廢_bt.PerformClick()
     End Sub
-    Private Sub 刪除請購單上點選資料ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 刪除請購單上點選資料_tsm.Click
+    Private Sub 刪除請購單上點選資料_tsm_Click(sender As Object, e As EventArgs) Handles 刪除請購單上點選資料_tsm.Click
         刪除請購單上點選資料_bt.PerformClick()
     End Sub
-    Private Sub 存檔SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 存檔_tsm.Click
+    Private Sub 存檔_tsm_Click(sender As Object, e As EventArgs) Handles 存檔_tsm.Click
         存檔_bt.PerformClick()
     End Sub
 #End Region

@@ -54,7 +54,7 @@ Partial Public Class 財務_收支單一覽表
     End Sub
 
 
-    Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv.RowPostPaint
+    Private Sub 彙總_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv.RowPostPaint
         ' The last row has no next row to compare with, so it gets no separator line.
         If e.RowIndex = 彙總_dgv.Rows.Count - 1 Then Return
         Using pBlue As New Pen(Color.Blue, 2), pRed As New Pen(Color.Red, 2), pGreen As New Pen(Color.Green, 2)
@@ -261,25 +261,25 @@ Partial Public Class 財務_收支單一覽表
         日期格式()
     End Sub
 
-    Private Sub DateTimePicker4_ValueChanged(sender As Object, e As EventArgs) Handles 開始日期_dtp.ValueChanged
+    Private Sub 開始日期_dtp_ValueChanged(sender As Object, e As EventArgs) Handles 開始日期_dtp.ValueChanged
         ' Setting both dates fires this handler once for each change, so the lists reload twice.
         Set_清單1()
         Set_清單2()
         彙總計算()
     End Sub
 
-    Private Sub DateTimePicker3_ValueChanged(sender As Object, e As EventArgs) Handles 結束日期_dtp.ValueChanged
+    Private Sub 結束日期_dtp_ValueChanged(sender As Object, e As EventArgs) Handles 結束日期_dtp.ValueChanged
         Set_清單1()
         Set_清單2()
         彙總計算()
     End Sub
 
-    Private Sub 會計月_CheckedChanged(sender As Object, e As EventArgs) Handles 會計月_ch.Click
+    Private Sub 會計月_ch_Click(sender As Object, e As EventArgs) Handles 會計月_ch.Click
         會計月_ch.Checked = True : 一般月_ch.Checked = False
         日期格式()
     End Sub
 
-    Private Sub 一般月_CheckedChanged(sender As Object, e As EventArgs) Handles 一般月_ch.Click
+    Private Sub 一般月_ch_Click(sender As Object, e As EventArgs) Handles 一般月_ch.Click
         會計月_ch.Checked = False : 一般月_ch.Checked = True
         日期格式()
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
         結束日期_dtp.Value = DTP
     End Sub
     '設定月份
-    Private Sub B當月_tb_Click(sender As Object, e As EventArgs) Handles 當月_tb.Click
+    Private Sub 當月_tb_Click(sender As Object, e As EventArgs) Handles 當月_tb.Click
         ' The first 8 characters of "yyyy/MM/dd" are "yyyy/MM/", so adding "01" gives the first
         ' day of the current month. The range then runs from that day to today.
         DTP = Microsoft.VisualBasic.Left(Format(Today(), "yyyy/MM/dd"), 8) + "01"
@@ -190,18 +190,18 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
     ''' Handles Click rather than CheckedChanged and sets both boxes itself, so 會計月_ch and 一般月_ch
     ''' act as a pair and exactly one stays checked.
     ''' </summary>
-    Private Sub 會計月_CheckedChanged(sender As Object, e As EventArgs) Handles 會計月_ch.Click
+    Private Sub 會計月_ch_Click(sender As Object, e As EventArgs) Handles 會計月_ch.Click
         會計月_ch.Checked = True
         一般月_ch.Checked = False
         日期格式()
     End Sub
-    Private Sub 一般月_CheckedChanged(sender As Object, e As EventArgs) Handles 一般月_ch.Click
+    Private Sub 一般月_ch_Click(sender As Object, e As EventArgs) Handles 一般月_ch.Click
         會計月_ch.Checked = False
         一般月_ch.Checked = True
         日期格式()
     End Sub
     '----雜項              ------
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles 明細_rb.Click
+    Private Sub 明細_rb_Click(sender As Object, e As EventArgs) Handles 明細_rb.Click
         明細_dgv.Visible = True
         彙總_dgv.Visible = False
         明細_rb.Checked = True
@@ -217,7 +217,7 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
     ''' <summary>
     ''' Switches to the summary view, as 明細_rb switches back.
     ''' </summary>
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles 彙總_rb.Click
+    Private Sub 彙總_rb_Click(sender As Object, e As EventArgs) Handles 彙總_rb.Click
         明細_dgv.Visible = False
         彙總_dgv.Visible = True
         明細_rb.Checked = False
@@ -259,7 +259,7 @@ Partial Public Class 財務_收支單一覽表_LANTAVIA
         End Try
         PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
+    Private Sub 列印_bt_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
         xlApp = CreateObject("Excel.Application")
         xlBook = xlApp.Workbooks.Add
         xlApp.DisplayAlerts = True

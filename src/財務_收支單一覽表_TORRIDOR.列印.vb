@@ -5,7 +5,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class 財務_收支單一覽表_TORRIDOR
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
+    Private Sub 列印_bt_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
 
         xlApp = CreateObject("Excel.Application")
         xlBook = xlApp.Workbooks.Add()

@@ -139,7 +139,7 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
 
 
     End Sub
-    Private Sub DataGridView4_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 收支單_dgv.CellClick
+    Private Sub 收支單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 收支單_dgv.CellClick
         ' A click on the header row (index -1) is ignored.
         If e.RowIndex = -1 Then
         Else
@@ -156,7 +156,7 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
         End If
 
     End Sub
-    Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv.RowPostPaint
+    Private Sub 彙總_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv.RowPostPaint
         ' The last row has no next row to compare with, so no separator is drawn under it.
         If e.RowIndex = 彙總_dgv.Rows.Count - 1 Then Exit Sub
 
@@ -244,7 +244,7 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
         結束日期_dtp.Value = DTP
     End Sub
 
-    Private Sub B當月_tb_Click(sender As Object, e As EventArgs) Handles 當月_tb.Click
+    Private Sub 當月_tb_Click(sender As Object, e As EventArgs) Handles 當月_tb.Click
         DTP = Microsoft.VisualBasic.Left(Format(Today, "yyyy/MM/dd"), 8) & "01"
         開始日期_dtp.Value = DTP
         結束日期_dtp.Value = Today
@@ -423,13 +423,13 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
         彙總計算()
 
     End Sub
-    Private Sub 會計月_CheckedChanged(sender As Object, e As EventArgs) Handles 會計月_ch.Click
+    Private Sub 會計月_ch_Click(sender As Object, e As EventArgs) Handles 會計月_ch.Click
         會計月_ch.Checked = True
         一般月_ch.Checked = False
         日期格式()
     End Sub
 
-    Private Sub 一般月_CheckedChanged(sender As Object, e As EventArgs) Handles 一般月_ch.Click
+    Private Sub 一般月_ch_Click(sender As Object, e As EventArgs) Handles 一般月_ch.Click
         會計月_ch.Checked = False
         一般月_ch.Checked = True
         日期格式()
@@ -438,7 +438,7 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
     ''' <summary>
     ''' Only the first currency's totals are reset to zero here.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles 明細_rb.Click
+    Private Sub 明細_rb_Click(sender As Object, e As EventArgs) Handles 明細_rb.Click
 
         明細_dgv.Visible = True
         彙總_dgv.Visible = False
@@ -453,7 +453,7 @@ Partial Public Class 財務_收支單一覽表_TORRIDOR
 
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles 彙總_rb.Click
+    Private Sub 彙總_rb_Click(sender As Object, e As EventArgs) Handles 彙總_rb.Click
 
 
         明細_dgv.Visible = False

@@ -205,7 +205,7 @@ Partial Public Class 財務_決算表_LANTAVIA
     End Sub
 
     '捲動--主表
-    Private Sub DataGridView2_Scroll(sender As Object, e As System.Windows.Forms.ScrollEventArgs) Handles 主表_dgv.Scroll
+    Private Sub 主表_dgv_Scroll(sender As Object, e As System.Windows.Forms.ScrollEventArgs) Handles 主表_dgv.Scroll
         月1_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
         月2_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
         月3_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex

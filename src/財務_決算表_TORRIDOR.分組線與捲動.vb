@@ -243,7 +243,7 @@ Partial Public Class 財務_決算表_TORRIDOR
     ''' than the copied index, because FirstDisplayedScrollingRowIndex rejects an index outside its
     ''' row range.
     ''' </summary>
-    Private Sub DataGridView2_Scroll(sender As Object, e As ScrollEventArgs) Handles 主表_dgv.Scroll
+    Private Sub 主表_dgv_Scroll(sender As Object, e As ScrollEventArgs) Handles 主表_dgv.Scroll
         月1_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
         月2_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
         月3_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex

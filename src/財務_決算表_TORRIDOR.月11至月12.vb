@@ -392,7 +392,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         TORRIDOR_ERP_SYS.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 年份_cb.SelectedIndexChanged
+    Private Sub 年份_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 年份_cb.SelectedIndexChanged
         Set_清單()
         Set_清單1()
         Set_清單2()
@@ -409,7 +409,7 @@ Partial Public Class 財務_決算表_TORRIDOR
         格式設定()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 重新整理_bt.Click
+    Private Sub 重新整理_bt_Click(sender As Object, e As EventArgs) Handles 重新整理_bt.Click
         Set_清單()
         Set_清單1()
         Set_清單2()

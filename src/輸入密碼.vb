@@ -1,5 +1,5 @@
 Public Class 輸入密碼
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 確認_bt.Click
+    Private Sub 確認_bt_Click(sender As Object, e As EventArgs) Handles 確認_bt.Click
         PA = 密碼_tb.Text
         密碼_tb.Text = ""
         Me.Close()
