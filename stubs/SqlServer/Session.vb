@@ -113,7 +113,7 @@ Friend Class Session
         Dim r As New Text.StringBuilder("^")
         Dim i = 0
         While i < pattern.Length
-            Dim c = pattern(i), close = If(c = "["c, pattern.IndexOf("]"c, i + 2), -1)
+            Dim c = pattern(i), close = If(c = "["c, pattern.IndexOf("]"c, Math.Min(i + 2, pattern.Length)), -1)
             If c = "%"c Then
                 r.Append(".*")
             ElseIf c = "_"c Then
