@@ -7,6 +7,26 @@ Partial Public Class 合約請款單
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Tests every row's 比例 for a number before a stage is summed. The first row that is not a
+    ''' number is reset to 0 and False is returned, so the stage handler stops there.
+    ''' </summary>
+    Private Function 比例皆為數值(ByVal 表 As DataGridView) As Boolean
+        For I = 0 To 表.Rows.Count - 1
+            If IsNumeric(表.Rows(I).Cells("比例").Value) = False Then
+                If 系統語言 = "繁體中文" Then
+                    MsgBox("欄位輸入必須為數值!!")
+                Else
+                    MsgBox("Field input must be numeric!!")
+                End If
+                表.Rows(I).Cells("比例").Value = "0"
+                表.Rows(I).Cells("金額").Value = "0"
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Runs on CellEnter, so the check happens whenever a cell in this grid gets focus. Every
     ''' row's 比例 is tested for a number before all rows are summed and recalculated.
     ''' </summary>
@@ -25,17 +45,8 @@ Partial Public Class 合約請款單
         End If
 
         '比例總和數據統計
+        If Not 比例皆為數值(第3期_dgv) Then Exit Sub
         For I = 0 To 第3期_dgv.Rows.Count - 1
-            If IsNumeric(第3期_dgv.Rows(I).Cells("比例").Value) = False Then
-                If 系統語言 = "繁體中文" Then
-                    MsgBox("欄位輸入必須為數值!!")
-                Else
-                    MsgBox("Field input must be numeric!!")
-                End If
-                第3期_dgv.Rows(I).Cells("比例").Value = "0"
-                第3期_dgv.Rows(I).Cells("金額").Value = "0"
-                Exit Sub
-            End If
             ' T is a Decimal, so the sum of detail percentages keeps its fractions before
             ' it is compared with the stage percentage.
             T += 第3期_dgv.Rows(I).Cells("比例").Value
@@ -76,17 +87,8 @@ Partial Public Class 合約請款單
         End If
 
         '比例總和數據統計
+        If Not 比例皆為數值(第4期_dgv) Then Exit Sub
         For I = 0 To 第4期_dgv.Rows.Count - 1
-            If IsNumeric(第4期_dgv.Rows(I).Cells("比例").Value) = False Then
-                If 系統語言 = "繁體中文" Then
-                    MsgBox("欄位輸入必須為數值!!")
-                Else
-                    MsgBox("Field input must be numeric!!")
-                End If
-                第4期_dgv.Rows(I).Cells("比例").Value = "0"
-                第4期_dgv.Rows(I).Cells("金額").Value = "0"
-                Exit Sub
-            End If
             T += 第4期_dgv.Rows(I).Cells("比例").Value
         Next
 
@@ -125,17 +127,8 @@ Partial Public Class 合約請款單
         End If
 
         '比例總和數據統計
+        If Not 比例皆為數值(第5期_dgv) Then Exit Sub
         For I = 0 To 第5期_dgv.Rows.Count - 1
-            If IsNumeric(第5期_dgv.Rows(I).Cells("比例").Value) = False Then
-                If 系統語言 = "繁體中文" Then
-                    MsgBox("欄位輸入必須為數值!!")
-                Else
-                    MsgBox("Field input must be numeric!!")
-                End If
-                第5期_dgv.Rows(I).Cells("比例").Value = "0"
-                第5期_dgv.Rows(I).Cells("金額").Value = "0"
-                Exit Sub
-            End If
             T += 第5期_dgv.Rows(I).Cells("比例").Value
         Next
 

@@ -503,19 +503,8 @@ Partial Public Class 合約請款單
 
             Dim G11 As Decimal
 
+            If Not 比例皆為數值(第1期_dgv) Then Exit Sub
             For i = 0 To 第1期_dgv.Rows.Count - 1
-                If IsNumeric(.Rows(i).Cells("比例").Value) = False Then
-                    If 系統語言 = "繁體中文" Then
-                        MsgBox("欄位輸入必須為數值!!")
-
-                    Else
-                        MsgBox("Field input must be numeric!!")
-                    End If
-                    .Rows(i).Cells("比例").Value = "0"
-                    .Rows(i).Cells("金額").Value = "0"
-
-                    Exit Sub
-                End If
                 ' G11 is a Decimal, so fractional percentages add exactly: 2.5 then 2.5 gives 5.
                 G11 += .Rows(i).Cells("比例").Value
 
@@ -568,19 +557,8 @@ Partial Public Class 合約請款單
 
 
             Dim G11 As Decimal
+            If Not 比例皆為數值(第2期_dgv) Then Exit Sub
             For i = 0 To 第2期_dgv.Rows.Count - 1
-                If IsNumeric(.Rows(i).Cells("比例").Value) = False Then
-                    If 系統語言 = "繁體中文" Then
-                        MsgBox("欄位輸入必須為數值!!")
-
-                    Else
-                        MsgBox("Field input must be numeric!!")
-                    End If
-                    .Rows(i).Cells("比例").Value = "0"
-                    .Rows(i).Cells("金額").Value = "0"
-
-                    Exit Sub
-                End If
                 G11 += .Rows(i).Cells("比例").Value
 
             Next
