@@ -35,8 +35,11 @@ Module SQL_系統設定
 
     Friend Sub SQL_使用者級別宣告()
         ConnOpen()
-        SQL1 = "SELECT 級別,部門,課別,組別 FROM 使用者權限管理表 WHERE (帳號 = '" & Login.UsernameTextBox.Text & "')"
+        SQL1 = "SELECT 級別,部門,課別,組別 FROM 使用者權限管理表 WHERE (帳號 = @帳號)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@帳號", Login.UsernameTextBox.Text)
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
     End Sub
 
 

@@ -82,7 +82,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔_版本號查詢()
         ConnOpen_工程SQL()
 
-        SQL1 = "SELECT TOP (1) 版次 FROM 合約文檔控制表 WHERE 文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "' ORDER BY 版次 DESC"
+        SQL1 = "SELECT TOP (1) 版次 FROM 合約文檔控制表 WHERE 文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "' ORDER BY 版次 DESC"
 
         CmdSet_For_dr()
     End Sub
@@ -110,7 +110,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔_檔案說明檢查()
         ConnOpen_工程SQL()
 
-        SQL1 = "SELECT  文件號 FROM  合約文檔說明 WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') GROUP BY 文件號"
+        SQL1 = "SELECT  文件號 FROM  合約文檔說明 WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') GROUP BY 文件號"
 
         CmdSet_For_dr()
     End Sub
@@ -148,8 +148,8 @@ Module SQL_工程系統管理
         SQL1 = "UPDATE 合約文檔控制表 SET 文檔類型 = N'" & SQL文字(合約文件圖庫管理.文檔類型_cb.Text) & "', 檔案名稱 = N'" & SQL文字(合約文件圖庫管理.檔案名稱_tb.Text) & "',
                                           副檔名 = N'" & SQL文字(合約文件圖庫管理.副檔名_tb.Text) & "', 上傳日期 = N'" & SQL文字(合約文件圖庫管理.上傳日期_dtp.Text) & "',
                                           上傳人員 = N'" & SQL文字(gUserName) & "'
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND 
-                      (版次 LIKE N'" & SQL文字(合約文件圖庫管理.版本_tb.Text) & "')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND 
+                      (版次 LIKE N'" & SQL比對(合約文件圖庫管理.版本_tb.Text) & "')"
 
         CmdSet_For_dr()
     End Sub
@@ -158,8 +158,8 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "UPDATE 合約文檔控制表 SET 文檔類型 = N'" & SQL文字(合約文件圖庫管理.文檔類型_cb.Text) & "'
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND 
-                      (版次 LIKE N'" & SQL文字(合約文件圖庫管理.版本_tb.Text) & "')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND 
+                      (版次 LIKE N'" & SQL比對(合約文件圖庫管理.版本_tb.Text) & "')"
 
         CmdSet_For_dr()
     End Sub
@@ -168,7 +168,7 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "UPDATE 合約文檔說明 SET 文檔說明 = N'" & SQL文字(合約文件圖庫管理.文檔說明1_tb.Text) & "'
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND (語言 LIKE N'繁體中文')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND (語言 LIKE N'繁體中文')"
 
         CmdSet_For_dr()
     End Sub
@@ -176,7 +176,7 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "UPDATE 合約文檔說明 SET 文檔說明 = N'" & SQL文字(合約文件圖庫管理.文檔說明2_tb.Text) & "'
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND (語言 LIKE N'English')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND (語言 LIKE N'English')"
 
         CmdSet_For_dr()
     End Sub
@@ -184,7 +184,7 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "UPDATE 合約文檔說明 SET 文檔說明 = N'" & SQL文字(合約文件圖庫管理.文檔說明3_tb.Text) & "'
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND (語言 LIKE N'Indonesian')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND (語言 LIKE N'Indonesian')"
 
         CmdSet_For_dr()
     End Sub
@@ -203,8 +203,8 @@ Module SQL_工程系統管理
 
         SQL1 = "UPDATE 合約文檔 SET 文檔 = BULKCOLUMN FROM OPENROWSET ( BULK '" & SQL文字(FTP物理位置 & AA(2) & "\" & 合約文件圖庫管理.檔案名稱_tb.Text & 合約文件圖庫管理.副檔名_tb.Text) & "', 
                                            SINGLE_BLOB) AS EMPLOYEEPICTURE
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND 
-                      (版次 LIKE N'" & SQL文字(合約文件圖庫管理.版本_tb.Text) & "')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND 
+                      (版次 LIKE N'" & SQL比對(合約文件圖庫管理.版本_tb.Text) & "')"
 
         CmdSet_For_dr()
     End Sub
@@ -213,7 +213,7 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "SELECT 文件號, 文檔類型, 檔案名稱, 副檔名, 版次, 上傳日期, 上傳人員, 圖庫 FROM 合約文檔控制表 
-                WHERE 合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "' ORDER BY 文件號 DESC, 版次 DESC"
+                WHERE 合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "' ORDER BY 文件號 DESC, 版次 DESC"
 
         CmdSet_For_DGV()
     End Sub
@@ -222,7 +222,7 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "SELECT     語言, 文檔說明  FROM  合約文檔說明
-                WHERE     (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "')
+                WHERE     (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "')
                 ORDER BY   語言"
 
         CmdSet_For_DGV()
@@ -240,8 +240,8 @@ Module SQL_工程系統管理
         ConnOpen_ERP()
 
         SQL1 = "SELECT 文檔 FROM 合約文檔        
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND 
-                      (版次 LIKE N'" & SQL文字(合約文件圖庫管理.版本_tb.Text) & "')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND 
+                      (版次 LIKE N'" & SQL比對(合約文件圖庫管理.版本_tb.Text) & "')"
 
         CmdSet_For_DGV()
     End Sub
@@ -251,7 +251,7 @@ Module SQL_工程系統管理
 
         SQL1 = "SELECT    版次, 人員, 動作, 時間
                 FROM      合約文檔操作紀錄
-                WHERE    (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "')
+                WHERE    (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "')
                 ORDER BY  時間 DESC"
 
         CmdSet_For_DGV()
@@ -271,8 +271,8 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "DELETE 合約文檔控制表 
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND 
-                      (版次 LIKE N'" & SQL文字(合約文件圖庫管理.版本_tb.Text) & "')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND 
+                      (版次 LIKE N'" & SQL比對(合約文件圖庫管理.版本_tb.Text) & "')"
 
         CmdSet_For_dr()
     End Sub
@@ -281,8 +281,8 @@ Module SQL_工程系統管理
         ConnOpen_ERP()
 
         SQL1 = "DELETE 合約文檔        
-                WHERE (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "') AND 
-                      (版次 LIKE N'" & SQL文字(合約文件圖庫管理.版本_tb.Text) & "')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND 
+                      (版次 LIKE N'" & SQL比對(合約文件圖庫管理.版本_tb.Text) & "')"
 
         CmdSet_For_dr()
     End Sub
@@ -291,7 +291,7 @@ Module SQL_工程系統管理
         ConnOpen_工程SQL()
 
         SQL1 = "DELETE  合約文檔說明
-                WHERE     (合約號 LIKE N'" & SQL文字(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL文字(合約文件圖庫管理.文件號_tb.Text) & "')"
+                WHERE     (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "')"
 
         CmdSet_For_dr()
     End Sub

@@ -8,7 +8,7 @@ Module SQL_請採購系統管理
     End Function
 
     'LIKE 比對用：萬用字元視為一般字元並處理單引號
-    Private Function SQL比對(ByVal 文字 As String) As String
+    Friend Function SQL比對(ByVal 文字 As String) As String
         Return 文字.Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]").Replace("'", "''")
     End Function
 

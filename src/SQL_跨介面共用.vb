@@ -198,8 +198,12 @@ Module SQL_跨介面共用
 
     Friend Sub SQL_請購單明細表_刪除一筆資料()
         Call ConnOpen_ERP()
-        SQL1 = "DELETE FROM 請購單明細表 WHERE (料號 LIKE N'" & PA & "')"
+        SQL1 = "DELETE FROM 請購單明細表 WHERE (料號 LIKE N'" & PA & "') AND (請購單號 = @請購單號) AND (項次 = @項次)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@請購單號", PA2)
+        cmd.Parameters.AddWithValue("@項次", PA3)
         Call CmdSet_For_dr()
+        cmd.Parameters.Clear()
     End Sub
     Friend Sub SQL_倉儲明細表_備註修改()
         Call ConnOpen_ERP()

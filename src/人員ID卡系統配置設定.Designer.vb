@@ -177,6 +177,7 @@ Partial Class 人員ID卡系統配置設定
         Me.Controls.Add(Me.主系統_dgv)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.KeyPreview = True
         Me.Name = "人員ID卡系統配置設定"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "人員ID卡系統配置設定"

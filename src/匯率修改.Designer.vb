@@ -274,6 +274,7 @@ Partial Class 匯率修改
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.人民幣中心_tb)
         Me.Controls.Add(Me.Label1)
+        Me.KeyPreview = True
         Me.Name = "匯率修改"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "匯率修改"

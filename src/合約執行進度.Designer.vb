@@ -488,6 +488,7 @@ Partial Class 合約執行進度
         Me.Controls.Add(Me.甲方_lb)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.KeyPreview = True
         Me.Name = "合約執行進度"
         Me.Text = "合約執行進度"
         CType(Me.語言_dgv, System.ComponentModel.ISupportInitialize).EndInit()

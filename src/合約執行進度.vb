@@ -469,8 +469,8 @@ Public Class 合約執行進度
     End Sub
 
     ''' <summary>
-    ''' KeyPreview keeps its default, so key presses in child controls do not reach this handler.
-    ''' Likewise, MouseMove fires only over the form's own surface.
+    ''' KeyPreview is on, so key presses in child controls reach this handler too. MouseMove, by
+    ''' contrast, fires only over the form's own surface.
     ''' </summary>
     Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
 

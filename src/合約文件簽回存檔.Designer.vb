@@ -142,6 +142,7 @@ Partial Class 合約文件簽回存檔
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1349, 681)
         Me.Font = New Font("微軟正黑體", 9.0!)
+        Me.KeyPreview = True
         Me.Name = "合約文件簽回存檔"
         Me.Text = "合約文件簽回存檔"
         Me.ResumeLayout(False)

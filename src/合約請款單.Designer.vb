@@ -2741,6 +2741,7 @@ Partial Class 合約請款單
         Me.Controls.Add(Me.視窗2_pl)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(4)
+        Me.KeyPreview = True
         Me.Name = "合約請款單"
         Me.Text = "合約請款單"
         Me.Panel3.ResumeLayout(False)

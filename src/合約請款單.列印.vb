@@ -485,6 +485,10 @@ Partial Public Class 合約請款單
                 xlSheet.Cells(8, 5) = "合同總額 (未稅)：" + Chr(13) + Chr(10) + "Jumlah Total Kontrak"
                 If 稅額顯示_lb.Text = "PPN 10%稅額 = Rp. " Then
                     xlSheet.Cells(8, 6) = Format(ANUD2.Value / 1.1, "#,##0")
+                ElseIf 稅額顯示_lb.Text = "PPN 5%稅額 = Rp. " Then
+                    xlSheet.Cells(8, 6) = Format(ANUD2.Value / 1.05, "#,##0")
+                ElseIf 稅額顯示_lb.Text = "PPN 0%稅額 = Rp. " Then
+                    xlSheet.Cells(8, 6) = Format(ANUD2.Value, "#,##0")
                 Else
                     ' Format rounds to whole rupiah with thousands separators, e.g. 11,100,000 /
                     ' 1.11 gives "10,000,000".
@@ -537,6 +541,10 @@ Partial Public Class 合約請款單
                     xlSheet.Cells(14, 2) = "合約金額(Contract Amount) : "
                     If 稅額顯示_lb.Text = "PPN 10%稅額 = Rp. " Then
                         xlSheet.Cells(14, 4) = Format((ANUD1.Value / 1.1), "#,##0")
+                    ElseIf 稅額顯示_lb.Text = "PPN 5%稅額 = Rp. " Then
+                        xlSheet.Cells(14, 4) = Format((ANUD1.Value / 1.05), "#,##0")
+                    ElseIf 稅額顯示_lb.Text = "PPN 0%稅額 = Rp. " Then
+                        xlSheet.Cells(14, 4) = Format(ANUD1.Value, "#,##0")
                     Else
                         xlSheet.Cells(14, 4) = Format((ANUD1.Value / 1.11), "#,##0")
                     End If
@@ -544,6 +552,10 @@ Partial Public Class 合約請款單
                     xlSheet.Cells(15, 2) = "結算金額(Settlement Amount) : "
                     If 稅額顯示_lb.Text = "PPN 10%稅額 = Rp. " Then
                         xlSheet.Cells(15, 4) = Format((ANUD2.Value / 1.1), "#,##0")
+                    ElseIf 稅額顯示_lb.Text = "PPN 5%稅額 = Rp. " Then
+                        xlSheet.Cells(15, 4) = Format((ANUD2.Value / 1.05), "#,##0")
+                    ElseIf 稅額顯示_lb.Text = "PPN 0%稅額 = Rp. " Then
+                        xlSheet.Cells(15, 4) = Format(ANUD2.Value, "#,##0")
                     Else
                         xlSheet.Cells(15, 4) = Format((ANUD2.Value / 1.11), "#,##0")
                     End If
@@ -551,6 +563,10 @@ Partial Public Class 合約請款單
                     xlSheet.Cells(16, 2) = "實際追加減(Add To) : "
                     If 稅額顯示_lb.Text = "PPN 10%稅額 = Rp. " Then
                         xlSheet.Cells(16, 4) = Format((ANUD3.Value / 1.1), "#,##0")
+                    ElseIf 稅額顯示_lb.Text = "PPN 5%稅額 = Rp. " Then
+                        xlSheet.Cells(16, 4) = Format((ANUD3.Value / 1.05), "#,##0")
+                    ElseIf 稅額顯示_lb.Text = "PPN 0%稅額 = Rp. " Then
+                        xlSheet.Cells(16, 4) = Format(ANUD3.Value, "#,##0")
                     Else
                         xlSheet.Cells(16, 4) = Format((ANUD3.Value / 1.11), "#,##0")
                     End If

@@ -432,8 +432,8 @@ Partial Public Class 合約請款單
     End Sub
 
     ''' <summary>
-    ''' The form's KeyPress is raised only when the form itself gets the key or KeyPreview is on, so
-    ''' typing inside a grid may not reset the idle clock.
+    ''' The form's KeyPress is raised only when the form itself gets the key or KeyPreview is on, as
+    ''' it is here, so typing inside a grid resets the idle clock too.
     ''' </summary>
     Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress  '閒置timeNow歸零
         timeNow = 0

@@ -484,6 +484,7 @@ Partial Class 合約驗收控制表
         Me.Controls.Add(Me.工程天數_nud)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(4)
+        Me.KeyPreview = True
         Me.Name = "合約驗收控制表"
         Me.Text = "合約驗收控制表"
         Me.Panel1.ResumeLayout(False)

@@ -301,6 +301,7 @@ Partial Class 國定假日設定_舊
         Me.Controls.Add(Me.人員_dgv)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.KeyPreview = True
         Me.Name = "國定假日設定"
         Me.Text = "國定假日設定"
         CType(Me.明細_DGV, System.ComponentModel.ISupportInitialize).EndInit()

@@ -197,10 +197,10 @@ Partial Public Class 工程項目BOM表
         DGV位置2.Value = e.RowIndex
         If 開始選擇_ch.Checked = True Then
             ' The first click after selection starts sets the main item. Only a row with an empty
-            ' 料號 and a QTY of 0 qualifies. Once a main item is set, later clicks mark rows in 選擇
+            ' 料號 and a QTY of 0 or none qualifies. Once a main item is set, later clicks mark rows in 選擇
             ' instead.
             If 選取主項_tb.Text = "" Then
-                If 報價明細表_dgv.Rows(e.RowIndex).Cells("料號").Value.ToString = "" And CInt(報價明細表_dgv.Rows(e.RowIndex).Cells("QTY").Value.ToString) = 0 Then
+                If 報價明細表_dgv.Rows(e.RowIndex).Cells("料號").Value.ToString = "" And Val(報價明細表_dgv.Rows(e.RowIndex).Cells("QTY").Value.ToString) = 0 Then
                     選取主項_tb.Text = 報價明細表_dgv.Rows(e.RowIndex).Cells("DESCRIPTION").Value.ToString
                 Else
                     If 系統語言 = "繁體中文" Then

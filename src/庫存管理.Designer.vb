@@ -142,6 +142,7 @@ Partial Class 庫存管理
         Me.Controls.Add(Me.DataGridView2)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.KeyPreview = True
         Me.Name = "庫存管理"
         Me.Text = "庫存管理"
         CType(Me.DataGridView2, System.ComponentModel.ISupportInitialize).EndInit()

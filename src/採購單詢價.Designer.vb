@@ -396,6 +396,7 @@ Partial Class 採購單詢價
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1580, 870)
+        Me.KeyPreview = True
         Me.Name = "採購單詢價"
         Me.Text = "採購單詢價"
         Me.ResumeLayout(False)

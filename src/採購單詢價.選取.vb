@@ -122,6 +122,7 @@ Partial Public Class 採購單詢價
                     If Result = MsgBoxResult.Ok Then
                         MsgBox(對話框(11))
                     Else
+                        PA2 = 請購單號_tb.Text : PA3 = 請購_dgv.Item("項次", e.RowIndex).Value
                         Call SQL_請購單明細表_刪除一筆資料()
                         請購_dgv.Item(表頭(44), e.RowIndex).Value = False
                         請購_dgv.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.White

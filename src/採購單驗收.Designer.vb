@@ -489,6 +489,7 @@ Partial Public Class 採購單驗收
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1584, 900)
+        Me.KeyPreview = True
         Me.Name = "採購單驗收"
         Me.Text = "採購單驗收"
         Me.ResumeLayout(False)

@@ -323,6 +323,7 @@ Partial Class 機台零件BOM表
         Me.CheckBox1.Checked = True
         補影像欄(Me.DataGridView8, Me.DataGridView7, Me.DataGridView6, Me.DataGridView5, Me.DataGridView4, Me.DataGridView3, Me.DataGridView1, Me.DataGridView2, Me.DataGridView9)
         Me.ClientSize = New System.Drawing.Size(1580, 950)
+        Me.KeyPreview = True
         Me.Name = "機台零件BOM表"
         Me.Text = "機台零件BOM表"
     End Sub

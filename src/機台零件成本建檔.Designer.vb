@@ -540,6 +540,7 @@ Partial Class 機台零件成本建檔
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.Label1)
+        Me.KeyPreview = True
         Me.Name = "機台零件成本建檔"
         Me.Text = "機台零件成本建檔"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()

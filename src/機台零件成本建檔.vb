@@ -156,11 +156,11 @@ Public Class 機台零件成本建檔
             TextBox3.Text = DataGridView1.Item(6, e.RowIndex).Value.ToString
             ComboBox5.Text = DataGridView1.Item(9, e.RowIndex).Value.ToString
             TEXT1 = DataGridView1.Item(7, e.RowIndex).Value.ToString
-            ' Shown with one decimal and no thousands separators, so 12345.67 becomes 12345.7,
-            ' which Button1 and Button2 accept as it stands.
-            TextBox4.Text = Format(Val(TEXT1), "0.0")
+            ' Shown as stored, with no thousands separators, so 12345.67 stays 12345.67, which
+            ' Button1 and Button2 accept as it stands.
+            TextBox4.Text = CStr(Val(TEXT1))
             TEXT1 = DataGridView1.Item(8, e.RowIndex).Value.ToString
-            TextBox5.Text = Format(Val(TEXT1), "0.0")
+            TextBox5.Text = CStr(Val(TEXT1))
             If ComboBox5.Text = "RMB" Then
                 ' TEXT1 holds column 8 (進貨單價) here, not the supplier cost. It must parse as a
                 ' number, because Double.Parse rejects empty text. Example: 12.3 at rate 4.4 gives
@@ -208,8 +208,8 @@ Public Class 機台零件成本建檔
     End Sub
 
     ''' <summary>
-    ''' Form.KeyPress fires for keys typed in child controls only when KeyPreview is on, and this
-    ''' form does not set it.
+    ''' Form.KeyPress fires for keys typed in child controls only when KeyPreview is on, as this
+    ''' form sets it.
     ''' </summary>
     Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
         timeNow = 0

@@ -611,6 +611,7 @@ Partial Class 機構件零件BOM表
         Me.Controls.Add(Me.Button1)
         Me.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.KeyPreview = True
         Me.Name = "機構件零件BOM表"
         Me.Text = "機構件-零件BOM表"
         CType(Me.DataGridView6, System.ComponentModel.ISupportInitialize).EndInit()

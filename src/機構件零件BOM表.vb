@@ -69,13 +69,14 @@ Public Class 機構件零件BOM表
                 SQL_Module.SQL1 = "SELECT 機構件零件BOM表.機構碼, 機構件成本紀錄表.科目, 機構件成本紀錄表.類型," &
                     " 機構件成本紀錄表.品名 FROM 機構件零件BOM表" &
                     " INNER JOIN 機構件成本紀錄表 ON 機構件零件BOM表.機構碼 = 機構件成本紀錄表.流水碼" &
-                    " WHERE (機構件成本紀錄表.流水碼 LIKE N'%" & 條件 & "%') OR (機構件成本紀錄表.品牌 LIKE N'%" & 條件 & "%')" &
-                    " OR (機構件成本紀錄表.供應商 LIKE N'%" & 條件 & "%') OR (機構件成本紀錄表.科目 LIKE N'%" & 條件 & "%')" &
-                    " OR (機構件成本紀錄表.類型 LIKE N'%" & 條件 & "%') OR (機構件成本紀錄表.品名 LIKE N'%" & 條件 & "%')" &
+                    " WHERE (機構件成本紀錄表.流水碼 LIKE @條件) OR (機構件成本紀錄表.品牌 LIKE @條件)" &
+                    " OR (機構件成本紀錄表.供應商 LIKE @條件) OR (機構件成本紀錄表.科目 LIKE @條件)" &
+                    " OR (機構件成本紀錄表.類型 LIKE @條件) OR (機構件成本紀錄表.品名 LIKE @條件)" &
                     " GROUP BY 機構件零件BOM表.機構碼, 機構件成本紀錄表.科目, 機構件成本紀錄表.類型, 機構件成本紀錄表.品名" &
                     " ORDER BY 機構件成本紀錄表.科目"
             End If
             SQL_Module.CmdSet_For_DGV()
+            da.SelectCommand.Parameters.AddWithValue("@條件", "%" & 條件 & "%")
             da.Fill(ds5)
             DataGridView6.DataSource = ds5.Tables(0)
             conn.Close()
@@ -93,6 +94,7 @@ Public Class 機構件零件BOM表
     End Sub
     Private Sub DGV2寫入後設定()
         SQL_Module.CmdSet_For_DGV()
+        da.SelectCommand.Parameters.AddWithValue("@PA", "%" & PA & "%")
         da.Fill(ds)
         DataGridView2.DataSource = ds.Tables(0)
         conn.Close()
@@ -105,7 +107,7 @@ Public Class 機構件零件BOM表
         Else
             Call DGV2寫入前設定()
             SQL_Module.SQL1 = "SELECT 流水碼, 品牌, 供應商, 科目, 品名, 型號及備註, 進貨單價, 幣別 FROM 零件成本紀錄表 " &
-                                  "WHERE 品牌 like N'%" & PA & "%' OR 供應商 like N'%" & PA & "%' OR 科目 like N'%" & PA & "%' OR 品名 like N'%" & PA & "%' OR 型號及備註 like N'%" & PA & "%' OR 幣別 like N'%" & PA & "%' ORDER BY 科目"
+                                  "WHERE 品牌 like @PA OR 供應商 like @PA OR 科目 like @PA OR 品名 like @PA OR 型號及備註 like @PA OR 幣別 like @PA ORDER BY 科目"
         End If
         Call DGV2寫入後設定()
     End Sub
@@ -116,7 +118,7 @@ Public Class 機構件零件BOM表
         Else
             Call DGV2寫入前設定()
             SQL_Module.SQL1 = "SELECT 流水碼, 品牌, 供應商, 科目, 品名, 型號及備註, 進貨單價, 幣別 FROM 零組件成本紀錄表 " &
-                                    "WHERE 品牌 like N'%" & PA & "%' OR 供應商 like N'%" & PA & "%' OR 科目 like N'%" & PA & "%' OR 品名 like N'%" & PA & "%' OR 型號及備註 like N'%" & PA & "%' OR 幣別 like N'%" & PA & "%' ORDER BY 科目"
+                                    "WHERE 品牌 like @PA OR 供應商 like @PA OR 科目 like @PA OR 品名 like @PA OR 型號及備註 like @PA OR 幣別 like @PA ORDER BY 科目"
         End If
         Call DGV2寫入後設定()
     End Sub
@@ -152,13 +154,18 @@ Public Class 機構件零件BOM表
         DataGridView3.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing '允許改變高度
         DataGridView3.ColumnHeadersHeight = 25
         DataGridView3.AllowUserToAddRows = False
+        '百分比是各科目占整個機構(零件加零組件)成本的比例
+        Dim 總成本 As String = "(ISNULL((SELECT SUM(CONVERT(float, 機構件零件BOM表.數量) * CONVERT(float, 零件成本紀錄表.進貨單價)) " &
+                          "FROM 機構件零件BOM表 INNER JOIN 零件成本紀錄表 ON 機構件零件BOM表.零件流水碼 = 零件成本紀錄表.流水碼" &
+                          " WHERE (機構件零件BOM表.機構碼 = '" & ComboBox1.Text & "')), 0) + " &
+                          "ISNULL((SELECT SUM(CONVERT(float, 機構件零件BOM表.數量) * CONVERT(float, 零組件成本紀錄表.進貨單價)) " &
+                          "FROM 機構件零件BOM表 INNER JOIN 零組件成本紀錄表 ON 機構件零件BOM表.零件流水碼 = 零組件成本紀錄表.流水碼" &
+                          " WHERE (機構件零件BOM表.機構碼 = '" & ComboBox1.Text & "')), 0))"
         SQL_Module.ConnOpen()
         SQL_Module.SQL1 = "SELECT 零件成本紀錄表_1.科目," &
                           " ROUND(SUM(CONVERT(float, 機構件零件BOM表_1.數量) * CONVERT(float, 零件成本紀錄表_1.進貨單價)), 2) AS 成本," &
                           " ROUND(SUM(CONVERT(float, 機構件零件BOM表_1.數量) * CONVERT(float, 零件成本紀錄表_1.進貨單價)) / " &
-                          "(SELECT SUM(CONVERT(float, 機構件零件BOM表.數量) * CONVERT(float, 零件成本紀錄表.進貨單價)) AS 成本 " &
-                          "FROM 機構件零件BOM表 INNER JOIN 零件成本紀錄表 ON 機構件零件BOM表.零件流水碼 = 零件成本紀錄表.流水碼" &
-                          " WHERE (機構件零件BOM表.機構碼 = '" & ComboBox1.Text & "')), 4) * 100 AS 百分比 " &
+                          總成本 & ", 4) * 100 AS 百分比 " &
                           "FROM 機構件零件BOM表 AS 機構件零件BOM表_1 INNER JOIN 零件成本紀錄表 AS 零件成本紀錄表_1" &
                           " ON 機構件零件BOM表_1.零件流水碼 = 零件成本紀錄表_1.流水碼" &
                           " WHERE (機構件零件BOM表_1.機構碼 = '" & ComboBox1.Text & "') GROUP BY " &
@@ -173,9 +180,7 @@ Public Class 機構件零件BOM表
         SQL_Module.SQL1 = "SELECT 零組件成本紀錄表_1.科目," &
                           " ROUND(SUM(CONVERT(float, 機構件零件BOM表_1.數量) * CONVERT(float, 零組件成本紀錄表_1.進貨單價)), 2) AS 成本," &
                           " ROUND(SUM(CONVERT(float, 機構件零件BOM表_1.數量) * CONVERT(float, 零組件成本紀錄表_1.進貨單價)) / " &
-                          "(SELECT SUM(CONVERT(float, 機構件零件BOM表.數量) * CONVERT(float, 零組件成本紀錄表.進貨單價)) AS 成本 " &
-                          "FROM 機構件零件BOM表 INNER JOIN 零組件成本紀錄表 ON 機構件零件BOM表.零件流水碼 = 零組件成本紀錄表.流水碼" &
-                          " WHERE (機構件零件BOM表.機構碼 = '" & ComboBox1.Text & "')), 4) * 100 AS 百分比 " &
+                          總成本 & ", 4) * 100 AS 百分比 " &
                           "FROM 機構件零件BOM表 AS 機構件零件BOM表_1 INNER JOIN 零組件成本紀錄表 AS 零組件成本紀錄表_1" &
                           " ON 機構件零件BOM表_1.零件流水碼 = 零組件成本紀錄表_1.流水碼" &
                           " WHERE (機構件零件BOM表_1.機構碼 = '" & ComboBox1.Text & "') GROUP BY " &
@@ -445,10 +450,15 @@ Public Class 機構件零件BOM表
                 KA = InputBox("請輸入數量")
                 ConnOpen()
                 SQL_Module.SQL1 = "INSERT INTO 機構件零件BOM表 (機構碼, 零件流水碼, 數量)" &
-                                  " VALUES ('" & ComboBox1.Text & "','" & TextBox1.Text & "','" & KA & "')"
+                                  " VALUES (@機構碼, @零件流水碼, @數量)"
                 cmd.Connection = conn
                 cmd.CommandText = SQL1
+                cmd.Parameters.Clear()
+                cmd.Parameters.AddWithValue("@機構碼", ComboBox1.Text)
+                cmd.Parameters.AddWithValue("@零件流水碼", TextBox1.Text)
+                cmd.Parameters.AddWithValue("@數量", KA)
                 cmd.ExecuteNonQuery()
+                cmd.Parameters.Clear()
                 conn.Close()
             Else
                 MsgBox("零件已有選擇,如需增加請修改數量")
@@ -482,10 +492,15 @@ Public Class 機構件零件BOM表
                 Else
                     ConnOpen()
                     SQL_Module.SQL1 = "UPDATE 機構件零件BOM表" &
-                                      " SET 機構碼 = '" & ComboBox1.Text & "', 數量 = '" & KA & "' WHERE (零件流水碼 = '" & TextBox1.Text & "') and (機構碼 = '" & ComboBox1.Text & "')"
+                                      " SET 機構碼 = @機構碼, 數量 = @數量 WHERE (零件流水碼 = @零件流水碼) and (機構碼 = @機構碼)"
                     cmd.Connection = conn
                     cmd.CommandText = SQL1
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@機構碼", ComboBox1.Text)
+                    cmd.Parameters.AddWithValue("@零件流水碼", TextBox1.Text)
+                    cmd.Parameters.AddWithValue("@數量", KA)
                     cmd.ExecuteNonQuery()
+                    cmd.Parameters.Clear()
                     conn.Close()
                 End If
             Else
@@ -618,10 +633,19 @@ Public Class 機構件零件BOM表
         Else
             ConnOpen()
             SQL_Module.SQL1 = "INSERT INTO 機構件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 型號及備註, 品名, 供應商成本, 進貨單價, 幣別)" &
-                                " VALUES ('" & ComboBox1.Text & "','ixmeza','ixmeza','" & ComboBox3.Text & "','" & ComboBox4.Text & "','" & TextBox5.Text & "','" & TextBox2.Text & "','','" & TextBox6.Text & "','" & ComboBox2.Text & "')"
+                                " VALUES (@流水碼,'ixmeza','ixmeza',@科目,@類型,@型號及備註,@品名,'',@進貨單價,@幣別)"
             cmd.Connection = conn
             cmd.CommandText = SQL1
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("@流水碼", ComboBox1.Text)
+            cmd.Parameters.AddWithValue("@科目", ComboBox3.Text)
+            cmd.Parameters.AddWithValue("@類型", ComboBox4.Text)
+            cmd.Parameters.AddWithValue("@型號及備註", TextBox5.Text)
+            cmd.Parameters.AddWithValue("@品名", TextBox2.Text)
+            cmd.Parameters.AddWithValue("@進貨單價", TextBox6.Text)
+            cmd.Parameters.AddWithValue("@幣別", ComboBox2.Text)
             cmd.ExecuteNonQuery()
+            cmd.Parameters.Clear()
             MsgBox("新增完成")
             conn.Close()
             Call 格式設定()
@@ -657,11 +681,20 @@ Public Class 機構件零件BOM表
             MsgBox("資料不足請檢查後重新確認")
         Else
             ConnOpen()
-            SQL_Module.SQL1 = "UPDATE    機構件成本紀錄表 SET 品牌 = 'ixmeza', 供應商 = 'ixmeza', 科目 = '" & ComboBox3.Text & "', " &
-                             "類型 = '" & ComboBox4.Text & "', 型號及備註 = '" & TextBox5.Text & "', 品名 = '" & TextBox2.Text & "', 供應商成本 = '', 進貨單價 = '" & TextBox6.Text & "', 幣別 = '" & ComboBox2.Text & "' " &
-                             "WHERE (流水碼 = '" & ComboBox1.Text & "')"
+            SQL_Module.SQL1 = "UPDATE    機構件成本紀錄表 SET 品牌 = 'ixmeza', 供應商 = 'ixmeza', 科目 = @科目, " &
+                             "類型 = @類型, 型號及備註 = @型號及備註, 品名 = @品名, 供應商成本 = '', 進貨單價 = @進貨單價, 幣別 = @幣別 " &
+                             "WHERE (流水碼 = @流水碼)"
             cmd.CommandText = SQL1
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("@流水碼", ComboBox1.Text)
+            cmd.Parameters.AddWithValue("@科目", ComboBox3.Text)
+            cmd.Parameters.AddWithValue("@類型", ComboBox4.Text)
+            cmd.Parameters.AddWithValue("@型號及備註", TextBox5.Text)
+            cmd.Parameters.AddWithValue("@品名", TextBox2.Text)
+            cmd.Parameters.AddWithValue("@進貨單價", TextBox6.Text)
+            cmd.Parameters.AddWithValue("@幣別", ComboBox2.Text)
             cmd.ExecuteNonQuery()
+            cmd.Parameters.Clear()
             MsgBox("修改完成")
             conn.Close()
             Call 格式設定()

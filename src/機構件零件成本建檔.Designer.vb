@@ -542,6 +542,7 @@ Partial Class 機構件零件成本建檔
         Me.Controls.Add(Me.Label1)
         Me.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.KeyPreview = True
         Me.Name = "機構件零件成本建檔"
         Me.Text = "機構件零件成本建檔"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -130,9 +130,9 @@ Public Class 機構件零件成本建檔
         TextBox3.Text = DataGridView1.Item(6, e.RowIndex).Value.ToString
         ComboBox5.Text = DataGridView1.Item(9, e.RowIndex).Value.ToString
         TEXT1 = DataGridView1.Item(7, e.RowIndex).Value.ToString
-        TextBox4.Text = Format(Val(TEXT1), "0.0")
+        TextBox4.Text = CStr(Val(TEXT1))
         TEXT1 = DataGridView1.Item(8, e.RowIndex).Value.ToString
-        TextBox5.Text = Format(Val(TEXT1), "0.0")
+        TextBox5.Text = CStr(Val(TEXT1))
         If ComboBox5.Text = "RMB" Then
             TextBox10.Text = Format(Val(CStr(Math.Round(Double.Parse(TEXT1) * CDbl(ER), 2))), "#,##0.0")
         Else

@@ -2102,6 +2102,7 @@ Partial Public Class 物料資料庫
         Me.SYSTEM_tp.Controls.Add(Me.Panel8)
         補影像欄(Me.物料明細3_dgv, Me.物料群組_語言2_dgv, Me.物料資訊2_dgv, Me.群組碼2_dgv, Me.物料明細2_dgv, Me.物料資訊1_dgv, Me.物料群組_語言3_dgv, Me.群組碼3_dgv, Me.比對5_dgv, Me.比對4_dgv, Me.比對3_dgv, Me.比對2_dgv, Me.比對1_dgv, Me.物料明細4_dgv, Me.群組碼4_dgv, Me.物料明細5_dgv, Me.物料資訊4_dgv, Me.物料群組_語言5_dgv, Me.群組碼5_dgv, Me.物料群組_語言4_dgv, Me.物料資訊3_dgv, Me.物料群組_語言_dgv, Me.物料編碼_dgv, Me.物料品名_語轉_dgv, Me.物料群組_dgv, Me.語言_dgv, Me.未指定表頭_dgv, Me.物料明細1_dgv, Me.物料資訊_dgv, Me.規格表頭_dgv, Me.物料群組_語言1_dgv, Me.群組碼1_dgv)
         Me.ClientSize = New System.Drawing.Size(1580, 900)
+        Me.KeyPreview = True
         Me.Name = "物料資料庫"
         Me.Text = "物料資料庫"
     End Sub

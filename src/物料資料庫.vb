@@ -161,7 +161,7 @@ Partial Public Class 物料資料庫
         TORRIDOR_ERP_SYS.Timer1.Enabled = True
     End Sub
     ''' <summary>
-    ''' A form gets KeyPress only when it has focus itself or KeyPreview is True.
+    ''' A form gets KeyPress only when it has focus itself or KeyPreview is True, as it is here.
     ''' </summary>
     Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
         timeNow = 0

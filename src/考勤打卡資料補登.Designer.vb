@@ -509,6 +509,7 @@ Partial Class 考勤打卡資料補登
         Me.Controls.Add(Me.DataGridView2)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.KeyPreview = True
         Me.Name = "考勤打卡資料補登"
         Me.Text = "考勤打卡資料補登"
         CType(Me.明細_DGV, System.ComponentModel.ISupportInitialize).EndInit()

@@ -523,6 +523,7 @@ Partial Class 請購單申請
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1580, 870)
+        Me.KeyPreview = True
         Me.Name = "請購單申請"
         Me.Text = "請購單申請"
         Me.ResumeLayout(False)

@@ -226,7 +226,7 @@ Partial Public Class 請購單申請
     End Sub
 
     ''' <summary>
-    ''' Form.KeyPress fires for keys typed into child controls only when KeyPreview is on.
+    ''' Form.KeyPress fires for keys typed into child controls only when KeyPreview is on, as it is here.
     ''' </summary>
     Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
         timeNow = 0

@@ -564,6 +564,7 @@ Partial Class 附錄合約
         Me.Controls.Add(Me.其他內容_tb)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Margin = New System.Windows.Forms.Padding(4)
+        Me.KeyPreview = True
         Me.Name = "附錄合約"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "附錄合約"
