@@ -351,7 +351,7 @@ Public Class 合約控制測試
         登入()
         FTP物理位置 = "/tmp/seldavik-ftp/"
         IO.Directory.CreateDirectory("/tmp/seldavik-ftp/documents")
-        Dim 合約 = "PGS-PGF " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim 合約 = "PGS-PGF_" & Guid.NewGuid().ToString("N").Substring(0, 6)
         IO.File.WriteAllText("/tmp/seldavik-ftp/documents/w8圖說.pdf", "%PDF-1.4 w8")
         Using 攔截 As New 訊息攔截()
             Dim f = 畫面.合約文件圖庫管理
@@ -371,6 +371,20 @@ Public Class 合約控制測試
             呼叫(f, "文檔_dgv_CellClick", f.文檔_dgv, New DataGridViewCellEventArgs(0, 1))
             Assert.Equal("一樓平面圖", f.文檔說明1_tb.Text)
             Assert.Equal(2, f.紀錄_dgv.Rows.Count)
+            ' Deleting version 1 leaves the same document of a contract the "_" would match as a wildcard.
+            Dim 他約 = Replace(合約, "_", "A"), 鍵 = "N'" & 他約 & "', N'" & f.文件號_tb.Text & "', N'"
+            ConnOpen_工程SQL() : SQL1 = "INSERT INTO 合約文檔控制表 (合約號, 文件號, 版次) VALUES (" & 鍵 & "1')" : CmdSet_For_dr() : conn.Close()
+            ConnOpen_工程SQL() : SQL1 = "INSERT INTO 合約文檔說明 (合約號, 文件號, 語言, 文檔說明) VALUES (" & 鍵 & "繁體中文', N'他約說明')" : CmdSet_For_dr() : conn.Close()
+            ConnOpen_ERP() : SQL1 = "INSERT INTO 合約文檔 (合約號, 文件號, 版次) VALUES (" & 鍵 & "1')" : CmdSet_For_dr() : conn.Close()
+            SQL_工程系統管理.SQL_合約工程文檔控制表_刪除() : conn.Close()
+            SQL_工程系統管理.SQL_合約工程文檔_刪除() : conn.Close()
+            SQL_工程系統管理.SQL_合約工程文檔說明_刪除() : conn.Close()
+            f.合約號_tb.Text = 他約 : 按(f, f.查詢_bt)
+            Assert.Equal(1, f.文檔_dgv.Rows.Count)
+            呼叫(f, "文檔_dgv_CellClick", f.文檔_dgv, New DataGridViewCellEventArgs(0, 0))
+            Assert.Equal("他約說明", f.文檔說明1_tb.Text)
+            ConnOpen_ERP() : SQL1 = "SELECT 版次 FROM 合約文檔 WHERE 合約號 = N'" & 他約 & "'" : CmdSet_For_dr()
+            Assert.True(dr.Read()) : conn.Close()
             f.Close()
             Application.DoEvents()
         End Using

@@ -20,6 +20,13 @@ Public Class 啟動與登入測試
         Assert.Equal(1800, timeExit)
         Assert.Equal("繁體中文", 系統語言)
         Assert.Equal("images", AA(1))
+        ' An account with an apostrophe signs in too and gets its own 級別.
+        ConnOpen()
+        SQL1 = "INSERT INTO 使用者權限管理表 (員工編號, 姓名, 帳號, 密碼, 級別, 部門) VALUES (N'A0039', N'歐尼爾', N'o''neil', N'pw39', N'3', N'1.管理部')"
+        CmdSet_For_dr()
+        conn.Close()
+        Assert.Equal(DialogResult.OK, 登入("o'neil", "pw39"))
+        Assert.Equal("3", 登入人級別)
     End Sub
 
     <Fact>

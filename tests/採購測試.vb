@@ -203,6 +203,20 @@ Public Class 採購測試
             Assert.StartsWith("VELVANOR-C-", 採購)
             Assert.Equal(2, CInt(查("SELECT COUNT(*) FROM 採購單明細表 WHERE 採購單號 = N'" & 採購 & "' AND 請購單號 = N'" & 請購 & "'")))
             Assert.Equal("五號倉", 查("SELECT 使用地點 FROM 採購單控制表 WHERE 採購單號 = N'" & 採購 & "'"))
+            ' A line whose 料號 has no spec, answered Cancel, is deleted alone: not the same 料號 in another requisition.
+            Dim 甲 = 已核准請購單(7), 乙 = 已核准請購單(8)
+            查("UPDATE 請購單明細表 SET 料號 = N'TA-GONE-0001-01' WHERE 項次 = 1 AND 請購單號 IN (N'" & 甲 & "', N'" & 乙 & "')")
+            查("UPDATE 請購單控制表 SET 需求日期 = N'2027/01/15' WHERE 請購單號 = N'" & 甲 & "'")
+            Dim f = 畫面.採購單詢價
+            f.Show()
+            f.指定倉庫_cb.Text = "五號倉"
+            攔截.回答 = DialogResult.Cancel
+            觸發(f, "請購_dgv_CellClick", 格(f.請購_dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value.ToString = 甲 AndAlso r.Cells(表頭(77)).Value.ToString = "TA-GONE-0001-01").Index))
+            攔截.回答 = DialogResult.Yes
+            Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 請購單明細表 WHERE 料號 = N'TA-GONE-0001-01' AND 請購單號 = N'" & 甲 & "'")))
+            Assert.Equal(1, CInt(查("SELECT COUNT(*) FROM 請購單明細表 WHERE 料號 = N'TA-GONE-0001-01' AND 請購單號 = N'" & 乙 & "'")))
+            查("DELETE FROM 請購單明細表 WHERE 料號 = N'TA-GONE-0001-01'")
+            關閉(f)
         End Using
     End Sub
 

@@ -445,6 +445,16 @@ Public Class 業務合約測試
                  之前 = IO.Directory.GetFiles(輸出)
                  f.列印_bt.PerformClick()
                  Assert.Contains(IO.Directory.GetFiles(輸出).Except(之前), Function(x) x.EndsWith("_請款單.txt"))
+                 ' With a 5 % quote the 主頁 total before tax (F8) is the settled total over 1.05.
+                 讀("UPDATE 合約報價總表 SET 項目 = N'稅金 5% Tax' WHERE 合約編號 = N'" & 約 & "' AND 項目 = N'稅金 11% Tax'")
+                 點選(f, "合約_dgv_CellClick", f.合約_dgv, "合約編號", 約)
+                 點選(f, "請款單_dgv_CellClick", f.請款單_dgv, "請款編號", 單號)
+                 Assert.Equal("PPN 5%稅額 = Rp. ", f.稅額顯示_lb.Text)
+                 f.主頁_ch.Checked = True
+                 之前 = IO.Directory.GetFiles(輸出)
+                 f.列印_bt.PerformClick()
+                 Dim 主頁 = IO.File.ReadAllLines(IO.Directory.GetFiles(輸出).Except(之前).First(Function(x) x.EndsWith("_主頁.txt")))
+                 Assert.Equal(Format(f.ANUD2.Value / 1.05, "#,##0"), 主頁(7).Split(ControlChars.Tab)(5))
              End Sub)
     End Sub
     <Fact>
