@@ -272,6 +272,19 @@ Public Class 倉儲測試
         Using 攔截 As New 訊息攔截()
             建立成本(畫面.機台零件成本建檔, "機台成本紀錄表", "六號機台", 攔截)
             建立成本(畫面.機構件零件成本建檔, "機構件成本紀錄表", "六號夾爪", 攔截)
+            ' a row's cost is shown as stored, so saving it unchanged keeps 12.34
+            Dim c = 畫面.機台零件成本建檔
+            查("UPDATE 機台成本紀錄表 SET 進貨單價 = 12.34 WHERE 類型 = N'六號機台類'")
+            c.CheckBox7.Checked = True
+            觸發(c, "Button7_Click")
+            觸發(c, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 列(c.DataGridView1, 4, "六號機台類")))
+            c.CheckBox2.Checked = True
+            觸發(c, "Button2_Click")
+            Assert.Equal(12.34, CDbl(查("SELECT 進貨單價 FROM 機台成本紀錄表 WHERE 類型 = N'六號機台類'")))
+            ' a key typed into a box of the screen resets the idle count
+            timeNow = 50
+            GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.TextBox2, {Message.Create(c.TextBox2.Handle, &H102, New IntPtr(AscW("a")), IntPtr.Zero)})
+            Assert.Equal(0, timeNow)
             ' a supplier of 供應商管理 (its category code in 供應商) is neither listed nor deleted here
             查("INSERT INTO 供應商資料表 (流水碼, 供應商, 公司名) VALUES (N'S0601', N'N0601', N'六號公司')")
             Dim 供應商 = 畫面.供應商資料
@@ -320,6 +333,8 @@ Public Class 倉儲測試
         "INSERT INTO 機構件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6MP1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號夾爪', N'MP1', 100, N'NTD')",
         "INSERT INTO 機構件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6MP2', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號舊爪', N'MP2', 50, N'NTD')",
         "INSERT INTO 機構件零件BOM表 (機構碼, 零件流水碼, 數量) VALUES (N'W6MP2', N'W6Q1', 1)",
+        "INSERT INTO 零組件成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6Z1', N'六牌', N'六商', N'E-六號電控', N'六號類', N'六號模組', N'Z1', 40, N'NTD')",
+        "INSERT INTO 機構件零件BOM表 (機構碼, 零件流水碼, 數量) VALUES (N'W6MP1', N'W6Z1', 1)",
         "INSERT INTO 機構成本科目類型表 (科目, 類型) VALUES (N'D-週邊設備', N'六號類')",
         "INSERT INTO 機台成本紀錄表 (流水碼, 品牌, 供應商, 科目, 類型, 品名, 型號及備註, 進貨單價, 幣別) VALUES (N'W6CM1', N'六牌', N'六商', N'D-週邊設備', N'六號類', N'六號機台', N'CM1', 900, N'NTD')"}
 
@@ -365,6 +380,16 @@ Public Class 倉儲測試
             畫面.TORRIDOR_ERP_SYS.Hide()
             選擇(m, "W6MP1")
             觸發(m, "Button8_Click")
+            ' searches for a name with an apostrophe, in parts, sub-assemblies and the 零組件 list, find nothing
+            輸入.答案 = "King's"
+            For Each 零組件 In {True, False}
+                m.CheckBox1.Checked = Not 零組件 : m.CheckBox2.Checked = 零組件
+                觸發(m, "Button1_Click")
+                Assert.Equal(0, m.DataGridView2.Rows.Count)
+            Next
+            觸發(m, "Button15_Click")
+            Assert.Equal(0, m.DataGridView6.Rows.Count)
+            輸入.答案 = ""
             m.CheckBox1.Checked = True : m.CheckBox2.Checked = False
             觸發(m, "Button1_Click")
             觸發(m, "DataGridView2_CellClick", New DataGridViewCellEventArgs(0, 列(m.DataGridView2, 0, "W6Q1")))
@@ -372,8 +397,15 @@ Public Class 倉儲測試
             輸入.答案 = "3"
             觸發(m, "Button2_Click")
             Assert.Equal(3.0, CDbl(查("SELECT 數量 FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP1' AND 零件流水碼 = N'W6Q1'")))
+            ' each subject's share is of the whole cost: parts 3 x 20 and the sub-assembly 40
+            Dim 比例 = m.DataGridView3.Rows.Cast(Of DataGridViewRow).Select(Function(r) CDbl(r.Cells("百分比").Value)).ToList()
+            Assert.Equal(100.0, 比例.Sum(), 6)
+            Assert.Equal(60.0, 比例(0), 6)
             Dim 表 = 列印內容(Sub() 觸發(m, "Button6_Click"))
             Assert.Contains("六號螺桿", 表)
+            m.TextBox2.Text = "King's 六號夾爪"
+            觸發(m, "Button9_Click")
+            Assert.Equal("King's 六號夾爪", 查("SELECT 品名 FROM 機構件成本紀錄表 WHERE 流水碼 = N'W6MP1'"))
             選擇(m, "W6MP2")
             觸發(m, "Button10_Click")
             攔截.回答 = DialogResult.OK
@@ -381,7 +413,7 @@ Public Class 倉儲測試
             攔截.回答 = DialogResult.Yes
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 機構件成本紀錄表 WHERE 流水碼 = N'W6MP2'")))
             Assert.Equal(0, CInt(查("SELECT COUNT(*) FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP2'")))
-            Assert.Equal(1, CInt(查("SELECT COUNT(*) FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP1'")))
+            Assert.Equal(2, CInt(查("SELECT COUNT(*) FROM 機構件零件BOM表 WHERE 機構碼 = N'W6MP1'")))
             畫面.機構件零件成本建檔.Hide()
             m.Hide()
 
@@ -455,6 +487,15 @@ Public Class 倉儲測試
             Assert.Equal("六號工程甲", 查("SELECT 項目 FROM BOM表控制 WHERE 流水號 = N'" & 流水號 & "'"))
             Assert.Equal(6.0, CDbl(查("SELECT 數量 FROM BOM表明細 WHERE 流水號 = N'" & 流水號 & "' AND 項目 = N'六號管路1'")))
             Assert.Equal("B00", 查("SELECT 排序 FROM BOM表明細 WHERE 流水號 = N'" & 流水號 & "' AND 項目 = N'六號管路0'"))
+            ' a contract's quote line with no part number and no quantity becomes the main item
+            查("INSERT INTO 合約報價明細表 (合約編號, 排序, 項目) VALUES (N'W6K', N'001', N'六號主項')")
+            f.合約編號_tb.Text = "W6K"
+            f.GetType().GetMethod("Set_合約報價明細表", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+            觸發(f, "取消選取_bt_Click")
+            觸發(f, "準備讀取_bt_Click")
+            觸發(f, "報價明細表_dgv_CellClick", New DataGridViewCellEventArgs(2, 0))
+            Assert.Equal("六號主項", f.選取主項_tb.Text)
+            查("DELETE FROM 合約報價明細表 WHERE 合約編號 = N'W6K'")
             f.Hide()
         End Using
     End Sub
