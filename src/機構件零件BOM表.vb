@@ -627,6 +627,18 @@ Public Class 機構件零件BOM表
 
     End Sub
 
+    '新增與修改機構件成本共用的欄位參數
+    Private Sub 機構成本參數()
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@流水碼", ComboBox1.Text)
+        cmd.Parameters.AddWithValue("@科目", ComboBox3.Text)
+        cmd.Parameters.AddWithValue("@類型", ComboBox4.Text)
+        cmd.Parameters.AddWithValue("@型號及備註", TextBox5.Text)
+        cmd.Parameters.AddWithValue("@品名", TextBox2.Text)
+        cmd.Parameters.AddWithValue("@進貨單價", TextBox6.Text)
+        cmd.Parameters.AddWithValue("@幣別", ComboBox2.Text)
+    End Sub
+
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         If ComboBox1.Enabled = True Or ComboBox3.Text = "-請選擇-" Or ComboBox4.Text = "-請選擇-" Or TextBox2.Text = "" Or TextBox6.Text = "" Or ComboBox2.Text = "" Then
             MsgBox("資料不足請檢查後重新確認")
@@ -636,14 +648,7 @@ Public Class 機構件零件BOM表
                                 " VALUES (@流水碼,'ixmeza','ixmeza',@科目,@類型,@型號及備註,@品名,'',@進貨單價,@幣別)"
             cmd.Connection = conn
             cmd.CommandText = SQL1
-            cmd.Parameters.Clear()
-            cmd.Parameters.AddWithValue("@流水碼", ComboBox1.Text)
-            cmd.Parameters.AddWithValue("@科目", ComboBox3.Text)
-            cmd.Parameters.AddWithValue("@類型", ComboBox4.Text)
-            cmd.Parameters.AddWithValue("@型號及備註", TextBox5.Text)
-            cmd.Parameters.AddWithValue("@品名", TextBox2.Text)
-            cmd.Parameters.AddWithValue("@進貨單價", TextBox6.Text)
-            cmd.Parameters.AddWithValue("@幣別", ComboBox2.Text)
+            Call 機構成本參數()
             cmd.ExecuteNonQuery()
             cmd.Parameters.Clear()
             MsgBox("新增完成")
@@ -685,14 +690,7 @@ Public Class 機構件零件BOM表
                              "類型 = @類型, 型號及備註 = @型號及備註, 品名 = @品名, 供應商成本 = '', 進貨單價 = @進貨單價, 幣別 = @幣別 " &
                              "WHERE (流水碼 = @流水碼)"
             cmd.CommandText = SQL1
-            cmd.Parameters.Clear()
-            cmd.Parameters.AddWithValue("@流水碼", ComboBox1.Text)
-            cmd.Parameters.AddWithValue("@科目", ComboBox3.Text)
-            cmd.Parameters.AddWithValue("@類型", ComboBox4.Text)
-            cmd.Parameters.AddWithValue("@型號及備註", TextBox5.Text)
-            cmd.Parameters.AddWithValue("@品名", TextBox2.Text)
-            cmd.Parameters.AddWithValue("@進貨單價", TextBox6.Text)
-            cmd.Parameters.AddWithValue("@幣別", ComboBox2.Text)
+            Call 機構成本參數()
             cmd.ExecuteNonQuery()
             cmd.Parameters.Clear()
             MsgBox("修改完成")
